@@ -1,0 +1,6 @@
+''' <summary>
+''' Fixed dialog without minimize or maximize buttons; its layout is set in the designer partial.
+''' </summary>
+Public Class AutoLogins
+
+End Class

@@ -1,0 +1,50 @@
+Partial Class HydraMain
+    Inherits DevComponents.DotNetBar.Office2007RibbonForm
+
+    Friend WithEvents ItemContainer28 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents txFind As DevComponents.DotNetBar.TextBoxItem
+    Friend WithEvents ItemContainer29 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents btnInlineFind As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnFindDown As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnFindUp As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnHighlight As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ribEdit As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents ItemContainer7 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents ItemContainer8 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents btnCut As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCopy As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnPaste As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer11 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents btnSelectAll As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnUndoLastTab As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer15 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents btnClipBoardContainer As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnLoadCollector As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnAddToClipboardContainer As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnclearContainer As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer19 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents ItemContainer22 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents ItemContainer2 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents btnBack As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnForward As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer3 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents Home As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents HomeCategory As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnGoHome As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnHydraHome As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnSetHomepage As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnRefreshCurrent As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnRefreshNoCache As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnRefreshCurrent2 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents cbRefresh As DevComponents.DotNetBar.ComboBoxItem
+    Friend WithEvents btnRefreshGroup As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem2 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer4 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents btnNewTab As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnAddTab As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnRemoveTab As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnRemoveAllTabs As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCloneTab1 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnStop As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnStopAll As DevComponents.DotNetBar.ButtonItem
+End Class

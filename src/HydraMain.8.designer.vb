@@ -1,0 +1,57 @@
+Partial Class HydraMain
+    Inherits DevComponents.DotNetBar.Office2007RibbonForm
+
+    Friend WithEvents btnToDo As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer25 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents btnOthertools As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnorkut As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnDelicious As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnTechnorati As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnDigg As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnFlickrSlideShow As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnOtherWeb20 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer10 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents LabelItem5 As DevComponents.DotNetBar.LabelItem
+    Friend WithEvents ItemContainer33 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents btnGoogle As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnGoogleCalendar As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnYahoo As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnYahooMail As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnMSN As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnHotmail As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer38 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents btnEBaySidebars As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ribbonPanel1 As DevComponents.DotNetBar.RibbonPanel
+    Friend WithEvents ribPresets As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents btnPresets As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnManagePresets As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer30 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents btnBookmarklets As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnManageBookmarklets As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnInlineScripts As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnManageScripts As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents barTools As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents RibbonPanel4 As DevComponents.DotNetBar.RibbonPanel
+    Friend WithEvents ribbonTabItem1 As DevComponents.DotNetBar.RibbonTabItem
+    Friend WithEvents Groups As DevComponents.DotNetBar.RibbonTabItem
+    Friend WithEvents ribTools As DevComponents.DotNetBar.RibbonTabItem
+    Friend WithEvents ribDiffTools As DevComponents.DotNetBar.RibbonTabItem
+    Friend WithEvents ribbonRSS As DevComponents.DotNetBar.RibbonTabItem
+    Friend WithEvents buttonChangeStyle As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents buttonStyleOffice2007Black As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents buttonStyleOffice2007Blue As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents buttonStyleOffice2007Silver As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnTabs As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCloseTab1 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCloseAllTabs As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents lblTabs As DevComponents.DotNetBar.LabelItem
+    Friend WithEvents ButtonFile As DevComponents.DotNetBar.Office2007StartButton
+    Friend WithEvents menuFileContainer As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents menuFileTwoColumnContainer As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents menuFileItems As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents ButtonItem20 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents buttonFileOpen As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents buttonFileSaveAs As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnPageSetup As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnPrintPreview As DevComponents.DotNetBar.ButtonItem
+End Class

@@ -1,0 +1,62 @@
+Partial Class HydraOptions
+    Inherits DevComponents.DotNetBar.Office2007Form
+#Region "Windows Form Designer generated code "
+    Friend WithEvents TabControl1 As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabControlPanel1 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents tabGeneral As DevComponents.DotNetBar.TabItem
+    Friend WithEvents chkBlockAds As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents TabControlPanel3 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents tabBlocker As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel2 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents tabSecurity As DevComponents.DotNetBar.TabItem
+    Friend WithEvents btnClose As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txAdCriteria As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lstBlockAds As DevComponents.DotNetBar.Controls.ListViewEx
+    Friend WithEvents btnRemoveAdFromList As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnAddBlockedAd As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents tabGestures As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents tabDownloadOptions As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel4 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents tabPopupBlocker As DevComponents.DotNetBar.TabItem
+    Friend WithEvents colAds As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chkBlockPopups As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkPhishingFilter As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents btnAddNewPopup As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txAdPopup As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ButtonX1 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents lstBlockedPopups As DevComponents.DotNetBar.Controls.ListViewEx
+    Friend WithEvents colPopups As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chkBGVideos As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkBGImages As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkBGSounds As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents lstDownloadExtensions As DevComponents.DotNetBar.Controls.ListViewEx
+    Friend WithEvents colExtensions As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chkUseDownloadManager As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents btnAddExtension As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txExtension As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ButtonX3 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents chkSaveSession As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkClearCache As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkDelTemp As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkDelCookies As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkClearTypedURLs As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkClearHistory As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkAutoLogins As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkFormsContentSaving As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkAutoFillForms As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents TabControlPanel6 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents tabGesture As DevComponents.DotNetBar.TabItem
+    Friend WithEvents chkUseGestures As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents GroupPanel1 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+#End Region
+End Class

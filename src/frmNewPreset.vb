@@ -1,0 +1,122 @@
+''' <summary>
+''' Dialog that saves a named preset to the current user's Presets.xml and adds it to the main
+''' window's preset menu.
+''' </summary>
+Public Class frmNewPreset
+
+    Private Sub frmNewPreset_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        txName.Text = ""
+        txAlias.Text = ""
+        txDescription.Text = ""
+    End Sub
+    Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
+        Try
+
+            ' Name and description are required; the alias may be left empty.
+            If txName.Text <> "" And txDescription.Text <> "" Then
+                ' When set, the preset also records the address of each open browser window.
+                If HydraMain.NewPreset = True Then
+                    'save to presets xml file
+                    AddPreset()
+                    Dim name As String = txName.Text
+                    'save all the opened siteframe on mainform and their url using the name
+                    For Each child As Form In HydraMain.MdiChildren
+                        If TypeOf child Is frmBrowser Then
+                            Dim frame As frmBrowser = CType(child, frmBrowser)
+                            Dim url As String = frame.wb.Url.ToString
+                            If System.IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml") Then
+
+                                ' The file is reloaded and saved once per browser window, so each
+                                ' window adds one item holding its url.
+                                Dim xml As New Chilkat.Xml
+                                xml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
+                                Dim cxml As Chilkat.Xml = xml.FirstChild
+                                Do Until cxml Is Nothing
+                                    ' Only top-level presets are checked, and the first one with
+                                    ' this name gets the item.
+                                    If cxml.GetAttrValue("name") = name Then
+                                        Dim child1 As New Chilkat.Xml
+                                        child1 = cxml.NewChild("item", "")
+                                        child1.NewChild("url", url)
+                                        cxml.AddChildTree(child1)
+                                        xml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
+                                        Exit Do
+                                    End If
+                                    cxml = cxml.NextSibling
+                                Loop
+                            End If
+                        End If
+                    Next
+                Else
+                    AddPreset()
+                End If
+
+                'add menu item in hydra main and close this form
+                Dim ba As New DevComponents.DotNetBar.ButtonItem
+                ba.Text = txName.Text
+                HydraMain.colCategories.Add(Me, txName.Text, Nothing, Nothing)
+                HydraMain.btnPresets.SubItems.Add(ba)
+                ' Cleared so the next preset does not record window addresses unless asked again.
+                HydraMain.NewPreset = False
+                Me.Close()
+            Else
+                DevComponents.DotNetBar.MessageBoxEx.Show("Please fill in name and description prior to saving new preset. Thank you!", "Fill required data!", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End If
+        Catch
+        End Try
+    End Sub
+    Private Sub AddPreset()
+        Try
+            ' Any existing preset with this name is removed first, after the user confirms.
+            DelPreset(txName.Text)
+            Dim xml As Chilkat.Xml
+            Dim cxml As Chilkat.Xml
+            ' Without the file nothing is saved and no menu item is added here.
+            If System.IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml") Then
+                xml = New Chilkat.Xml
+                xml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
+                cxml = xml.NewChild("preset", "")
+                cxml.AddAttribute("name", txName.Text)
+                cxml.AddAttribute("description", txDescription.Text)
+                cxml.AddAttribute("alias", txAlias.Text)
+                ' New presets are never marked as default.
+                cxml.AddAttribute("default", "0")
+                Dim ba As New DevComponents.DotNetBar.ButtonItem
+                ba.Text = txName.Text
+                HydraMain.colCategories.Add(Me, txName.Text, Nothing, Nothing)
+                HydraMain.btnPresets.SubItems.Add(ba)
+                xml.AddChildTree(cxml)
+                xml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
+
+            Else
+            End If
+
+
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub DelPreset(ByVal name As String)
+        Try
+            If System.IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml") Then
+                'delete 
+
+                Dim xml As New Chilkat.Xml
+                xml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
+                Dim cxml As Chilkat.Xml = xml.SearchForAttribute(Nothing, "preset", "name", name)
+                If cxml IsNot Nothing Then
+                    ' Answering No exits before saving, so the file is left unchanged.
+                    If DevComponents.DotNetBar.MessageBoxEx.Show("Are you sure you want to delete " & name & " Preset?", "Delete Preset?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                        cxml.RemoveFromTree()
+                    Else
+                        Exit Sub
+                    End If
+
+                End If
+                ' Points xml back at the root so the whole document is saved.
+                xml.GetRoot2()
+                xml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
+            End If
+        Catch
+        End Try
+    End Sub
+End Class
