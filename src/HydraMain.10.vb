@@ -303,7 +303,7 @@ Partial Public Class HydraMain
     Private Sub HighlightAll(ByRef wb As exBrowser, ByVal ToFind As String)
         Dim myhighlightColor As String = "yellow"
         Try
-            Dim regKey As Microsoft.Win32.RegistryKey
+            Dim regKey As Global.Microsoft.Win32.RegistryKey
             ' CreateSubKey opens the key and creates it if it does not exist yet.
             regKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\Settings")
             Dim thecol As Color

@@ -401,10 +401,10 @@ Partial Public Class HydraMain
             ' The ARGB Integer is stored as its decimal text. For example, Color.Yellow
             ' (0xFFFFFF00) becomes "-256".
             Dim strProfileName As String = cpHighlight.SelectedColor.ToArgb
-            Dim registry As Microsoft.Win32.RegistryKey
+            Dim registry As Global.Microsoft.Win32.RegistryKey
             ' Unlike the sidebar state, this goes into the registry under the current Windows
             ' user, so every profile shares it. CreateSubKey opens the key if it already exists.
-            registry = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Hydra\Settings")
+            registry = Global.Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Hydra\Settings")
             Try
                 registry.SetValue("Highlight", strProfileName)
             Finally

@@ -392,7 +392,7 @@ Partial Public Class HydraMain
                     Finally
                         regKeyA0.Close()
                     End Try
-                    My.Computer.Registry.CurrentUser.SetValue("FirstRun", "", Microsoft.Win32.RegistryValueKind.String)
+                    My.Computer.Registry.CurrentUser.SetValue("FirstRun", "", Global.Microsoft.Win32.RegistryValueKind.String)
                 End If
             Catch ex As Exception
 

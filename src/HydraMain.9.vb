@@ -796,7 +796,7 @@ Partial Public Class HydraMain
 
         If aryFi.Length > 0 Then
 
-            Dim gif As Image = Image.FromFile(aryFi(0).FullName)
+            Dim gif As System.Drawing.Image = System.Drawing.Image.FromFile(aryFi(0).FullName)
             t.Image = gif
             Exit Sub
 
@@ -806,7 +806,7 @@ Partial Public Class HydraMain
 
         If aryFi.Length > 0 Then
 
-            Dim png As Image = Image.FromFile(aryFi(0).FullName)
+            Dim png As System.Drawing.Image = System.Drawing.Image.FromFile(aryFi(0).FullName)
             t.Image = png
             Exit Sub
 
@@ -816,7 +816,7 @@ Partial Public Class HydraMain
 
         If aryFi.Length > 0 Then
 
-            Dim jpg As Image = Image.FromFile(aryFi(0).FullName)
+            Dim jpg As System.Drawing.Image = System.Drawing.Image.FromFile(aryFi(0).FullName)
             t.Image = jpg
             Exit Sub
 

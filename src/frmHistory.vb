@@ -1,5 +1,6 @@
 Imports System.Runtime.InteropServices
 Imports System.Timers
+Imports Hydra.IEHistoryView
 
 ''' <summary>
 ''' Lists one day's history or cache entries in ListView1 and can delete an exact address from the

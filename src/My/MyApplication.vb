@@ -3,7 +3,7 @@ Imports Xceed.Ftp
 Namespace My
     Partial Friend Class MyApplication
 
-        Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
+        Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Global.Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
             ' Set before any FTP component is used.
             Licenser.LicenseKey = "YOUR-XCEED-FTP-LICENSE-KEY"
             Dim si As New HydraSplash()
