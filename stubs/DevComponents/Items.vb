@@ -1,0 +1,885 @@
+' Stand-in for DevComponents DotNetBar (WinForms toolkit): its item model. Items are Components that their
+' hosts (Bar, RibbonBar, ContextMenuBar, the ribbon's tabs and quick-access toolbar, popups) show as Windows
+' Forms ToolStrip items, the item's "views". An item keeps all its views in step when its Text, Image,
+' Enabled, Visible, Checked or SubItems change. Clicking a view raises the item's Click with the item as sender.
+Imports System.ComponentModel
+
+Namespace DevComponents.DotNetBar
+
+    Public Class BaseItem
+        Inherits Component
+
+        Private m_Text As String = ""
+        Private m_Visible As Boolean = True
+        Private m_Enabled As Boolean = True
+        Private m_Tooltip As String = ""
+
+        ' The ToolStrip items that show this item (a ToolStripSeparator of BeginGroup is one of them too).
+        Friend ReadOnly Views As New List(Of ToolStripItem)
+        ' The collection whose owner is this item's parent (a BaseItem or a host control).
+        Friend OwnerCollection As SubItemsCollection
+
+        Public Event Click As EventHandler
+        Public Event GotFocus As EventHandler
+
+        Public Sub New()
+            SubItems = New SubItemsCollection(Me, True)
+        End Sub
+
+        Public ReadOnly Property SubItems As SubItemsCollection
+        Public Property Name As String = ""
+        Public Property Tag As Object
+        Public Property BeginGroup As Boolean
+        Public Property Displayed As Boolean
+
+        Public Overridable Property Text As String
+            Get
+                Return m_Text
+            End Get
+            Set(value As String)
+                m_Text = If(value, "")
+                SyncViews()
+            End Set
+        End Property
+
+        Public Property Visible As Boolean
+            Get
+                Return m_Visible
+            End Get
+            Set(value As Boolean)
+                m_Visible = value
+                SyncViews()
+            End Set
+        End Property
+
+        Public Property Enabled As Boolean
+            Get
+                Return m_Enabled
+            End Get
+            Set(value As Boolean)
+                m_Enabled = value
+                SyncViews()
+            End Set
+        End Property
+
+        Public Property Tooltip As String
+            Get
+                Return m_Tooltip
+            End Get
+            Set(value As String)
+                m_Tooltip = If(value, "")
+                SyncViews()
+            End Set
+        End Property
+
+        ' The item that holds this one in its SubItems, if any.
+        Public ReadOnly Property Parent As BaseItem
+            Get
+                If OwnerCollection Is Nothing Then Return Nothing
+                Return TryCast(OwnerCollection.Owner, BaseItem)
+            End Get
+        End Property
+
+        ' The control (Bar, RibbonBar, ContextMenuBar...) whose Items hold this item or one of its parents.
+        Public ReadOnly Property ContainerControl As Control
+            Get
+                Dim item As BaseItem = Me
+                Do While item.Parent IsNot Nothing
+                    item = item.Parent
+                Loop
+                If item.OwnerCollection Is Nothing Then Return Nothing
+                Return TryCast(item.OwnerCollection.Owner, Control)
+            End Get
+        End Property
+
+        Public Sub RaiseClick()
+            OnClick(EventArgs.Empty)
+        End Sub
+
+        Protected Overridable Sub OnClick(e As EventArgs)
+            RaiseEvent Click(Me, e)
+            Dim bar = TryCast(ContainerControl, RibbonBar)
+            If bar IsNot Nothing Then bar.RaiseItemClick(Me)
+        End Sub
+
+        Protected Overridable Sub OnGotFocus(e As EventArgs)
+            RaiseEvent GotFocus(Me, e)
+        End Sub
+
+        Friend Sub RaiseGotFocus()
+            OnGotFocus(EventArgs.Empty)
+        End Sub
+
+        ' Disposing an item takes it out of its parent's SubItems and off the screen.
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then
+                If OwnerCollection IsNot Nothing AndAlso OwnerCollection.Contains(Me) Then OwnerCollection.Remove(Me)
+                For Each view In Views.ToArray()
+                    DropView(view)
+                Next
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+
+        ' ---- views ----
+
+        ' A new ToolStrip item for this item: for a toolbar (inMenu False) or a drop-down menu (inMenu True).
+        Protected Overridable Function MakeView(inMenu As Boolean) As ToolStripItem
+            If inMenu Then Return New ToolStripMenuItem
+            Return New ToolStripLabel
+        End Function
+
+        ' Copies the item's state onto one of its views.
+        Protected Overridable Sub UpdateView(view As ToolStripItem)
+            view.Text = m_Text
+            view.Enabled = m_Enabled
+            view.ToolTipText = If(m_Tooltip <> "", m_Tooltip, Nothing)
+        End Sub
+
+        ' True when a toolbar view no longer has the right kind (e.g. a button that got sub-items).
+        Protected Overridable Function NeedsNewView(view As ToolStripItem) As Boolean
+            Return False
+        End Function
+
+        ' A view that is not disposed when dropped (a hosted control the item keeps).
+        Protected Overridable Function KeepsView(view As ToolStripItem) As Boolean
+            Return False
+        End Function
+
+        Friend Function CreateView(inMenu As Boolean) As ToolStripItem
+            Dim view = MakeView(inMenu)
+            view.Tag = Me
+            If Not Views.Contains(view) Then Views.Add(view)
+            view.Available = m_Visible
+            UpdateView(view)
+            Dim target = ChildTargetOf(view)
+            If target IsNot Nothing Then
+                For Each child In SubItems
+                    AddChildView(target, child, TypeOf view Is ToolStripDropDownItem, Nothing)
+                Next
+            End If
+            Return view
+        End Function
+
+        Protected Sub SyncViews()
+            For Each view In Views.ToArray()
+                view.Available = m_Visible
+                If Not TypeOf view Is ToolStripSeparator Then UpdateView(view)
+            Next
+        End Sub
+
+        ' The collections that show the sub-items, each with True when it is a drop-down menu.
+        Friend Overridable Function ChildTargets() As List(Of KeyValuePair(Of ToolStripItemCollection, Boolean))
+            Dim list As New List(Of KeyValuePair(Of ToolStripItemCollection, Boolean))
+            For Each view In Views
+                Dim target = ChildTargetOf(view)
+                If target IsNot Nothing Then list.Add(New KeyValuePair(Of ToolStripItemCollection, Boolean)(target, TypeOf view Is ToolStripDropDownItem))
+            Next
+            Return list
+        End Function
+
+        Friend Sub OnSubItemAdded(child As BaseItem, before As BaseItem)
+            ReplaceStaleViews()
+            For Each target In ChildTargets()
+                AddChildView(target.Key, child, target.Value, before)
+            Next
+        End Sub
+
+        Friend Sub OnSubItemRemoved(child As BaseItem)
+            For Each target In ChildTargets()
+                DropViews(target.Key, child)
+            Next
+            ReplaceStaleViews()
+        End Sub
+
+        Private Sub ReplaceStaleViews()
+            For Each view In Views.ToArray()
+                If TypeOf view Is ToolStripSeparator OrElse Not NeedsNewView(view) Then Continue For
+                Dim owner = view.Owner
+                If owner IsNot Nothing Then owner.Items.Insert(owner.Items.IndexOf(view), CreateView(False))
+                DropView(view)
+            Next
+        End Sub
+
+        Friend Shared Function ChildTargetOf(view As ToolStripItem) As ToolStripItemCollection
+            Dim dropDown = TryCast(view, ToolStripDropDownItem)
+            If dropDown IsNot Nothing Then Return dropDown.DropDownItems
+            Dim host = TryCast(view, ToolStripControlHost)
+            If host IsNot Nothing AndAlso TypeOf host.Control Is ToolStrip Then Return DirectCast(host.Control, ToolStrip).Items
+            Return Nothing
+        End Function
+
+        ' Shows child in target, before the views of the item "before" (or at the end).
+        Friend Shared Sub AddChildView(target As ToolStripItemCollection, child As BaseItem, inMenu As Boolean, before As BaseItem)
+            Dim index = target.Count
+            If before IsNot Nothing Then
+                For i = 0 To target.Count - 1
+                    If target(i).Tag Is before Then index = i : Exit For
+                Next
+            End If
+            If child.BeginGroup AndAlso index > 0 Then
+                Dim separator As New ToolStripSeparator With {.Tag = child, .Available = child.Visible}
+                child.Views.Add(separator)
+                target.Insert(index, separator)
+                index += 1
+            End If
+            target.Insert(index, child.CreateView(inMenu))
+        End Sub
+
+        ' Takes every view of item out of target.
+        Friend Shared Sub DropViews(target As ToolStripItemCollection, item As BaseItem)
+            For i = target.Count - 1 To 0 Step -1
+                If i < target.Count AndAlso target(i).Tag Is item Then DropView(target(i))
+            Next
+        End Sub
+
+        Friend Shared Sub DropAll(target As ToolStripItemCollection)
+            For i = target.Count - 1 To 0 Step -1
+                If i < target.Count Then DropView(target(i))
+            Next
+        End Sub
+
+        Friend Shared Sub DropView(view As ToolStripItem)
+            Dim item = TryCast(view.Tag, BaseItem)
+            Dim dropDown = TryCast(view, ToolStripDropDownItem)
+            If dropDown Is Nothing OrElse dropDown.HasDropDownItems Then
+                Dim target = ChildTargetOf(view)
+                If target IsNot Nothing Then DropAll(target)
+            End If
+            If view.Owner IsNot Nothing Then view.Owner.Items.Remove(view)
+            If item IsNot Nothing Then
+                item.Views.Remove(view)
+                If item.KeepsView(view) Then Return
+            End If
+            view.Dispose()
+        End Sub
+
+        ' Builds a ToolStrip of items for a host control (Bar, RibbonBar, quick-access toolbar...).
+        Friend Shared Sub FillStrip(strip As ToolStrip, items As SubItemsCollection)
+            For Each item In items
+                AddChildView(strip.Items, item, False, Nothing)
+            Next
+        End Sub
+    End Class
+
+    ' The live SubItems / Items collection of items. Changes show at once in every view of the owner.
+    Public Class SubItemsCollection
+        Implements IEnumerable(Of BaseItem)
+
+        Private ReadOnly m_List As New List(Of BaseItem)
+        Private ReadOnly m_SetsParent As Boolean
+
+        ' The BaseItem or host Control the collection belongs to.
+        Friend ReadOnly Owner As Object
+        Friend Event ItemAdded(item As BaseItem, before As BaseItem)
+        Friend Event ItemRemoved(item As BaseItem)
+
+        ' setsParent False: a list that refers to items kept elsewhere (the quick-access toolbar).
+        Friend Sub New(owner As Object, setsParent As Boolean)
+            Me.Owner = owner
+            m_SetsParent = setsParent
+        End Sub
+
+        Public ReadOnly Property Count As Integer
+            Get
+                Return m_List.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(index As Integer) As BaseItem
+            Get
+                Return m_List(index)
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(name As String) As BaseItem
+            Get
+                Return m_List.FirstOrDefault(Function(i) i.Name = name)
+            End Get
+        End Property
+
+        Public Function Add(item As BaseItem) As Integer
+            Add(item, m_List.Count)
+            Return m_List.IndexOf(item)
+        End Function
+
+        ' Inserts item at index (at the end when index is past it).
+        Public Function Add(item As BaseItem, index As Integer) As Integer
+            If item Is Nothing Then Throw New ArgumentNullException(NameOf(item))
+            If m_List.Contains(item) Then Remove(item)
+            If m_SetsParent AndAlso item.OwnerCollection IsNot Nothing AndAlso item.OwnerCollection IsNot Me Then item.OwnerCollection.Remove(item)
+            index = Math.Max(0, Math.Min(index, m_List.Count))
+            m_List.Insert(index, item)
+            If m_SetsParent Then item.OwnerCollection = Me
+            Dim before = If(index + 1 < m_List.Count, m_List(index + 1), Nothing)
+            NotifyAdded(item, before)
+            Return index
+        End Function
+
+        Public Sub AddRange(items As BaseItem())
+            For Each newItem In items
+                Add(newItem)
+            Next
+        End Sub
+
+        Public Sub Remove(item As BaseItem)
+            Dim index = m_List.IndexOf(item)
+            If index >= 0 Then RemoveAt(index)
+        End Sub
+
+        Public Sub Remove(index As Integer)
+            RemoveAt(index)
+        End Sub
+
+        Public Sub RemoveAt(index As Integer)
+            Dim item = m_List(index)
+            m_List.RemoveAt(index)
+            If item.OwnerCollection Is Me Then item.OwnerCollection = Nothing
+            NotifyRemoved(item)
+        End Sub
+
+        Public Sub Clear()
+            For i = m_List.Count - 1 To 0 Step -1
+                RemoveAt(i)
+            Next
+        End Sub
+
+        Public Function Contains(item As BaseItem) As Boolean
+            Return m_List.Contains(item)
+        End Function
+
+        Public Function IndexOf(item As BaseItem) As Integer
+            Return m_List.IndexOf(item)
+        End Function
+
+        Private Sub NotifyAdded(item As BaseItem, before As BaseItem)
+            Dim ownerItem = TryCast(Owner, BaseItem)
+            If ownerItem IsNot Nothing Then ownerItem.OnSubItemAdded(item, before)
+            RaiseEvent ItemAdded(item, before)
+        End Sub
+
+        Private Sub NotifyRemoved(item As BaseItem)
+            Dim ownerItem = TryCast(Owner, BaseItem)
+            If ownerItem IsNot Nothing Then ownerItem.OnSubItemRemoved(item)
+            RaiseEvent ItemRemoved(item)
+        End Sub
+
+        Public Function GetEnumerator() As IEnumerator(Of BaseItem) Implements IEnumerable(Of BaseItem).GetEnumerator
+            Return m_List.ToList().GetEnumerator()
+        End Function
+
+        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return GetEnumerator()
+        End Function
+
+        ' Shows the collection's items in a host's ToolStrip and keeps them in step with it.
+        Friend Sub BindTo(strip As ToolStrip)
+            BaseItem.FillStrip(strip, Me)
+            AddHandler ItemAdded, Sub(item, before) BaseItem.AddChildView(strip.Items, item, False, before)
+            AddHandler ItemRemoved, Sub(item) BaseItem.DropViews(strip.Items, item)
+        End Sub
+    End Class
+
+    ' An item that can pop its SubItems up as a menu.
+    Public Class PopupItem
+        Inherits BaseItem
+
+        Private m_Image As Image
+        Private m_Menu As ContextMenuStrip
+
+        Public Event PopupShowing As EventHandler
+
+        Public Property Image As Image
+            Get
+                Return m_Image
+            End Get
+            Set(value As Image)
+                m_Image = value
+                SyncViews()
+            End Set
+        End Property
+
+        ' Shows the SubItems as a context menu at a screen point; PopupShowing is raised before.
+        Public Sub Popup(p As Point)
+            OnPopupShowing(EventArgs.Empty)
+            CloseMenu()
+            If SubItems.Count = 0 Then Return
+            m_Menu = New ContextMenuStrip
+            For Each child In SubItems
+                AddChildView(m_Menu.Items, child, True, Nothing)
+            Next
+            m_Menu.Show(p)
+        End Sub
+
+        Public Sub Popup(x As Integer, y As Integer)
+            Popup(New Point(x, y))
+        End Sub
+
+        Public Sub PopupMenu(p As Point)
+            Popup(p)
+        End Sub
+
+        Public Sub ClosePopup()
+            If m_Menu IsNot Nothing Then m_Menu.Close()
+        End Sub
+
+        Private Sub CloseMenu()
+            If m_Menu Is Nothing Then Return
+            DropAll(m_Menu.Items)
+            m_Menu.Dispose()
+            m_Menu = Nothing
+        End Sub
+
+        Protected Overridable Sub OnPopupShowing(e As EventArgs)
+            RaiseEvent PopupShowing(Me, e)
+            Dim bar = TryCast(ContainerControl, ContextMenuBar)
+            If bar IsNot Nothing Then bar.RaisePopupShowing(Me, e)
+        End Sub
+
+        Friend Overrides Function ChildTargets() As List(Of KeyValuePair(Of ToolStripItemCollection, Boolean))
+            Dim list = MyBase.ChildTargets()
+            If m_Menu IsNot Nothing Then list.Add(New KeyValuePair(Of ToolStripItemCollection, Boolean)(m_Menu.Items, True))
+            Return list
+        End Function
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then CloseMenu()
+            MyBase.Dispose(disposing)
+        End Sub
+
+        ' A drop-down view raises PopupShowing before it opens.
+        Protected Sub WireDropDown(view As ToolStripItem)
+            Dim dropDown = TryCast(view, ToolStripDropDownItem)
+            If dropDown IsNot Nothing Then AddHandler dropDown.DropDownOpening, Sub() OnPopupShowing(EventArgs.Empty)
+        End Sub
+    End Class
+
+    Public Class ButtonItem
+        Inherits PopupItem
+
+        Private m_Checked As Boolean
+        Private m_Icon As Icon
+        Private m_IconImage As Image
+
+        Public Event CheckedChanged As EventHandler
+
+        Public Property ButtonStyle As eButtonStyle = eButtonStyle.Default
+        Public Property AutoExpandOnClick As Boolean
+        Public Property ImagePaddingHorizontal As Integer
+        Public Property ImagePaddingVertical As Integer
+
+        Public Property Checked As Boolean
+            Get
+                Return m_Checked
+            End Get
+            Set(value As Boolean)
+                If value = m_Checked Then Return
+                m_Checked = value
+                SyncViews()
+                RaiseEvent CheckedChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
+
+        ' Shown when no Image is set.
+        Public Property Icon As Icon
+            Get
+                Return m_Icon
+            End Get
+            Set(value As Icon)
+                m_Icon = value
+                m_IconImage = Nothing
+                If value IsNot Nothing Then
+                    Try
+                        m_IconImage = value.ToBitmap()
+                    Catch ex As Exception
+                    End Try
+                End If
+                SyncViews()
+            End Set
+        End Property
+
+        Protected Overrides Function MakeView(inMenu As Boolean) As ToolStripItem
+            Dim view As ToolStripItem
+            If inMenu Then
+                view = New ToolStripMenuItem
+                AddHandler view.Click, Sub() OnClick(EventArgs.Empty)
+            ElseIf SubItems.Count = 0 Then
+                view = New ToolStripButton
+                AddHandler view.Click, Sub() OnClick(EventArgs.Empty)
+            ElseIf AutoExpandOnClick Then
+                view = New ToolStripDropDownButton
+                AddHandler view.Click, Sub() OnClick(EventArgs.Empty)
+            Else
+                Dim split = New ToolStripSplitButton
+                AddHandler split.ButtonClick, Sub() OnClick(EventArgs.Empty)
+                view = split
+            End If
+            WireDropDown(view)
+            Return view
+        End Function
+
+        Protected Overrides Sub UpdateView(view As ToolStripItem)
+            MyBase.UpdateView(view)
+            view.Image = If(Image, m_IconImage)
+            If TypeOf view Is ToolStripMenuItem Then
+                DirectCast(view, ToolStripMenuItem).Checked = m_Checked
+            Else
+                Dim button = TryCast(view, ToolStripButton)
+                If button IsNot Nothing Then button.Checked = m_Checked
+                ' On a toolbar the image alone is shown, unless ImageAndText is asked for or there is no image.
+                If view.Image Is Nothing OrElse ButtonStyle = eButtonStyle.TextOnlyAlways Then
+                    view.DisplayStyle = ToolStripItemDisplayStyle.Text
+                ElseIf ButtonStyle = eButtonStyle.ImageAndText Then
+                    view.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
+                Else
+                    view.DisplayStyle = ToolStripItemDisplayStyle.Image
+                    If view.ToolTipText Is Nothing Then view.ToolTipText = Text
+                End If
+            End If
+        End Sub
+
+        Protected Overrides Function NeedsNewView(view As ToolStripItem) As Boolean
+            If TypeOf view Is ToolStripMenuItem Then Return False
+            Return (SubItems.Count > 0) <> (TypeOf view Is ToolStripDropDownItem)
+        End Function
+    End Class
+
+    ' The Office button of the ribbon.
+    Public Class Office2007StartButton
+        Inherits ButtonItem
+    End Class
+
+    ' A button that picks a colour: a click opens a ColorDialog; the picked colour raises ColorPreview
+    ' and then SelectedColorChanged.
+    Public Class ColorPickerDropDown
+        Inherits ButtonItem
+
+        Private m_Color As Color = Color.Empty
+
+        Public Event SelectedColorChanged As EventHandler
+        Public Event ColorPreview As ColorPreviewEventHandler
+
+        Public Property SelectedColor As Color
+            Get
+                Return m_Color
+            End Get
+            Set(value As Color)
+                If value = m_Color Then Return
+                m_Color = value
+                RaiseEvent SelectedColorChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
+
+        Protected Overrides Sub OnClick(e As EventArgs)
+            MyBase.OnClick(e)
+            Using dialog As New ColorDialog With {.Color = m_Color, .FullOpen = True}
+                If dialog.ShowDialog() <> DialogResult.OK Then Return
+                RaiseEvent ColorPreview(Me, New ColorPreviewEventArgs(dialog.Color))
+                SelectedColor = dialog.Color
+            End Using
+        End Sub
+    End Class
+
+    ' A check box item; CheckedChanged is raised on every change, also when the code sets Checked.
+    Public Class CheckBoxItem
+        Inherits BaseItem
+
+        Private m_Checked As Boolean
+
+        Public Event CheckedChanged As CheckBoxChangeEventHandler
+
+        Public Property Checked As Boolean
+            Get
+                Return m_Checked
+            End Get
+            Set(value As Boolean)
+                If value = m_Checked Then Return
+                m_Checked = value
+                SyncViews()
+                RaiseEvent CheckedChanged(Me, New CheckBoxChangeEventArgs(eEventSource.Code))
+            End Set
+        End Property
+
+        Protected Overrides Function MakeView(inMenu As Boolean) As ToolStripItem
+            If inMenu Then
+                Dim menuItem As New ToolStripMenuItem With {.CheckOnClick = True}
+                AddHandler menuItem.CheckedChanged, Sub() Checked = menuItem.Checked
+                AddHandler menuItem.Click, Sub() OnClick(EventArgs.Empty)
+                Return menuItem
+            End If
+            Dim box As New CheckBox With {.AutoSize = True, .BackColor = Color.Transparent}
+            AddHandler box.CheckedChanged, Sub() Checked = box.Checked
+            AddHandler box.Click, Sub() OnClick(EventArgs.Empty)
+            Return New ToolStripControlHost(box)
+        End Function
+
+        Protected Overrides Sub UpdateView(view As ToolStripItem)
+            MyBase.UpdateView(view)
+            If TypeOf view Is ToolStripMenuItem Then
+                DirectCast(view, ToolStripMenuItem).Checked = m_Checked
+            Else
+                Dim box = DirectCast(DirectCast(view, ToolStripControlHost).Control, CheckBox)
+                box.Text = Text
+                box.Checked = m_Checked
+            End If
+        End Sub
+    End Class
+
+    ' An item that hosts one control; the same control moves to wherever the item is shown last.
+    Public MustInherit Class HostedControlItem
+        Inherits BaseItem
+
+        Private m_Host As ToolStripControlHost
+
+        Protected MustOverride ReadOnly Property HostedControl As Control
+
+        Protected Overrides Function MakeView(inMenu As Boolean) As ToolStripItem
+            If m_Host Is Nothing Then m_Host = New ToolStripControlHost(HostedControl) With {.AutoSize = False, .Width = HostedControl.Width}
+            If m_Host.Owner IsNot Nothing Then DropView(m_Host)
+            Return m_Host
+        End Function
+
+        Protected Overrides Sub UpdateView(view As ToolStripItem)
+            view.Enabled = Enabled
+        End Sub
+
+        Protected Overrides Function KeepsView(view As ToolStripItem) As Boolean
+            Return view Is m_Host
+        End Function
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            MyBase.Dispose(disposing)
+            If disposing Then HostedControl.Dispose()
+        End Sub
+    End Class
+
+    ' An item hosting a ComboBoxEx (the address bar, the search box, translator choices).
+    Public Class ComboBoxItem
+        Inherits HostedControlItem
+
+        Public Event SelectedIndexChanged As EventHandler
+
+        Public Sub New()
+            ComboBoxEx = New Controls.ComboBoxEx With {.Width = 150}
+            AddHandler ComboBoxEx.Click, Sub() OnClick(EventArgs.Empty)
+            AddHandler ComboBoxEx.GotFocus, Sub() RaiseGotFocus()
+            AddHandler ComboBoxEx.SelectedIndexChanged, Sub(s, e) RaiseEvent SelectedIndexChanged(Me, e)
+        End Sub
+
+        Public ReadOnly Property ComboBoxEx As Controls.ComboBoxEx
+
+        Protected Overrides ReadOnly Property HostedControl As Control
+            Get
+                Return ComboBoxEx
+            End Get
+        End Property
+
+        Public ReadOnly Property Items As ComboBox.ObjectCollection
+            Get
+                Return ComboBoxEx.Items
+            End Get
+        End Property
+
+        Public Property SelectedIndex As Integer
+            Get
+                Return ComboBoxEx.SelectedIndex
+            End Get
+            Set(value As Integer)
+                ComboBoxEx.SelectedIndex = value
+            End Set
+        End Property
+
+        ' The text in the combo box.
+        Public Overrides Property Text As String
+            Get
+                Return ComboBoxEx.Text
+            End Get
+            Set(value As String)
+                ComboBoxEx.Text = value
+            End Set
+        End Property
+
+        Public Property ComboWidth As Integer
+            Get
+                Return ComboBoxEx.Width
+            End Get
+            Set(value As Integer)
+                ComboBoxEx.Width = value
+                For Each view In Views
+                    view.Width = value
+                Next
+            End Set
+        End Property
+    End Class
+
+    ' An item hosting a TextBox (the find box); the box's GotFocus is raised as the item's GotFocus.
+    Public Class TextBoxItem
+        Inherits HostedControlItem
+
+        Public Sub New()
+            TextBox = New TextBox With {.Width = 120}
+            AddHandler TextBox.GotFocus, Sub() RaiseGotFocus()
+            AddHandler TextBox.Click, Sub() OnClick(EventArgs.Empty)
+        End Sub
+
+        Public ReadOnly Property TextBox As TextBox
+
+        Protected Overrides ReadOnly Property HostedControl As Control
+            Get
+                Return TextBox
+            End Get
+        End Property
+
+        Public Property TextBoxWidth As Integer
+            Get
+                Return TextBox.Width
+            End Get
+            Set(value As Integer)
+                TextBox.Width = value
+                For Each view In Views
+                    view.Width = value
+                Next
+            End Set
+        End Property
+    End Class
+
+    ' Groups items: they are shown on a small strip of their own, which Visible hides as a whole.
+    Public Class ItemContainer
+        Inherits BaseItem
+
+        Protected Overrides Function MakeView(inMenu As Boolean) As ToolStripItem
+            Dim strip As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.None, .AutoSize = True,
+                                             .BackColor = Color.Transparent, .RenderMode = ToolStripRenderMode.System, .CanOverflow = False}
+            Dim host As New ToolStripControlHost(strip) With {.AutoSize = True}
+            AddHandler strip.LayoutCompleted, Sub() host.Size = strip.PreferredSize
+            Return host
+        End Function
+    End Class
+
+    ' A gallery of image buttons (thumbnails); disposing or hiding a sub-item takes it off.
+    Public Class GalleryContainer
+        Inherits ItemContainer
+
+        Protected Overrides Function MakeView(inMenu As Boolean) As ToolStripItem
+            Dim host = DirectCast(MyBase.MakeView(inMenu), ToolStripControlHost)
+            DirectCast(host.Control, ToolStrip).ImageScalingSize = New Size(64, 64)
+            Return host
+        End Function
+    End Class
+
+    Public Class LabelItem
+        Inherits BaseItem
+    End Class
+
+    ' An item that holds a control; Hydra only keeps one aside, so it shows the control when it has one.
+    Public Class ControlContainerItem
+        Inherits BaseItem
+
+        Public Property Control As Control
+        Public Property AllowItemResize As Boolean = True
+        Public Property MenuVisibility As eMenuVisibility = eMenuVisibility.VisibleAlways
+
+        Protected Overrides Function MakeView(inMenu As Boolean) As ToolStripItem
+            If Control Is Nothing Then Return MyBase.MakeView(inMenu)
+            Return New ToolStripControlHost(Control)
+        End Function
+    End Class
+
+    Public Class SliderItem
+        Inherits BaseItem
+
+        Public Property Minimum As Integer
+        Public Property Maximum As Integer = 100
+        Public Property [Step] As Integer = 1
+        Public Property Value As Integer
+    End Class
+
+    Public Class ProgressBarItem
+        Inherits BaseItem
+
+        Public Property Minimum As Integer
+        Public Property Maximum As Integer = 100
+        Public Property Value As Integer
+    End Class
+
+    ' The quick-access toolbar's customize button: it opens the ribbon's customize dialog.
+    Public Class QatCustomizeItem
+        Inherits BaseItem
+    End Class
+
+    ' A ribbon tab: its header selects its Panel (a RibbonPanel) in the RibbonControl.
+    Public Class RibbonTabItem
+        Inherits BaseItem
+
+        Private m_Checked As Boolean
+
+        Public Property Panel As RibbonPanel
+        Public Property Group As RibbonTabItemGroup
+
+        ' True for the selected tab.
+        Public Property Checked As Boolean
+            Get
+                Return m_Checked
+            End Get
+            Set(value As Boolean)
+                If value = m_Checked Then Return
+                m_Checked = value
+                SyncViews()
+                Dim ribbon = TryCast(ContainerControl, RibbonControl)
+                If value AndAlso ribbon IsNot Nothing Then ribbon.SelectTab(Me)
+            End Set
+        End Property
+
+        ' Selects this tab, as a click on its header does.
+        Public Overloads Sub RaiseClick(source As eEventSource)
+            OnClick(EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnClick(e As EventArgs)
+            Checked = True
+            MyBase.OnClick(e)
+        End Sub
+
+        Protected Overrides Function MakeView(inMenu As Boolean) As ToolStripItem
+            Dim view As New ToolStripButton
+            AddHandler view.Click, Sub() OnClick(EventArgs.Empty)
+            AddHandler view.DoubleClick, Sub()
+                                             Dim ribbon = TryCast(ContainerControl, RibbonControl)
+                                             If ribbon IsNot Nothing Then ribbon.Expanded = Not ribbon.Expanded
+                                         End Sub
+            view.DoubleClickEnabled = True
+            Return view
+        End Function
+
+        Protected Overrides Sub UpdateView(view As ToolStripItem)
+            MyBase.UpdateView(view)
+            DirectCast(view, ToolStripButton).Checked = m_Checked
+        End Sub
+    End Class
+
+    ' Groups ribbon tabs under a caption; only kept.
+    Public Class RibbonTabItemGroup
+        Inherits Component
+
+        Public Property GroupTitle As String = ""
+        Public Property Name As String = ""
+    End Class
+
+End Namespace
+
+Namespace DevComponents.Editors
+
+    ' An entry of an editor combo box (declared by Hydra, never shown).
+    Public Class ComboItem
+        Inherits System.ComponentModel.Component
+
+        Public Property Text As String = ""
+        Public Property Name As String = ""
+        Public Property Tag As Object
+
+        Public Overrides Function ToString() As String
+            Return Text
+        End Function
+    End Class
+
+End Namespace
