@@ -111,7 +111,7 @@ Public Class BookmarkletQuickAdd
 
         End Try
     End Sub
-    Public Sub AddToBookmarklets1(ByVal username As String, ByVal category As String, ByVal title As String, ByVal script As String, ByVal canautorun As Byte, ByVal autorun As Byte, ByVal addtopopup As Byte, ByVal urls As Global.Microsoft.VisualBasic.Collection)
+    Public Shared Sub AddToBookmarklets1(ByVal username As String, ByVal category As String, ByVal title As String, ByVal script As String, ByVal canautorun As Byte, ByVal autorun As Byte, ByVal addtopopup As Byte, ByVal urls As Global.Microsoft.VisualBasic.Collection)
         Try
             ' Without an existing profile file nothing is written and no error is shown.
             If System.IO.File.Exists(Application.StartupPath & "\profiles\" & username & "\bookmarklets.xml") Then
@@ -174,7 +174,7 @@ Public Class BookmarkletQuickAdd
         End Try
     End Sub
 
-    Public Sub AddBookmarkletCategory1(ByVal categoryname As String, ByVal username As String)
+    Public Shared Sub AddBookmarkletCategory1(ByVal categoryname As String, ByVal username As String)
         Try
             If System.IO.File.Exists(Application.StartupPath & "\profiles\" & username & "\bookmarklets.xml") Then
                 Dim oXml As New Chilkat.Xml

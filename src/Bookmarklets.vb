@@ -162,7 +162,7 @@ Public Class Bookmarklets
             For counter As Integer = 0 To dgURLs.Rows.Count - 2
                 urls.Add(dgURLs.Rows(counter).Cells(0).Value)
             Next
-            AddToBookmarklets(CurUserName, cbGroup.Text, txName.Text, txSource.Text, chkCanAutorun.Checked, chkAutorun.Checked, chkAddToPopup.Checked, urls)
+            BookmarkletQuickAdd.AddToBookmarklets1(CurUserName, cbGroup.Text, txName.Text, txSource.Text, chkCanAutorun.Checked, chkAutorun.Checked, chkAddToPopup.Checked, urls)
             ' Category nodes carry the Tag "group" and have no bookmarklet to load. Selecting one
             ' only saves the editor.
             If e.Node.Tag = "group" Then Exit Sub
@@ -231,7 +231,7 @@ Public Class Bookmarklets
             For counter As Integer = 0 To dgURLs.Rows.Count - 2
                 urls.Add(dgURLs.Rows(counter).Cells(0).Value)
             Next
-            AddToBookmarklets(CurUserName, cbGroup.Text, txName.Text, txSource.Text, chkCanAutorun.Checked, chkAutorun.Checked, chkAddToPopup.Checked, urls)
+            BookmarkletQuickAdd.AddToBookmarklets1(CurUserName, cbGroup.Text, txName.Text, txSource.Text, chkCanAutorun.Checked, chkAutorun.Checked, chkAddToPopup.Checked, urls)
             ' The new tree node goes under the category whose text matches the combo. If no
             ' category matches, no node is added.
             For Each parent As TreeNode In treeItems.Nodes
@@ -259,7 +259,7 @@ Public Class Bookmarklets
             For counter As Integer = 0 To dgURLs.Rows.Count - 2
                 urls.Add(dgURLs.Rows(counter).Cells(0).Value)
             Next
-            AddToBookmarklets(CurUserName, cbGroup.Text, txName.Text, txSource.Text, chkCanAutorun.Checked, chkAutorun.Checked, chkAddToPopup.Checked, urls)
+            BookmarkletQuickAdd.AddToBookmarklets1(CurUserName, cbGroup.Text, txName.Text, txSource.Text, chkCanAutorun.Checked, chkAutorun.Checked, chkAddToPopup.Checked, urls)
         End If
         ClearAll()
 

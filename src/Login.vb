@@ -179,7 +179,7 @@ Public Class Login
             HydraMain.UseDownloadManager = xdom.GetChildContent("usedownloadmanager")
             HydraMain.hydrausername = xdom.GetChildContent("hydrausername")
             HydraMain.DownloadSavePath = xdom.GetChildContent("downloadsavepath")
-            HydraMain.chosentemplate = xdom.GetChildContent("chosentemplate")
+            HydraMain.chosentemplate = xdom.GetChildContent("templatechosen")
             HydraMain.RSSTemplate = xdom.GetChildContent("rsstemplate")
             HydraMain.simplified = xdom.GetChildContent("simplified")
             HydraMain.SpeedBrowsing = xdom.GetChildContent("speedbrowsing")

@@ -32,6 +32,18 @@ Public Class RsDownloader
         Stopped
         Cancelled
         ConexError
+        ' The names RapidShareItem and RapidVideo use, with the same stored numbers.
+        Completed = Download_Completed
+        DeletedFromRS = FileDeletedFromRS
+        LimitExceed = Download_Limit_Exceeded_for_This_IP
+        ProxyNotSupported = Bad_Request_Proxy_Not_Supported
+        ServerUnavailable = Download_Server_unavailable
+        IpAlreadyDownloading = IP_already_downloading_a_file
+        ReachedPerDayLimit = Per_Day_Limit_Exceeded_for_This_IP
+        TooManyUsers = Too_many_users_Try_Again
+        ErrorChangeProxy = ChangeProxy
+        NotFound = ConexError
+        [Error] = ConexError
     End Enum
 
     Public Url As String

@@ -238,4 +238,152 @@ Module modFavorites
 
         End Try
     End Function
+
+    ''' <summary>
+    ''' Adds a favorite to the profile's MyFavorites.xml under category and group (both created when
+    ''' missing; the file too), and shows it in the favorites menu and sidebar tree. iconFile is
+    ''' the name of the site's icon in the profile's favicons folder.
+    ''' </summary>
+    Public Sub AddToFavorites(ByVal url As String, ByVal category As String, ByVal dateAdded As String, ByVal dateModified As String, ByVal group As String, ByVal title As String, ByVal [alias] As String, ByVal iconFile As String)
+        Try
+            Dim path As String = Application.StartupPath & "\profiles\" & CurUserName & "\MyFavorites.xml"
+            Dim objxml As New Chilkat.Xml()
+            If File.Exists(path) Then
+                objxml.LoadXmlFile(path)
+            Else
+                objxml.Tag = "favorites"
+            End If
+            Dim cat As Chilkat.Xml = FindChildByAttribute(objxml, "CategoryName", category)
+            If cat Is Nothing Then
+                cat = objxml.NewChild("category", "")
+                cat.AddAttribute("CategoryName", category)
+            End If
+            Dim grp As Chilkat.Xml = FindChildByAttribute(cat, "GroupName", group)
+            If grp Is Nothing Then
+                grp = cat.NewChild("group", "")
+                grp.AddAttribute("GroupName", group)
+            End If
+            Dim fav As Chilkat.Xml = grp.NewChild("favorite", "")
+            fav.AddAttribute("title", title)
+            fav.NewChild("URL", url)
+            fav.NewChild("dateAdded", dateAdded)
+            fav.NewChild("dateModified", dateModified)
+            fav.NewChild("alias", [alias])
+            fav.NewChild("icon", iconFile)
+            objxml.SaveXml(path)
+            ShowFavorite(category, group, title, url, iconFile)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Fills the favorites menu (btnFavorites) and the sidebar tree from the user's
+    ''' MyFavorites.xml, replacing the categories shown before (another user's after a login).
+    ''' </summary>
+    Public Sub InitializeFavorites(ByVal username As String)
+        Try
+            ' Category items carry an empty Tag (see AddCategory); the menu's own items have none.
+            For i As Integer = HydraMain.btnFavorites.SubItems.Count - 1 To 0 Step -1
+                Dim item As DevComponents.DotNetBar.BaseItem = HydraMain.btnFavorites.SubItems(i)
+                If TypeOf item.Tag Is String AndAlso CStr(item.Tag) = "" Then HydraMain.btnFavorites.SubItems.Remove(item)
+            Next
+            For i As Integer = HydraMain.treefavorites.Nodes.Count - 1 To 0 Step -1
+                If TypeOf HydraMain.treefavorites.Nodes(i).Tag Is String AndAlso CStr(HydraMain.treefavorites.Nodes(i).Tag) = "Category" Then HydraMain.treefavorites.Nodes.RemoveAt(i)
+            Next
+            Dim path As String = Application.StartupPath & "\profiles\" & username & "\MyFavorites.xml"
+            If Not File.Exists(path) Then Exit Sub
+            Dim objxml As New Chilkat.Xml()
+            objxml.LoadXmlFile(path)
+            Dim cat As Chilkat.Xml = objxml.FirstChild()
+            While cat IsNot Nothing
+                Dim categoryName As String = cat.GetAttrValue("CategoryName")
+                ShowFavorite(categoryName, Nothing, Nothing, Nothing, Nothing)
+                Dim grp As Chilkat.Xml = cat.FirstChild()
+                While grp IsNot Nothing
+                    Dim groupName As String = grp.GetAttrValue("GroupName")
+                    ShowFavorite(categoryName, groupName, Nothing, Nothing, Nothing)
+                    Dim fav As Chilkat.Xml = grp.FirstChild()
+                    While fav IsNot Nothing
+                        ShowFavorite(categoryName, groupName, fav.GetAttrValue("title"), fav.GetChildContent("URL"), fav.GetChildContent("icon"))
+                        fav = fav.NextSibling()
+                    End While
+                    grp = grp.NextSibling()
+                End While
+                cat = cat.NextSibling()
+            End While
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Function FindChildByAttribute(ByVal parent As Chilkat.Xml, ByVal attrName As String, ByVal value As String) As Chilkat.Xml
+        Dim child As Chilkat.Xml = parent.FirstChild()
+        While child IsNot Nothing
+            If child.GetAttrValue(attrName) = value Then Return child
+            child = child.NextSibling()
+        End While
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Puts category, group and (when title is given) the favorite into the favorites menu and the
+    ''' sidebar tree, reusing the category and group entries already there.
+    ''' </summary>
+    Private Sub ShowFavorite(ByVal category As String, ByVal group As String, ByVal title As String, ByVal url As String, ByVal iconFile As String)
+        Dim catItem As DevComponents.DotNetBar.ButtonItem = Nothing
+        For Each b As DevComponents.DotNetBar.BaseItem In HydraMain.btnFavorites.SubItems
+            If TypeOf b Is DevComponents.DotNetBar.ButtonItem AndAlso b.Text = category AndAlso TypeOf b.Tag Is String Then catItem = b : Exit For
+        Next
+        If catItem Is Nothing Then
+            catItem = New DevComponents.DotNetBar.ButtonItem
+            catItem.Text = category
+            catItem.Tag = ""
+            catItem.Image = My.Resources.favfolder_191_21
+            HydraMain.btnFavorites.SubItems.Add(catItem)
+        End If
+        Dim catNode As TreeNode = Nothing
+        For Each n As TreeNode In HydraMain.treefavorites.Nodes
+            If n.Text = category AndAlso TypeOf n.Tag Is String AndAlso CStr(n.Tag) = "Category" Then catNode = n : Exit For
+        Next
+        If catNode Is Nothing Then
+            catNode = HydraMain.treefavorites.Nodes.Add(category)
+            catNode.Tag = "Category"
+        End If
+        If group Is Nothing Then Exit Sub
+
+        Dim grpItem As DevComponents.DotNetBar.ButtonItem = Nothing
+        For Each b As DevComponents.DotNetBar.BaseItem In catItem.SubItems
+            If TypeOf b Is DevComponents.DotNetBar.ButtonItem AndAlso b.Text = group Then grpItem = b : Exit For
+        Next
+        If grpItem Is Nothing Then
+            grpItem = New DevComponents.DotNetBar.ButtonItem
+            grpItem.Text = group
+            grpItem.Tag = ""
+            grpItem.Image = My.Resources.star
+            catItem.SubItems.Add(grpItem)
+        End If
+        Dim grpNode As TreeNode = Nothing
+        For Each n As TreeNode In catNode.Nodes
+            If n.Text = group Then grpNode = n : Exit For
+        Next
+        If grpNode Is Nothing Then
+            grpNode = catNode.Nodes.Add(group)
+            grpNode.Tag = "Group"
+        End If
+        If title Is Nothing Then Exit Sub
+
+        Dim favItem As New DevComponents.DotNetBar.ButtonItem
+        favItem.Text = title
+        favItem.Tag = url
+        Dim iconPath As String = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & iconFile
+        If iconFile <> "" AndAlso File.Exists(iconPath) Then
+            Try
+                favItem.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(iconPath)))
+            Catch ex As Exception
+            End Try
+        End If
+        AddHandler favItem.Click, AddressOf HydraMain.clickonfavorite
+        grpItem.SubItems.Add(favItem)
+        Dim favNode As TreeNode = grpNode.Nodes.Add(title)
+        favNode.Tag = url
+    End Sub
 End Module

@@ -113,5 +113,12 @@ Module modHistory
 
         FileTimeToDate = DateAdd("s", nTot, FileTimeToDate)
     End Function
+
+    ''' <summary>
+    ''' The date and time of a cache entry's FILETIME, as text (frmHistory compares it by date).
+    ''' </summary>
+    Public Function FileTime2SystemTime(ByVal ft As System.Runtime.InteropServices.ComTypes.FILETIME) As String
+        Return FileTimeToDate(ft).ToString
+    End Function
 #End Region
 End Module
