@@ -182,7 +182,7 @@ Partial Public Class HydraMain
     End Sub
 
     Public Sub SearchActiveDocument(ByVal text As String)
-        If TypeOf Me.ActiveMdiChild Is frmBrowser Then
+        If TypeOf Me.ActiveMdiChild Is frmDocument Then
             Dim doc As frmDocument = CType(Me.ActiveMdiChild, frmDocument)
 
             If Not doc Is Nothing Then
