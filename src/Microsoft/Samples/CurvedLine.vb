@@ -55,7 +55,7 @@ Public Class CurvedLine
                 drawRect.Offset(0, -Me.Height)
                 e.Graphics.DrawArc(Me.pen, drawRect, 90, 90)
 
-            Case CurvedLineTypes.LowerRightQuarterCirle
+            Case CurvedLineTypes.LowerRightQuarterCircle
                 drawRect.Offset(-Me.Width, -Me.Height)
                 e.Graphics.DrawArc(Me.pen, drawRect, 0, 90)
         End Select
