@@ -26,12 +26,12 @@ Partial Public Class HydraMain
     Public numOfChars As Integer
     Private searchItems As String
     Public newLogin As clAutoLogins
-    Public typedItems As Collection
+    Public typedItems As New Collection
     Public dragging As Boolean
     Public draggedLink As String
     Public NumFeeds As Integer
-    Public adsFilter As Collection
-    Public PopupsFilter As Collection
+    Public adsFilter As New Collection
+    Public PopupsFilter As New Collection
 #End Region
 #Region "Searchitems"
     Public Sub readSearchItems()

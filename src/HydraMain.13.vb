@@ -7,7 +7,7 @@ Partial Public Class HydraMain
     Public SearchProviderDef As SearchProviderDefinition
     Private rightMouseRSS As Boolean
     Private LoadingRSS As Boolean
-    Public rssFeeds As Collection
+    Public rssFeeds As New Collection
     Public SearchString1 As String
 
     Friend WithEvents btnStoprefreshRSS As DevComponents.DotNetBar.ButtonItem

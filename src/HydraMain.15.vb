@@ -21,7 +21,7 @@ Partial Public Class HydraMain
     Dim bFlag As Boolean
     Public StartURL As String
     'Used in autologins recording
-    Public LastActiveTab As Collection
+    Public LastActiveTab As New Collection
     ''' <summary>
     ''' Page steps used by the fast forward and fast backward buttons.
     ''' </summary>
@@ -371,7 +371,7 @@ Partial Public Class HydraMain
     End Sub
 
     Private Sub btnUrlAliases_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUrlAliases.Click
-        UrlAliases.Show()
+        My.Forms.UrlAliases.Show()
     End Sub
 
     Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click

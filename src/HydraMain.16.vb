@@ -31,7 +31,7 @@ Partial Public Class HydraMain
     ''' <summary>
     ''' Captured fields as "name|encrypted value$" strings, filled in while recording.
     ''' </summary>
-    Public loginItems As Collection
+    Public loginItems As New Collection
 
     ''' <summary>
     ''' Runs for a form element of the page being recorded, with sender used late-bound as the

@@ -17,16 +17,16 @@ Partial Public Class HydraMain
     ''' <summary>
     ''' Typed shortcuts mapped to preset group names.
     ''' </summary>
-    Public PresetAliases As Collection
+    Public PresetAliases As New Collection
     ''' <summary>
     ''' Typed shortcuts mapped to the address they open.
     ''' </summary>
-    Public urlAliases As Collection
+    Public urlAliases As New Collection
     Public ClosingHydra As Boolean
     ''' <summary>
     ''' Bookmarklet scripts keyed by URL.
     ''' </summary>
-    Public BookCollection As Collection
+    Public BookCollection As New Collection
     Friend activeDoc As frmBrowser
     ''' <summary>
     ''' Security options, saved to Software\Hydra\Security on close.

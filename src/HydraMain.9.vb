@@ -30,9 +30,9 @@ Partial Public Class HydraMain
     Dim m_Search As BalloonSearch
 
 
-    Public SessionTabs As Collection
+    Public SessionTabs As New Collection
 
-    Friend ActiveSession As Collection
+    Friend ActiveSession As New Collection
 
     Private mSelectedName As String
     Private mSelectedLocation As String

@@ -112,6 +112,33 @@ Partial Public Class HydraMain
     Friend WithEvents btnDeletefavoriteShortcut As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents btnManagefavoritesShortcut As DevComponents.DotNetBar.ButtonItem
 
+    ''' <summary>
+    ''' State that other forms read and write: the collector's clips, the pop-ups allowed for this
+    ''' session, the preset names, the profile settings read from Settings.xml and the RSS scheduler.
+    ''' </summary>
+    Public Clips As New Collection
+    Public TempPopups As New Collection
+    Public colCategories As New Collection
+    Public loginPages As New Collection
+    Public logins As String = ""
+    Public DownloaderRunning As Boolean
+    Public UseDownloadManager As Boolean
+    Public DownloadSavePath As String = ""
+    Public hydrausername As String = ""
+    Public loginscreen As Boolean
+    Public simplified As Boolean
+    Public chosentemplate As String = ""
+    Public RSSTemplate As String = ""
+    Public NewPreset As Boolean
+    Private curTime As Integer
+    Private curRSSAddress As String = ""
+
+    Public ReadOnly Property SaveFormsAuto() As Boolean
+        Get
+            Return My.Settings.SaveFormsAuto
+        End Get
+    End Property
+
 #End Region
 
 End Class
