@@ -237,6 +237,26 @@ Public Class FavoritesManager
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' Saves the favorite shown in the fields; an entry with the same title is replaced. The list
+    ''' is then read again from the file.
+    ''' </summary>
+    Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            If txUrl.Text = "" Or txTitle.Text = "" Then Exit Sub
+            Dim domain As String = New Uri(txUrl.Text).Host
+            Dim fname As String = domain & ".ico"
+            Try
+                getfavicon(txUrl.Text, domain).ToBitmap.Save(Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & fname)
+            Catch ex As Exception
+            End Try
+            DeleteFavorite(txTitle.Text)
+            AddToFavorites(txUrl.Text, cbCategories.Text, Date.Now.ToString, Date.Now.ToString, cbGroups.Text, txTitle.Text, txAlias.Text, fname)
+            FavoritesManager_Load(Me, EventArgs.Empty)
+        Catch ex As Exception
+        End Try
+    End Sub
+
     Private Sub ClearAll()
         cbCategories.Text = ""
         cbGroups.Text = ""
