@@ -12,9 +12,12 @@ Public Class RadioStationsManager
     Private Sub LoadStations()
         lstStations.Items.Clear()
         Try
-            Using conn As New OleDbConnection(My.Settings.RadioConnectionString)
+            Using conn As New OleDbConnection
+                conn.ConnectionString = My.Settings.RadioConnectionString
                 conn.Open()
-                Dim cmd As New OleDbCommand("SELECT name, location, format, website, uri FROM station ORDER BY format, name", conn)
+                Dim cmd As New OleDbCommand
+                cmd.Connection = conn
+                cmd.CommandText = "SELECT name, location, format, website, uri FROM station ORDER BY format, name"
                 Using rd As OleDbDataReader = cmd.ExecuteReader()
                     Do While rd.Read
                         Dim item As New ListViewItem(rd.Item(0).ToString)
@@ -39,10 +42,13 @@ Public Class RadioStationsManager
     Private Sub btnRemove_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRemove.Click
         If lstStations.SelectedItems.Count = 0 Then Exit Sub
         Try
-            Using conn As New OleDbConnection(My.Settings.RadioConnectionString)
+            Using conn As New OleDbConnection
+                conn.ConnectionString = My.Settings.RadioConnectionString
                 conn.Open()
                 For Each item As ListViewItem In lstStations.SelectedItems
-                    Dim cmd As New OleDbCommand("DELETE FROM station WHERE name = ?", conn)
+                    Dim cmd As New OleDbCommand
+                    cmd.Connection = conn
+                    cmd.CommandText = "DELETE FROM station WHERE name = ?"
                     cmd.Parameters.AddWithValue("?", item.Text)
                     cmd.ExecuteNonQuery()
                 Next
