@@ -26,7 +26,11 @@ Public Module mEncryption
         End Using
     End Function
 
+    ''' <summary>
+    ''' An empty text (no value stored, e.g. a user without password) gives "".
+    ''' </summary>
     Public Function Decrypt(ByVal text As String, ByVal key As String) As String
+        If text = "" Then Return ""
         Using a As Aes = CreateCipher(key), t As ICryptoTransform = a.CreateDecryptor()
             Dim data As Byte() = Convert.FromBase64String(If(text, ""))
             Return Encoding.UTF8.GetString(t.TransformFinalBlock(data, 0, data.Length))
