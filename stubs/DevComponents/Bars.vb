@@ -77,9 +77,10 @@ Namespace DevComponents.DotNetBar
         Inherits Control
 
         Private ReadOnly m_Strip As New ToolStrip With {.Dock = DockStyle.Fill, .GripStyle = ToolStripGripStyle.Hidden,
-                                                         .RenderMode = ToolStripRenderMode.System, .BackColor = Color.Transparent}
+                                                         .RenderMode = ToolStripRenderMode.System}
         Private ReadOnly m_Caption As New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter, .ForeColor = SystemColors.GrayText}
-        Private ReadOnly m_Launcher As New Button With {.Dock = DockStyle.Right, .Width = 16, .Text = "↘", .FlatStyle = FlatStyle.Flat, .Visible = False}
+        Private ReadOnly m_Launcher As New Label With {.Dock = DockStyle.Right, .Width = 16, .Text = "»", .TextAlign = ContentAlignment.MiddleCenter,
+                                                       .Cursor = Cursors.Hand, .Visible = False}
         Private ReadOnly m_Bottom As New Panel With {.Dock = DockStyle.Bottom, .Height = 16}
 
         Public Event ItemClick As EventHandler
@@ -87,7 +88,6 @@ Namespace DevComponents.DotNetBar
 
         Public Sub New()
             Items = New SubItemsCollection(Me, True)
-            m_Launcher.FlatAppearance.BorderSize = 0
             m_Bottom.Controls.Add(m_Caption)
             m_Bottom.Controls.Add(m_Launcher)
             Controls.Add(m_Strip)

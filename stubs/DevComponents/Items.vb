@@ -179,8 +179,10 @@ Namespace DevComponents.DotNetBar
         End Function
 
         Friend Sub OnSubItemAdded(child As BaseItem, before As BaseItem)
+            ' Views replaced here are built with all sub-items already, so only the others get the child.
+            Dim targets = ChildTargets()
             ReplaceStaleViews()
-            For Each target In ChildTargets()
+            For Each target In targets
                 AddChildView(target.Key, child, target.Value, before)
             Next
         End Sub
@@ -607,7 +609,7 @@ Namespace DevComponents.DotNetBar
                 AddHandler menuItem.Click, Sub() OnClick(EventArgs.Empty)
                 Return menuItem
             End If
-            Dim box As New CheckBox With {.AutoSize = True, .BackColor = Color.Transparent}
+            Dim box As New CheckBox
             AddHandler box.CheckedChanged, Sub() Checked = box.Checked
             AddHandler box.Click, Sub() OnClick(EventArgs.Empty)
             Return New ToolStripControlHost(box)
@@ -621,6 +623,8 @@ Namespace DevComponents.DotNetBar
                 Dim box = DirectCast(DirectCast(view, ToolStripControlHost).Control, CheckBox)
                 box.Text = Text
                 box.Checked = m_Checked
+                box.Width = TextRenderer.MeasureText(Text, box.Font).Width + 34
+                view.Width = box.Width
             End If
         End Sub
     End Class
@@ -749,7 +753,7 @@ Namespace DevComponents.DotNetBar
 
         Protected Overrides Function MakeView(inMenu As Boolean) As ToolStripItem
             Dim strip As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.None, .AutoSize = True,
-                                             .BackColor = Color.Transparent, .RenderMode = ToolStripRenderMode.System, .CanOverflow = False}
+                                             .RenderMode = ToolStripRenderMode.System, .CanOverflow = False}
             Dim host As New ToolStripControlHost(strip) With {.AutoSize = True}
             AddHandler strip.LayoutCompleted, Sub() host.Size = strip.PreferredSize
             Return host
