@@ -224,7 +224,6 @@ Namespace DevComponents.DotNetBar
             AddHandler Items.ItemAdded, Sub(item, before)
                                             If SelectedRibbonTabItem Is Nothing AndAlso TypeOf item Is RibbonTabItem Then SelectTab(DirectCast(item, RibbonTabItem))
                                         End Sub
-            AddHandler QuickToolbarItems.ItemAdded, Sub() m_Qat.Visible = True
         End Sub
 
         Public ReadOnly Property Items As SubItemsCollection
@@ -251,18 +250,25 @@ Namespace DevComponents.DotNetBar
 
         Public Property QatLayout As String
             Get
-                Dim names = QuickToolbarItems.Where(Function(i) i.Name <> "").Select(Function(i) i.Name)
+                Dim names = QuickToolbarItems.Where(Function(i) i.Name <> "" AndAlso Not IsFixedQatItem(i)).Select(Function(i) i.Name)
                 Return String.Join(",", New String() {"0"}.Concat(names))
             End Get
             Set(value As String)
                 Dim all = AllItems()
-                QuickToolbarItems.Clear()
+                For Each item In QuickToolbarItems.Where(Function(i) Not IsFixedQatItem(i))
+                    QuickToolbarItems.Remove(item)
+                Next
                 For Each itemName In If(value, "").Split(","c).Skip(1)
                     Dim item = all.FirstOrDefault(Function(i) i.Name = itemName.Trim())
                     If item IsNot Nothing AndAlso Not QuickToolbarItems.Contains(item) Then QuickToolbarItems.Add(item)
                 Next
             End Set
         End Property
+
+        ' The start button and the customize item stay on the quick-access toolbar, outside QatLayout.
+        Private Shared Function IsFixedQatItem(item As BaseItem) As Boolean
+            Return TypeOf item Is Office2007StartButton OrElse TypeOf item Is QatCustomizeItem
+        End Function
 
         Public Property Expanded As Boolean
             Get
@@ -351,11 +357,15 @@ Namespace DevComponents.DotNetBar
             addTree(QuickToolbarItems)
             addTree(QatFrequentCommands)
             addTree(Items)
-            For Each panel In Controls.OfType(Of RibbonPanel)()
-                For Each bar In panel.Controls.OfType(Of RibbonBar)()
-                    addTree(bar.Items)
-                Next
-            Next
+            Dim addControls As Action(Of Control) = Nothing
+            addControls = Sub(parent)
+                              For Each child As Control In parent.Controls
+                                  If TypeOf child Is RibbonBar Then addTree(DirectCast(child, RibbonBar).Items)
+                                  If TypeOf child Is Bar Then addTree(DirectCast(child, Bar).Items)
+                                  addControls(child)
+                              Next
+                          End Sub
+            addControls(Me)
             Return list
         End Function
 
@@ -395,11 +405,11 @@ Namespace DevComponents.DotNetBar
                 dialog.AcceptButton = ok
                 dialog.CancelButton = cancel
                 For Each item In AllItems()
-                    If item.Name = "" OrElse TypeOf item Is RibbonTabItem OrElse TypeOf item Is ItemContainer Then Continue For
+                    If item.Name = "" OrElse TypeOf item Is RibbonTabItem OrElse TypeOf item Is ItemContainer OrElse IsFixedQatItem(item) Then Continue For
                     If QuickToolbarItems.Contains(item) Then Continue For
                     available.Items.Add(New QatEntry(item))
                 Next
-                For Each item In QuickToolbarItems
+                For Each item In QuickToolbarItems.Where(Function(i) Not IsFixedQatItem(i))
                     chosen.Items.Add(New QatEntry(item))
                 Next
                 AddHandler add.Click, Sub()
@@ -415,7 +425,9 @@ Namespace DevComponents.DotNetBar
                                              available.Items.Add(entry)
                                          End Sub
                 If dialog.ShowDialog(FindForm()) <> DialogResult.OK Then Return
-                QuickToolbarItems.Clear()
+                For Each item In QuickToolbarItems.Where(Function(i) Not IsFixedQatItem(i))
+                    QuickToolbarItems.Remove(item)
+                Next
                 For Each entry As QatEntry In chosen.Items
                     QuickToolbarItems.Add(entry.Item)
                 Next

@@ -806,9 +806,13 @@ Namespace DevComponents.DotNetBar
         Public Property Value As Integer
     End Class
 
-    ' The quick-access toolbar's customize button: it opens the ribbon's customize dialog.
+    ' The quick-access toolbar's customize button; the ribbon shows its own at the toolbar's end.
     Public Class QatCustomizeItem
         Inherits BaseItem
+
+        Protected Overrides Sub UpdateView(view As ToolStripItem)
+            view.Available = False
+        End Sub
     End Class
 
     ' A ribbon tab: its header selects its Panel (a RibbonPanel) in the RibbonControl.
