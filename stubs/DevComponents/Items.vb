@@ -638,7 +638,10 @@ Namespace DevComponents.DotNetBar
         Protected MustOverride ReadOnly Property HostedControl As Control
 
         Protected Overrides Function MakeView(inMenu As Boolean) As ToolStripItem
-            If m_Host Is Nothing Then m_Host = New ToolStripControlHost(HostedControl) With {.AutoSize = False, .Width = HostedControl.Width}
+            If m_Host Is Nothing Then
+                m_Host = New ControlView(HostedControl) With {.AutoSize = False, .Size = HostedControl.Size}
+                AddHandler HostedControl.SizeChanged, Sub() If m_Host.Size <> HostedControl.Size Then m_Host.Size = HostedControl.Size
+            End If
             If m_Host.Owner IsNot Nothing Then DropView(m_Host)
             Return m_Host
         End Function
@@ -655,6 +658,22 @@ Namespace DevComponents.DotNetBar
             MyBase.Dispose(disposing)
             If disposing Then HostedControl.Dispose()
         End Sub
+    End Class
+
+    ' A ToolStrip item showing a control, without painting the control's back colour around it.
+    Friend Class ControlView
+        Inherits ToolStripControlHost
+        Public Sub New(control As Control)
+            MyBase.New(control)
+        End Sub
+        Public Overrides Property BackColor As Color
+            Get
+                Return If(Owner IsNot Nothing, Owner.BackColor, SystemColors.Control)
+            End Get
+            Set(value As Color)
+                MyBase.BackColor = value
+            End Set
+        End Property
     End Class
 
     ' An item hosting a ComboBoxEx (the address bar, the search box, translator choices).
@@ -709,9 +728,6 @@ Namespace DevComponents.DotNetBar
             End Get
             Set(value As Integer)
                 ComboBoxEx.Width = value
-                For Each view In Views
-                    view.Width = value
-                Next
             End Set
         End Property
     End Class
@@ -740,9 +756,6 @@ Namespace DevComponents.DotNetBar
             End Get
             Set(value As Integer)
                 TextBox.Width = value
-                For Each view In Views
-                    view.Width = value
-                Next
             End Set
         End Property
     End Class
