@@ -691,15 +691,15 @@ Partial Class HydraMain
         '
         'ribbonPanel1
         '
-        Me.ribbonPanel1.Controls.Add(Me.RibbonBar4)
-        Me.ribbonPanel1.Controls.Add(Me.RibbonBar3)
+        Me.ribbonPanel1.AutoScroll = True
         Me.ribbonPanel1.Controls.Add(Me.barTools)
+        Me.ribbonPanel1.Controls.Add(Me.RibbonBar3)
+        Me.ribbonPanel1.Controls.Add(Me.RibbonBar4)
         Me.ribbonPanel1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ribbonPanel1.Name = "ribbonPanel1"
         '
         'barTools
         '
-        Me.barTools.Dock = System.Windows.Forms.DockStyle.Left
         Me.barTools.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer22, Me.ItemContainer19})
         Me.barTools.Name = "barTools"
         Me.barTools.Text = "Navigate"
@@ -916,7 +916,6 @@ Partial Class HydraMain
         '
         'RibbonBar3
         '
-        Me.RibbonBar3.Dock = System.Windows.Forms.DockStyle.Left
         Me.RibbonBar3.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer1})
         Me.RibbonBar3.Name = "RibbonBar3"
         Me.RibbonBar3.Text = "Page number"
@@ -980,7 +979,6 @@ Partial Class HydraMain
         '
         'RibbonBar4
         '
-        Me.RibbonBar4.Dock = System.Windows.Forms.DockStyle.Left
         Me.RibbonBar4.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.gallery, Me.btnAddToGallery})
         Me.RibbonBar4.Name = "RibbonBar4"
         Me.RibbonBar4.Text = "Gallery"
@@ -1003,16 +1001,16 @@ Partial Class HydraMain
         '
         'RibbonPanel2
         '
-        Me.RibbonPanel2.Controls.Add(Me.ribTranslate)
-        Me.RibbonPanel2.Controls.Add(Me.ribDocument)
-        Me.RibbonPanel2.Controls.Add(Me.ribbarFind)
+        Me.RibbonPanel2.AutoScroll = True
         Me.RibbonPanel2.Controls.Add(Me.ribEdit)
+        Me.RibbonPanel2.Controls.Add(Me.ribbarFind)
+        Me.RibbonPanel2.Controls.Add(Me.ribDocument)
+        Me.RibbonPanel2.Controls.Add(Me.ribTranslate)
         Me.RibbonPanel2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.RibbonPanel2.Name = "RibbonPanel2"
         '
         'ribEdit
         '
-        Me.ribEdit.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribEdit.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer7, Me.ItemContainer15})
         Me.ribEdit.Name = "ribEdit"
         Me.ribEdit.Text = "Clipboard"
@@ -1092,7 +1090,6 @@ Partial Class HydraMain
         '
         'ribbarFind
         '
-        Me.ribbarFind.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribbarFind.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer27, Me.ItemContainer29})
         Me.ribbarFind.Name = "ribbarFind"
         Me.ribbarFind.Text = "Find"
@@ -1154,7 +1151,6 @@ Partial Class HydraMain
         '
         'ribDocument
         '
-        Me.ribDocument.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribDocument.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFontSize, Me.btnZoom, Me.ItemContainer32})
         Me.ribDocument.Name = "ribDocument"
         Me.ribDocument.Text = "Page"
@@ -1259,7 +1255,6 @@ Partial Class HydraMain
         '
         'ribTranslate
         '
-        Me.ribTranslate.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribTranslate.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer45, Me.btnTranslationGoogle, Me.btnBabelfish})
         Me.ribTranslate.Name = "ribTranslate"
         Me.ribTranslate.Text = "Translate"
@@ -1722,14 +1717,14 @@ Partial Class HydraMain
         '
         'RibbonPanel3
         '
-        Me.RibbonPanel3.Controls.Add(Me.ribPresets)
+        Me.RibbonPanel3.AutoScroll = True
         Me.RibbonPanel3.Controls.Add(Me.ribFavorites)
+        Me.RibbonPanel3.Controls.Add(Me.ribPresets)
         Me.RibbonPanel3.Dock = System.Windows.Forms.DockStyle.Fill
         Me.RibbonPanel3.Name = "RibbonPanel3"
         '
         'ribFavorites
         '
-        Me.ribFavorites.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribFavorites.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFavorites, Me.btnAddSiteToFavorites, Me.btnmanageFavorites, Me.ItemContainer5})
         Me.ribFavorites.Name = "ribFavorites"
         Me.ribFavorites.Text = "Favorites"
@@ -1777,7 +1772,6 @@ Partial Class HydraMain
         '
         'ribPresets
         '
-        Me.ribPresets.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribPresets.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnPresets, Me.btnCreatePresetFromSession, Me.ItemContainer30, Me.btnLoadProfiles, Me.btnAddExtraProfile, Me.btnExtractProfile, Me.btnAddUrlToPreset})
         Me.ribPresets.Name = "ribPresets"
         Me.ribPresets.Text = "Presets"
@@ -1869,21 +1863,21 @@ Partial Class HydraMain
         '
         'RibbonPanel4
         '
-        Me.RibbonPanel4.Controls.Add(Me.ribbAbout)
-        Me.RibbonPanel4.Controls.Add(Me.ribOtherSettings)
-        Me.RibbonPanel4.Controls.Add(Me.ribbSearchProviders)
-        Me.RibbonPanel4.Controls.Add(Me.ribbAutoLogins)
-        Me.RibbonPanel4.Controls.Add(Me.ribDocumentTools)
-        Me.RibbonPanel4.Controls.Add(Me.RibbonBar2)
-        Me.RibbonPanel4.Controls.Add(Me.ribBrowsingSpeed)
-        Me.RibbonPanel4.Controls.Add(Me.ribbSecurity)
+        Me.RibbonPanel4.AutoScroll = True
         Me.RibbonPanel4.Controls.Add(Me.ribbBlocker)
+        Me.RibbonPanel4.Controls.Add(Me.ribbSecurity)
+        Me.RibbonPanel4.Controls.Add(Me.ribBrowsingSpeed)
+        Me.RibbonPanel4.Controls.Add(Me.RibbonBar2)
+        Me.RibbonPanel4.Controls.Add(Me.ribDocumentTools)
+        Me.RibbonPanel4.Controls.Add(Me.ribbAutoLogins)
+        Me.RibbonPanel4.Controls.Add(Me.ribbSearchProviders)
+        Me.RibbonPanel4.Controls.Add(Me.ribOtherSettings)
+        Me.RibbonPanel4.Controls.Add(Me.ribbAbout)
         Me.RibbonPanel4.Dock = System.Windows.Forms.DockStyle.Fill
         Me.RibbonPanel4.Name = "RibbonPanel4"
         '
         'ribbBlocker
         '
-        Me.ribbBlocker.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribbBlocker.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer31, Me.btnSettings})
         Me.ribbBlocker.Name = "ribbBlocker"
         Me.ribbBlocker.Text = "Filters"
@@ -1916,7 +1910,6 @@ Partial Class HydraMain
         '
         'ribbSecurity
         '
-        Me.ribbSecurity.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribbSecurity.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer34, Me.ItemContainer35, Me.ItemContainer36, Me.ItemContainer39, Me.chkShowLogin})
         Me.ribbSecurity.Name = "ribbSecurity"
         Me.ribbSecurity.Text = "Privacy"
@@ -2025,7 +2018,6 @@ Partial Class HydraMain
         '
         'ribBrowsingSpeed
         '
-        Me.ribBrowsingSpeed.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribBrowsingSpeed.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkSpeedBrowsing, Me.ItemContainer18, Me.chkSimpleMode})
         Me.ribBrowsingSpeed.Name = "ribBrowsingSpeed"
         Me.ribBrowsingSpeed.Text = "Browsing"
@@ -2065,7 +2057,6 @@ Partial Class HydraMain
         '
         'RibbonBar2
         '
-        Me.RibbonBar2.Dock = System.Windows.Forms.DockStyle.Left
         Me.RibbonBar2.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer17})
         Me.RibbonBar2.Name = "RibbonBar2"
         Me.RibbonBar2.Text = "Page content"
@@ -2092,7 +2083,6 @@ Partial Class HydraMain
         '
         'ribDocumentTools
         '
-        Me.ribDocumentTools.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribDocumentTools.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer40, Me.conAutoFill})
         Me.ribDocumentTools.Name = "ribDocumentTools"
         Me.ribDocumentTools.Text = "Forms"
@@ -2126,7 +2116,6 @@ Partial Class HydraMain
         '
         'ribbAutoLogins
         '
-        Me.ribbAutoLogins.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribbAutoLogins.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer42, Me.btnAutoLoginSettings, Me.chkUseAutoLogin})
         Me.ribbAutoLogins.Name = "ribbAutoLogins"
         Me.ribbAutoLogins.Text = "Auto-login"
@@ -2162,7 +2151,6 @@ Partial Class HydraMain
         '
         'ribbSearchProviders
         '
-        Me.ribbSearchProviders.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribbSearchProviders.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer43, Me.ItemContainer44})
         Me.ribbSearchProviders.Name = "ribbSearchProviders"
         Me.ribbSearchProviders.Text = "Search providers"
@@ -2198,7 +2186,6 @@ Partial Class HydraMain
         '
         'ribOtherSettings
         '
-        Me.ribOtherSettings.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribOtherSettings.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer37})
         Me.ribOtherSettings.Name = "ribOtherSettings"
         Me.ribOtherSettings.Text = "Internet"
@@ -2222,7 +2209,6 @@ Partial Class HydraMain
         '
         'ribbAbout
         '
-        Me.ribbAbout.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribbAbout.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnHelp, Me.btnAboutHydra, Me.btnHydraprofilePage, Me.btnUpdateAplication, Me.btnCustomizeQuickAccess, Me.btnLanguages})
         Me.ribbAbout.Name = "ribbAbout"
         Me.ribbAbout.Text = "Help"
@@ -2288,15 +2274,15 @@ Partial Class HydraMain
         '
         'RibbonPanel5
         '
-        Me.RibbonPanel5.Controls.Add(Me.ribbFTPTools)
-        Me.RibbonPanel5.Controls.Add(Me.ribbExtract)
+        Me.RibbonPanel5.AutoScroll = True
         Me.RibbonPanel5.Controls.Add(Me.ribbSidebars)
+        Me.RibbonPanel5.Controls.Add(Me.ribbExtract)
+        Me.RibbonPanel5.Controls.Add(Me.ribbFTPTools)
         Me.RibbonPanel5.Dock = System.Windows.Forms.DockStyle.Fill
         Me.RibbonPanel5.Name = "RibbonPanel5"
         '
         'ribbSidebars
         '
-        Me.ribbSidebars.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribbSidebars.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer16, Me.ItemContainer25, Me.ItemContainer38, Me.ItemContainer10})
         Me.ribbSidebars.Name = "ribbSidebars"
         Me.ribbSidebars.Text = "Sidebars"
@@ -3191,7 +3177,6 @@ Partial Class HydraMain
         '
         'ribbExtract
         '
-        Me.ribbExtract.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribbExtract.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnExtractLinks, Me.btnExtractImages, Me.btnExtractAllMHT, Me.btnPageToPDF, Me.btnRSS2PDF1, Me.ButtonItem1})
         Me.ribbExtract.Name = "ribbExtract"
         Me.ribbExtract.Text = "Extract"
@@ -3234,7 +3219,6 @@ Partial Class HydraMain
         '
         'ribbFTPTools
         '
-        Me.ribbFTPTools.Dock = System.Windows.Forms.DockStyle.Left
         Me.ribbFTPTools.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer12, Me.ItemContainer13})
         Me.ribbFTPTools.Name = "ribbFTPTools"
         Me.ribbFTPTools.Text = "FTP & news"
@@ -3287,13 +3271,13 @@ Partial Class HydraMain
         '
         'RibbonPanel6
         '
+        Me.RibbonPanel6.AutoScroll = True
         Me.RibbonPanel6.Controls.Add(Me.RibbonBar1)
         Me.RibbonPanel6.Dock = System.Windows.Forms.DockStyle.Fill
         Me.RibbonPanel6.Name = "RibbonPanel6"
         '
         'RibbonBar1
         '
-        Me.RibbonBar1.Dock = System.Windows.Forms.DockStyle.Left
         Me.RibbonBar1.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnSearchForFeeds, Me.ItemContainer14, Me.ItemContainer20, Me.ItemContainer21})
         Me.RibbonBar1.Name = "RibbonBar1"
         Me.RibbonBar1.Text = "Feeds"
