@@ -61,6 +61,7 @@ Namespace AxWMPLib
             RaiseEvent DoubleClickEvent(Me, New _WMPOCXEvents_DoubleClickEvent)
         End Sub
 
+        ' Designer code brackets a hosted control's setup with BeginInit/EndInit; nothing to do here.
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
 
