@@ -30,9 +30,9 @@ Partial Public Class HydraMain
     Dim m_Search As BalloonSearch
 
 
-    Public SessionTabs As Collection
+    Public SessionTabs As New Collection
 
-    Friend ActiveSession As Collection
+    Friend ActiveSession As New Collection
 
     Private mSelectedName As String
     Private mSelectedLocation As String
@@ -182,7 +182,7 @@ Partial Public Class HydraMain
     End Sub
 
     Public Sub SearchActiveDocument(ByVal text As String)
-        If TypeOf Me.ActiveMdiChild Is frmBrowser Then
+        If TypeOf Me.ActiveMdiChild Is frmDocument Then
             Dim doc As frmDocument = CType(Me.ActiveMdiChild, frmDocument)
 
             If Not doc Is Nothing Then
