@@ -33,19 +33,32 @@ Public Class Download
             If running.Count >= Math.Max(1, GLO_MAX_CLIENT) Then Exit For
             If CStr(row.Cells(8).Value) = "Start" AndAlso CStr(row.Cells(5).Value) = "Download" AndAlso Not running.ContainsKey(row) Then
                 row.Cells(5).Value = "Downloading"
-                Dim t As Thread
-                If CStr(row.Tag) = "FTP" Then
-                    Dim ftp As New FTP_Download(row)
-                    t = New Thread(AddressOf ftp.Start_Download)
-                Else
-                    Dim http As New HTTP_Download(row)
-                    t = New Thread(AddressOf http.Start_Download)
-                End If
+                Dim target As DataGridViewRow = row
+                Dim t As New Thread(Sub() RunTransfer(target))
                 t.IsBackground = True
                 running.Add(row, t)
                 t.Start()
             End If
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Runs one transfer on its own thread. An error the transfer does not handle itself ends
+    ''' it as "Error", with the message in its log.
+    ''' </summary>
+    Private Sub RunTransfer(ByVal row As DataGridViewRow)
+        Try
+            If CStr(row.Tag) = "FTP" Then
+                Dim ftp As New FTP_Download(row)
+                ftp.Start_Download()
+            Else
+                Dim http As New HTTP_Download(row)
+                http.Start_Download()
+            End If
+        Catch ex As Exception
+            row.Cells(9).Value &= ex.Message & vbNewLine
+            row.Cells(5).Value = "Error"
+        End Try
     End Sub
 
     Private Sub Download_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
