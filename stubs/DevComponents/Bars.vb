@@ -373,7 +373,7 @@ Namespace DevComponents.DotNetBar
         Private Sub FillCustomizeMenu()
             BaseItem.DropAll(m_Customize.DropDownItems)
             m_Customize.DropDownItems.Clear()
-            m_Customize.DropDownItems.Add(New ToolStripLabel(SystemText.QatCustomizeMenuLabel) With {.Font = New Font(Font, FontStyle.Bold)})
+            m_Customize.DropDownItems.Add(New ToolStripMenuItem(SystemText.QatCustomizeMenuLabel) With {.Font = New Font(Font, FontStyle.Bold), .Enabled = False})
             For Each item In QatFrequentCommands
                 Dim command = item
                 Dim entry As New ToolStripMenuItem(If(command.Text <> "", command.Text, command.Name)) With {.Checked = QuickToolbarItems.Contains(command)}
@@ -441,6 +441,7 @@ Namespace DevComponents.DotNetBar
                 Me.Item = item
             End Sub
             Public Overrides Function ToString() As String
+                If TypeOf Item Is HostedControlItem Then Return If(Item.Tooltip <> "", Item.Tooltip, Item.Name)
                 Return If(Item.Text <> "", Item.Text.Replace("&", ""), Item.Name)
             End Function
         End Class
