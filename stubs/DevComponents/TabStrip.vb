@@ -61,8 +61,11 @@ Namespace DevComponents.DotNetBar
                 m_IconImage = Nothing
                 If value IsNot Nothing Then
                     Try
+                        m_IconImage = New Bitmap(value.ToBitmap(), 16, 16)
+                    Catch ex As Exception
+                    End Try
+                    Try
                         m_Icon = DirectCast(value.Clone(), Icon)
-                        m_IconImage = New Bitmap(m_Icon.ToBitmap(), 16, 16)
                     Catch ex As Exception
                         m_Icon = value
                     End Try
