@@ -452,7 +452,7 @@ Namespace DevComponents.DotNetBar
         ' A drop-down view raises PopupShowing before it opens.
         Protected Sub WireDropDown(view As ToolStripItem)
             Dim dropDown = TryCast(view, ToolStripDropDownItem)
-            If dropDown IsNot Nothing Then AddHandler dropDown.DropDownOpening, Sub() OnPopupShowing(EventArgs.Empty)
+            If dropDown IsNot Nothing Then AddHandler dropDown.DropDownOpening, Sub() If SubItems.Count > 0 Then OnPopupShowing(EventArgs.Empty)
         End Sub
     End Class
 
