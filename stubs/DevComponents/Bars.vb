@@ -406,6 +406,8 @@ Namespace DevComponents.DotNetBar
                 dialog.CancelButton = cancel
                 For Each item In AllItems()
                     If item.Name = "" OrElse TypeOf item Is RibbonTabItem OrElse TypeOf item Is ItemContainer OrElse IsFixedQatItem(item) Then Continue For
+                    ' A hosted control can be shown in one place only; it stays on its ribbon bar.
+                    If TypeOf item Is HostedControlItem Then Continue For
                     If QuickToolbarItems.Contains(item) Then Continue For
                     available.Items.Add(New QatEntry(item))
                 Next
@@ -441,7 +443,6 @@ Namespace DevComponents.DotNetBar
                 Me.Item = item
             End Sub
             Public Overrides Function ToString() As String
-                If TypeOf Item Is HostedControlItem Then Return If(Item.Tooltip <> "", Item.Tooltip, Item.Name)
                 Return If(Item.Text <> "", Item.Text.Replace("&", ""), Item.Name)
             End Function
         End Class
