@@ -77,7 +77,7 @@ Namespace DevComponents.DotNetBar
         Inherits Control
 
         Private ReadOnly m_Strip As New ToolStrip With {.Dock = DockStyle.Fill, .GripStyle = ToolStripGripStyle.Hidden,
-                                                         .RenderMode = ToolStripRenderMode.System}
+                                                         .Renderer = New BorderlessRenderer}
         Private ReadOnly m_Caption As New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter, .ForeColor = SystemColors.GrayText}
         Private ReadOnly m_Launcher As New Label With {.Dock = DockStyle.Right, .Width = 16, .Text = "»", .TextAlign = ContentAlignment.MiddleCenter,
                                                        .Cursor = Cursors.Hand, .Visible = False}
@@ -162,7 +162,16 @@ Namespace DevComponents.DotNetBar
             For Each child As Control In Controls
                 If child.Dock <> DockStyle.None OrElse Not child.Visible Then Continue For
                 child.SetBounds(x, Padding.Top + 2, child.Width, Math.Max(20, ClientSize.Height - Padding.Vertical - 4))
-                x += child.Width + 2
+                x += child.Width + 3
+            Next
+            Invalidate()
+        End Sub
+
+        ' A line after each bar parts it from the next.
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            For Each child As Control In Controls
+                If child.Visible AndAlso TypeOf child Is RibbonBar Then e.Graphics.DrawLine(SystemPens.ControlDark, child.Right + 1, child.Top + 2, child.Right + 1, child.Bottom - 3)
             Next
         End Sub
 

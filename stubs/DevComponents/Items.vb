@@ -766,11 +766,18 @@ Namespace DevComponents.DotNetBar
 
         Protected Overrides Function MakeView(inMenu As Boolean) As ToolStripItem
             Dim strip As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.None, .AutoSize = True,
-                                             .RenderMode = ToolStripRenderMode.System, .CanOverflow = False}
+                                             .Renderer = New BorderlessRenderer, .CanOverflow = False}
             Dim host As New ToolStripControlHost(strip) With {.AutoSize = True}
             AddHandler strip.LayoutCompleted, Sub() host.Size = strip.PreferredSize
             Return host
         End Function
+    End Class
+
+    ' Draws a ToolStrip without its border line (strips nested in other strips).
+    Friend Class BorderlessRenderer
+        Inherits ToolStripSystemRenderer
+        Protected Overrides Sub OnRenderToolStripBorder(e As ToolStripRenderEventArgs)
+        End Sub
     End Class
 
     ' A gallery of image buttons (thumbnails); disposing or hiding a sub-item takes it off.
