@@ -31,8 +31,6 @@ Partial Class HydraMain
         Me.ribbonControl1 = New DevComponents.DotNetBar.RibbonControl
         Me.ribbonPanel1 = New DevComponents.DotNetBar.RibbonPanel
         Me.barTools = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer22 = New DevComponents.DotNetBar.ItemContainer
-        Me.ItemContainer2 = New DevComponents.DotNetBar.ItemContainer
         Me.btnBack = New DevComponents.DotNetBar.ButtonItem
         Me.btnForward = New DevComponents.DotNetBar.ButtonItem
         Me.btnStop = New DevComponents.DotNetBar.ButtonItem
@@ -43,23 +41,18 @@ Partial Class HydraMain
         Me.btnRefreshGroup = New DevComponents.DotNetBar.ButtonItem
         Me.ButtonItem2 = New DevComponents.DotNetBar.ButtonItem
         Me.cbRefresh = New DevComponents.DotNetBar.ComboBoxItem
-        Me.ItemContainer3 = New DevComponents.DotNetBar.ItemContainer
         Me.Home = New DevComponents.DotNetBar.ButtonItem
         Me.btnGoHome = New DevComponents.DotNetBar.ButtonItem
         Me.HomeCategory = New DevComponents.DotNetBar.ButtonItem
         Me.btnHydraHome = New DevComponents.DotNetBar.ButtonItem
         Me.btnSetHomepage = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer4 = New DevComponents.DotNetBar.ItemContainer
         Me.btnNewTab = New DevComponents.DotNetBar.ButtonItem
         Me.btnAddTab = New DevComponents.DotNetBar.ButtonItem
         Me.btnCloneTab1 = New DevComponents.DotNetBar.ButtonItem
         Me.btnRemoveTab = New DevComponents.DotNetBar.ButtonItem
         Me.btnRemoveAllTabs = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer19 = New DevComponents.DotNetBar.ItemContainer
-        Me.ItemContainer23 = New DevComponents.DotNetBar.ItemContainer
         Me.txAddress = New DevComponents.DotNetBar.ComboBoxItem
         Me.btnGo = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer24 = New DevComponents.DotNetBar.ItemContainer
         Me.txSearchBox = New DevComponents.DotNetBar.ComboBoxItem
         Me.btnSuperSearch = New DevComponents.DotNetBar.ButtonItem
         Me.btnWebSearchTop = New DevComponents.DotNetBar.ButtonItem
@@ -85,12 +78,9 @@ Partial Class HydraMain
         Me.ribbonTabItem1 = New DevComponents.DotNetBar.RibbonTabItem
         Me.RibbonPanel2 = New DevComponents.DotNetBar.RibbonPanel
         Me.ribEdit = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer7 = New DevComponents.DotNetBar.ItemContainer
-        Me.ItemContainer8 = New DevComponents.DotNetBar.ItemContainer
         Me.btnCut = New DevComponents.DotNetBar.ButtonItem
         Me.btnCopy = New DevComponents.DotNetBar.ButtonItem
         Me.btnPaste = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer11 = New DevComponents.DotNetBar.ItemContainer
         Me.btnSelectAll = New DevComponents.DotNetBar.ButtonItem
         Me.btnUndoLastTab = New DevComponents.DotNetBar.ButtonItem
         Me.ItemContainer15 = New DevComponents.DotNetBar.ItemContainer
@@ -99,11 +89,8 @@ Partial Class HydraMain
         Me.btnAddToClipboardContainer = New DevComponents.DotNetBar.ButtonItem
         Me.btnclearContainer = New DevComponents.DotNetBar.ButtonItem
         Me.ribbarFind = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer27 = New DevComponents.DotNetBar.ItemContainer
         Me.LabelItem4 = New DevComponents.DotNetBar.LabelItem
-        Me.ItemContainer28 = New DevComponents.DotNetBar.ItemContainer
         Me.txFind = New DevComponents.DotNetBar.TextBoxItem
-        Me.ItemContainer29 = New DevComponents.DotNetBar.ItemContainer
         Me.btnInlineFind = New DevComponents.DotNetBar.ButtonItem
         Me.btnFindDown = New DevComponents.DotNetBar.ButtonItem
         Me.btnFindUp = New DevComponents.DotNetBar.ButtonItem
@@ -125,11 +112,9 @@ Partial Class HydraMain
         Me.btnZoom100 = New DevComponents.DotNetBar.ButtonItem
         Me.btnZoom75 = New DevComponents.DotNetBar.ButtonItem
         Me.btnZoom50 = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer32 = New DevComponents.DotNetBar.ItemContainer
         Me.btnViewSource = New DevComponents.DotNetBar.ButtonItem
         Me.btnDocExplorer = New DevComponents.DotNetBar.ButtonItem
         Me.ribTranslate = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer45 = New DevComponents.DotNetBar.ItemContainer
         Me.cbTranexpFrom = New DevComponents.DotNetBar.ComboBoxItem
         Me.cbTranExpTo = New DevComponents.DotNetBar.ComboBoxItem
         Me.btnTranslateTranexp = New DevComponents.DotNetBar.ButtonItem
@@ -211,7 +196,6 @@ Partial Class HydraMain
         Me.btnFavorites = New DevComponents.DotNetBar.ButtonItem
         Me.btnAddSiteToFavorites = New DevComponents.DotNetBar.ButtonItem
         Me.btnmanageFavorites = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer5 = New DevComponents.DotNetBar.ItemContainer
         Me.btnImportIEFavorites = New DevComponents.DotNetBar.ButtonItem
         Me.btnFavoriteCategories = New DevComponents.DotNetBar.ButtonItem
         Me.btnUrlAliases = New DevComponents.DotNetBar.ButtonItem
@@ -220,7 +204,6 @@ Partial Class HydraMain
         Me.btnNewPreset = New DevComponents.DotNetBar.ButtonItem
         Me.btnManagePresets = New DevComponents.DotNetBar.ButtonItem
         Me.btnCreatePresetFromSession = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer30 = New DevComponents.DotNetBar.ItemContainer
         Me.btnBookmarklets = New DevComponents.DotNetBar.ButtonItem
         Me.btnManageBookmarklets = New DevComponents.DotNetBar.ButtonItem
         Me.btnInlineScripts = New DevComponents.DotNetBar.ButtonItem
@@ -232,15 +215,12 @@ Partial Class HydraMain
         Me.Groups = New DevComponents.DotNetBar.RibbonTabItem
         Me.RibbonPanel4 = New DevComponents.DotNetBar.RibbonPanel
         Me.ribbBlocker = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer31 = New DevComponents.DotNetBar.ItemContainer
         Me.chkBlockAds = New DevComponents.DotNetBar.CheckBoxItem
         Me.chkBlockPopups = New DevComponents.DotNetBar.CheckBoxItem
         Me.chkPhish = New DevComponents.DotNetBar.CheckBoxItem
         Me.btnSettings = New DevComponents.DotNetBar.ButtonItem
         Me.ribbSecurity = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer34 = New DevComponents.DotNetBar.ItemContainer
         Me.btnUsers = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer35 = New DevComponents.DotNetBar.ItemContainer
         Me.btnLogin = New DevComponents.DotNetBar.ButtonItem
         Me.ItemContainer36 = New DevComponents.DotNetBar.ItemContainer
         Me.btnCookies = New DevComponents.DotNetBar.ButtonItem
@@ -253,41 +233,31 @@ Partial Class HydraMain
         Me.ButtonItem23 = New DevComponents.DotNetBar.ButtonItem
         Me.btnViewCache = New DevComponents.DotNetBar.ButtonItem
         Me.BtnDeleteCache = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer39 = New DevComponents.DotNetBar.ItemContainer
         Me.btnHydraCleaner = New DevComponents.DotNetBar.ButtonItem
         Me.chkShowLogin = New DevComponents.DotNetBar.CheckBoxItem
         Me.ribBrowsingSpeed = New DevComponents.DotNetBar.RibbonBar
         Me.chkSpeedBrowsing = New DevComponents.DotNetBar.CheckBoxItem
-        Me.ItemContainer18 = New DevComponents.DotNetBar.ItemContainer
         Me.btnEmbeddedObjects = New DevComponents.DotNetBar.ButtonItem
         Me.btnDownloadEmbedded = New DevComponents.DotNetBar.ButtonItem
-        Me.chkSimpleMode = New DevComponents.DotNetBar.ItemContainer
         Me.chkSimple = New DevComponents.DotNetBar.CheckBoxItem
         Me.RibbonBar2 = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer17 = New DevComponents.DotNetBar.ItemContainer
         Me.chkDownloadImages = New DevComponents.DotNetBar.CheckBoxItem
         Me.chkDownloadVideos = New DevComponents.DotNetBar.CheckBoxItem
         Me.chkDownloadSounds = New DevComponents.DotNetBar.CheckBoxItem
         Me.ribDocumentTools = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer40 = New DevComponents.DotNetBar.ItemContainer
         Me.btnIdentityManager = New DevComponents.DotNetBar.ButtonItem
-        Me.conAutoFill = New DevComponents.DotNetBar.ItemContainer
         Me.chkAutoFill = New DevComponents.DotNetBar.CheckBoxItem
         Me.btnForms = New DevComponents.DotNetBar.ButtonItem
         Me.ribbAutoLogins = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer42 = New DevComponents.DotNetBar.ItemContainer
         Me.btnStartRecording = New DevComponents.DotNetBar.ButtonItem
         Me.btnStopRecording1 = New DevComponents.DotNetBar.ButtonItem
         Me.btnAutoLoginSettings = New DevComponents.DotNetBar.ButtonItem
         Me.chkUseAutoLogin = New DevComponents.DotNetBar.CheckBoxItem
         Me.ribbSearchProviders = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer43 = New DevComponents.DotNetBar.ItemContainer
         Me.btnSearchProviders = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer44 = New DevComponents.DotNetBar.ItemContainer
         Me.btnCurrentPageAdd = New DevComponents.DotNetBar.ButtonItem
         Me.btnStopRecordingProvider = New DevComponents.DotNetBar.ButtonItem
         Me.ribOtherSettings = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer37 = New DevComponents.DotNetBar.ItemContainer
         Me.btnInternetOptionsIE = New DevComponents.DotNetBar.ButtonItem
         Me.btnPrivacyReport = New DevComponents.DotNetBar.ButtonItem
         Me.ribbAbout = New DevComponents.DotNetBar.RibbonBar
@@ -303,13 +273,11 @@ Partial Class HydraMain
         Me.ribTools = New DevComponents.DotNetBar.RibbonTabItem
         Me.RibbonPanel5 = New DevComponents.DotNetBar.RibbonPanel
         Me.ribbSidebars = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer16 = New DevComponents.DotNetBar.ItemContainer
         Me.btnCalculator = New DevComponents.DotNetBar.ButtonItem
         Me.btnCalendar = New DevComponents.DotNetBar.ButtonItem
         Me.btnConverter = New DevComponents.DotNetBar.ButtonItem
         Me.btnTranslator = New DevComponents.DotNetBar.ButtonItem
         Me.btnToDo = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer25 = New DevComponents.DotNetBar.ItemContainer
         Me.btnOthertools = New DevComponents.DotNetBar.ButtonItem
         Me.btnMultiSearch = New DevComponents.DotNetBar.ButtonItem
         Me.btnAnswerCom = New DevComponents.DotNetBar.ButtonItem
@@ -342,7 +310,6 @@ Partial Class HydraMain
         Me.btnSportsNews = New DevComponents.DotNetBar.ButtonItem
         Me.btnTopNews = New DevComponents.DotNetBar.ButtonItem
         Me.btnDiggNewsSidebar = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer38 = New DevComponents.DotNetBar.ItemContainer
         Me.btnFinanceSidebars = New DevComponents.DotNetBar.ButtonItem
         Me.btnNymex = New DevComponents.DotNetBar.ButtonItem
         Me.btnLoancalculator = New DevComponents.DotNetBar.ButtonItem
@@ -388,9 +355,7 @@ Partial Class HydraMain
         Me.btnTechCrunch = New DevComponents.DotNetBar.ButtonItem
         Me.btnOreillySidebar = New DevComponents.DotNetBar.ButtonItem
         Me.btnVirusInfo = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer10 = New DevComponents.DotNetBar.ItemContainer
         Me.LabelItem5 = New DevComponents.DotNetBar.LabelItem
-        Me.ItemContainer33 = New DevComponents.DotNetBar.ItemContainer
         Me.btnOtherWeb20 = New DevComponents.DotNetBar.ButtonItem
         Me.btnorkut = New DevComponents.DotNetBar.ButtonItem
         Me.btnFlickrSlideShow = New DevComponents.DotNetBar.ButtonItem
@@ -479,27 +444,22 @@ Partial Class HydraMain
         Me.btnRSS2PDF1 = New DevComponents.DotNetBar.ButtonItem
         Me.ButtonItem1 = New DevComponents.DotNetBar.ButtonItem
         Me.ribbFTPTools = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer12 = New DevComponents.DotNetBar.ItemContainer
         Me.btnFilezilla = New DevComponents.DotNetBar.ButtonItem
         Me.btnFTPList = New DevComponents.DotNetBar.ButtonItem
         Me.btnFTPSearch = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer13 = New DevComponents.DotNetBar.ItemContainer
         Me.bntPutty = New DevComponents.DotNetBar.ButtonItem
         Me.btnXNews = New DevComponents.DotNetBar.ButtonItem
         Me.ribDiffTools = New DevComponents.DotNetBar.RibbonTabItem
         Me.RibbonPanel6 = New DevComponents.DotNetBar.RibbonPanel
         Me.RibbonBar1 = New DevComponents.DotNetBar.RibbonBar
         Me.btnSearchForFeeds = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer14 = New DevComponents.DotNetBar.ItemContainer
         Me.btnFeedProperties = New DevComponents.DotNetBar.ButtonItem
         Me.btnUnsubscribe = New DevComponents.DotNetBar.ButtonItem
         Me.btnSaveFeed = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer20 = New DevComponents.DotNetBar.ItemContainer
         Me.bbtnUpdateAllRSS = New DevComponents.DotNetBar.ButtonItem
         Me.btnStoprefreshRSS = New DevComponents.DotNetBar.ButtonItem
         Me.btnUpdateFeed = New DevComponents.DotNetBar.ButtonItem
         Me.btnCatchUpRSS = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer21 = New DevComponents.DotNetBar.ItemContainer
         Me.btnEditRSSCategories = New DevComponents.DotNetBar.ButtonItem
         Me.ButtonItem3 = New DevComponents.DotNetBar.ButtonItem
         Me.ribbonRSS = New DevComponents.DotNetBar.RibbonTabItem
@@ -514,9 +474,6 @@ Partial Class HydraMain
         Me.buttonStyleCustom = New DevComponents.DotNetBar.ColorPickerDropDown
         Me.minRibbons = New DevComponents.DotNetBar.ButtonItem
         Me.ButtonFile = New DevComponents.DotNetBar.Office2007StartButton
-        Me.menuFileContainer = New DevComponents.DotNetBar.ItemContainer
-        Me.menuFileTwoColumnContainer = New DevComponents.DotNetBar.ItemContainer
-        Me.menuFileItems = New DevComponents.DotNetBar.ItemContainer
         Me.ButtonItem20 = New DevComponents.DotNetBar.ButtonItem
         Me.buttonFileOpen = New DevComponents.DotNetBar.ButtonItem
         Me.buttonFileSaveAs = New DevComponents.DotNetBar.ButtonItem
@@ -533,15 +490,12 @@ Partial Class HydraMain
         Me.btnRestoreBackup = New DevComponents.DotNetBar.ButtonItem
         Me.btnRestoreOriginal = New DevComponents.DotNetBar.ButtonItem
         Me.ButtonItem25 = New DevComponents.DotNetBar.ButtonItem
-        Me.menuFileMRU = New DevComponents.DotNetBar.ItemContainer
         Me.labelItem8 = New DevComponents.DotNetBar.LabelItem
         Me.ButtonItem21 = New DevComponents.DotNetBar.ButtonItem
-        Me.menuFileBottomContainer = New DevComponents.DotNetBar.ItemContainer
         Me.buttonOptions = New DevComponents.DotNetBar.ButtonItem
         Me.buttonExit = New DevComponents.DotNetBar.ButtonItem
         Me.QatCustomizeItem1 = New DevComponents.DotNetBar.QatCustomizeItem
         Me.Bar2 = New DevComponents.DotNetBar.Bar
-        Me.ItemContainer9 = New DevComponents.DotNetBar.ItemContainer
         Me.bsiSecurity = New DevComponents.DotNetBar.ButtonItem
         Me.bsiStatusPopupBlocker = New DevComponents.DotNetBar.ButtonItem
         Me.btnRSSDetect = New DevComponents.DotNetBar.ButtonItem
@@ -700,19 +654,9 @@ Partial Class HydraMain
         '
         'barTools
         '
-        Me.barTools.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer22, Me.ItemContainer19})
+        Me.barTools.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnBack, Me.btnForward, Me.btnStop, Me.btnRefreshCurrent, Me.Home, Me.btnNewTab, Me.txAddress, Me.btnGo, Me.txSearchBox, Me.btnSuperSearch})
         Me.barTools.Name = "barTools"
         Me.barTools.Text = "Navigate"
-        '
-        'ItemContainer22
-        '
-        Me.ItemContainer22.Name = "ItemContainer22"
-        Me.ItemContainer22.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer2, Me.btnStop, Me.btnRefreshCurrent, Me.ItemContainer3, Me.ItemContainer4})
-        '
-        'ItemContainer2
-        '
-        Me.ItemContainer2.Name = "ItemContainer2"
-        Me.ItemContainer2.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnBack, Me.btnForward})
         '
         'btnBack
         '
@@ -779,14 +723,10 @@ Partial Class HydraMain
         Me.cbRefresh.Name = "cbRefresh"
         Me.cbRefresh.Tooltip = "Auto-refresh every (s)"
         '
-        'ItemContainer3
-        '
-        Me.ItemContainer3.Name = "ItemContainer3"
-        Me.ItemContainer3.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.Home})
-        '
         'Home
         '
         Me.Home.AutoExpandOnClick = True
+        Me.Home.BeginGroup = True
         Me.Home.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.Home.Name = "Home"
         Me.Home.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnGoHome, Me.HomeCategory, Me.btnHydraHome, Me.btnSetHomepage})
@@ -812,14 +752,10 @@ Partial Class HydraMain
         Me.btnSetHomepage.Name = "btnSetHomepage"
         Me.btnSetHomepage.Text = "Set home page…"
         '
-        'ItemContainer4
-        '
-        Me.ItemContainer4.Name = "ItemContainer4"
-        Me.ItemContainer4.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnNewTab})
-        '
         'btnNewTab
         '
         Me.btnNewTab.AutoExpandOnClick = True
+        Me.btnNewTab.BeginGroup = True
         Me.btnNewTab.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnNewTab.Name = "btnNewTab"
         Me.btnNewTab.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnAddTab, Me.btnCloneTab1, Me.btnRemoveTab, Me.btnRemoveAllTabs})
@@ -845,18 +781,9 @@ Partial Class HydraMain
         Me.btnRemoveAllTabs.Name = "btnRemoveAllTabs"
         Me.btnRemoveAllTabs.Text = "Close all tabs"
         '
-        'ItemContainer19
-        '
-        Me.ItemContainer19.Name = "ItemContainer19"
-        Me.ItemContainer19.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer23, Me.ItemContainer24})
-        '
-        'ItemContainer23
-        '
-        Me.ItemContainer23.Name = "ItemContainer23"
-        Me.ItemContainer23.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.txAddress, Me.btnGo})
-        '
         'txAddress
         '
+        Me.txAddress.BeginGroup = True
         Me.txAddress.Name = "txAddress"
         Me.txAddress.Tooltip = "Address"
         '
@@ -866,13 +793,9 @@ Partial Class HydraMain
         Me.btnGo.Name = "btnGo"
         Me.btnGo.Text = "Go"
         '
-        'ItemContainer24
-        '
-        Me.ItemContainer24.Name = "ItemContainer24"
-        Me.ItemContainer24.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.txSearchBox, Me.btnSuperSearch})
-        '
         'txSearchBox
         '
+        Me.txSearchBox.BeginGroup = True
         Me.txSearchBox.Name = "txSearchBox"
         Me.txSearchBox.Tooltip = "Search"
         '
@@ -1011,19 +934,9 @@ Partial Class HydraMain
         '
         'ribEdit
         '
-        Me.ribEdit.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer7, Me.ItemContainer15})
+        Me.ribEdit.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnCut, Me.btnCopy, Me.btnPaste, Me.btnSelectAll, Me.btnUndoLastTab, Me.ItemContainer15})
         Me.ribEdit.Name = "ribEdit"
         Me.ribEdit.Text = "Clipboard"
-        '
-        'ItemContainer7
-        '
-        Me.ItemContainer7.Name = "ItemContainer7"
-        Me.ItemContainer7.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer8, Me.ItemContainer11})
-        '
-        'ItemContainer8
-        '
-        Me.ItemContainer8.Name = "ItemContainer8"
-        Me.ItemContainer8.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnCut, Me.btnCopy, Me.btnPaste})
         '
         'btnCut
         '
@@ -1043,13 +956,9 @@ Partial Class HydraMain
         Me.btnPaste.Name = "btnPaste"
         Me.btnPaste.Text = "Paste"
         '
-        'ItemContainer11
-        '
-        Me.ItemContainer11.Name = "ItemContainer11"
-        Me.ItemContainer11.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnSelectAll, Me.btnUndoLastTab})
-        '
         'btnSelectAll
         '
+        Me.btnSelectAll.BeginGroup = True
         Me.btnSelectAll.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnSelectAll.Name = "btnSelectAll"
         Me.btnSelectAll.Text = "Select all"
@@ -1090,37 +999,24 @@ Partial Class HydraMain
         '
         'ribbarFind
         '
-        Me.ribbarFind.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer27, Me.ItemContainer29})
+        Me.ribbarFind.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.LabelItem4, Me.txFind, Me.btnInlineFind, Me.btnFindDown, Me.btnFindUp, Me.btnHighlight, Me.cpHighlight})
         Me.ribbarFind.Name = "ribbarFind"
         Me.ribbarFind.Text = "Find"
-        '
-        'ItemContainer27
-        '
-        Me.ItemContainer27.Name = "ItemContainer27"
-        Me.ItemContainer27.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.LabelItem4, Me.ItemContainer28})
         '
         'LabelItem4
         '
         Me.LabelItem4.Name = "LabelItem4"
         Me.LabelItem4.Text = "Find:"
         '
-        'ItemContainer28
-        '
-        Me.ItemContainer28.Name = "ItemContainer28"
-        Me.ItemContainer28.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.txFind})
-        '
         'txFind
         '
+        Me.txFind.BeginGroup = True
         Me.txFind.Name = "txFind"
         Me.txFind.Tooltip = "Find"
         '
-        'ItemContainer29
-        '
-        Me.ItemContainer29.Name = "ItemContainer29"
-        Me.ItemContainer29.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnInlineFind, Me.btnFindDown, Me.btnFindUp, Me.btnHighlight, Me.cpHighlight})
-        '
         'btnInlineFind
         '
+        Me.btnInlineFind.BeginGroup = True
         Me.btnInlineFind.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnInlineFind.Name = "btnInlineFind"
         Me.btnInlineFind.Text = "Find"
@@ -1151,7 +1047,7 @@ Partial Class HydraMain
         '
         'ribDocument
         '
-        Me.ribDocument.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFontSize, Me.btnZoom, Me.ItemContainer32})
+        Me.ribDocument.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFontSize, Me.btnZoom, Me.btnViewSource, Me.btnDocExplorer})
         Me.ribDocument.Name = "ribDocument"
         Me.ribDocument.Text = "Page"
         '
@@ -1236,13 +1132,9 @@ Partial Class HydraMain
         Me.btnZoom50.Name = "btnZoom50"
         Me.btnZoom50.Text = "50%"
         '
-        'ItemContainer32
-        '
-        Me.ItemContainer32.Name = "ItemContainer32"
-        Me.ItemContainer32.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnViewSource, Me.btnDocExplorer})
-        '
         'btnViewSource
         '
+        Me.btnViewSource.BeginGroup = True
         Me.btnViewSource.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnViewSource.Name = "btnViewSource"
         Me.btnViewSource.Text = "View source"
@@ -1255,14 +1147,9 @@ Partial Class HydraMain
         '
         'ribTranslate
         '
-        Me.ribTranslate.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer45, Me.btnTranslationGoogle, Me.btnBabelfish})
+        Me.ribTranslate.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.cbTranexpFrom, Me.cbTranExpTo, Me.btnTranslateTranexp, Me.btnTranslationGoogle, Me.btnBabelfish})
         Me.ribTranslate.Name = "ribTranslate"
         Me.ribTranslate.Text = "Translate"
-        '
-        'ItemContainer45
-        '
-        Me.ItemContainer45.Name = "ItemContainer45"
-        Me.ItemContainer45.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.cbTranexpFrom, Me.cbTranExpTo, Me.btnTranslateTranexp})
         '
         'cbTranexpFrom
         '
@@ -1725,7 +1612,7 @@ Partial Class HydraMain
         '
         'ribFavorites
         '
-        Me.ribFavorites.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFavorites, Me.btnAddSiteToFavorites, Me.btnmanageFavorites, Me.ItemContainer5})
+        Me.ribFavorites.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFavorites, Me.btnAddSiteToFavorites, Me.btnmanageFavorites, Me.btnImportIEFavorites, Me.btnFavoriteCategories, Me.btnUrlAliases})
         Me.ribFavorites.Name = "ribFavorites"
         Me.ribFavorites.Text = "Favorites"
         '
@@ -1747,13 +1634,9 @@ Partial Class HydraMain
         Me.btnmanageFavorites.Name = "btnmanageFavorites"
         Me.btnmanageFavorites.Text = "Manage favorites"
         '
-        'ItemContainer5
-        '
-        Me.ItemContainer5.Name = "ItemContainer5"
-        Me.ItemContainer5.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnImportIEFavorites, Me.btnFavoriteCategories, Me.btnUrlAliases})
-        '
         'btnImportIEFavorites
         '
+        Me.btnImportIEFavorites.BeginGroup = True
         Me.btnImportIEFavorites.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnImportIEFavorites.Name = "btnImportIEFavorites"
         Me.btnImportIEFavorites.Text = "Import IE favorites"
@@ -1772,7 +1655,7 @@ Partial Class HydraMain
         '
         'ribPresets
         '
-        Me.ribPresets.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnPresets, Me.btnCreatePresetFromSession, Me.ItemContainer30, Me.btnLoadProfiles, Me.btnAddExtraProfile, Me.btnExtractProfile, Me.btnAddUrlToPreset})
+        Me.ribPresets.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnPresets, Me.btnCreatePresetFromSession, Me.btnBookmarklets, Me.btnInlineScripts, Me.btnLoadProfiles, Me.btnAddExtraProfile, Me.btnExtractProfile, Me.btnAddUrlToPreset})
         Me.ribPresets.Name = "ribPresets"
         Me.ribPresets.Text = "Presets"
         '
@@ -1800,14 +1683,10 @@ Partial Class HydraMain
         Me.btnCreatePresetFromSession.Name = "btnCreatePresetFromSession"
         Me.btnCreatePresetFromSession.Text = "Preset from open tabs…"
         '
-        'ItemContainer30
-        '
-        Me.ItemContainer30.Name = "ItemContainer30"
-        Me.ItemContainer30.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnBookmarklets, Me.btnInlineScripts})
-        '
         'btnBookmarklets
         '
         Me.btnBookmarklets.AutoExpandOnClick = True
+        Me.btnBookmarklets.BeginGroup = True
         Me.btnBookmarklets.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnBookmarklets.Name = "btnBookmarklets"
         Me.btnBookmarklets.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnManageBookmarklets})
@@ -1878,14 +1757,9 @@ Partial Class HydraMain
         '
         'ribbBlocker
         '
-        Me.ribbBlocker.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer31, Me.btnSettings})
+        Me.ribbBlocker.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkBlockAds, Me.chkBlockPopups, Me.chkPhish, Me.btnSettings})
         Me.ribbBlocker.Name = "ribbBlocker"
         Me.ribbBlocker.Text = "Filters"
-        '
-        'ItemContainer31
-        '
-        Me.ItemContainer31.Name = "ItemContainer31"
-        Me.ItemContainer31.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkBlockAds, Me.chkBlockPopups, Me.chkPhish})
         '
         'chkBlockAds
         '
@@ -1910,14 +1784,9 @@ Partial Class HydraMain
         '
         'ribbSecurity
         '
-        Me.ribbSecurity.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer34, Me.ItemContainer35, Me.ItemContainer36, Me.ItemContainer39, Me.chkShowLogin})
+        Me.ribbSecurity.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnUsers, Me.btnLogin, Me.ItemContainer36, Me.btnHydraCleaner, Me.chkShowLogin})
         Me.ribbSecurity.Name = "ribbSecurity"
         Me.ribbSecurity.Text = "Privacy"
-        '
-        'ItemContainer34
-        '
-        Me.ItemContainer34.Name = "ItemContainer34"
-        Me.ItemContainer34.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnUsers})
         '
         'btnUsers
         '
@@ -1925,13 +1794,9 @@ Partial Class HydraMain
         Me.btnUsers.Name = "btnUsers"
         Me.btnUsers.Text = "Users…"
         '
-        'ItemContainer35
-        '
-        Me.ItemContainer35.Name = "ItemContainer35"
-        Me.ItemContainer35.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnLogin})
-        '
         'btnLogin
         '
+        Me.btnLogin.BeginGroup = True
         Me.btnLogin.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnLogin.Name = "btnLogin"
         Me.btnLogin.Text = "Log in…"
@@ -2000,13 +1865,9 @@ Partial Class HydraMain
         Me.BtnDeleteCache.Name = "BtnDeleteCache"
         Me.BtnDeleteCache.Text = "Delete cache"
         '
-        'ItemContainer39
-        '
-        Me.ItemContainer39.Name = "ItemContainer39"
-        Me.ItemContainer39.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnHydraCleaner})
-        '
         'btnHydraCleaner
         '
+        Me.btnHydraCleaner.BeginGroup = True
         Me.btnHydraCleaner.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnHydraCleaner.Name = "btnHydraCleaner"
         Me.btnHydraCleaner.Text = "Cleaner…"
@@ -2018,7 +1879,7 @@ Partial Class HydraMain
         '
         'ribBrowsingSpeed
         '
-        Me.ribBrowsingSpeed.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkSpeedBrowsing, Me.ItemContainer18, Me.chkSimpleMode})
+        Me.ribBrowsingSpeed.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkSpeedBrowsing, Me.btnEmbeddedObjects, Me.chkSimple})
         Me.ribBrowsingSpeed.Name = "ribBrowsingSpeed"
         Me.ribBrowsingSpeed.Text = "Browsing"
         '
@@ -2027,14 +1888,10 @@ Partial Class HydraMain
         Me.chkSpeedBrowsing.Name = "chkSpeedBrowsing"
         Me.chkSpeedBrowsing.Text = "Speed browsing"
         '
-        'ItemContainer18
-        '
-        Me.ItemContainer18.Name = "ItemContainer18"
-        Me.ItemContainer18.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnEmbeddedObjects})
-        '
         'btnEmbeddedObjects
         '
         Me.btnEmbeddedObjects.AutoExpandOnClick = True
+        Me.btnEmbeddedObjects.BeginGroup = True
         Me.btnEmbeddedObjects.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnEmbeddedObjects.Name = "btnEmbeddedObjects"
         Me.btnEmbeddedObjects.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnDownloadEmbedded})
@@ -2045,26 +1902,17 @@ Partial Class HydraMain
         Me.btnDownloadEmbedded.Name = "btnDownloadEmbedded"
         Me.btnDownloadEmbedded.Text = "Download embedded objects"
         '
-        'chkSimpleMode
-        '
-        Me.chkSimpleMode.Name = "chkSimpleMode"
-        Me.chkSimpleMode.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkSimple})
-        '
         'chkSimple
         '
+        Me.chkSimple.BeginGroup = True
         Me.chkSimple.Name = "chkSimple"
         Me.chkSimple.Text = "Simple mode"
         '
         'RibbonBar2
         '
-        Me.RibbonBar2.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer17})
+        Me.RibbonBar2.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkDownloadImages, Me.chkDownloadVideos, Me.chkDownloadSounds})
         Me.RibbonBar2.Name = "RibbonBar2"
         Me.RibbonBar2.Text = "Page content"
-        '
-        'ItemContainer17
-        '
-        Me.ItemContainer17.Name = "ItemContainer17"
-        Me.ItemContainer17.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkDownloadImages, Me.chkDownloadVideos, Me.chkDownloadSounds})
         '
         'chkDownloadImages
         '
@@ -2083,14 +1931,9 @@ Partial Class HydraMain
         '
         'ribDocumentTools
         '
-        Me.ribDocumentTools.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer40, Me.conAutoFill})
+        Me.ribDocumentTools.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnIdentityManager, Me.chkAutoFill, Me.btnForms})
         Me.ribDocumentTools.Name = "ribDocumentTools"
         Me.ribDocumentTools.Text = "Forms"
-        '
-        'ItemContainer40
-        '
-        Me.ItemContainer40.Name = "ItemContainer40"
-        Me.ItemContainer40.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnIdentityManager})
         '
         'btnIdentityManager
         '
@@ -2098,13 +1941,9 @@ Partial Class HydraMain
         Me.btnIdentityManager.Name = "btnIdentityManager"
         Me.btnIdentityManager.Text = "Identities…"
         '
-        'conAutoFill
-        '
-        Me.conAutoFill.Name = "conAutoFill"
-        Me.conAutoFill.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkAutoFill, Me.btnForms})
-        '
         'chkAutoFill
         '
+        Me.chkAutoFill.BeginGroup = True
         Me.chkAutoFill.Name = "chkAutoFill"
         Me.chkAutoFill.Text = "Auto-fill forms"
         '
@@ -2116,14 +1955,9 @@ Partial Class HydraMain
         '
         'ribbAutoLogins
         '
-        Me.ribbAutoLogins.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer42, Me.btnAutoLoginSettings, Me.chkUseAutoLogin})
+        Me.ribbAutoLogins.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnStartRecording, Me.btnStopRecording1, Me.btnAutoLoginSettings, Me.chkUseAutoLogin})
         Me.ribbAutoLogins.Name = "ribbAutoLogins"
         Me.ribbAutoLogins.Text = "Auto-login"
-        '
-        'ItemContainer42
-        '
-        Me.ItemContainer42.Name = "ItemContainer42"
-        Me.ItemContainer42.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnStartRecording, Me.btnStopRecording1})
         '
         'btnStartRecording
         '
@@ -2151,14 +1985,9 @@ Partial Class HydraMain
         '
         'ribbSearchProviders
         '
-        Me.ribbSearchProviders.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer43, Me.ItemContainer44})
+        Me.ribbSearchProviders.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnSearchProviders, Me.btnCurrentPageAdd, Me.btnStopRecordingProvider})
         Me.ribbSearchProviders.Name = "ribbSearchProviders"
         Me.ribbSearchProviders.Text = "Search providers"
-        '
-        'ItemContainer43
-        '
-        Me.ItemContainer43.Name = "ItemContainer43"
-        Me.ItemContainer43.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnSearchProviders})
         '
         'btnSearchProviders
         '
@@ -2166,13 +1995,9 @@ Partial Class HydraMain
         Me.btnSearchProviders.Name = "btnSearchProviders"
         Me.btnSearchProviders.Text = "Search providers…"
         '
-        'ItemContainer44
-        '
-        Me.ItemContainer44.Name = "ItemContainer44"
-        Me.ItemContainer44.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnCurrentPageAdd, Me.btnStopRecordingProvider})
-        '
         'btnCurrentPageAdd
         '
+        Me.btnCurrentPageAdd.BeginGroup = True
         Me.btnCurrentPageAdd.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCurrentPageAdd.Name = "btnCurrentPageAdd"
         Me.btnCurrentPageAdd.Text = "Record from this page"
@@ -2186,14 +2011,9 @@ Partial Class HydraMain
         '
         'ribOtherSettings
         '
-        Me.ribOtherSettings.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer37})
+        Me.ribOtherSettings.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnInternetOptionsIE, Me.btnPrivacyReport})
         Me.ribOtherSettings.Name = "ribOtherSettings"
         Me.ribOtherSettings.Text = "Internet"
-        '
-        'ItemContainer37
-        '
-        Me.ItemContainer37.Name = "ItemContainer37"
-        Me.ItemContainer37.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnInternetOptionsIE, Me.btnPrivacyReport})
         '
         'btnInternetOptionsIE
         '
@@ -2283,14 +2103,9 @@ Partial Class HydraMain
         '
         'ribbSidebars
         '
-        Me.ribbSidebars.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer16, Me.ItemContainer25, Me.ItemContainer38, Me.ItemContainer10})
+        Me.ribbSidebars.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnCalculator, Me.btnCalendar, Me.btnConverter, Me.btnTranslator, Me.btnToDo, Me.btnOthertools, Me.btnGames, Me.btnNews, Me.btnFinanceSidebars, Me.btnSportsSidebar, Me.btnLifestyleSidebar, Me.btnTechSidebars, Me.LabelItem5, Me.btnOtherWeb20, Me.btnGoogle, Me.btnYahoo, Me.btnMSN, Me.btnMessengers, Me.btnEBaySidebars})
         Me.ribbSidebars.Name = "ribbSidebars"
         Me.ribbSidebars.Text = "Sidebars"
-        '
-        'ItemContainer16
-        '
-        Me.ItemContainer16.Name = "ItemContainer16"
-        Me.ItemContainer16.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnCalculator, Me.btnCalendar, Me.btnConverter, Me.btnTranslator, Me.btnToDo})
         '
         'btnCalculator
         '
@@ -2322,14 +2137,10 @@ Partial Class HydraMain
         Me.btnToDo.Name = "btnToDo"
         Me.btnToDo.Text = "ToDo"
         '
-        'ItemContainer25
-        '
-        Me.ItemContainer25.Name = "ItemContainer25"
-        Me.ItemContainer25.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnOthertools, Me.btnGames, Me.btnNews})
-        '
         'btnOthertools
         '
         Me.btnOthertools.AutoExpandOnClick = True
+        Me.btnOthertools.BeginGroup = True
         Me.btnOthertools.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnOthertools.Name = "btnOthertools"
         Me.btnOthertools.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnMultiSearch, Me.btnAnswerCom, Me.btnWeatherBug, Me.btnGeoIP, Me.btnGrabScreen, Me.btnDiffUtils})
@@ -2496,14 +2307,10 @@ Partial Class HydraMain
         Me.btnDiggNewsSidebar.Name = "btnDiggNewsSidebar"
         Me.btnDiggNewsSidebar.Text = "Digg News"
         '
-        'ItemContainer38
-        '
-        Me.ItemContainer38.Name = "ItemContainer38"
-        Me.ItemContainer38.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFinanceSidebars, Me.btnSportsSidebar, Me.btnLifestyleSidebar, Me.btnTechSidebars})
-        '
         'btnFinanceSidebars
         '
         Me.btnFinanceSidebars.AutoExpandOnClick = True
+        Me.btnFinanceSidebars.BeginGroup = True
         Me.btnFinanceSidebars.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFinanceSidebars.Name = "btnFinanceSidebars"
         Me.btnFinanceSidebars.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnNymex, Me.btnLoancalculator, Me.btnFinCurrencyConverter, Me.btnCommoditiesMarket, Me.btnLiveForexQuotes, Me.btnYahooFinance, Me.btnForexBlog, Me.btnCNNMoney})
@@ -2738,24 +2545,16 @@ Partial Class HydraMain
         Me.btnVirusInfo.Name = "btnVirusInfo"
         Me.btnVirusInfo.Text = "Virus Info"
         '
-        'ItemContainer10
-        '
-        Me.ItemContainer10.Name = "ItemContainer10"
-        Me.ItemContainer10.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.LabelItem5, Me.ItemContainer33})
-        '
         'LabelItem5
         '
+        Me.LabelItem5.BeginGroup = True
         Me.LabelItem5.Name = "LabelItem5"
         Me.LabelItem5.Text = "Web:"
-        '
-        'ItemContainer33
-        '
-        Me.ItemContainer33.Name = "ItemContainer33"
-        Me.ItemContainer33.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnOtherWeb20, Me.btnGoogle, Me.btnYahoo, Me.btnMSN, Me.btnMessengers, Me.btnEBaySidebars})
         '
         'btnOtherWeb20
         '
         Me.btnOtherWeb20.AutoExpandOnClick = True
+        Me.btnOtherWeb20.BeginGroup = True
         Me.btnOtherWeb20.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnOtherWeb20.Name = "btnOtherWeb20"
         Me.btnOtherWeb20.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnorkut, Me.btnFlickrSlideShow, Me.btnImageShack, Me.btnDelicious, Me.btnTechnorati, Me.btnDigg, Me.btnBlogLines})
@@ -3219,14 +3018,9 @@ Partial Class HydraMain
         '
         'ribbFTPTools
         '
-        Me.ribbFTPTools.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer12, Me.ItemContainer13})
+        Me.ribbFTPTools.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFilezilla, Me.btnFTPList, Me.btnFTPSearch, Me.bntPutty, Me.btnXNews})
         Me.ribbFTPTools.Name = "ribbFTPTools"
         Me.ribbFTPTools.Text = "FTP & news"
-        '
-        'ItemContainer12
-        '
-        Me.ItemContainer12.Name = "ItemContainer12"
-        Me.ItemContainer12.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFilezilla, Me.btnFTPList, Me.btnFTPSearch})
         '
         'btnFilezilla
         '
@@ -3246,13 +3040,9 @@ Partial Class HydraMain
         Me.btnFTPSearch.Name = "btnFTPSearch"
         Me.btnFTPSearch.Text = "FTP search"
         '
-        'ItemContainer13
-        '
-        Me.ItemContainer13.Name = "ItemContainer13"
-        Me.ItemContainer13.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.bntPutty, Me.btnXNews})
-        '
         'bntPutty
         '
+        Me.bntPutty.BeginGroup = True
         Me.bntPutty.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.bntPutty.Name = "bntPutty"
         Me.bntPutty.Text = "PuTTY"
@@ -3278,7 +3068,7 @@ Partial Class HydraMain
         '
         'RibbonBar1
         '
-        Me.RibbonBar1.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnSearchForFeeds, Me.ItemContainer14, Me.ItemContainer20, Me.ItemContainer21})
+        Me.RibbonBar1.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnSearchForFeeds, Me.btnFeedProperties, Me.btnUnsubscribe, Me.btnSaveFeed, Me.bbtnUpdateAllRSS, Me.btnStoprefreshRSS, Me.btnUpdateFeed, Me.btnCatchUpRSS, Me.btnEditRSSCategories, Me.ButtonItem3})
         Me.RibbonBar1.Name = "RibbonBar1"
         Me.RibbonBar1.Text = "Feeds"
         '
@@ -3288,13 +3078,9 @@ Partial Class HydraMain
         Me.btnSearchForFeeds.Name = "btnSearchForFeeds"
         Me.btnSearchForFeeds.Text = "Find feeds"
         '
-        'ItemContainer14
-        '
-        Me.ItemContainer14.Name = "ItemContainer14"
-        Me.ItemContainer14.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFeedProperties, Me.btnUnsubscribe, Me.btnSaveFeed})
-        '
         'btnFeedProperties
         '
+        Me.btnFeedProperties.BeginGroup = True
         Me.btnFeedProperties.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFeedProperties.Name = "btnFeedProperties"
         Me.btnFeedProperties.Text = "Properties"
@@ -3311,13 +3097,9 @@ Partial Class HydraMain
         Me.btnSaveFeed.Name = "btnSaveFeed"
         Me.btnSaveFeed.Text = "Save"
         '
-        'ItemContainer20
-        '
-        Me.ItemContainer20.Name = "ItemContainer20"
-        Me.ItemContainer20.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.bbtnUpdateAllRSS, Me.btnStoprefreshRSS, Me.btnUpdateFeed, Me.btnCatchUpRSS})
-        '
         'bbtnUpdateAllRSS
         '
+        Me.bbtnUpdateAllRSS.BeginGroup = True
         Me.bbtnUpdateAllRSS.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.bbtnUpdateAllRSS.Name = "bbtnUpdateAllRSS"
         Me.bbtnUpdateAllRSS.Text = "Update all"
@@ -3340,13 +3122,9 @@ Partial Class HydraMain
         Me.btnCatchUpRSS.Name = "btnCatchUpRSS"
         Me.btnCatchUpRSS.Text = "Mark all as read"
         '
-        'ItemContainer21
-        '
-        Me.ItemContainer21.Name = "ItemContainer21"
-        Me.ItemContainer21.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnEditRSSCategories, Me.ButtonItem3})
-        '
         'btnEditRSSCategories
         '
+        Me.btnEditRSSCategories.BeginGroup = True
         Me.btnEditRSSCategories.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnEditRSSCategories.Name = "btnEditRSSCategories"
         Me.btnEditRSSCategories.Text = "Categories…"
@@ -3423,24 +3201,10 @@ Partial Class HydraMain
         '
         'ButtonFile
         '
+        Me.ButtonFile.AutoExpandOnClick = True
         Me.ButtonFile.Name = "ButtonFile"
-        Me.ButtonFile.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.menuFileContainer})
+        Me.ButtonFile.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem20, Me.buttonFileOpen, Me.buttonFileSaveAs, Me.btnPageSetup, Me.btnPrintPreview, Me.buttonPrint, Me.btnDocument, Me.btnExportImportSettings, Me.ButtonItem25, Me.labelItem8, Me.ButtonItem21, Me.buttonOptions, Me.buttonExit})
         Me.ButtonFile.Text = "File"
-        '
-        'menuFileContainer
-        '
-        Me.menuFileContainer.Name = "menuFileContainer"
-        Me.menuFileContainer.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.menuFileTwoColumnContainer, Me.menuFileBottomContainer})
-        '
-        'menuFileTwoColumnContainer
-        '
-        Me.menuFileTwoColumnContainer.Name = "menuFileTwoColumnContainer"
-        Me.menuFileTwoColumnContainer.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.menuFileItems, Me.menuFileMRU})
-        '
-        'menuFileItems
-        '
-        Me.menuFileItems.Name = "menuFileItems"
-        Me.menuFileItems.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem20, Me.buttonFileOpen, Me.buttonFileSaveAs, Me.btnPageSetup, Me.btnPrintPreview, Me.buttonPrint, Me.btnDocument, Me.btnExportImportSettings, Me.ButtonItem25})
         '
         'ButtonItem20
         '
@@ -3524,13 +3288,9 @@ Partial Class HydraMain
         Me.ButtonItem25.Name = "ButtonItem25"
         Me.ButtonItem25.Text = "Close tab"
         '
-        'menuFileMRU
-        '
-        Me.menuFileMRU.Name = "menuFileMRU"
-        Me.menuFileMRU.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.labelItem8, Me.ButtonItem21})
-        '
         'labelItem8
         '
+        Me.labelItem8.BeginGroup = True
         Me.labelItem8.Name = "labelItem8"
         Me.labelItem8.Text = "Recent"
         '
@@ -3539,13 +3299,9 @@ Partial Class HydraMain
         Me.ButtonItem21.Name = "ButtonItem21"
         Me.ButtonItem21.Text = "(no recent pages)"
         '
-        'menuFileBottomContainer
-        '
-        Me.menuFileBottomContainer.Name = "menuFileBottomContainer"
-        Me.menuFileBottomContainer.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.buttonOptions, Me.buttonExit})
-        '
         'buttonOptions
         '
+        Me.buttonOptions.BeginGroup = True
         Me.buttonOptions.Name = "buttonOptions"
         Me.buttonOptions.Text = "Options"
         '
@@ -3561,15 +3317,10 @@ Partial Class HydraMain
         'Bar2
         '
         Me.Bar2.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.Bar2.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer9, Me.ProgressBarItem1})
+        Me.Bar2.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.bsiSecurity, Me.bsiStatusPopupBlocker, Me.btnRSSDetect, Me.ProgressBarItem1})
         Me.Bar2.Name = "Bar2"
         Me.Bar2.Size = New System.Drawing.Size(1016, 25)
         Me.Bar2.TabIndex = 4
-        '
-        'ItemContainer9
-        '
-        Me.ItemContainer9.Name = "ItemContainer9"
-        Me.ItemContainer9.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.bsiSecurity, Me.bsiStatusPopupBlocker, Me.btnRSSDetect})
         '
         'bsiSecurity
         '
