@@ -660,20 +660,16 @@ Partial Class HydraMain
         '
         'btnBack
         '
-        Me.btnBack.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnBack.Name = "btnBack"
         Me.btnBack.Text = "Back"
         '
         'btnForward
         '
-        Me.btnForward.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnForward.Name = "btnForward"
         Me.btnForward.Text = "Forward"
         '
         'btnStop
         '
-        Me.btnStop.AutoExpandOnClick = True
-        Me.btnStop.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnStop.Name = "btnStop"
         Me.btnStop.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnStopAll})
         Me.btnStop.Text = "Stop"
@@ -685,8 +681,6 @@ Partial Class HydraMain
         '
         'btnRefreshCurrent
         '
-        Me.btnRefreshCurrent.AutoExpandOnClick = True
-        Me.btnRefreshCurrent.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnRefreshCurrent.Name = "btnRefreshCurrent"
         Me.btnRefreshCurrent.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnRefreshCurrent2, Me.btnRefreshNoCache, Me.btnRefreshGroup, Me.ButtonItem2, Me.cbRefresh})
         Me.btnRefreshCurrent.Text = "Refresh"
@@ -725,9 +719,7 @@ Partial Class HydraMain
         '
         'Home
         '
-        Me.Home.AutoExpandOnClick = True
         Me.Home.BeginGroup = True
-        Me.Home.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.Home.Name = "Home"
         Me.Home.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnGoHome, Me.HomeCategory, Me.btnHydraHome, Me.btnSetHomepage})
         Me.Home.Text = "Home"
@@ -754,9 +746,7 @@ Partial Class HydraMain
         '
         'btnNewTab
         '
-        Me.btnNewTab.AutoExpandOnClick = True
         Me.btnNewTab.BeginGroup = True
-        Me.btnNewTab.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnNewTab.Name = "btnNewTab"
         Me.btnNewTab.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnAddTab, Me.btnCloneTab1, Me.btnRemoveTab, Me.btnRemoveAllTabs})
         Me.btnNewTab.Text = "New tab"
@@ -789,7 +779,6 @@ Partial Class HydraMain
         '
         'btnGo
         '
-        Me.btnGo.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnGo.Name = "btnGo"
         Me.btnGo.Text = "Go"
         '
@@ -801,8 +790,6 @@ Partial Class HydraMain
         '
         'btnSuperSearch
         '
-        Me.btnSuperSearch.AutoExpandOnClick = True
-        Me.btnSuperSearch.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnSuperSearch.Name = "btnSuperSearch"
         Me.btnSuperSearch.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnWebSearchTop, Me.btnImagesSearchTop, Me.btnVideoSearchTop, Me.btnSpecialSearchTop, Me.chkDontStoreSearchItems, Me.btnDeleteSearchItems})
         Me.btnSuperSearch.Text = "Search"
@@ -850,8 +837,6 @@ Partial Class HydraMain
         '
         'btnFastBackward
         '
-        Me.btnFastBackward.AutoExpandOnClick = True
-        Me.btnFastBackward.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFastBackward.Name = "btnFastBackward"
         Me.btnFastBackward.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnDecreaseBy1, Me.btnDecreaseby5, Me.btnDecreaseBy10})
         Me.btnFastBackward.Text = "Previous number"
@@ -873,8 +858,6 @@ Partial Class HydraMain
         '
         'btnFastForward
         '
-        Me.btnFastForward.AutoExpandOnClick = True
-        Me.btnFastForward.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFastForward.Name = "btnFastForward"
         Me.btnFastForward.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnIncrease1, Me.btnIncreaseby5, Me.btnIncreaseby10})
         Me.btnFastForward.Text = "Next number"
@@ -896,7 +879,6 @@ Partial Class HydraMain
         '
         'btnUpToDomain
         '
-        Me.btnUpToDomain.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnUpToDomain.Name = "btnUpToDomain"
         Me.btnUpToDomain.Text = "Up to site root"
         '
@@ -912,7 +894,6 @@ Partial Class HydraMain
         '
         'btnAddToGallery
         '
-        Me.btnAddToGallery.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnAddToGallery.Name = "btnAddToGallery"
         Me.btnAddToGallery.Text = "Add page to gallery"
         '
@@ -940,32 +921,27 @@ Partial Class HydraMain
         '
         'btnCut
         '
-        Me.btnCut.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCut.Name = "btnCut"
         Me.btnCut.Text = "Cut"
         '
         'btnCopy
         '
-        Me.btnCopy.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCopy.Name = "btnCopy"
         Me.btnCopy.Text = "Copy"
         '
         'btnPaste
         '
-        Me.btnPaste.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnPaste.Name = "btnPaste"
         Me.btnPaste.Text = "Paste"
         '
         'btnSelectAll
         '
         Me.btnSelectAll.BeginGroup = True
-        Me.btnSelectAll.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnSelectAll.Name = "btnSelectAll"
         Me.btnSelectAll.Text = "Select all"
         '
         'btnUndoLastTab
         '
-        Me.btnUndoLastTab.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnUndoLastTab.Name = "btnUndoLastTab"
         Me.btnUndoLastTab.Text = "Reopen closed tab"
         '
@@ -977,7 +953,6 @@ Partial Class HydraMain
         'btnClipBoardContainer
         '
         Me.btnClipBoardContainer.AutoExpandOnClick = True
-        Me.btnClipBoardContainer.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnClipBoardContainer.Name = "btnClipBoardContainer"
         Me.btnClipBoardContainer.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnLoadCollector, Me.btnAddToClipboardContainer, Me.btnclearContainer})
         Me.btnClipBoardContainer.Text = "Collector"
@@ -1017,31 +992,26 @@ Partial Class HydraMain
         'btnInlineFind
         '
         Me.btnInlineFind.BeginGroup = True
-        Me.btnInlineFind.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnInlineFind.Name = "btnInlineFind"
         Me.btnInlineFind.Text = "Find"
         '
         'btnFindDown
         '
-        Me.btnFindDown.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFindDown.Name = "btnFindDown"
         Me.btnFindDown.Text = "Next"
         '
         'btnFindUp
         '
-        Me.btnFindUp.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFindUp.Name = "btnFindUp"
         Me.btnFindUp.Text = "Previous"
         '
         'btnHighlight
         '
-        Me.btnHighlight.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnHighlight.Name = "btnHighlight"
         Me.btnHighlight.Text = "Highlight all"
         '
         'cpHighlight
         '
-        Me.cpHighlight.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.cpHighlight.Name = "cpHighlight"
         Me.cpHighlight.Text = "Highlight colour"
         '
@@ -1053,8 +1023,6 @@ Partial Class HydraMain
         '
         'btnFontSize
         '
-        Me.btnFontSize.AutoExpandOnClick = True
-        Me.btnFontSize.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFontSize.Name = "btnFontSize"
         Me.btnFontSize.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnLarge, Me.btnLarger, Me.btnNormalFont, Me.btnSmaller, Me.btnSmallest})
         Me.btnFontSize.Text = "Text size"
@@ -1086,8 +1054,6 @@ Partial Class HydraMain
         '
         'btnZoom
         '
-        Me.btnZoom.AutoExpandOnClick = True
-        Me.btnZoom.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnZoom.Name = "btnZoom"
         Me.btnZoom.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnZoomIn, Me.btnZoomOut, Me.btnZoom500, Me.btnZoom200, Me.btnZoom150, Me.btnZoom100, Me.btnZoom75, Me.btnZoom50})
         Me.btnZoom.Text = "Zoom"
@@ -1135,13 +1101,11 @@ Partial Class HydraMain
         'btnViewSource
         '
         Me.btnViewSource.BeginGroup = True
-        Me.btnViewSource.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnViewSource.Name = "btnViewSource"
         Me.btnViewSource.Text = "View source"
         '
         'btnDocExplorer
         '
-        Me.btnDocExplorer.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnDocExplorer.Name = "btnDocExplorer"
         Me.btnDocExplorer.Text = "Document explorer"
         '
@@ -1215,14 +1179,12 @@ Partial Class HydraMain
         '
         'btnTranslateTranexp
         '
-        Me.btnTranslateTranexp.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnTranslateTranexp.Name = "btnTranslateTranexp"
         Me.btnTranslateTranexp.Text = "Translate (InterTran)"
         '
         'btnTranslationGoogle
         '
         Me.btnTranslationGoogle.AutoExpandOnClick = True
-        Me.btnTranslationGoogle.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnTranslationGoogle.Name = "btnTranslationGoogle"
         Me.btnTranslationGoogle.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnGEnglishTo, Me.btnGArabicToEnglish, Me.btngChiToEng, Me.btnGChiSimplToTrad, Me.btnGChiTradToSimpl, Me.btnGFrenchTo, Me.btnGGermanTo, Me.btnGItalianToEnglish, Me.btnGJapToEng, Me.btnGKorToEng, Me.btnGPorToEng, Me.BtnGRusToEng, Me.btnGspaToEng})
         Me.btnTranslationGoogle.Text = "Google translate"
@@ -1373,7 +1335,6 @@ Partial Class HydraMain
         'btnBabelfish
         '
         Me.btnBabelfish.AutoExpandOnClick = True
-        Me.btnBabelfish.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnBabelfish.Name = "btnBabelfish"
         Me.btnBabelfish.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnEnglishTo, Me.btnAltChineseTo, Me.btnAltDutchTo, Me.btnFrenchTo, Me.btnAltGermanTO, Me.btnAltItalianTo, Me.btnAltJapaneseToEnglish, Me.btnAltKoreanToEnglish, Me.btnAltRussianToEnglish, Me.btnAltSpanishTo, Me.btnAltPortugueseTo})
         Me.btnBabelfish.Text = "Babel Fish"
@@ -1618,38 +1579,32 @@ Partial Class HydraMain
         '
         'btnFavorites
         '
-        Me.btnFavorites.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFavorites.Name = "btnFavorites"
         Me.btnFavorites.Text = "Favorites"
         '
         'btnAddSiteToFavorites
         '
-        Me.btnAddSiteToFavorites.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnAddSiteToFavorites.Name = "btnAddSiteToFavorites"
         Me.btnAddSiteToFavorites.Text = "Add to favorites"
         '
         'btnmanageFavorites
         '
-        Me.btnmanageFavorites.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnmanageFavorites.Name = "btnmanageFavorites"
         Me.btnmanageFavorites.Text = "Manage favorites"
         '
         'btnImportIEFavorites
         '
         Me.btnImportIEFavorites.BeginGroup = True
-        Me.btnImportIEFavorites.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnImportIEFavorites.Name = "btnImportIEFavorites"
         Me.btnImportIEFavorites.Text = "Import IE favorites"
         '
         'btnFavoriteCategories
         '
-        Me.btnFavoriteCategories.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFavoriteCategories.Name = "btnFavoriteCategories"
         Me.btnFavoriteCategories.Text = "Categories"
         '
         'btnUrlAliases
         '
-        Me.btnUrlAliases.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnUrlAliases.Name = "btnUrlAliases"
         Me.btnUrlAliases.Text = "URL aliases"
         '
@@ -1662,7 +1617,6 @@ Partial Class HydraMain
         'btnPresets
         '
         Me.btnPresets.AutoExpandOnClick = True
-        Me.btnPresets.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnPresets.Name = "btnPresets"
         Me.btnPresets.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnNewPreset, Me.btnManagePresets})
         Me.btnPresets.Text = "Presets"
@@ -1679,15 +1633,12 @@ Partial Class HydraMain
         '
         'btnCreatePresetFromSession
         '
-        Me.btnCreatePresetFromSession.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCreatePresetFromSession.Name = "btnCreatePresetFromSession"
         Me.btnCreatePresetFromSession.Text = "Preset from open tabs…"
         '
         'btnBookmarklets
         '
-        Me.btnBookmarklets.AutoExpandOnClick = True
         Me.btnBookmarklets.BeginGroup = True
-        Me.btnBookmarklets.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnBookmarklets.Name = "btnBookmarklets"
         Me.btnBookmarklets.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnManageBookmarklets})
         Me.btnBookmarklets.Text = "Bookmarklets"
@@ -1700,7 +1651,6 @@ Partial Class HydraMain
         'btnInlineScripts
         '
         Me.btnInlineScripts.AutoExpandOnClick = True
-        Me.btnInlineScripts.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnInlineScripts.Name = "btnInlineScripts"
         Me.btnInlineScripts.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnManageScripts})
         Me.btnInlineScripts.Text = "Inline scripts"
@@ -1712,25 +1662,21 @@ Partial Class HydraMain
         '
         'btnLoadProfiles
         '
-        Me.btnLoadProfiles.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnLoadProfiles.Name = "btnLoadProfiles"
         Me.btnLoadProfiles.Text = "Extras"
         '
         'btnAddExtraProfile
         '
-        Me.btnAddExtraProfile.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnAddExtraProfile.Name = "btnAddExtraProfile"
         Me.btnAddExtraProfile.Text = "New extras folder…"
         '
         'btnExtractProfile
         '
-        Me.btnExtractProfile.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnExtractProfile.Name = "btnExtractProfile"
         Me.btnExtractProfile.Text = "Extract profile…"
         '
         'btnAddUrlToPreset
         '
-        Me.btnAddUrlToPreset.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnAddUrlToPreset.Name = "btnAddUrlToPreset"
         Me.btnAddUrlToPreset.Text = "Add page to preset"
         '
@@ -1778,7 +1724,6 @@ Partial Class HydraMain
         '
         'btnSettings
         '
-        Me.btnSettings.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnSettings.Name = "btnSettings"
         Me.btnSettings.Text = "Filter settings…"
         '
@@ -1790,14 +1735,12 @@ Partial Class HydraMain
         '
         'btnUsers
         '
-        Me.btnUsers.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnUsers.Name = "btnUsers"
         Me.btnUsers.Text = "Users…"
         '
         'btnLogin
         '
         Me.btnLogin.BeginGroup = True
-        Me.btnLogin.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnLogin.Name = "btnLogin"
         Me.btnLogin.Text = "Log in…"
         '
@@ -1808,8 +1751,6 @@ Partial Class HydraMain
         '
         'btnCookies
         '
-        Me.btnCookies.AutoExpandOnClick = True
-        Me.btnCookies.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCookies.Name = "btnCookies"
         Me.btnCookies.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnViewCookies, Me.btnDeleteCookies})
         Me.btnCookies.Text = "Cookies"
@@ -1826,8 +1767,6 @@ Partial Class HydraMain
         '
         'btnHistory
         '
-        Me.btnHistory.AutoExpandOnClick = True
-        Me.btnHistory.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnHistory.Name = "btnHistory"
         Me.btnHistory.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnViewHistory, Me.btnDeleteHistory, Me.btnDeleteIeHistory})
         Me.btnHistory.Text = "History"
@@ -1849,8 +1788,6 @@ Partial Class HydraMain
         '
         'ButtonItem23
         '
-        Me.ButtonItem23.AutoExpandOnClick = True
-        Me.ButtonItem23.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.ButtonItem23.Name = "ButtonItem23"
         Me.ButtonItem23.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnViewCache, Me.BtnDeleteCache})
         Me.ButtonItem23.Text = "Cache"
@@ -1868,7 +1805,6 @@ Partial Class HydraMain
         'btnHydraCleaner
         '
         Me.btnHydraCleaner.BeginGroup = True
-        Me.btnHydraCleaner.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnHydraCleaner.Name = "btnHydraCleaner"
         Me.btnHydraCleaner.Text = "Cleaner…"
         '
@@ -1892,7 +1828,6 @@ Partial Class HydraMain
         '
         Me.btnEmbeddedObjects.AutoExpandOnClick = True
         Me.btnEmbeddedObjects.BeginGroup = True
-        Me.btnEmbeddedObjects.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnEmbeddedObjects.Name = "btnEmbeddedObjects"
         Me.btnEmbeddedObjects.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnDownloadEmbedded})
         Me.btnEmbeddedObjects.Text = "Embedded objects"
@@ -1937,7 +1872,6 @@ Partial Class HydraMain
         '
         'btnIdentityManager
         '
-        Me.btnIdentityManager.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnIdentityManager.Name = "btnIdentityManager"
         Me.btnIdentityManager.Text = "Identities…"
         '
@@ -1949,7 +1883,6 @@ Partial Class HydraMain
         '
         'btnForms
         '
-        Me.btnForms.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnForms.Name = "btnForms"
         Me.btnForms.Text = "Saved forms…"
         '
@@ -1961,20 +1894,17 @@ Partial Class HydraMain
         '
         'btnStartRecording
         '
-        Me.btnStartRecording.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnStartRecording.Name = "btnStartRecording"
         Me.btnStartRecording.Text = "Record login"
         '
         'btnStopRecording1
         '
-        Me.btnStopRecording1.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnStopRecording1.Enabled = False
         Me.btnStopRecording1.Name = "btnStopRecording1"
         Me.btnStopRecording1.Text = "Stop recording"
         '
         'btnAutoLoginSettings
         '
-        Me.btnAutoLoginSettings.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnAutoLoginSettings.Name = "btnAutoLoginSettings"
         Me.btnAutoLoginSettings.Text = "Auto-logins…"
         '
@@ -1991,20 +1921,17 @@ Partial Class HydraMain
         '
         'btnSearchProviders
         '
-        Me.btnSearchProviders.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnSearchProviders.Name = "btnSearchProviders"
         Me.btnSearchProviders.Text = "Search providers…"
         '
         'btnCurrentPageAdd
         '
         Me.btnCurrentPageAdd.BeginGroup = True
-        Me.btnCurrentPageAdd.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCurrentPageAdd.Name = "btnCurrentPageAdd"
         Me.btnCurrentPageAdd.Text = "Record from this page"
         '
         'btnStopRecordingProvider
         '
-        Me.btnStopRecordingProvider.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnStopRecordingProvider.Enabled = False
         Me.btnStopRecordingProvider.Name = "btnStopRecordingProvider"
         Me.btnStopRecordingProvider.Text = "Stop recording"
@@ -2017,13 +1944,11 @@ Partial Class HydraMain
         '
         'btnInternetOptionsIE
         '
-        Me.btnInternetOptionsIE.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnInternetOptionsIE.Name = "btnInternetOptionsIE"
         Me.btnInternetOptionsIE.Text = "Internet options"
         '
         'btnPrivacyReport
         '
-        Me.btnPrivacyReport.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnPrivacyReport.Name = "btnPrivacyReport"
         Me.btnPrivacyReport.Text = "Privacy report"
         '
@@ -2035,38 +1960,32 @@ Partial Class HydraMain
         '
         'btnHelp
         '
-        Me.btnHelp.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnHelp.Name = "btnHelp"
         Me.btnHelp.Text = "Help"
         '
         'btnAboutHydra
         '
-        Me.btnAboutHydra.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnAboutHydra.Name = "btnAboutHydra"
         Me.btnAboutHydra.Text = "About Hydra"
         '
         'btnHydraprofilePage
         '
-        Me.btnHydraprofilePage.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnHydraprofilePage.Name = "btnHydraprofilePage"
         Me.btnHydraprofilePage.Text = "Hydra on the web"
         '
         'btnUpdateAplication
         '
-        Me.btnUpdateAplication.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnUpdateAplication.Name = "btnUpdateAplication"
         Me.btnUpdateAplication.Text = "Check for updates"
         '
         'btnCustomizeQuickAccess
         '
-        Me.btnCustomizeQuickAccess.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCustomizeQuickAccess.Name = "btnCustomizeQuickAccess"
         Me.btnCustomizeQuickAccess.Text = "Customize QAT…"
         '
         'btnLanguages
         '
         Me.btnLanguages.AutoExpandOnClick = True
-        Me.btnLanguages.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnLanguages.Name = "btnLanguages"
         Me.btnLanguages.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnEnglish, Me.btnHrvatski, Me.btnItalianLang})
         Me.btnLanguages.Text = "Language"
@@ -2109,31 +2028,26 @@ Partial Class HydraMain
         '
         'btnCalculator
         '
-        Me.btnCalculator.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCalculator.Name = "btnCalculator"
         Me.btnCalculator.Text = "MegaCalc"
         '
         'btnCalendar
         '
-        Me.btnCalendar.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCalendar.Name = "btnCalendar"
         Me.btnCalendar.Text = "Calendar"
         '
         'btnConverter
         '
-        Me.btnConverter.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnConverter.Name = "btnConverter"
         Me.btnConverter.Text = "Unit Converter"
         '
         'btnTranslator
         '
-        Me.btnTranslator.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnTranslator.Name = "btnTranslator"
         Me.btnTranslator.Text = "Translator"
         '
         'btnToDo
         '
-        Me.btnToDo.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnToDo.Name = "btnToDo"
         Me.btnToDo.Text = "ToDo"
         '
@@ -2141,7 +2055,6 @@ Partial Class HydraMain
         '
         Me.btnOthertools.AutoExpandOnClick = True
         Me.btnOthertools.BeginGroup = True
-        Me.btnOthertools.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnOthertools.Name = "btnOthertools"
         Me.btnOthertools.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnMultiSearch, Me.btnAnswerCom, Me.btnWeatherBug, Me.btnGeoIP, Me.btnGrabScreen, Me.btnDiffUtils})
         Me.btnOthertools.Text = "Other tools"
@@ -2179,7 +2092,6 @@ Partial Class HydraMain
         'btnGames
         '
         Me.btnGames.AutoExpandOnClick = True
-        Me.btnGames.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnGames.Name = "btnGames"
         Me.btnGames.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnPacman, Me.btnArcanoid, Me.btnBlackJackSidebar, Me.btnFloodIt, Me.btnVideoSlots, Me.btnChess, Me.btnSupermario, Me.btnMemory, Me.btn3dswat, Me.btnBackgammon, Me.btnGoldenArrow, Me.btnTurboSpirit, Me.btnMiniPool, Me.btn4x4rally, Me.btnSpaceEscape})
         Me.btnGames.Text = "Games"
@@ -2262,7 +2174,6 @@ Partial Class HydraMain
         'btnNews
         '
         Me.btnNews.AutoExpandOnClick = True
-        Me.btnNews.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnNews.Name = "btnNews"
         Me.btnNews.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnBBCNews, Me.btnCNNNews, Me.btnABCNews, Me.btnNewsScientist, Me.btnFoxNews, Me.btnSportsNews, Me.btnTopNews, Me.btnDiggNewsSidebar})
         Me.btnNews.Text = "News"
@@ -2311,7 +2222,6 @@ Partial Class HydraMain
         '
         Me.btnFinanceSidebars.AutoExpandOnClick = True
         Me.btnFinanceSidebars.BeginGroup = True
-        Me.btnFinanceSidebars.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFinanceSidebars.Name = "btnFinanceSidebars"
         Me.btnFinanceSidebars.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnNymex, Me.btnLoancalculator, Me.btnFinCurrencyConverter, Me.btnCommoditiesMarket, Me.btnLiveForexQuotes, Me.btnYahooFinance, Me.btnForexBlog, Me.btnCNNMoney})
         Me.btnFinanceSidebars.Text = "Finance"
@@ -2359,7 +2269,6 @@ Partial Class HydraMain
         'btnSportsSidebar
         '
         Me.btnSportsSidebar.AutoExpandOnClick = True
-        Me.btnSportsSidebar.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnSportsSidebar.Name = "btnSportsSidebar"
         Me.btnSportsSidebar.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnCBSLiveScores, Me.btnSportsSlideshow, Me.btnLiveSoccerScores, Me.btnSIcomSidebar})
         Me.btnSportsSidebar.Text = "Sports"
@@ -2387,7 +2296,6 @@ Partial Class HydraMain
         'btnLifestyleSidebar
         '
         Me.btnLifestyleSidebar.AutoExpandOnClick = True
-        Me.btnLifestyleSidebar.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnLifestyleSidebar.Name = "btnLifestyleSidebar"
         Me.btnLifestyleSidebar.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnArtOfTheDay, Me.btnEpicouriousRecipes, Me.btnYahooTrailers, Me.btnNGPictureoftheday, Me.btnQuoteOfTheDay, Me.btnFindLyrics, Me.btnAutomotiveNews, Me.btnAllRecipes, Me.btnCellPhones, Me.btnItunesTop10, Me.btnMySpacePopVideos, Me.btnHealthTips, Me.btnThisDayinHistory, Me.btnYouTubeTop10, Me.btnRhapsodyTopFeeds})
         Me.btnLifestyleSidebar.Text = "Lifestyle"
@@ -2470,7 +2378,6 @@ Partial Class HydraMain
         'btnTechSidebars
         '
         Me.btnTechSidebars.AutoExpandOnClick = True
-        Me.btnTechSidebars.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnTechSidebars.Name = "btnTechSidebars"
         Me.btnTechSidebars.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnMyIP, Me.btnDocumentToPDF, Me.btnDownloads, Me.btnDeveloperSearch, Me.btnSafePasswords, Me.btnWhois, Me.btnPhoneArena, Me.btnIPToCountry, Me.btnThinkGeekRandomProduct, Me.btntechBlogs, Me.btnWiredSidebar, Me.btnTechCrunch, Me.btnOreillySidebar, Me.btnVirusInfo})
         Me.btnTechSidebars.Text = "Tech"
@@ -2555,7 +2462,6 @@ Partial Class HydraMain
         '
         Me.btnOtherWeb20.AutoExpandOnClick = True
         Me.btnOtherWeb20.BeginGroup = True
-        Me.btnOtherWeb20.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnOtherWeb20.Name = "btnOtherWeb20"
         Me.btnOtherWeb20.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnorkut, Me.btnFlickrSlideShow, Me.btnImageShack, Me.btnDelicious, Me.btnTechnorati, Me.btnDigg, Me.btnBlogLines})
         Me.btnOtherWeb20.Text = "Web 2.0"
@@ -2777,7 +2683,6 @@ Partial Class HydraMain
         'btnGoogle
         '
         Me.btnGoogle.AutoExpandOnClick = True
-        Me.btnGoogle.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnGoogle.Name = "btnGoogle"
         Me.btnGoogle.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnGoogleCalendar, Me.btnGMiniWeb, Me.btnGDocs, Me.btnGTalk, Me.btnAllGoogleServices, Me.btnGPopularVideos, Me.btnGoogleThumbnails, Me.btnGMailWindow, Me.btnGMailNewmail, Me.btnGooglePowerSearch})
         Me.btnGoogle.Text = "Google"
@@ -2835,7 +2740,6 @@ Partial Class HydraMain
         'btnYahoo
         '
         Me.btnYahoo.AutoExpandOnClick = True
-        Me.btnYahoo.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnYahoo.Name = "btnYahoo"
         Me.btnYahoo.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnYahooMail, Me.btnYahooMessenger2, Me.btnYahooTopVideos, Me.btnYahooTodayPopularSearches, Me.btnYahooMusic, Me.btnYahooNews, Me.btnYahooFinances1})
         Me.btnYahoo.Text = "Yahoo!"
@@ -2878,7 +2782,6 @@ Partial Class HydraMain
         'btnMSN
         '
         Me.btnMSN.AutoExpandOnClick = True
-        Me.btnMSN.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnMSN.Name = "btnMSN"
         Me.btnMSN.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnHotmail, Me.btnHotmailInbox, Me.btnHotmailNewBlankMail, Me.btnHotmailSelectedMail, Me.btnMSNMessengerFX})
         Me.btnMSN.Text = "MSN"
@@ -2911,7 +2814,6 @@ Partial Class HydraMain
         'btnMessengers
         '
         Me.btnMessengers.AutoExpandOnClick = True
-        Me.btnMessengers.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnMessengers.Name = "btnMessengers"
         Me.btnMessengers.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnICQMessenger, Me.btnAOLMessenger, Me.btnYahooMessenger1, Me.btnMSNMessenger1, Me.btnGTalk1, Me.btnMeebo})
         Me.btnMessengers.Text = "Messengers"
@@ -2949,7 +2851,6 @@ Partial Class HydraMain
         'btnEBaySidebars
         '
         Me.btnEBaySidebars.AutoExpandOnClick = True
-        Me.btnEBaySidebars.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnEBaySidebars.Name = "btnEBaySidebars"
         Me.btnEBaySidebars.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnebaywatcher, Me.btnOfficialEbayGadget, Me.btnGoofbay, Me.btnEbaySleuth})
         Me.btnEBaySidebars.Text = "eBay"
@@ -2982,37 +2883,31 @@ Partial Class HydraMain
         '
         'btnExtractLinks
         '
-        Me.btnExtractLinks.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnExtractLinks.Name = "btnExtractLinks"
         Me.btnExtractLinks.Text = "Extract links"
         '
         'btnExtractImages
         '
-        Me.btnExtractImages.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnExtractImages.Name = "btnExtractImages"
         Me.btnExtractImages.Text = "Download all images…"
         '
         'btnExtractAllMHT
         '
-        Me.btnExtractAllMHT.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnExtractAllMHT.Name = "btnExtractAllMHT"
         Me.btnExtractAllMHT.Text = "Save as MHT…"
         '
         'btnPageToPDF
         '
-        Me.btnPageToPDF.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnPageToPDF.Name = "btnPageToPDF"
         Me.btnPageToPDF.Text = "Page to PDF"
         '
         'btnRSS2PDF1
         '
-        Me.btnRSS2PDF1.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnRSS2PDF1.Name = "btnRSS2PDF1"
         Me.btnRSS2PDF1.Text = "RSS to PDF"
         '
         'ButtonItem1
         '
-        Me.ButtonItem1.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.ButtonItem1.Name = "ButtonItem1"
         Me.ButtonItem1.Text = "Video downloader…"
         '
@@ -3024,32 +2919,27 @@ Partial Class HydraMain
         '
         'btnFilezilla
         '
-        Me.btnFilezilla.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFilezilla.Name = "btnFilezilla"
         Me.btnFilezilla.Text = "FileZilla"
         '
         'btnFTPList
         '
-        Me.btnFTPList.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFTPList.Name = "btnFTPList"
         Me.btnFTPList.Text = "FTP list"
         '
         'btnFTPSearch
         '
-        Me.btnFTPSearch.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFTPSearch.Name = "btnFTPSearch"
         Me.btnFTPSearch.Text = "FTP search"
         '
         'bntPutty
         '
         Me.bntPutty.BeginGroup = True
-        Me.bntPutty.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.bntPutty.Name = "bntPutty"
         Me.bntPutty.Text = "PuTTY"
         '
         'btnXNews
         '
-        Me.btnXNews.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnXNews.Name = "btnXNews"
         Me.btnXNews.Text = "XNews"
         '
@@ -3074,64 +2964,54 @@ Partial Class HydraMain
         '
         'btnSearchForFeeds
         '
-        Me.btnSearchForFeeds.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnSearchForFeeds.Name = "btnSearchForFeeds"
         Me.btnSearchForFeeds.Text = "Find feeds"
         '
         'btnFeedProperties
         '
         Me.btnFeedProperties.BeginGroup = True
-        Me.btnFeedProperties.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFeedProperties.Name = "btnFeedProperties"
         Me.btnFeedProperties.Text = "Properties"
         '
         'btnUnsubscribe
         '
-        Me.btnUnsubscribe.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnUnsubscribe.Name = "btnUnsubscribe"
         Me.btnUnsubscribe.Text = "Unsubscribe"
         '
         'btnSaveFeed
         '
-        Me.btnSaveFeed.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnSaveFeed.Name = "btnSaveFeed"
         Me.btnSaveFeed.Text = "Save"
         '
         'bbtnUpdateAllRSS
         '
         Me.bbtnUpdateAllRSS.BeginGroup = True
-        Me.bbtnUpdateAllRSS.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.bbtnUpdateAllRSS.Name = "bbtnUpdateAllRSS"
         Me.bbtnUpdateAllRSS.Text = "Update all"
         '
         'btnStoprefreshRSS
         '
-        Me.btnStoprefreshRSS.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnStoprefreshRSS.Name = "btnStoprefreshRSS"
         Me.btnStoprefreshRSS.Text = "Stop update"
         '
         'btnUpdateFeed
         '
-        Me.btnUpdateFeed.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnUpdateFeed.Name = "btnUpdateFeed"
         Me.btnUpdateFeed.Text = "Update feed"
         '
         'btnCatchUpRSS
         '
-        Me.btnCatchUpRSS.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCatchUpRSS.Name = "btnCatchUpRSS"
         Me.btnCatchUpRSS.Text = "Mark all as read"
         '
         'btnEditRSSCategories
         '
         Me.btnEditRSSCategories.BeginGroup = True
-        Me.btnEditRSSCategories.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnEditRSSCategories.Name = "btnEditRSSCategories"
         Me.btnEditRSSCategories.Text = "Categories…"
         '
         'ButtonItem3
         '
-        Me.ButtonItem3.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.ButtonItem3.Name = "ButtonItem3"
         Me.ButtonItem3.Text = "Feed"
         '
@@ -3144,7 +3024,6 @@ Partial Class HydraMain
         'btnTabs
         '
         Me.btnTabs.AutoExpandOnClick = True
-        Me.btnTabs.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnTabs.Name = "btnTabs"
         Me.btnTabs.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnCloseTab1, Me.btnCloseAllTabs, Me.lblTabs})
         Me.btnTabs.Text = "Tabs"
@@ -3167,7 +3046,6 @@ Partial Class HydraMain
         'buttonChangeStyle
         '
         Me.buttonChangeStyle.AutoExpandOnClick = True
-        Me.buttonChangeStyle.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.buttonChangeStyle.Name = "buttonChangeStyle"
         Me.buttonChangeStyle.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.buttonStyleOffice2007Blue, Me.buttonStyleOffice2007Black, Me.buttonStyleOffice2007Silver, Me.buttonStyleCustom})
         Me.buttonChangeStyle.Text = "Style"
@@ -3324,19 +3202,16 @@ Partial Class HydraMain
         '
         'bsiSecurity
         '
-        Me.bsiSecurity.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.bsiSecurity.Name = "bsiSecurity"
         Me.bsiSecurity.Text = "Security"
         '
         'bsiStatusPopupBlocker
         '
-        Me.bsiStatusPopupBlocker.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.bsiStatusPopupBlocker.Name = "bsiStatusPopupBlocker"
         Me.bsiStatusPopupBlocker.Text = "Pop-ups"
         '
         'btnRSSDetect
         '
-        Me.btnRSSDetect.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnRSSDetect.Enabled = False
         Me.btnRSSDetect.Name = "btnRSSDetect"
         Me.btnRSSDetect.Text = "Feeds"
@@ -3436,19 +3311,16 @@ Partial Class HydraMain
         '
         'btnAddToFavorites
         '
-        Me.btnAddToFavorites.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnAddToFavorites.Name = "btnAddToFavorites"
         Me.btnAddToFavorites.Text = "Add"
         '
         'btnDeleteFavorite
         '
-        Me.btnDeleteFavorite.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnDeleteFavorite.Name = "btnDeleteFavorite"
         Me.btnDeleteFavorite.Text = "Delete"
         '
         'btnOrganizefavorites
         '
-        Me.btnOrganizefavorites.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnOrganizefavorites.Name = "btnOrganizefavorites"
         Me.btnOrganizefavorites.Text = "Organize"
         '
@@ -3469,13 +3341,11 @@ Partial Class HydraMain
         '
         'btnAddRSS
         '
-        Me.btnAddRSS.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnAddRSS.Name = "btnAddRSS"
         Me.btnAddRSS.Text = "Add feed"
         '
         'btnDeleteChannel
         '
-        Me.btnDeleteChannel.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnDeleteChannel.Name = "btnDeleteChannel"
         Me.btnDeleteChannel.Text = "Delete"
         '
@@ -3496,7 +3366,6 @@ Partial Class HydraMain
         '
         'btnDelete
         '
-        Me.btnDelete.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnDelete.Name = "btnDelete"
         Me.btnDelete.Text = "Delete"
         '
