@@ -2915,7 +2915,7 @@ Partial Class HydraMain
         '
         Me.ribbFTPTools.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFilezilla, Me.btnFTPList, Me.btnFTPSearch, Me.bntPutty, Me.btnXNews})
         Me.ribbFTPTools.Name = "ribbFTPTools"
-        Me.ribbFTPTools.Text = "FTP & news"
+        Me.ribbFTPTools.Text = "FTP and news"
         '
         'btnFilezilla
         '
