@@ -5,7 +5,6 @@ Imports System.Text
 Imports Microsoft.Win32
 Imports System.Resources
 Imports System.Data.OleDb
-Imports System.Deployment
 Imports DevComponents.DotNetBar
 Imports DevComponents.Editors
 Imports DevComponents.Editors.IntegerInput
