@@ -179,8 +179,10 @@ Namespace DevComponents.DotNetBar
         End Function
 
         Friend Sub OnSubItemAdded(child As BaseItem, before As BaseItem)
+            ' Views replaced here are built with all sub-items already, so only the others get the child.
+            Dim targets = ChildTargets()
             ReplaceStaleViews()
-            For Each target In ChildTargets()
+            For Each target In targets
                 AddChildView(target.Key, child, target.Value, before)
             Next
         End Sub
@@ -450,7 +452,7 @@ Namespace DevComponents.DotNetBar
         ' A drop-down view raises PopupShowing before it opens.
         Protected Sub WireDropDown(view As ToolStripItem)
             Dim dropDown = TryCast(view, ToolStripDropDownItem)
-            If dropDown IsNot Nothing Then AddHandler dropDown.DropDownOpening, Sub() OnPopupShowing(EventArgs.Empty)
+            If dropDown IsNot Nothing Then AddHandler dropDown.DropDownOpening, Sub() If SubItems.Count > 0 Then OnPopupShowing(EventArgs.Empty)
         End Sub
     End Class
 
@@ -607,7 +609,7 @@ Namespace DevComponents.DotNetBar
                 AddHandler menuItem.Click, Sub() OnClick(EventArgs.Empty)
                 Return menuItem
             End If
-            Dim box As New CheckBox With {.AutoSize = True, .BackColor = Color.Transparent}
+            Dim box As New CheckBox
             AddHandler box.CheckedChanged, Sub() Checked = box.Checked
             AddHandler box.Click, Sub() OnClick(EventArgs.Empty)
             Return New ToolStripControlHost(box)
@@ -621,6 +623,8 @@ Namespace DevComponents.DotNetBar
                 Dim box = DirectCast(DirectCast(view, ToolStripControlHost).Control, CheckBox)
                 box.Text = Text
                 box.Checked = m_Checked
+                box.Width = TextRenderer.MeasureText(Text, box.Font).Width + 34
+                view.Width = box.Width
             End If
         End Sub
     End Class
@@ -634,7 +638,10 @@ Namespace DevComponents.DotNetBar
         Protected MustOverride ReadOnly Property HostedControl As Control
 
         Protected Overrides Function MakeView(inMenu As Boolean) As ToolStripItem
-            If m_Host Is Nothing Then m_Host = New ToolStripControlHost(HostedControl) With {.AutoSize = False, .Width = HostedControl.Width}
+            If m_Host Is Nothing Then
+                m_Host = New ControlView(HostedControl) With {.AutoSize = False, .Size = HostedControl.Size}
+                AddHandler HostedControl.SizeChanged, Sub() If m_Host.Size <> HostedControl.Size Then m_Host.Size = HostedControl.Size
+            End If
             If m_Host.Owner IsNot Nothing Then DropView(m_Host)
             Return m_Host
         End Function
@@ -651,6 +658,22 @@ Namespace DevComponents.DotNetBar
             MyBase.Dispose(disposing)
             If disposing Then HostedControl.Dispose()
         End Sub
+    End Class
+
+    ' A ToolStrip item showing a control, without painting the control's back colour around it.
+    Friend Class ControlView
+        Inherits ToolStripControlHost
+        Public Sub New(control As Control)
+            MyBase.New(control)
+        End Sub
+        Public Overrides Property BackColor As Color
+            Get
+                Return If(Owner IsNot Nothing, Owner.BackColor, SystemColors.Control)
+            End Get
+            Set(value As Color)
+                MyBase.BackColor = value
+            End Set
+        End Property
     End Class
 
     ' An item hosting a ComboBoxEx (the address bar, the search box, translator choices).
@@ -705,9 +728,6 @@ Namespace DevComponents.DotNetBar
             End Get
             Set(value As Integer)
                 ComboBoxEx.Width = value
-                For Each view In Views
-                    view.Width = value
-                Next
             End Set
         End Property
     End Class
@@ -736,9 +756,6 @@ Namespace DevComponents.DotNetBar
             End Get
             Set(value As Integer)
                 TextBox.Width = value
-                For Each view In Views
-                    view.Width = value
-                Next
             End Set
         End Property
     End Class
@@ -749,7 +766,7 @@ Namespace DevComponents.DotNetBar
 
         Protected Overrides Function MakeView(inMenu As Boolean) As ToolStripItem
             Dim strip As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.None, .AutoSize = True,
-                                             .BackColor = Color.Transparent, .RenderMode = ToolStripRenderMode.System, .CanOverflow = False}
+                                             .RenderMode = ToolStripRenderMode.System, .CanOverflow = False}
             Dim host As New ToolStripControlHost(strip) With {.AutoSize = True}
             AddHandler strip.LayoutCompleted, Sub() host.Size = strip.PreferredSize
             Return host
@@ -802,9 +819,13 @@ Namespace DevComponents.DotNetBar
         Public Property Value As Integer
     End Class
 
-    ' The quick-access toolbar's customize button: it opens the ribbon's customize dialog.
+    ' The quick-access toolbar's customize button; the ribbon shows its own at the toolbar's end.
     Public Class QatCustomizeItem
         Inherits BaseItem
+
+        Protected Overrides Sub UpdateView(view As ToolStripItem)
+            view.Available = False
+        End Sub
     End Class
 
     ' A ribbon tab: its header selects its Panel (a RibbonPanel) in the RibbonControl.
