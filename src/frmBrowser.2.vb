@@ -43,9 +43,9 @@ Partial Public Class frmBrowser
 
 
 #Region "frmBrowser_FormClosing"
-    Private Sub frmBrowser_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmBrowser_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
-            If wb.Document Is Nothing Then Exit Sub
+            If wb.Url Is Nothing Then Exit Sub
             HydraMain.LastActiveTab.Add(wb.Url.ToString)
             'unassign the variables to prevent memory leaks
             oDoc = Nothing
@@ -61,7 +61,7 @@ Partial Public Class frmBrowser
     Dim webController As WebBrowserControler
 
 #Region "frmBrowser_Load"
-    Private Sub frmBrowser_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmBrowser_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         wb.ObjectForScripting = Me
         wb.IsWebBrowserContextMenuEnabled = False
         WebBrowserMouseClick = New WebBrowserMouseClick(wb)

@@ -561,7 +561,7 @@ Partial Public Class frmBrowser
 #Region "Form Events"
 
 #Region "Other Form Events"
-    Private Sub frmBrowser_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub frmBrowser_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
         Try
             If e.Button = Windows.Forms.MouseButtons.XButton1 Then
                 If Me.wb.CanGoBack Then
@@ -577,10 +577,10 @@ Partial Public Class frmBrowser
         End Try
     End Sub
 
-    Private Sub frmBrowser_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmBrowser_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
     End Sub
 
-    Private Sub frmBrowser_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmBrowser_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.TextChanged
     End Sub
 #End Region
 
