@@ -31,8 +31,6 @@ Partial Class HydraMain
         Me.ribbonControl1 = New DevComponents.DotNetBar.RibbonControl
         Me.ribbonPanel1 = New DevComponents.DotNetBar.RibbonPanel
         Me.barTools = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer22 = New DevComponents.DotNetBar.ItemContainer
-        Me.ItemContainer2 = New DevComponents.DotNetBar.ItemContainer
         Me.btnBack = New DevComponents.DotNetBar.ButtonItem
         Me.btnForward = New DevComponents.DotNetBar.ButtonItem
         Me.btnStop = New DevComponents.DotNetBar.ButtonItem
@@ -43,23 +41,18 @@ Partial Class HydraMain
         Me.btnRefreshGroup = New DevComponents.DotNetBar.ButtonItem
         Me.ButtonItem2 = New DevComponents.DotNetBar.ButtonItem
         Me.cbRefresh = New DevComponents.DotNetBar.ComboBoxItem
-        Me.ItemContainer3 = New DevComponents.DotNetBar.ItemContainer
         Me.Home = New DevComponents.DotNetBar.ButtonItem
         Me.btnGoHome = New DevComponents.DotNetBar.ButtonItem
         Me.HomeCategory = New DevComponents.DotNetBar.ButtonItem
         Me.btnHydraHome = New DevComponents.DotNetBar.ButtonItem
         Me.btnSetHomepage = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer4 = New DevComponents.DotNetBar.ItemContainer
         Me.btnNewTab = New DevComponents.DotNetBar.ButtonItem
         Me.btnAddTab = New DevComponents.DotNetBar.ButtonItem
         Me.btnCloneTab1 = New DevComponents.DotNetBar.ButtonItem
         Me.btnRemoveTab = New DevComponents.DotNetBar.ButtonItem
         Me.btnRemoveAllTabs = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer19 = New DevComponents.DotNetBar.ItemContainer
-        Me.ItemContainer23 = New DevComponents.DotNetBar.ItemContainer
         Me.txAddress = New DevComponents.DotNetBar.ComboBoxItem
         Me.btnGo = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer24 = New DevComponents.DotNetBar.ItemContainer
         Me.txSearchBox = New DevComponents.DotNetBar.ComboBoxItem
         Me.btnSuperSearch = New DevComponents.DotNetBar.ButtonItem
         Me.btnWebSearchTop = New DevComponents.DotNetBar.ButtonItem
@@ -85,12 +78,9 @@ Partial Class HydraMain
         Me.ribbonTabItem1 = New DevComponents.DotNetBar.RibbonTabItem
         Me.RibbonPanel2 = New DevComponents.DotNetBar.RibbonPanel
         Me.ribEdit = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer7 = New DevComponents.DotNetBar.ItemContainer
-        Me.ItemContainer8 = New DevComponents.DotNetBar.ItemContainer
         Me.btnCut = New DevComponents.DotNetBar.ButtonItem
         Me.btnCopy = New DevComponents.DotNetBar.ButtonItem
         Me.btnPaste = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer11 = New DevComponents.DotNetBar.ItemContainer
         Me.btnSelectAll = New DevComponents.DotNetBar.ButtonItem
         Me.btnUndoLastTab = New DevComponents.DotNetBar.ButtonItem
         Me.ItemContainer15 = New DevComponents.DotNetBar.ItemContainer
@@ -99,11 +89,8 @@ Partial Class HydraMain
         Me.btnAddToClipboardContainer = New DevComponents.DotNetBar.ButtonItem
         Me.btnclearContainer = New DevComponents.DotNetBar.ButtonItem
         Me.ribbarFind = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer27 = New DevComponents.DotNetBar.ItemContainer
         Me.LabelItem4 = New DevComponents.DotNetBar.LabelItem
-        Me.ItemContainer28 = New DevComponents.DotNetBar.ItemContainer
         Me.txFind = New DevComponents.DotNetBar.TextBoxItem
-        Me.ItemContainer29 = New DevComponents.DotNetBar.ItemContainer
         Me.btnInlineFind = New DevComponents.DotNetBar.ButtonItem
         Me.btnFindDown = New DevComponents.DotNetBar.ButtonItem
         Me.btnFindUp = New DevComponents.DotNetBar.ButtonItem
@@ -125,11 +112,9 @@ Partial Class HydraMain
         Me.btnZoom100 = New DevComponents.DotNetBar.ButtonItem
         Me.btnZoom75 = New DevComponents.DotNetBar.ButtonItem
         Me.btnZoom50 = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer32 = New DevComponents.DotNetBar.ItemContainer
         Me.btnViewSource = New DevComponents.DotNetBar.ButtonItem
         Me.btnDocExplorer = New DevComponents.DotNetBar.ButtonItem
         Me.ribTranslate = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer45 = New DevComponents.DotNetBar.ItemContainer
         Me.cbTranexpFrom = New DevComponents.DotNetBar.ComboBoxItem
         Me.cbTranExpTo = New DevComponents.DotNetBar.ComboBoxItem
         Me.btnTranslateTranexp = New DevComponents.DotNetBar.ButtonItem
@@ -211,7 +196,6 @@ Partial Class HydraMain
         Me.btnFavorites = New DevComponents.DotNetBar.ButtonItem
         Me.btnAddSiteToFavorites = New DevComponents.DotNetBar.ButtonItem
         Me.btnmanageFavorites = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer5 = New DevComponents.DotNetBar.ItemContainer
         Me.btnImportIEFavorites = New DevComponents.DotNetBar.ButtonItem
         Me.btnFavoriteCategories = New DevComponents.DotNetBar.ButtonItem
         Me.btnUrlAliases = New DevComponents.DotNetBar.ButtonItem
@@ -220,7 +204,6 @@ Partial Class HydraMain
         Me.btnNewPreset = New DevComponents.DotNetBar.ButtonItem
         Me.btnManagePresets = New DevComponents.DotNetBar.ButtonItem
         Me.btnCreatePresetFromSession = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer30 = New DevComponents.DotNetBar.ItemContainer
         Me.btnBookmarklets = New DevComponents.DotNetBar.ButtonItem
         Me.btnManageBookmarklets = New DevComponents.DotNetBar.ButtonItem
         Me.btnInlineScripts = New DevComponents.DotNetBar.ButtonItem
@@ -232,15 +215,12 @@ Partial Class HydraMain
         Me.Groups = New DevComponents.DotNetBar.RibbonTabItem
         Me.RibbonPanel4 = New DevComponents.DotNetBar.RibbonPanel
         Me.ribbBlocker = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer31 = New DevComponents.DotNetBar.ItemContainer
         Me.chkBlockAds = New DevComponents.DotNetBar.CheckBoxItem
         Me.chkBlockPopups = New DevComponents.DotNetBar.CheckBoxItem
         Me.chkPhish = New DevComponents.DotNetBar.CheckBoxItem
         Me.btnSettings = New DevComponents.DotNetBar.ButtonItem
         Me.ribbSecurity = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer34 = New DevComponents.DotNetBar.ItemContainer
         Me.btnUsers = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer35 = New DevComponents.DotNetBar.ItemContainer
         Me.btnLogin = New DevComponents.DotNetBar.ButtonItem
         Me.ItemContainer36 = New DevComponents.DotNetBar.ItemContainer
         Me.btnCookies = New DevComponents.DotNetBar.ButtonItem
@@ -253,41 +233,31 @@ Partial Class HydraMain
         Me.ButtonItem23 = New DevComponents.DotNetBar.ButtonItem
         Me.btnViewCache = New DevComponents.DotNetBar.ButtonItem
         Me.BtnDeleteCache = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer39 = New DevComponents.DotNetBar.ItemContainer
         Me.btnHydraCleaner = New DevComponents.DotNetBar.ButtonItem
         Me.chkShowLogin = New DevComponents.DotNetBar.CheckBoxItem
         Me.ribBrowsingSpeed = New DevComponents.DotNetBar.RibbonBar
         Me.chkSpeedBrowsing = New DevComponents.DotNetBar.CheckBoxItem
-        Me.ItemContainer18 = New DevComponents.DotNetBar.ItemContainer
         Me.btnEmbeddedObjects = New DevComponents.DotNetBar.ButtonItem
         Me.btnDownloadEmbedded = New DevComponents.DotNetBar.ButtonItem
-        Me.chkSimpleMode = New DevComponents.DotNetBar.ItemContainer
         Me.chkSimple = New DevComponents.DotNetBar.CheckBoxItem
         Me.RibbonBar2 = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer17 = New DevComponents.DotNetBar.ItemContainer
         Me.chkDownloadImages = New DevComponents.DotNetBar.CheckBoxItem
         Me.chkDownloadVideos = New DevComponents.DotNetBar.CheckBoxItem
         Me.chkDownloadSounds = New DevComponents.DotNetBar.CheckBoxItem
         Me.ribDocumentTools = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer40 = New DevComponents.DotNetBar.ItemContainer
         Me.btnIdentityManager = New DevComponents.DotNetBar.ButtonItem
-        Me.conAutoFill = New DevComponents.DotNetBar.ItemContainer
         Me.chkAutoFill = New DevComponents.DotNetBar.CheckBoxItem
         Me.btnForms = New DevComponents.DotNetBar.ButtonItem
         Me.ribbAutoLogins = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer42 = New DevComponents.DotNetBar.ItemContainer
         Me.btnStartRecording = New DevComponents.DotNetBar.ButtonItem
         Me.btnStopRecording1 = New DevComponents.DotNetBar.ButtonItem
         Me.btnAutoLoginSettings = New DevComponents.DotNetBar.ButtonItem
         Me.chkUseAutoLogin = New DevComponents.DotNetBar.CheckBoxItem
         Me.ribbSearchProviders = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer43 = New DevComponents.DotNetBar.ItemContainer
         Me.btnSearchProviders = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer44 = New DevComponents.DotNetBar.ItemContainer
         Me.btnCurrentPageAdd = New DevComponents.DotNetBar.ButtonItem
         Me.btnStopRecordingProvider = New DevComponents.DotNetBar.ButtonItem
         Me.ribOtherSettings = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer37 = New DevComponents.DotNetBar.ItemContainer
         Me.btnInternetOptionsIE = New DevComponents.DotNetBar.ButtonItem
         Me.btnPrivacyReport = New DevComponents.DotNetBar.ButtonItem
         Me.ribbAbout = New DevComponents.DotNetBar.RibbonBar
@@ -303,13 +273,11 @@ Partial Class HydraMain
         Me.ribTools = New DevComponents.DotNetBar.RibbonTabItem
         Me.RibbonPanel5 = New DevComponents.DotNetBar.RibbonPanel
         Me.ribbSidebars = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer16 = New DevComponents.DotNetBar.ItemContainer
         Me.btnCalculator = New DevComponents.DotNetBar.ButtonItem
         Me.btnCalendar = New DevComponents.DotNetBar.ButtonItem
         Me.btnConverter = New DevComponents.DotNetBar.ButtonItem
         Me.btnTranslator = New DevComponents.DotNetBar.ButtonItem
         Me.btnToDo = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer25 = New DevComponents.DotNetBar.ItemContainer
         Me.btnOthertools = New DevComponents.DotNetBar.ButtonItem
         Me.btnMultiSearch = New DevComponents.DotNetBar.ButtonItem
         Me.btnAnswerCom = New DevComponents.DotNetBar.ButtonItem
@@ -342,7 +310,6 @@ Partial Class HydraMain
         Me.btnSportsNews = New DevComponents.DotNetBar.ButtonItem
         Me.btnTopNews = New DevComponents.DotNetBar.ButtonItem
         Me.btnDiggNewsSidebar = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer38 = New DevComponents.DotNetBar.ItemContainer
         Me.btnFinanceSidebars = New DevComponents.DotNetBar.ButtonItem
         Me.btnNymex = New DevComponents.DotNetBar.ButtonItem
         Me.btnLoancalculator = New DevComponents.DotNetBar.ButtonItem
@@ -388,9 +355,7 @@ Partial Class HydraMain
         Me.btnTechCrunch = New DevComponents.DotNetBar.ButtonItem
         Me.btnOreillySidebar = New DevComponents.DotNetBar.ButtonItem
         Me.btnVirusInfo = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer10 = New DevComponents.DotNetBar.ItemContainer
         Me.LabelItem5 = New DevComponents.DotNetBar.LabelItem
-        Me.ItemContainer33 = New DevComponents.DotNetBar.ItemContainer
         Me.btnOtherWeb20 = New DevComponents.DotNetBar.ButtonItem
         Me.btnorkut = New DevComponents.DotNetBar.ButtonItem
         Me.btnFlickrSlideShow = New DevComponents.DotNetBar.ButtonItem
@@ -479,27 +444,22 @@ Partial Class HydraMain
         Me.btnRSS2PDF1 = New DevComponents.DotNetBar.ButtonItem
         Me.ButtonItem1 = New DevComponents.DotNetBar.ButtonItem
         Me.ribbFTPTools = New DevComponents.DotNetBar.RibbonBar
-        Me.ItemContainer12 = New DevComponents.DotNetBar.ItemContainer
         Me.btnFilezilla = New DevComponents.DotNetBar.ButtonItem
         Me.btnFTPList = New DevComponents.DotNetBar.ButtonItem
         Me.btnFTPSearch = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer13 = New DevComponents.DotNetBar.ItemContainer
         Me.bntPutty = New DevComponents.DotNetBar.ButtonItem
         Me.btnXNews = New DevComponents.DotNetBar.ButtonItem
         Me.ribDiffTools = New DevComponents.DotNetBar.RibbonTabItem
         Me.RibbonPanel6 = New DevComponents.DotNetBar.RibbonPanel
         Me.RibbonBar1 = New DevComponents.DotNetBar.RibbonBar
         Me.btnSearchForFeeds = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer14 = New DevComponents.DotNetBar.ItemContainer
         Me.btnFeedProperties = New DevComponents.DotNetBar.ButtonItem
         Me.btnUnsubscribe = New DevComponents.DotNetBar.ButtonItem
         Me.btnSaveFeed = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer20 = New DevComponents.DotNetBar.ItemContainer
         Me.bbtnUpdateAllRSS = New DevComponents.DotNetBar.ButtonItem
         Me.btnStoprefreshRSS = New DevComponents.DotNetBar.ButtonItem
         Me.btnUpdateFeed = New DevComponents.DotNetBar.ButtonItem
         Me.btnCatchUpRSS = New DevComponents.DotNetBar.ButtonItem
-        Me.ItemContainer21 = New DevComponents.DotNetBar.ItemContainer
         Me.btnEditRSSCategories = New DevComponents.DotNetBar.ButtonItem
         Me.ButtonItem3 = New DevComponents.DotNetBar.ButtonItem
         Me.ribbonRSS = New DevComponents.DotNetBar.RibbonTabItem
@@ -514,9 +474,6 @@ Partial Class HydraMain
         Me.buttonStyleCustom = New DevComponents.DotNetBar.ColorPickerDropDown
         Me.minRibbons = New DevComponents.DotNetBar.ButtonItem
         Me.ButtonFile = New DevComponents.DotNetBar.Office2007StartButton
-        Me.menuFileContainer = New DevComponents.DotNetBar.ItemContainer
-        Me.menuFileTwoColumnContainer = New DevComponents.DotNetBar.ItemContainer
-        Me.menuFileItems = New DevComponents.DotNetBar.ItemContainer
         Me.ButtonItem20 = New DevComponents.DotNetBar.ButtonItem
         Me.buttonFileOpen = New DevComponents.DotNetBar.ButtonItem
         Me.buttonFileSaveAs = New DevComponents.DotNetBar.ButtonItem
@@ -533,15 +490,12 @@ Partial Class HydraMain
         Me.btnRestoreBackup = New DevComponents.DotNetBar.ButtonItem
         Me.btnRestoreOriginal = New DevComponents.DotNetBar.ButtonItem
         Me.ButtonItem25 = New DevComponents.DotNetBar.ButtonItem
-        Me.menuFileMRU = New DevComponents.DotNetBar.ItemContainer
         Me.labelItem8 = New DevComponents.DotNetBar.LabelItem
         Me.ButtonItem21 = New DevComponents.DotNetBar.ButtonItem
-        Me.menuFileBottomContainer = New DevComponents.DotNetBar.ItemContainer
         Me.buttonOptions = New DevComponents.DotNetBar.ButtonItem
         Me.buttonExit = New DevComponents.DotNetBar.ButtonItem
         Me.QatCustomizeItem1 = New DevComponents.DotNetBar.QatCustomizeItem
         Me.Bar2 = New DevComponents.DotNetBar.Bar
-        Me.ItemContainer9 = New DevComponents.DotNetBar.ItemContainer
         Me.bsiSecurity = New DevComponents.DotNetBar.ButtonItem
         Me.bsiStatusPopupBlocker = New DevComponents.DotNetBar.ButtonItem
         Me.btnRSSDetect = New DevComponents.DotNetBar.ButtonItem
@@ -700,36 +654,22 @@ Partial Class HydraMain
         '
         'barTools
         '
-        Me.barTools.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer22, Me.ItemContainer19})
+        Me.barTools.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnBack, Me.btnForward, Me.btnStop, Me.btnRefreshCurrent, Me.Home, Me.btnNewTab, Me.txAddress, Me.btnGo, Me.txSearchBox, Me.btnSuperSearch})
         Me.barTools.Name = "barTools"
         Me.barTools.Text = "Navigate"
         '
-        'ItemContainer22
-        '
-        Me.ItemContainer22.Name = "ItemContainer22"
-        Me.ItemContainer22.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer2, Me.btnStop, Me.btnRefreshCurrent, Me.ItemContainer3, Me.ItemContainer4})
-        '
-        'ItemContainer2
-        '
-        Me.ItemContainer2.Name = "ItemContainer2"
-        Me.ItemContainer2.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnBack, Me.btnForward})
-        '
         'btnBack
         '
-        Me.btnBack.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnBack.Name = "btnBack"
         Me.btnBack.Text = "Back"
         '
         'btnForward
         '
-        Me.btnForward.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnForward.Name = "btnForward"
         Me.btnForward.Text = "Forward"
         '
         'btnStop
         '
-        Me.btnStop.AutoExpandOnClick = True
-        Me.btnStop.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnStop.Name = "btnStop"
         Me.btnStop.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnStopAll})
         Me.btnStop.Text = "Stop"
@@ -741,8 +681,6 @@ Partial Class HydraMain
         '
         'btnRefreshCurrent
         '
-        Me.btnRefreshCurrent.AutoExpandOnClick = True
-        Me.btnRefreshCurrent.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnRefreshCurrent.Name = "btnRefreshCurrent"
         Me.btnRefreshCurrent.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnRefreshCurrent2, Me.btnRefreshNoCache, Me.btnRefreshGroup, Me.ButtonItem2, Me.cbRefresh})
         Me.btnRefreshCurrent.Text = "Refresh"
@@ -779,15 +717,9 @@ Partial Class HydraMain
         Me.cbRefresh.Name = "cbRefresh"
         Me.cbRefresh.Tooltip = "Auto-refresh every (s)"
         '
-        'ItemContainer3
-        '
-        Me.ItemContainer3.Name = "ItemContainer3"
-        Me.ItemContainer3.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.Home})
-        '
         'Home
         '
-        Me.Home.AutoExpandOnClick = True
-        Me.Home.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.Home.BeginGroup = True
         Me.Home.Name = "Home"
         Me.Home.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnGoHome, Me.HomeCategory, Me.btnHydraHome, Me.btnSetHomepage})
         Me.Home.Text = "Home"
@@ -812,15 +744,9 @@ Partial Class HydraMain
         Me.btnSetHomepage.Name = "btnSetHomepage"
         Me.btnSetHomepage.Text = "Set home page…"
         '
-        'ItemContainer4
-        '
-        Me.ItemContainer4.Name = "ItemContainer4"
-        Me.ItemContainer4.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnNewTab})
-        '
         'btnNewTab
         '
-        Me.btnNewTab.AutoExpandOnClick = True
-        Me.btnNewTab.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnNewTab.BeginGroup = True
         Me.btnNewTab.Name = "btnNewTab"
         Me.btnNewTab.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnAddTab, Me.btnCloneTab1, Me.btnRemoveTab, Me.btnRemoveAllTabs})
         Me.btnNewTab.Text = "New tab"
@@ -845,41 +771,25 @@ Partial Class HydraMain
         Me.btnRemoveAllTabs.Name = "btnRemoveAllTabs"
         Me.btnRemoveAllTabs.Text = "Close all tabs"
         '
-        'ItemContainer19
-        '
-        Me.ItemContainer19.Name = "ItemContainer19"
-        Me.ItemContainer19.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer23, Me.ItemContainer24})
-        '
-        'ItemContainer23
-        '
-        Me.ItemContainer23.Name = "ItemContainer23"
-        Me.ItemContainer23.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.txAddress, Me.btnGo})
-        '
         'txAddress
         '
+        Me.txAddress.BeginGroup = True
         Me.txAddress.Name = "txAddress"
         Me.txAddress.Tooltip = "Address"
         '
         'btnGo
         '
-        Me.btnGo.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnGo.Name = "btnGo"
         Me.btnGo.Text = "Go"
         '
-        'ItemContainer24
-        '
-        Me.ItemContainer24.Name = "ItemContainer24"
-        Me.ItemContainer24.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.txSearchBox, Me.btnSuperSearch})
-        '
         'txSearchBox
         '
+        Me.txSearchBox.BeginGroup = True
         Me.txSearchBox.Name = "txSearchBox"
         Me.txSearchBox.Tooltip = "Search"
         '
         'btnSuperSearch
         '
-        Me.btnSuperSearch.AutoExpandOnClick = True
-        Me.btnSuperSearch.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnSuperSearch.Name = "btnSuperSearch"
         Me.btnSuperSearch.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnWebSearchTop, Me.btnImagesSearchTop, Me.btnVideoSearchTop, Me.btnSpecialSearchTop, Me.chkDontStoreSearchItems, Me.btnDeleteSearchItems})
         Me.btnSuperSearch.Text = "Search"
@@ -927,8 +837,6 @@ Partial Class HydraMain
         '
         'btnFastBackward
         '
-        Me.btnFastBackward.AutoExpandOnClick = True
-        Me.btnFastBackward.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFastBackward.Name = "btnFastBackward"
         Me.btnFastBackward.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnDecreaseBy1, Me.btnDecreaseby5, Me.btnDecreaseBy10})
         Me.btnFastBackward.Text = "Previous number"
@@ -950,8 +858,6 @@ Partial Class HydraMain
         '
         'btnFastForward
         '
-        Me.btnFastForward.AutoExpandOnClick = True
-        Me.btnFastForward.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFastForward.Name = "btnFastForward"
         Me.btnFastForward.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnIncrease1, Me.btnIncreaseby5, Me.btnIncreaseby10})
         Me.btnFastForward.Text = "Next number"
@@ -973,7 +879,6 @@ Partial Class HydraMain
         '
         'btnUpToDomain
         '
-        Me.btnUpToDomain.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnUpToDomain.Name = "btnUpToDomain"
         Me.btnUpToDomain.Text = "Up to site root"
         '
@@ -989,7 +894,6 @@ Partial Class HydraMain
         '
         'btnAddToGallery
         '
-        Me.btnAddToGallery.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnAddToGallery.Name = "btnAddToGallery"
         Me.btnAddToGallery.Text = "Add page to gallery"
         '
@@ -1011,52 +915,33 @@ Partial Class HydraMain
         '
         'ribEdit
         '
-        Me.ribEdit.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer7, Me.ItemContainer15})
+        Me.ribEdit.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnCut, Me.btnCopy, Me.btnPaste, Me.btnSelectAll, Me.btnUndoLastTab, Me.ItemContainer15})
         Me.ribEdit.Name = "ribEdit"
         Me.ribEdit.Text = "Clipboard"
         '
-        'ItemContainer7
-        '
-        Me.ItemContainer7.Name = "ItemContainer7"
-        Me.ItemContainer7.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer8, Me.ItemContainer11})
-        '
-        'ItemContainer8
-        '
-        Me.ItemContainer8.Name = "ItemContainer8"
-        Me.ItemContainer8.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnCut, Me.btnCopy, Me.btnPaste})
-        '
         'btnCut
         '
-        Me.btnCut.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCut.Name = "btnCut"
         Me.btnCut.Text = "Cut"
         '
         'btnCopy
         '
-        Me.btnCopy.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCopy.Name = "btnCopy"
         Me.btnCopy.Text = "Copy"
         '
         'btnPaste
         '
-        Me.btnPaste.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnPaste.Name = "btnPaste"
         Me.btnPaste.Text = "Paste"
         '
-        'ItemContainer11
-        '
-        Me.ItemContainer11.Name = "ItemContainer11"
-        Me.ItemContainer11.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnSelectAll, Me.btnUndoLastTab})
-        '
         'btnSelectAll
         '
-        Me.btnSelectAll.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnSelectAll.BeginGroup = True
         Me.btnSelectAll.Name = "btnSelectAll"
         Me.btnSelectAll.Text = "Select all"
         '
         'btnUndoLastTab
         '
-        Me.btnUndoLastTab.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnUndoLastTab.Name = "btnUndoLastTab"
         Me.btnUndoLastTab.Text = "Reopen closed tab"
         '
@@ -1068,7 +953,6 @@ Partial Class HydraMain
         'btnClipBoardContainer
         '
         Me.btnClipBoardContainer.AutoExpandOnClick = True
-        Me.btnClipBoardContainer.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnClipBoardContainer.Name = "btnClipBoardContainer"
         Me.btnClipBoardContainer.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnLoadCollector, Me.btnAddToClipboardContainer, Me.btnclearContainer})
         Me.btnClipBoardContainer.Text = "Collector"
@@ -1090,75 +974,55 @@ Partial Class HydraMain
         '
         'ribbarFind
         '
-        Me.ribbarFind.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer27, Me.ItemContainer29})
+        Me.ribbarFind.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.LabelItem4, Me.txFind, Me.btnInlineFind, Me.btnFindDown, Me.btnFindUp, Me.btnHighlight, Me.cpHighlight})
         Me.ribbarFind.Name = "ribbarFind"
         Me.ribbarFind.Text = "Find"
-        '
-        'ItemContainer27
-        '
-        Me.ItemContainer27.Name = "ItemContainer27"
-        Me.ItemContainer27.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.LabelItem4, Me.ItemContainer28})
         '
         'LabelItem4
         '
         Me.LabelItem4.Name = "LabelItem4"
         Me.LabelItem4.Text = "Find:"
         '
-        'ItemContainer28
-        '
-        Me.ItemContainer28.Name = "ItemContainer28"
-        Me.ItemContainer28.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.txFind})
-        '
         'txFind
         '
+        Me.txFind.BeginGroup = True
         Me.txFind.Name = "txFind"
         Me.txFind.Tooltip = "Find"
         '
-        'ItemContainer29
-        '
-        Me.ItemContainer29.Name = "ItemContainer29"
-        Me.ItemContainer29.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnInlineFind, Me.btnFindDown, Me.btnFindUp, Me.btnHighlight, Me.cpHighlight})
-        '
         'btnInlineFind
         '
-        Me.btnInlineFind.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnInlineFind.BeginGroup = True
         Me.btnInlineFind.Name = "btnInlineFind"
         Me.btnInlineFind.Text = "Find"
         '
         'btnFindDown
         '
-        Me.btnFindDown.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFindDown.Name = "btnFindDown"
         Me.btnFindDown.Text = "Next"
         '
         'btnFindUp
         '
-        Me.btnFindUp.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFindUp.Name = "btnFindUp"
         Me.btnFindUp.Text = "Previous"
         '
         'btnHighlight
         '
-        Me.btnHighlight.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnHighlight.Name = "btnHighlight"
         Me.btnHighlight.Text = "Highlight all"
         '
         'cpHighlight
         '
-        Me.cpHighlight.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.cpHighlight.Name = "cpHighlight"
         Me.cpHighlight.Text = "Highlight colour"
         '
         'ribDocument
         '
-        Me.ribDocument.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFontSize, Me.btnZoom, Me.ItemContainer32})
+        Me.ribDocument.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFontSize, Me.btnZoom, Me.btnViewSource, Me.btnDocExplorer})
         Me.ribDocument.Name = "ribDocument"
         Me.ribDocument.Text = "Page"
         '
         'btnFontSize
         '
-        Me.btnFontSize.AutoExpandOnClick = True
-        Me.btnFontSize.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFontSize.Name = "btnFontSize"
         Me.btnFontSize.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnLarge, Me.btnLarger, Me.btnNormalFont, Me.btnSmaller, Me.btnSmallest})
         Me.btnFontSize.Text = "Text size"
@@ -1190,8 +1054,6 @@ Partial Class HydraMain
         '
         'btnZoom
         '
-        Me.btnZoom.AutoExpandOnClick = True
-        Me.btnZoom.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnZoom.Name = "btnZoom"
         Me.btnZoom.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnZoomIn, Me.btnZoomOut, Me.btnZoom500, Me.btnZoom200, Me.btnZoom150, Me.btnZoom100, Me.btnZoom75, Me.btnZoom50})
         Me.btnZoom.Text = "Zoom"
@@ -1236,33 +1098,22 @@ Partial Class HydraMain
         Me.btnZoom50.Name = "btnZoom50"
         Me.btnZoom50.Text = "50%"
         '
-        'ItemContainer32
-        '
-        Me.ItemContainer32.Name = "ItemContainer32"
-        Me.ItemContainer32.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnViewSource, Me.btnDocExplorer})
-        '
         'btnViewSource
         '
-        Me.btnViewSource.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnViewSource.BeginGroup = True
         Me.btnViewSource.Name = "btnViewSource"
         Me.btnViewSource.Text = "View source"
         '
         'btnDocExplorer
         '
-        Me.btnDocExplorer.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnDocExplorer.Name = "btnDocExplorer"
         Me.btnDocExplorer.Text = "Document explorer"
         '
         'ribTranslate
         '
-        Me.ribTranslate.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer45, Me.btnTranslationGoogle, Me.btnBabelfish})
+        Me.ribTranslate.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.cbTranexpFrom, Me.cbTranExpTo, Me.btnTranslateTranexp, Me.btnTranslationGoogle, Me.btnBabelfish})
         Me.ribTranslate.Name = "ribTranslate"
         Me.ribTranslate.Text = "Translate"
-        '
-        'ItemContainer45
-        '
-        Me.ItemContainer45.Name = "ItemContainer45"
-        Me.ItemContainer45.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.cbTranexpFrom, Me.cbTranExpTo, Me.btnTranslateTranexp})
         '
         'cbTranexpFrom
         '
@@ -1328,14 +1179,12 @@ Partial Class HydraMain
         '
         'btnTranslateTranexp
         '
-        Me.btnTranslateTranexp.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnTranslateTranexp.Name = "btnTranslateTranexp"
         Me.btnTranslateTranexp.Text = "Translate (InterTran)"
         '
         'btnTranslationGoogle
         '
         Me.btnTranslationGoogle.AutoExpandOnClick = True
-        Me.btnTranslationGoogle.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnTranslationGoogle.Name = "btnTranslationGoogle"
         Me.btnTranslationGoogle.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnGEnglishTo, Me.btnGArabicToEnglish, Me.btngChiToEng, Me.btnGChiSimplToTrad, Me.btnGChiTradToSimpl, Me.btnGFrenchTo, Me.btnGGermanTo, Me.btnGItalianToEnglish, Me.btnGJapToEng, Me.btnGKorToEng, Me.btnGPorToEng, Me.BtnGRusToEng, Me.btnGspaToEng})
         Me.btnTranslationGoogle.Text = "Google translate"
@@ -1486,7 +1335,6 @@ Partial Class HydraMain
         'btnBabelfish
         '
         Me.btnBabelfish.AutoExpandOnClick = True
-        Me.btnBabelfish.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnBabelfish.Name = "btnBabelfish"
         Me.btnBabelfish.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnEnglishTo, Me.btnAltChineseTo, Me.btnAltDutchTo, Me.btnFrenchTo, Me.btnAltGermanTO, Me.btnAltItalianTo, Me.btnAltJapaneseToEnglish, Me.btnAltKoreanToEnglish, Me.btnAltRussianToEnglish, Me.btnAltSpanishTo, Me.btnAltPortugueseTo})
         Me.btnBabelfish.Text = "Babel Fish"
@@ -1725,61 +1573,50 @@ Partial Class HydraMain
         '
         'ribFavorites
         '
-        Me.ribFavorites.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFavorites, Me.btnAddSiteToFavorites, Me.btnmanageFavorites, Me.ItemContainer5})
+        Me.ribFavorites.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFavorites, Me.btnAddSiteToFavorites, Me.btnmanageFavorites, Me.btnImportIEFavorites, Me.btnFavoriteCategories, Me.btnUrlAliases})
         Me.ribFavorites.Name = "ribFavorites"
         Me.ribFavorites.Text = "Favorites"
         '
         'btnFavorites
         '
-        Me.btnFavorites.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFavorites.Name = "btnFavorites"
         Me.btnFavorites.Text = "Favorites"
         '
         'btnAddSiteToFavorites
         '
-        Me.btnAddSiteToFavorites.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnAddSiteToFavorites.Name = "btnAddSiteToFavorites"
         Me.btnAddSiteToFavorites.Text = "Add to favorites"
         '
         'btnmanageFavorites
         '
-        Me.btnmanageFavorites.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnmanageFavorites.Name = "btnmanageFavorites"
         Me.btnmanageFavorites.Text = "Manage favorites"
         '
-        'ItemContainer5
-        '
-        Me.ItemContainer5.Name = "ItemContainer5"
-        Me.ItemContainer5.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnImportIEFavorites, Me.btnFavoriteCategories, Me.btnUrlAliases})
-        '
         'btnImportIEFavorites
         '
-        Me.btnImportIEFavorites.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnImportIEFavorites.BeginGroup = True
         Me.btnImportIEFavorites.Name = "btnImportIEFavorites"
         Me.btnImportIEFavorites.Text = "Import IE favorites"
         '
         'btnFavoriteCategories
         '
-        Me.btnFavoriteCategories.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFavoriteCategories.Name = "btnFavoriteCategories"
         Me.btnFavoriteCategories.Text = "Categories"
         '
         'btnUrlAliases
         '
-        Me.btnUrlAliases.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnUrlAliases.Name = "btnUrlAliases"
         Me.btnUrlAliases.Text = "URL aliases"
         '
         'ribPresets
         '
-        Me.ribPresets.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnPresets, Me.btnCreatePresetFromSession, Me.ItemContainer30, Me.btnLoadProfiles, Me.btnAddExtraProfile, Me.btnExtractProfile, Me.btnAddUrlToPreset})
+        Me.ribPresets.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnPresets, Me.btnCreatePresetFromSession, Me.btnBookmarklets, Me.btnInlineScripts, Me.btnLoadProfiles, Me.btnAddExtraProfile, Me.btnExtractProfile, Me.btnAddUrlToPreset})
         Me.ribPresets.Name = "ribPresets"
         Me.ribPresets.Text = "Presets"
         '
         'btnPresets
         '
         Me.btnPresets.AutoExpandOnClick = True
-        Me.btnPresets.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnPresets.Name = "btnPresets"
         Me.btnPresets.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnNewPreset, Me.btnManagePresets})
         Me.btnPresets.Text = "Presets"
@@ -1796,19 +1633,12 @@ Partial Class HydraMain
         '
         'btnCreatePresetFromSession
         '
-        Me.btnCreatePresetFromSession.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCreatePresetFromSession.Name = "btnCreatePresetFromSession"
         Me.btnCreatePresetFromSession.Text = "Preset from open tabs…"
         '
-        'ItemContainer30
-        '
-        Me.ItemContainer30.Name = "ItemContainer30"
-        Me.ItemContainer30.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnBookmarklets, Me.btnInlineScripts})
-        '
         'btnBookmarklets
         '
-        Me.btnBookmarklets.AutoExpandOnClick = True
-        Me.btnBookmarklets.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnBookmarklets.BeginGroup = True
         Me.btnBookmarklets.Name = "btnBookmarklets"
         Me.btnBookmarklets.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnManageBookmarklets})
         Me.btnBookmarklets.Text = "Bookmarklets"
@@ -1821,7 +1651,6 @@ Partial Class HydraMain
         'btnInlineScripts
         '
         Me.btnInlineScripts.AutoExpandOnClick = True
-        Me.btnInlineScripts.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnInlineScripts.Name = "btnInlineScripts"
         Me.btnInlineScripts.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnManageScripts})
         Me.btnInlineScripts.Text = "Inline scripts"
@@ -1833,25 +1662,21 @@ Partial Class HydraMain
         '
         'btnLoadProfiles
         '
-        Me.btnLoadProfiles.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnLoadProfiles.Name = "btnLoadProfiles"
         Me.btnLoadProfiles.Text = "Extras"
         '
         'btnAddExtraProfile
         '
-        Me.btnAddExtraProfile.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnAddExtraProfile.Name = "btnAddExtraProfile"
         Me.btnAddExtraProfile.Text = "New extras folder…"
         '
         'btnExtractProfile
         '
-        Me.btnExtractProfile.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnExtractProfile.Name = "btnExtractProfile"
         Me.btnExtractProfile.Text = "Extract profile…"
         '
         'btnAddUrlToPreset
         '
-        Me.btnAddUrlToPreset.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnAddUrlToPreset.Name = "btnAddUrlToPreset"
         Me.btnAddUrlToPreset.Text = "Add page to preset"
         '
@@ -1878,14 +1703,9 @@ Partial Class HydraMain
         '
         'ribbBlocker
         '
-        Me.ribbBlocker.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer31, Me.btnSettings})
+        Me.ribbBlocker.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkBlockAds, Me.chkBlockPopups, Me.chkPhish, Me.btnSettings})
         Me.ribbBlocker.Name = "ribbBlocker"
         Me.ribbBlocker.Text = "Filters"
-        '
-        'ItemContainer31
-        '
-        Me.ItemContainer31.Name = "ItemContainer31"
-        Me.ItemContainer31.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkBlockAds, Me.chkBlockPopups, Me.chkPhish})
         '
         'chkBlockAds
         '
@@ -1904,35 +1724,23 @@ Partial Class HydraMain
         '
         'btnSettings
         '
-        Me.btnSettings.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnSettings.Name = "btnSettings"
         Me.btnSettings.Text = "Filter settings…"
         '
         'ribbSecurity
         '
-        Me.ribbSecurity.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer34, Me.ItemContainer35, Me.ItemContainer36, Me.ItemContainer39, Me.chkShowLogin})
+        Me.ribbSecurity.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnUsers, Me.btnLogin, Me.ItemContainer36, Me.btnHydraCleaner, Me.chkShowLogin})
         Me.ribbSecurity.Name = "ribbSecurity"
         Me.ribbSecurity.Text = "Privacy"
         '
-        'ItemContainer34
-        '
-        Me.ItemContainer34.Name = "ItemContainer34"
-        Me.ItemContainer34.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnUsers})
-        '
         'btnUsers
         '
-        Me.btnUsers.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnUsers.Name = "btnUsers"
         Me.btnUsers.Text = "Users…"
         '
-        'ItemContainer35
-        '
-        Me.ItemContainer35.Name = "ItemContainer35"
-        Me.ItemContainer35.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnLogin})
-        '
         'btnLogin
         '
-        Me.btnLogin.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnLogin.BeginGroup = True
         Me.btnLogin.Name = "btnLogin"
         Me.btnLogin.Text = "Log in…"
         '
@@ -1943,8 +1751,6 @@ Partial Class HydraMain
         '
         'btnCookies
         '
-        Me.btnCookies.AutoExpandOnClick = True
-        Me.btnCookies.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCookies.Name = "btnCookies"
         Me.btnCookies.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnViewCookies, Me.btnDeleteCookies})
         Me.btnCookies.Text = "Cookies"
@@ -1961,8 +1767,6 @@ Partial Class HydraMain
         '
         'btnHistory
         '
-        Me.btnHistory.AutoExpandOnClick = True
-        Me.btnHistory.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnHistory.Name = "btnHistory"
         Me.btnHistory.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnViewHistory, Me.btnDeleteHistory, Me.btnDeleteIeHistory})
         Me.btnHistory.Text = "History"
@@ -1984,8 +1788,6 @@ Partial Class HydraMain
         '
         'ButtonItem23
         '
-        Me.ButtonItem23.AutoExpandOnClick = True
-        Me.ButtonItem23.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.ButtonItem23.Name = "ButtonItem23"
         Me.ButtonItem23.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnViewCache, Me.BtnDeleteCache})
         Me.ButtonItem23.Text = "Cache"
@@ -2000,14 +1802,9 @@ Partial Class HydraMain
         Me.BtnDeleteCache.Name = "BtnDeleteCache"
         Me.BtnDeleteCache.Text = "Delete cache"
         '
-        'ItemContainer39
-        '
-        Me.ItemContainer39.Name = "ItemContainer39"
-        Me.ItemContainer39.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnHydraCleaner})
-        '
         'btnHydraCleaner
         '
-        Me.btnHydraCleaner.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnHydraCleaner.BeginGroup = True
         Me.btnHydraCleaner.Name = "btnHydraCleaner"
         Me.btnHydraCleaner.Text = "Cleaner…"
         '
@@ -2018,7 +1815,7 @@ Partial Class HydraMain
         '
         'ribBrowsingSpeed
         '
-        Me.ribBrowsingSpeed.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkSpeedBrowsing, Me.ItemContainer18, Me.chkSimpleMode})
+        Me.ribBrowsingSpeed.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkSpeedBrowsing, Me.btnEmbeddedObjects, Me.chkSimple})
         Me.ribBrowsingSpeed.Name = "ribBrowsingSpeed"
         Me.ribBrowsingSpeed.Text = "Browsing"
         '
@@ -2027,15 +1824,10 @@ Partial Class HydraMain
         Me.chkSpeedBrowsing.Name = "chkSpeedBrowsing"
         Me.chkSpeedBrowsing.Text = "Speed browsing"
         '
-        'ItemContainer18
-        '
-        Me.ItemContainer18.Name = "ItemContainer18"
-        Me.ItemContainer18.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnEmbeddedObjects})
-        '
         'btnEmbeddedObjects
         '
         Me.btnEmbeddedObjects.AutoExpandOnClick = True
-        Me.btnEmbeddedObjects.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnEmbeddedObjects.BeginGroup = True
         Me.btnEmbeddedObjects.Name = "btnEmbeddedObjects"
         Me.btnEmbeddedObjects.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnDownloadEmbedded})
         Me.btnEmbeddedObjects.Text = "Embedded objects"
@@ -2045,26 +1837,17 @@ Partial Class HydraMain
         Me.btnDownloadEmbedded.Name = "btnDownloadEmbedded"
         Me.btnDownloadEmbedded.Text = "Download embedded objects"
         '
-        'chkSimpleMode
-        '
-        Me.chkSimpleMode.Name = "chkSimpleMode"
-        Me.chkSimpleMode.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkSimple})
-        '
         'chkSimple
         '
+        Me.chkSimple.BeginGroup = True
         Me.chkSimple.Name = "chkSimple"
         Me.chkSimple.Text = "Simple mode"
         '
         'RibbonBar2
         '
-        Me.RibbonBar2.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer17})
+        Me.RibbonBar2.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkDownloadImages, Me.chkDownloadVideos, Me.chkDownloadSounds})
         Me.RibbonBar2.Name = "RibbonBar2"
         Me.RibbonBar2.Text = "Page content"
-        '
-        'ItemContainer17
-        '
-        Me.ItemContainer17.Name = "ItemContainer17"
-        Me.ItemContainer17.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkDownloadImages, Me.chkDownloadVideos, Me.chkDownloadSounds})
         '
         'chkDownloadImages
         '
@@ -2083,64 +1866,45 @@ Partial Class HydraMain
         '
         'ribDocumentTools
         '
-        Me.ribDocumentTools.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer40, Me.conAutoFill})
+        Me.ribDocumentTools.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnIdentityManager, Me.chkAutoFill, Me.btnForms})
         Me.ribDocumentTools.Name = "ribDocumentTools"
         Me.ribDocumentTools.Text = "Forms"
         '
-        'ItemContainer40
-        '
-        Me.ItemContainer40.Name = "ItemContainer40"
-        Me.ItemContainer40.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnIdentityManager})
-        '
         'btnIdentityManager
         '
-        Me.btnIdentityManager.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnIdentityManager.Name = "btnIdentityManager"
         Me.btnIdentityManager.Text = "Identities…"
         '
-        'conAutoFill
-        '
-        Me.conAutoFill.Name = "conAutoFill"
-        Me.conAutoFill.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.chkAutoFill, Me.btnForms})
-        '
         'chkAutoFill
         '
+        Me.chkAutoFill.BeginGroup = True
         Me.chkAutoFill.Name = "chkAutoFill"
         Me.chkAutoFill.Text = "Auto-fill forms"
         '
         'btnForms
         '
-        Me.btnForms.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnForms.Name = "btnForms"
         Me.btnForms.Text = "Saved forms…"
         '
         'ribbAutoLogins
         '
-        Me.ribbAutoLogins.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer42, Me.btnAutoLoginSettings, Me.chkUseAutoLogin})
+        Me.ribbAutoLogins.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnStartRecording, Me.btnStopRecording1, Me.btnAutoLoginSettings, Me.chkUseAutoLogin})
         Me.ribbAutoLogins.Name = "ribbAutoLogins"
         Me.ribbAutoLogins.Text = "Auto-login"
         '
-        'ItemContainer42
-        '
-        Me.ItemContainer42.Name = "ItemContainer42"
-        Me.ItemContainer42.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnStartRecording, Me.btnStopRecording1})
-        '
         'btnStartRecording
         '
-        Me.btnStartRecording.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnStartRecording.Name = "btnStartRecording"
         Me.btnStartRecording.Text = "Record login"
         '
         'btnStopRecording1
         '
-        Me.btnStopRecording1.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnStopRecording1.Enabled = False
         Me.btnStopRecording1.Name = "btnStopRecording1"
         Me.btnStopRecording1.Text = "Stop recording"
         '
         'btnAutoLoginSettings
         '
-        Me.btnAutoLoginSettings.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnAutoLoginSettings.Name = "btnAutoLoginSettings"
         Me.btnAutoLoginSettings.Text = "Auto-logins…"
         '
@@ -2151,59 +1915,40 @@ Partial Class HydraMain
         '
         'ribbSearchProviders
         '
-        Me.ribbSearchProviders.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer43, Me.ItemContainer44})
+        Me.ribbSearchProviders.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnSearchProviders, Me.btnCurrentPageAdd, Me.btnStopRecordingProvider})
         Me.ribbSearchProviders.Name = "ribbSearchProviders"
         Me.ribbSearchProviders.Text = "Search providers"
         '
-        'ItemContainer43
-        '
-        Me.ItemContainer43.Name = "ItemContainer43"
-        Me.ItemContainer43.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnSearchProviders})
-        '
         'btnSearchProviders
         '
-        Me.btnSearchProviders.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnSearchProviders.Name = "btnSearchProviders"
         Me.btnSearchProviders.Text = "Search providers…"
         '
-        'ItemContainer44
-        '
-        Me.ItemContainer44.Name = "ItemContainer44"
-        Me.ItemContainer44.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnCurrentPageAdd, Me.btnStopRecordingProvider})
-        '
         'btnCurrentPageAdd
         '
-        Me.btnCurrentPageAdd.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnCurrentPageAdd.BeginGroup = True
         Me.btnCurrentPageAdd.Name = "btnCurrentPageAdd"
         Me.btnCurrentPageAdd.Text = "Record from this page"
         '
         'btnStopRecordingProvider
         '
-        Me.btnStopRecordingProvider.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnStopRecordingProvider.Enabled = False
         Me.btnStopRecordingProvider.Name = "btnStopRecordingProvider"
         Me.btnStopRecordingProvider.Text = "Stop recording"
         '
         'ribOtherSettings
         '
-        Me.ribOtherSettings.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer37})
+        Me.ribOtherSettings.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnInternetOptionsIE, Me.btnPrivacyReport})
         Me.ribOtherSettings.Name = "ribOtherSettings"
         Me.ribOtherSettings.Text = "Internet"
         '
-        'ItemContainer37
-        '
-        Me.ItemContainer37.Name = "ItemContainer37"
-        Me.ItemContainer37.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnInternetOptionsIE, Me.btnPrivacyReport})
-        '
         'btnInternetOptionsIE
         '
-        Me.btnInternetOptionsIE.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnInternetOptionsIE.Name = "btnInternetOptionsIE"
         Me.btnInternetOptionsIE.Text = "Internet options"
         '
         'btnPrivacyReport
         '
-        Me.btnPrivacyReport.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnPrivacyReport.Name = "btnPrivacyReport"
         Me.btnPrivacyReport.Text = "Privacy report"
         '
@@ -2215,38 +1960,32 @@ Partial Class HydraMain
         '
         'btnHelp
         '
-        Me.btnHelp.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnHelp.Name = "btnHelp"
         Me.btnHelp.Text = "Help"
         '
         'btnAboutHydra
         '
-        Me.btnAboutHydra.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnAboutHydra.Name = "btnAboutHydra"
         Me.btnAboutHydra.Text = "About Hydra"
         '
         'btnHydraprofilePage
         '
-        Me.btnHydraprofilePage.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnHydraprofilePage.Name = "btnHydraprofilePage"
         Me.btnHydraprofilePage.Text = "Hydra on the web"
         '
         'btnUpdateAplication
         '
-        Me.btnUpdateAplication.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnUpdateAplication.Name = "btnUpdateAplication"
         Me.btnUpdateAplication.Text = "Check for updates"
         '
         'btnCustomizeQuickAccess
         '
-        Me.btnCustomizeQuickAccess.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCustomizeQuickAccess.Name = "btnCustomizeQuickAccess"
         Me.btnCustomizeQuickAccess.Text = "Customize QAT…"
         '
         'btnLanguages
         '
         Me.btnLanguages.AutoExpandOnClick = True
-        Me.btnLanguages.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnLanguages.Name = "btnLanguages"
         Me.btnLanguages.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnEnglish, Me.btnHrvatski, Me.btnItalianLang})
         Me.btnLanguages.Text = "Language"
@@ -2283,54 +2022,39 @@ Partial Class HydraMain
         '
         'ribbSidebars
         '
-        Me.ribbSidebars.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer16, Me.ItemContainer25, Me.ItemContainer38, Me.ItemContainer10})
+        Me.ribbSidebars.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnCalculator, Me.btnCalendar, Me.btnConverter, Me.btnTranslator, Me.btnToDo, Me.btnOthertools, Me.btnGames, Me.btnNews, Me.btnFinanceSidebars, Me.btnSportsSidebar, Me.btnLifestyleSidebar, Me.btnTechSidebars, Me.LabelItem5, Me.btnOtherWeb20, Me.btnGoogle, Me.btnYahoo, Me.btnMSN, Me.btnMessengers, Me.btnEBaySidebars})
         Me.ribbSidebars.Name = "ribbSidebars"
         Me.ribbSidebars.Text = "Sidebars"
         '
-        'ItemContainer16
-        '
-        Me.ItemContainer16.Name = "ItemContainer16"
-        Me.ItemContainer16.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnCalculator, Me.btnCalendar, Me.btnConverter, Me.btnTranslator, Me.btnToDo})
-        '
         'btnCalculator
         '
-        Me.btnCalculator.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCalculator.Name = "btnCalculator"
         Me.btnCalculator.Text = "MegaCalc"
         '
         'btnCalendar
         '
-        Me.btnCalendar.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCalendar.Name = "btnCalendar"
         Me.btnCalendar.Text = "Calendar"
         '
         'btnConverter
         '
-        Me.btnConverter.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnConverter.Name = "btnConverter"
         Me.btnConverter.Text = "Unit Converter"
         '
         'btnTranslator
         '
-        Me.btnTranslator.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnTranslator.Name = "btnTranslator"
         Me.btnTranslator.Text = "Translator"
         '
         'btnToDo
         '
-        Me.btnToDo.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnToDo.Name = "btnToDo"
         Me.btnToDo.Text = "ToDo"
-        '
-        'ItemContainer25
-        '
-        Me.ItemContainer25.Name = "ItemContainer25"
-        Me.ItemContainer25.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnOthertools, Me.btnGames, Me.btnNews})
         '
         'btnOthertools
         '
         Me.btnOthertools.AutoExpandOnClick = True
-        Me.btnOthertools.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnOthertools.BeginGroup = True
         Me.btnOthertools.Name = "btnOthertools"
         Me.btnOthertools.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnMultiSearch, Me.btnAnswerCom, Me.btnWeatherBug, Me.btnGeoIP, Me.btnGrabScreen, Me.btnDiffUtils})
         Me.btnOthertools.Text = "Other tools"
@@ -2368,7 +2092,6 @@ Partial Class HydraMain
         'btnGames
         '
         Me.btnGames.AutoExpandOnClick = True
-        Me.btnGames.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnGames.Name = "btnGames"
         Me.btnGames.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnPacman, Me.btnArcanoid, Me.btnBlackJackSidebar, Me.btnFloodIt, Me.btnVideoSlots, Me.btnChess, Me.btnSupermario, Me.btnMemory, Me.btn3dswat, Me.btnBackgammon, Me.btnGoldenArrow, Me.btnTurboSpirit, Me.btnMiniPool, Me.btn4x4rally, Me.btnSpaceEscape})
         Me.btnGames.Text = "Games"
@@ -2451,7 +2174,6 @@ Partial Class HydraMain
         'btnNews
         '
         Me.btnNews.AutoExpandOnClick = True
-        Me.btnNews.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnNews.Name = "btnNews"
         Me.btnNews.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnBBCNews, Me.btnCNNNews, Me.btnABCNews, Me.btnNewsScientist, Me.btnFoxNews, Me.btnSportsNews, Me.btnTopNews, Me.btnDiggNewsSidebar})
         Me.btnNews.Text = "News"
@@ -2496,15 +2218,10 @@ Partial Class HydraMain
         Me.btnDiggNewsSidebar.Name = "btnDiggNewsSidebar"
         Me.btnDiggNewsSidebar.Text = "Digg News"
         '
-        'ItemContainer38
-        '
-        Me.ItemContainer38.Name = "ItemContainer38"
-        Me.ItemContainer38.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFinanceSidebars, Me.btnSportsSidebar, Me.btnLifestyleSidebar, Me.btnTechSidebars})
-        '
         'btnFinanceSidebars
         '
         Me.btnFinanceSidebars.AutoExpandOnClick = True
-        Me.btnFinanceSidebars.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnFinanceSidebars.BeginGroup = True
         Me.btnFinanceSidebars.Name = "btnFinanceSidebars"
         Me.btnFinanceSidebars.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnNymex, Me.btnLoancalculator, Me.btnFinCurrencyConverter, Me.btnCommoditiesMarket, Me.btnLiveForexQuotes, Me.btnYahooFinance, Me.btnForexBlog, Me.btnCNNMoney})
         Me.btnFinanceSidebars.Text = "Finance"
@@ -2552,7 +2269,6 @@ Partial Class HydraMain
         'btnSportsSidebar
         '
         Me.btnSportsSidebar.AutoExpandOnClick = True
-        Me.btnSportsSidebar.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnSportsSidebar.Name = "btnSportsSidebar"
         Me.btnSportsSidebar.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnCBSLiveScores, Me.btnSportsSlideshow, Me.btnLiveSoccerScores, Me.btnSIcomSidebar})
         Me.btnSportsSidebar.Text = "Sports"
@@ -2580,7 +2296,6 @@ Partial Class HydraMain
         'btnLifestyleSidebar
         '
         Me.btnLifestyleSidebar.AutoExpandOnClick = True
-        Me.btnLifestyleSidebar.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnLifestyleSidebar.Name = "btnLifestyleSidebar"
         Me.btnLifestyleSidebar.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnArtOfTheDay, Me.btnEpicouriousRecipes, Me.btnYahooTrailers, Me.btnNGPictureoftheday, Me.btnQuoteOfTheDay, Me.btnFindLyrics, Me.btnAutomotiveNews, Me.btnAllRecipes, Me.btnCellPhones, Me.btnItunesTop10, Me.btnMySpacePopVideos, Me.btnHealthTips, Me.btnThisDayinHistory, Me.btnYouTubeTop10, Me.btnRhapsodyTopFeeds})
         Me.btnLifestyleSidebar.Text = "Lifestyle"
@@ -2663,7 +2378,6 @@ Partial Class HydraMain
         'btnTechSidebars
         '
         Me.btnTechSidebars.AutoExpandOnClick = True
-        Me.btnTechSidebars.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnTechSidebars.Name = "btnTechSidebars"
         Me.btnTechSidebars.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnMyIP, Me.btnDocumentToPDF, Me.btnDownloads, Me.btnDeveloperSearch, Me.btnSafePasswords, Me.btnWhois, Me.btnPhoneArena, Me.btnIPToCountry, Me.btnThinkGeekRandomProduct, Me.btntechBlogs, Me.btnWiredSidebar, Me.btnTechCrunch, Me.btnOreillySidebar, Me.btnVirusInfo})
         Me.btnTechSidebars.Text = "Tech"
@@ -2738,25 +2452,16 @@ Partial Class HydraMain
         Me.btnVirusInfo.Name = "btnVirusInfo"
         Me.btnVirusInfo.Text = "Virus Info"
         '
-        'ItemContainer10
-        '
-        Me.ItemContainer10.Name = "ItemContainer10"
-        Me.ItemContainer10.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.LabelItem5, Me.ItemContainer33})
-        '
         'LabelItem5
         '
+        Me.LabelItem5.BeginGroup = True
         Me.LabelItem5.Name = "LabelItem5"
         Me.LabelItem5.Text = "Web:"
-        '
-        'ItemContainer33
-        '
-        Me.ItemContainer33.Name = "ItemContainer33"
-        Me.ItemContainer33.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnOtherWeb20, Me.btnGoogle, Me.btnYahoo, Me.btnMSN, Me.btnMessengers, Me.btnEBaySidebars})
         '
         'btnOtherWeb20
         '
         Me.btnOtherWeb20.AutoExpandOnClick = True
-        Me.btnOtherWeb20.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnOtherWeb20.BeginGroup = True
         Me.btnOtherWeb20.Name = "btnOtherWeb20"
         Me.btnOtherWeb20.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnorkut, Me.btnFlickrSlideShow, Me.btnImageShack, Me.btnDelicious, Me.btnTechnorati, Me.btnDigg, Me.btnBlogLines})
         Me.btnOtherWeb20.Text = "Web 2.0"
@@ -2978,7 +2683,6 @@ Partial Class HydraMain
         'btnGoogle
         '
         Me.btnGoogle.AutoExpandOnClick = True
-        Me.btnGoogle.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnGoogle.Name = "btnGoogle"
         Me.btnGoogle.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnGoogleCalendar, Me.btnGMiniWeb, Me.btnGDocs, Me.btnGTalk, Me.btnAllGoogleServices, Me.btnGPopularVideos, Me.btnGoogleThumbnails, Me.btnGMailWindow, Me.btnGMailNewmail, Me.btnGooglePowerSearch})
         Me.btnGoogle.Text = "Google"
@@ -3036,7 +2740,6 @@ Partial Class HydraMain
         'btnYahoo
         '
         Me.btnYahoo.AutoExpandOnClick = True
-        Me.btnYahoo.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnYahoo.Name = "btnYahoo"
         Me.btnYahoo.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnYahooMail, Me.btnYahooMessenger2, Me.btnYahooTopVideos, Me.btnYahooTodayPopularSearches, Me.btnYahooMusic, Me.btnYahooNews, Me.btnYahooFinances1})
         Me.btnYahoo.Text = "Yahoo!"
@@ -3079,7 +2782,6 @@ Partial Class HydraMain
         'btnMSN
         '
         Me.btnMSN.AutoExpandOnClick = True
-        Me.btnMSN.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnMSN.Name = "btnMSN"
         Me.btnMSN.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnHotmail, Me.btnHotmailInbox, Me.btnHotmailNewBlankMail, Me.btnHotmailSelectedMail, Me.btnMSNMessengerFX})
         Me.btnMSN.Text = "MSN"
@@ -3112,7 +2814,6 @@ Partial Class HydraMain
         'btnMessengers
         '
         Me.btnMessengers.AutoExpandOnClick = True
-        Me.btnMessengers.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnMessengers.Name = "btnMessengers"
         Me.btnMessengers.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnICQMessenger, Me.btnAOLMessenger, Me.btnYahooMessenger1, Me.btnMSNMessenger1, Me.btnGTalk1, Me.btnMeebo})
         Me.btnMessengers.Text = "Messengers"
@@ -3150,7 +2851,6 @@ Partial Class HydraMain
         'btnEBaySidebars
         '
         Me.btnEBaySidebars.AutoExpandOnClick = True
-        Me.btnEBaySidebars.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnEBaySidebars.Name = "btnEBaySidebars"
         Me.btnEBaySidebars.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnebaywatcher, Me.btnOfficialEbayGadget, Me.btnGoofbay, Me.btnEbaySleuth})
         Me.btnEBaySidebars.Text = "eBay"
@@ -3183,83 +2883,63 @@ Partial Class HydraMain
         '
         'btnExtractLinks
         '
-        Me.btnExtractLinks.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnExtractLinks.Name = "btnExtractLinks"
         Me.btnExtractLinks.Text = "Extract links"
         '
         'btnExtractImages
         '
-        Me.btnExtractImages.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnExtractImages.Name = "btnExtractImages"
         Me.btnExtractImages.Text = "Download all images…"
         '
         'btnExtractAllMHT
         '
-        Me.btnExtractAllMHT.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnExtractAllMHT.Name = "btnExtractAllMHT"
         Me.btnExtractAllMHT.Text = "Save as MHT…"
         '
         'btnPageToPDF
         '
-        Me.btnPageToPDF.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnPageToPDF.Name = "btnPageToPDF"
         Me.btnPageToPDF.Text = "Page to PDF"
         '
         'btnRSS2PDF1
         '
-        Me.btnRSS2PDF1.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnRSS2PDF1.Name = "btnRSS2PDF1"
         Me.btnRSS2PDF1.Text = "RSS to PDF"
         '
         'ButtonItem1
         '
-        Me.ButtonItem1.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.ButtonItem1.Name = "ButtonItem1"
         Me.ButtonItem1.Text = "Video downloader…"
         '
         'ribbFTPTools
         '
-        Me.ribbFTPTools.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer12, Me.ItemContainer13})
+        Me.ribbFTPTools.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFilezilla, Me.btnFTPList, Me.btnFTPSearch, Me.bntPutty, Me.btnXNews})
         Me.ribbFTPTools.Name = "ribbFTPTools"
-        Me.ribbFTPTools.Text = "FTP & news"
-        '
-        'ItemContainer12
-        '
-        Me.ItemContainer12.Name = "ItemContainer12"
-        Me.ItemContainer12.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFilezilla, Me.btnFTPList, Me.btnFTPSearch})
+        Me.ribbFTPTools.Text = "FTP and news"
         '
         'btnFilezilla
         '
-        Me.btnFilezilla.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFilezilla.Name = "btnFilezilla"
         Me.btnFilezilla.Text = "FileZilla"
         '
         'btnFTPList
         '
-        Me.btnFTPList.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFTPList.Name = "btnFTPList"
         Me.btnFTPList.Text = "FTP list"
         '
         'btnFTPSearch
         '
-        Me.btnFTPSearch.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnFTPSearch.Name = "btnFTPSearch"
         Me.btnFTPSearch.Text = "FTP search"
         '
-        'ItemContainer13
-        '
-        Me.ItemContainer13.Name = "ItemContainer13"
-        Me.ItemContainer13.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.bntPutty, Me.btnXNews})
-        '
         'bntPutty
         '
-        Me.bntPutty.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.bntPutty.BeginGroup = True
         Me.bntPutty.Name = "bntPutty"
         Me.bntPutty.Text = "PuTTY"
         '
         'btnXNews
         '
-        Me.btnXNews.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnXNews.Name = "btnXNews"
         Me.btnXNews.Text = "XNews"
         '
@@ -3278,82 +2958,60 @@ Partial Class HydraMain
         '
         'RibbonBar1
         '
-        Me.RibbonBar1.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnSearchForFeeds, Me.ItemContainer14, Me.ItemContainer20, Me.ItemContainer21})
+        Me.RibbonBar1.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnSearchForFeeds, Me.btnFeedProperties, Me.btnUnsubscribe, Me.btnSaveFeed, Me.bbtnUpdateAllRSS, Me.btnStoprefreshRSS, Me.btnUpdateFeed, Me.btnCatchUpRSS, Me.btnEditRSSCategories, Me.ButtonItem3})
         Me.RibbonBar1.Name = "RibbonBar1"
         Me.RibbonBar1.Text = "Feeds"
         '
         'btnSearchForFeeds
         '
-        Me.btnSearchForFeeds.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnSearchForFeeds.Name = "btnSearchForFeeds"
         Me.btnSearchForFeeds.Text = "Find feeds"
         '
-        'ItemContainer14
-        '
-        Me.ItemContainer14.Name = "ItemContainer14"
-        Me.ItemContainer14.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnFeedProperties, Me.btnUnsubscribe, Me.btnSaveFeed})
-        '
         'btnFeedProperties
         '
-        Me.btnFeedProperties.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnFeedProperties.BeginGroup = True
         Me.btnFeedProperties.Name = "btnFeedProperties"
         Me.btnFeedProperties.Text = "Properties"
         '
         'btnUnsubscribe
         '
-        Me.btnUnsubscribe.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnUnsubscribe.Name = "btnUnsubscribe"
         Me.btnUnsubscribe.Text = "Unsubscribe"
         '
         'btnSaveFeed
         '
-        Me.btnSaveFeed.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnSaveFeed.Name = "btnSaveFeed"
         Me.btnSaveFeed.Text = "Save"
         '
-        'ItemContainer20
-        '
-        Me.ItemContainer20.Name = "ItemContainer20"
-        Me.ItemContainer20.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.bbtnUpdateAllRSS, Me.btnStoprefreshRSS, Me.btnUpdateFeed, Me.btnCatchUpRSS})
-        '
         'bbtnUpdateAllRSS
         '
-        Me.bbtnUpdateAllRSS.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.bbtnUpdateAllRSS.BeginGroup = True
         Me.bbtnUpdateAllRSS.Name = "bbtnUpdateAllRSS"
         Me.bbtnUpdateAllRSS.Text = "Update all"
         '
         'btnStoprefreshRSS
         '
-        Me.btnStoprefreshRSS.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnStoprefreshRSS.Name = "btnStoprefreshRSS"
         Me.btnStoprefreshRSS.Text = "Stop update"
         '
         'btnUpdateFeed
         '
-        Me.btnUpdateFeed.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnUpdateFeed.Name = "btnUpdateFeed"
         Me.btnUpdateFeed.Text = "Update feed"
         '
         'btnCatchUpRSS
         '
-        Me.btnCatchUpRSS.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnCatchUpRSS.Name = "btnCatchUpRSS"
         Me.btnCatchUpRSS.Text = "Mark all as read"
         '
-        'ItemContainer21
-        '
-        Me.ItemContainer21.Name = "ItemContainer21"
-        Me.ItemContainer21.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnEditRSSCategories, Me.ButtonItem3})
-        '
         'btnEditRSSCategories
         '
-        Me.btnEditRSSCategories.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnEditRSSCategories.BeginGroup = True
         Me.btnEditRSSCategories.Name = "btnEditRSSCategories"
         Me.btnEditRSSCategories.Text = "Categories…"
         '
         'ButtonItem3
         '
-        Me.ButtonItem3.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.ButtonItem3.Name = "ButtonItem3"
         Me.ButtonItem3.Text = "Feed"
         '
@@ -3366,7 +3024,6 @@ Partial Class HydraMain
         'btnTabs
         '
         Me.btnTabs.AutoExpandOnClick = True
-        Me.btnTabs.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnTabs.Name = "btnTabs"
         Me.btnTabs.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnCloseTab1, Me.btnCloseAllTabs, Me.lblTabs})
         Me.btnTabs.Text = "Tabs"
@@ -3389,7 +3046,6 @@ Partial Class HydraMain
         'buttonChangeStyle
         '
         Me.buttonChangeStyle.AutoExpandOnClick = True
-        Me.buttonChangeStyle.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.buttonChangeStyle.Name = "buttonChangeStyle"
         Me.buttonChangeStyle.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.buttonStyleOffice2007Blue, Me.buttonStyleOffice2007Black, Me.buttonStyleOffice2007Silver, Me.buttonStyleCustom})
         Me.buttonChangeStyle.Text = "Style"
@@ -3423,24 +3079,10 @@ Partial Class HydraMain
         '
         'ButtonFile
         '
+        Me.ButtonFile.AutoExpandOnClick = True
         Me.ButtonFile.Name = "ButtonFile"
-        Me.ButtonFile.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.menuFileContainer})
+        Me.ButtonFile.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem20, Me.buttonFileOpen, Me.buttonFileSaveAs, Me.btnPageSetup, Me.btnPrintPreview, Me.buttonPrint, Me.btnDocument, Me.btnExportImportSettings, Me.ButtonItem25, Me.labelItem8, Me.ButtonItem21, Me.buttonOptions, Me.buttonExit})
         Me.ButtonFile.Text = "File"
-        '
-        'menuFileContainer
-        '
-        Me.menuFileContainer.Name = "menuFileContainer"
-        Me.menuFileContainer.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.menuFileTwoColumnContainer, Me.menuFileBottomContainer})
-        '
-        'menuFileTwoColumnContainer
-        '
-        Me.menuFileTwoColumnContainer.Name = "menuFileTwoColumnContainer"
-        Me.menuFileTwoColumnContainer.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.menuFileItems, Me.menuFileMRU})
-        '
-        'menuFileItems
-        '
-        Me.menuFileItems.Name = "menuFileItems"
-        Me.menuFileItems.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem20, Me.buttonFileOpen, Me.buttonFileSaveAs, Me.btnPageSetup, Me.btnPrintPreview, Me.buttonPrint, Me.btnDocument, Me.btnExportImportSettings, Me.ButtonItem25})
         '
         'ButtonItem20
         '
@@ -3524,13 +3166,9 @@ Partial Class HydraMain
         Me.ButtonItem25.Name = "ButtonItem25"
         Me.ButtonItem25.Text = "Close tab"
         '
-        'menuFileMRU
-        '
-        Me.menuFileMRU.Name = "menuFileMRU"
-        Me.menuFileMRU.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.labelItem8, Me.ButtonItem21})
-        '
         'labelItem8
         '
+        Me.labelItem8.BeginGroup = True
         Me.labelItem8.Name = "labelItem8"
         Me.labelItem8.Text = "Recent"
         '
@@ -3539,13 +3177,9 @@ Partial Class HydraMain
         Me.ButtonItem21.Name = "ButtonItem21"
         Me.ButtonItem21.Text = "(no recent pages)"
         '
-        'menuFileBottomContainer
-        '
-        Me.menuFileBottomContainer.Name = "menuFileBottomContainer"
-        Me.menuFileBottomContainer.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.buttonOptions, Me.buttonExit})
-        '
         'buttonOptions
         '
+        Me.buttonOptions.BeginGroup = True
         Me.buttonOptions.Name = "buttonOptions"
         Me.buttonOptions.Text = "Options"
         '
@@ -3561,31 +3195,23 @@ Partial Class HydraMain
         'Bar2
         '
         Me.Bar2.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.Bar2.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer9, Me.ProgressBarItem1})
+        Me.Bar2.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.bsiSecurity, Me.bsiStatusPopupBlocker, Me.btnRSSDetect, Me.ProgressBarItem1})
         Me.Bar2.Name = "Bar2"
         Me.Bar2.Size = New System.Drawing.Size(1016, 25)
         Me.Bar2.TabIndex = 4
         '
-        'ItemContainer9
-        '
-        Me.ItemContainer9.Name = "ItemContainer9"
-        Me.ItemContainer9.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.bsiSecurity, Me.bsiStatusPopupBlocker, Me.btnRSSDetect})
-        '
         'bsiSecurity
         '
-        Me.bsiSecurity.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.bsiSecurity.Name = "bsiSecurity"
         Me.bsiSecurity.Text = "Security"
         '
         'bsiStatusPopupBlocker
         '
-        Me.bsiStatusPopupBlocker.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.bsiStatusPopupBlocker.Name = "bsiStatusPopupBlocker"
         Me.bsiStatusPopupBlocker.Text = "Pop-ups"
         '
         'btnRSSDetect
         '
-        Me.btnRSSDetect.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnRSSDetect.Enabled = False
         Me.btnRSSDetect.Name = "btnRSSDetect"
         Me.btnRSSDetect.Text = "Feeds"
@@ -3685,19 +3311,16 @@ Partial Class HydraMain
         '
         'btnAddToFavorites
         '
-        Me.btnAddToFavorites.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnAddToFavorites.Name = "btnAddToFavorites"
         Me.btnAddToFavorites.Text = "Add"
         '
         'btnDeleteFavorite
         '
-        Me.btnDeleteFavorite.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnDeleteFavorite.Name = "btnDeleteFavorite"
         Me.btnDeleteFavorite.Text = "Delete"
         '
         'btnOrganizefavorites
         '
-        Me.btnOrganizefavorites.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnOrganizefavorites.Name = "btnOrganizefavorites"
         Me.btnOrganizefavorites.Text = "Organize"
         '
@@ -3718,13 +3341,11 @@ Partial Class HydraMain
         '
         'btnAddRSS
         '
-        Me.btnAddRSS.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnAddRSS.Name = "btnAddRSS"
         Me.btnAddRSS.Text = "Add feed"
         '
         'btnDeleteChannel
         '
-        Me.btnDeleteChannel.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnDeleteChannel.Name = "btnDeleteChannel"
         Me.btnDeleteChannel.Text = "Delete"
         '
@@ -3745,7 +3366,6 @@ Partial Class HydraMain
         '
         'btnDelete
         '
-        Me.btnDelete.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.btnDelete.Name = "btnDelete"
         Me.btnDelete.Text = "Delete"
         '
