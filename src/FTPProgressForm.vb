@@ -51,8 +51,8 @@ Public Class FTPProgressForm
             Dim resp As HttpWebResponse
             resp = req.GetResponse
             If resp.ContentLength > 0 Then
-              Dim backuppath As String = Application.StartupPath & "\Profiles\" & CurUserName & "\" & username & "_backup.zip"
-              Dim filesfolder As String = Application.StartupPath & "\Profiles\" & CurUserName & "\"
+              Dim backuppath As String = Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip"
+              Dim filesfolder As String = Application.StartupPath & "\profiles\" & CurUserName & "\"
               Dim encryption As EncryptionMethod
               Dim includeDirectoryNames, overwriteExistingFiles, recurseDirectories As Boolean
               Dim spanNamingScheme As SplitNameFormat
@@ -69,7 +69,7 @@ Public Class FTPProgressForm
               Dim sourceFiles As String()
               sourceFiles = New String() {filesfolder & "blockedpopups.xml", filesfolder & "blockedads.xml", filesfolder & "Settings.xml", filesfolder & "bookmarklets.xml", filesfolder & "history.xml", filesfolder & "Identities.xml", filesfolder & "logins.xml", filesfolder & "MyFavorites.xml", filesfolder & "Presets.xml", filesfolder & "Providers.xml", filesfolder & "Search Items.xml", filesfolder & "Session.xml", filesfolder & "Tabs.xml", filesfolder & "WebForms.xml"}
               QuickZip.Zip(backuppath, password, encryption, overwriteExistingFiles, recurseDirectories, includeDirectoryNames, spanSize, spanNamingScheme, sfxPrefix, New QuickZip.DiskRequiredCallback(AddressOf OnDiskRequired), New QuickZip.ByteProgressionCallback(AddressOf OnByteProgression), New QuickZip.ItemProgressionCallback(AddressOf OnItemProgression), Nothing, sourceFiles)
-              My.Computer.Network.UploadFile(Application.StartupPath & "\Profiles\" & CurUserName & "\" & username & "_backup.zip", "http://www.profilesync.example/receiver.php")
+              My.Computer.Network.UploadFile(Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip", "http://www.profilesync.example/receiver.php")
             Else
               DevComponents.DotNetBar.MessageBoxEx.Show("There is no such user on server! Please register with www.profilesync.example in order to use this functionality! Thank you!", "Invalid user!", MessageBoxButtons.OK)
               Exit Sub
@@ -79,23 +79,23 @@ Public Class FTPProgressForm
           End Try
         Else
           'import...download username.zip from server...unzip/overwrite all profile files
-          If My.Computer.FileSystem.FileExists(Application.StartupPath & "\Profiles\" & CurUserName & "\" & username & "_backup.zip") = True Then
+          If My.Computer.FileSystem.FileExists(Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip") = True Then
             Dim task As DialogResult
             task = DevComponents.DotNetBar.MessageBoxEx.Show("It seems that the backup file already exists in your profile folder. Overwrite?", "OverWrite file?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If task = Windows.Forms.DialogResult.Yes Then
-              My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\Profiles\" & CurUserName & "\" & username & "_backup.zip")
-              My.Computer.Network.DownloadFile("http://profilesync.example/profiles/" & username & "_backup.zip", Application.StartupPath & "\Profiles\" & CurUserName & "\" & username & "_backup.zip", "backup@profilesync.example", "YOUR_DOWNLOAD_PASSWORD")
-              Dim zipname As String = Application.StartupPath & "\Profiles\" & CurUserName & "\" & username & "_backup.zip"
+              My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip")
+              My.Computer.Network.DownloadFile("http://profilesync.example/profiles/" & username & "_backup.zip", Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip", "backup@profilesync.example", "YOUR_DOWNLOAD_PASSWORD")
+              Dim zipname As String = Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip"
               Dim filestoun As String() = New String() {"blockedpopups.xml", "blockedads.xml", "Settings.xml", "bookmarklets.xml", "history.xml", "Identities.xml", "logins.xml", "MyFavorites.xml", "Presets.xml", "Providers.xml", "Search Items.xml", "Session.xml", "Tabs.xml", "WebForms.xml"}
-              QuickZip.Unzip(zipname, Application.StartupPath & "\Profiles\" & CurUserName & "\", password, True, True, False, filestoun)
+              QuickZip.Unzip(zipname, Application.StartupPath & "\profiles\" & CurUserName & "\", password, True, True, False, filestoun)
               Me.Close()
               Login.Show()
             End If
           Else
-            My.Computer.Network.DownloadFile("http://profilesync.example/profiles/" & username & "_backup.zip", Application.StartupPath & "\Profiles\" & CurUserName & "\" & username & "_backup.zip", "backup@profilesync.example", "YOUR_DOWNLOAD_PASSWORD")
-            Dim zipname As String = Application.StartupPath & "\Profiles\" & CurUserName & "\" & username & "_backup.zip"
+            My.Computer.Network.DownloadFile("http://profilesync.example/profiles/" & username & "_backup.zip", Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip", "backup@profilesync.example", "YOUR_DOWNLOAD_PASSWORD")
+            Dim zipname As String = Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip"
             Dim filestoun As String() = New String() {"blockedpopups.xml", "blockedads.xml", "Settings.xml", "bookmarklets.xml", "history.xml", "Identities.xml", "logins.xml", "MyFavorites.xml", "Presets.xml", "Providers.xml", "Search Items.xml", "Session.xml", "Tabs.xml", "WebForms.xml"}
-            QuickZip.Unzip(zipname, Application.StartupPath & "\Profiles\" & CurUserName & "\", password, True, True, False, filestoun)
+            QuickZip.Unzip(zipname, Application.StartupPath & "\profiles\" & CurUserName & "\", password, True, True, False, filestoun)
             Me.Close()
             Login.Show()
           End If

@@ -179,9 +179,9 @@ Partial Public Class HydraMain
         End If
 
         If SessionRestore = True Then
-            If System.IO.File.Exists(Application.StartupPath + "\profiles\" + CurUserName + "\session.xml") Then
+            If System.IO.File.Exists(Application.StartupPath + "\profiles\" + CurUserName + "\Session.xml") Then
                 Dim sessionXml As New Chilkat.Xml
-                sessionXml.LoadXmlFile(Application.StartupPath + "\profiles\" + CurUserName + "\session.xml")
+                sessionXml.LoadXmlFile(Application.StartupPath + "\profiles\" + CurUserName + "\Session.xml")
 
                 Dim xsession As Chilkat.Xml = sessionXml.FirstChild
                 While Not xsession Is Nothing
@@ -195,9 +195,9 @@ Partial Public Class HydraMain
                 sessionXml.Dispose()
             End If
         Else
-            If System.IO.File.Exists(Application.StartupPath + "\profiles\" + CurUserName + "\session.xml") Then
+            If System.IO.File.Exists(Application.StartupPath + "\profiles\" + CurUserName + "\Session.xml") Then
                 Dim sessionXml As New Chilkat.Xml
-                sessionXml.LoadXmlFile(Application.StartupPath + "\profiles\" + CurUserName + "\session.xml")
+                sessionXml.LoadXmlFile(Application.StartupPath + "\profiles\" + CurUserName + "\Session.xml")
                 Select Case sessionXml.NumChildren
                     Case Is > 1
                         If MessageBoxEx.Show(msgRestoreSession.Text, "Hydra", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
@@ -443,7 +443,7 @@ Partial Public Class HydraMain
         Try
             If My.Computer.FileSystem.DirectoryExists(Application.StartupPath + "\profiles\" + CurUserName + "\Gallery") Then
 
-                Dim galleryinfo As New System.IO.DirectoryInfo(Application.StartupPath + "\Profiles\" + CurUserName + "\Gallery")
+                Dim galleryinfo As New System.IO.DirectoryInfo(Application.StartupPath + "\profiles\" + CurUserName + "\Gallery")
                 Dim files As IO.FileInfo() = galleryinfo.GetFiles()
                 For i As Integer = 0 To files.Length - 1
                     Dim fl As String = files(i).Name

@@ -396,14 +396,14 @@ Error_Renamed:
 		On Error Resume Next
 		' This clears the profile's own History.xml, not the system history folder. If the file is
 		' missing, nothing happens. Errors are ignored.
-		If IO.File.Exists(Application.StartupPath + "\profiles\" + CurUserName + "\History.xml") = True Then
+		If IO.File.Exists(Application.StartupPath + "\profiles\" + CurUserName + "\history.xml") = True Then
 			Dim objHistory As New Chilkat.Xml()
-			objHistory.LoadXmlFile(Application.StartupPath + "\profiles\" + CurUserName + "\History.xml")
+			objHistory.LoadXmlFile(Application.StartupPath + "\profiles\" + CurUserName + "\history.xml")
 
 			' Clear empties the loaded document. Saving it to the same path overwrites the file,
 			' which keeps existing as an emptied document rather than being removed.
 			objHistory.Clear()
-			objHistory.SaveXml(Application.StartupPath + "\profiles\" + CurUserName + "\History.xml")
+			objHistory.SaveXml(Application.StartupPath + "\profiles\" + CurUserName + "\history.xml")
 			objHistory.Dispose()
 		End If
 

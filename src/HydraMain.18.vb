@@ -355,7 +355,7 @@ Partial Public Class HydraMain
             Dim ff() As String = {"blockedpopups.xml", "blockedads.xml", "Settings.xml", "bookmarklets.xml", "history.xml", "Identities.xml", "logins.xml", "MyFavorites.xml", "Presets.xml", "Providers.xml", "Search Items.xml", "Session.xml", "Tabs.xml", "WebForms.xml"}
             ' Only the entries named in ff are extracted into the current user's profile folder.
             ' Anything else in Restore.zip is left out.
-            Xceed.Zip.QuickZip.Unzip(zipFile, Application.StartupPath & "\Profiles\" & CurUserName & "\", True, True, False, ff)
+            Xceed.Zip.QuickZip.Unzip(zipFile, Application.StartupPath & "\profiles\" & CurUserName & "\", True, True, False, ff)
             notIcon.Text = msgRestoredSuccesfully.Text
             ' The tray icon is hidden after a successful extraction.
             notIcon.Visible = False
@@ -372,9 +372,9 @@ Partial Public Class HydraMain
             backupSync.UnzipFiles(CurUserName)
             ' The Favicons folder is created and filled from the Guest profile only when the
             ' restored backup did not bring one. An existing folder is left untouched.
-            If Not My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "\Profiles\" & CurUserName & "\Favicons\") Then
-                My.Computer.FileSystem.CreateDirectory(Application.StartupPath & "\Profiles\" & CurUserName & "\Favicons\")
-                My.Computer.FileSystem.CopyDirectory(Application.StartupPath & "\Profiles\Guest\Favicons\", Application.StartupPath & "\Profiles\" & CurUserName & "\Favicons\", True)
+            If Not My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "\profiles\" & CurUserName & "\favicons\") Then
+                My.Computer.FileSystem.CreateDirectory(Application.StartupPath & "\profiles\" & CurUserName & "\favicons\")
+                My.Computer.FileSystem.CopyDirectory(Application.StartupPath & "\profiles\Guest\favicons\", Application.StartupPath & "\profiles\" & CurUserName & "\favicons\", True)
             End If
             ' Reached only when unzipping and the Favicons copy did not throw.
             notIcon.Text = msgRestoredSuccesfully.Text

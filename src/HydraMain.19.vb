@@ -281,12 +281,12 @@ Partial Public Class HydraMain
                     ' The full window capture is shrunk to a 64x64 thumbnail. That thumbnail is
                     ' saved to disk and also used as the gallery icon.
                     Dim img As Image = bmp.GetThumbnailImage(64, 64, Nothing, IntPtr.Zero)
-                    If Not My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "\Profiles\" & CurUserName & "\Gallery") Then
-                        My.Computer.FileSystem.CreateDirectory(Application.StartupPath & "\Profiles\" & CurUserName & "\Gallery")
+                    If Not My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "\profiles\" & CurUserName & "\Gallery") Then
+                        My.Computer.FileSystem.CreateDirectory(Application.StartupPath & "\profiles\" & CurUserName & "\Gallery")
                     End If
                     ' The file name and the image key are both the page's host. Adding the same
                     ' host again overwrites the PNG and puts one more image into the list.
-                    img.Save(Application.StartupPath & "\Profiles\" & CurUserName & "\Gallery\" & activeDoc.wb.Url.Host.ToString & ".png", Imaging.ImageFormat.Png)
+                    img.Save(Application.StartupPath & "\profiles\" & CurUserName & "\Gallery\" & activeDoc.wb.Url.Host.ToString & ".png", Imaging.ImageFormat.Png)
                     imgGallery.Images.Add(activeDoc.wb.Url.Host.ToString, img)
 
                     Dim galleryItem As New ButtonItem

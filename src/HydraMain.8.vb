@@ -465,13 +465,13 @@ Partial Public Class HydraMain
         ' sender.Tag holds a source profile folder. Existing files in the current profile are
         ' overwritten, and missing items are skipped.
         If My.Computer.FileSystem.FileExists(sender.tag & "\Presets.xml") Then
-            My.Computer.FileSystem.CopyFile(sender.tag & "\Presets.xml", Application.StartupPath & "\Profiles\" & CurUserName & "\Presets.xml", True)
+            My.Computer.FileSystem.CopyFile(sender.tag & "\Presets.xml", Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml", True)
         End If
         If My.Computer.FileSystem.FileExists(sender.tag & "\MyFavorites.xml") Then
-            My.Computer.FileSystem.CopyFile(sender.tag & "\MyFavorites.xml", Application.StartupPath & "\Profiles\" & CurUserName & "\MyFavorites.xml", True)
+            My.Computer.FileSystem.CopyFile(sender.tag & "\MyFavorites.xml", Application.StartupPath & "\profiles\" & CurUserName & "\MyFavorites.xml", True)
         End If
         If My.Computer.FileSystem.DirectoryExists(sender.tag & "\favicons") Then
-            My.Computer.FileSystem.CopyDirectory(sender.tag & "\favicons", Application.StartupPath & "\Profiles\" & CurUserName & "\favicons", True)
+            My.Computer.FileSystem.CopyDirectory(sender.tag & "\favicons", Application.StartupPath & "\profiles\" & CurUserName & "\favicons", True)
         End If
     End Sub
     Private Sub mdiClientRemove(ByVal sender As Object, ByVal e As System.Windows.Forms.ControlEventArgs)

@@ -80,10 +80,10 @@ Public Class Login
 
                     ' Each user gets a folder named after them, seeded with every file from
                     ' Restore.zip.
-                    System.IO.Directory.CreateDirectory(Application.StartupPath & "\Profiles\" & Me.txUsername.Text)
+                    System.IO.Directory.CreateDirectory(Application.StartupPath & "\profiles\" & Me.txUsername.Text)
 
 
-                    Xceed.Zip.QuickZip.Unzip(Application.StartupPath & "\Restore.zip", Application.StartupPath & "\Profiles\" & Me.txUsername.Text & "\", filters)
+                    Xceed.Zip.QuickZip.Unzip(Application.StartupPath & "\Restore.zip", Application.StartupPath & "\profiles\" & Me.txUsername.Text & "\", filters)
                 End If
 
             End If
@@ -265,9 +265,9 @@ Public Class Login
         ' With restore on but no session.xml, no tabs are opened and the default preset is not
         ' loaded either.
         If HydraMain.SessionRestore = True Then
-            If System.IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\session.xml") = True Then
+            If System.IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Session.xml") = True Then
                 Dim xdom As New Chilkat.Xml
-                xdom.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\session.xml")
+                xdom.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Session.xml")
                 Dim dom As Chilkat.Xml = xdom.FirstChild()
                 Do While Not dom Is Nothing
                     Dim pagePath As String = dom.Content

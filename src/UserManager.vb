@@ -122,9 +122,9 @@ Public Class UserManager
 
                         Dim Files() As String = {"*.*"}
 
-                        System.IO.Directory.CreateDirectory(Application.StartupPath & "\Profiles\" & Me.txUserName.Text)
+                        System.IO.Directory.CreateDirectory(Application.StartupPath & "\profiles\" & Me.txUserName.Text)
 
-                        Xceed.Zip.QuickZip.Unzip(Application.StartupPath & "\Restore.zip", Application.StartupPath & "\Profiles\" & Me.txUserName.Text & "\", Files)
+                        Xceed.Zip.QuickZip.Unzip(Application.StartupPath & "\Restore.zip", Application.StartupPath & "\profiles\" & Me.txUserName.Text & "\", Files)
                     End If
                 End If
             End If

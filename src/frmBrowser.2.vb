@@ -235,10 +235,10 @@ Partial Public Class frmBrowser
 
     Public Sub RunBookmarklets()
         Try
-            If File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Bookmarklets.xml") = True Then
+            If File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\bookmarklets.xml") = True Then
 
                 Dim bml As New Xml
-                bml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Bookmarklets.xml")
+                bml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\bookmarklets.xml")
                 Dim grp As New Xml
                 grp = bml.FirstChild
                 Do Until grp Is Nothing

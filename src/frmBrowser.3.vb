@@ -65,9 +65,9 @@ Partial Public Class frmBrowser
             Me.btnPopupBookmarklets.SubItems.Clear()
 
             Dim Sect, SubSect As Chilkat.Xml
-            If System.IO.File.Exists(Application.StartupPath & "\profiles\" & Hydra.CurUserName & "\Bookmarklets.xml") = True Then
+            If System.IO.File.Exists(Application.StartupPath & "\profiles\" & Hydra.CurUserName & "\bookmarklets.xml") = True Then
                 Dim XML As New Chilkat.Xml
-                XML.LoadXmlFile(Application.StartupPath & "\profiles\" & Hydra.CurUserName & "\Bookmarklets.xml")
+                XML.LoadXmlFile(Application.StartupPath & "\profiles\" & Hydra.CurUserName & "\bookmarklets.xml")
                 Sect = New Chilkat.Xml
 
                 Sect = XML.FirstChild

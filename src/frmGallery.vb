@@ -6,7 +6,7 @@ Public Class frmGallery
     Private Sub frmGallery_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             If My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "\profiles\" & CurUserName & "\Gallery") Then
-                Dim gallery As New System.IO.DirectoryInfo(Application.StartupPath & "\Profiles\" & CurUserName & "\Gallery")
+                Dim gallery As New System.IO.DirectoryInfo(Application.StartupPath & "\profiles\" & CurUserName & "\Gallery")
                 Dim gallfiles() As System.IO.FileInfo
                 gallfiles = gallery.GetFiles
                 Dim a = 0
