@@ -62,6 +62,7 @@ Partial Class frmAbout
         Me.txDescription.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.txDescription.Size = New System.Drawing.Size(320, 80)
         Me.txDescription.TabIndex = 3
+        Me.txDescription.Text = "A tabbed web browser with RSS reader, download manager, favorites, bookmarklets, search providers, presets, form filling and privacy tools."
         '
         'btnOK
         '

@@ -6,7 +6,7 @@ Public Class frmAbout
         lblProduct.Text = My.Application.Info.ProductName
         lblVersion.Text = "Version " & My.Application.Info.Version.ToString
         lblCopyright.Text = My.Application.Info.Copyright
-        txDescription.Text = My.Application.Info.Description
+        If My.Application.Info.Description <> "" Then txDescription.Text = My.Application.Info.Description
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
