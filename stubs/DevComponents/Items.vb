@@ -150,30 +150,33 @@ Namespace DevComponents.DotNetBar
             Dim view = MakeView(inMenu)
             view.Tag = Me
             If Not Views.Contains(view) Then Views.Add(view)
-            view.Available = m_Visible
+            view.Available = ShownVisible()
             UpdateView(view)
-            Dim target = ChildTargetOf(view)
-            If target IsNot Nothing Then
-                For Each child In SubItems
-                    AddChildView(target, child, TypeOf view Is ToolStripDropDownItem, Nothing)
-                Next
-            End If
             Return view
         End Function
 
-        Protected Sub SyncViews()
+        ' Visible, and not inside a hidden ItemContainer (whose items stand in their host's strip).
+        Friend Function ShownVisible() As Boolean
+            Dim container = TryCast(Parent, ItemContainer)
+            Return m_Visible AndAlso (container Is Nothing OrElse container.ShownVisible())
+        End Function
+
+        Friend Overridable Sub SyncViews()
             For Each view In Views.ToArray()
-                view.Available = m_Visible
+                If Not TypeOf view Is GroupEnd Then view.Available = ShownVisible()
                 If Not TypeOf view Is ToolStripSeparator Then UpdateView(view)
             Next
         End Sub
 
-        ' The collections that show the sub-items, each with True when it is a drop-down menu.
-        Friend Overridable Function ChildTargets() As List(Of KeyValuePair(Of ToolStripItemCollection, Boolean))
-            Dim list As New List(Of KeyValuePair(Of ToolStripItemCollection, Boolean))
+        ' The collections that show the sub-items.
+        Friend Overridable Function ChildTargets() As List(Of ChildTarget)
+            Dim list As New List(Of ChildTarget)
             For Each view In Views
-                Dim target = ChildTargetOf(view)
-                If target IsNot Nothing Then list.Add(New KeyValuePair(Of ToolStripItemCollection, Boolean)(target, TypeOf view Is ToolStripDropDownItem))
+                If TypeOf view Is GroupEnd Then
+                    If view.Owner IsNot Nothing Then list.Add(New ChildTarget(view.Owner.Items, TypeOf view.Owner Is ToolStripDropDown, view))
+                ElseIf TypeOf view Is ToolStripDropDownItem Then
+                    list.Add(New ChildTarget(DirectCast(view, ToolStripDropDownItem).DropDownItems, True, Nothing))
+                End If
             Next
             Return list
         End Function
@@ -183,13 +186,13 @@ Namespace DevComponents.DotNetBar
             Dim targets = ChildTargets()
             ReplaceStaleViews()
             For Each target In targets
-                AddChildView(target.Key, child, target.Value, before)
+                AddChildView(target.Items, child, target.InMenu, before, target.EndView)
             Next
         End Sub
 
         Friend Sub OnSubItemRemoved(child As BaseItem)
             For Each target In ChildTargets()
-                DropViews(target.Key, child)
+                DropViews(target.Items, child)
             Next
             ReplaceStaleViews()
         End Sub
@@ -198,34 +201,59 @@ Namespace DevComponents.DotNetBar
             For Each view In Views.ToArray()
                 If TypeOf view Is ToolStripSeparator OrElse Not NeedsNewView(view) Then Continue For
                 Dim owner = view.Owner
-                If owner IsNot Nothing Then owner.Items.Insert(owner.Items.IndexOf(view), CreateView(False))
+                If owner IsNot Nothing Then
+                    Dim newView = CreateView(False)
+                    owner.Items.Insert(owner.Items.IndexOf(view), newView)
+                    FillChildren(newView)
+                End If
                 DropView(view)
             Next
         End Sub
 
-        Friend Shared Function ChildTargetOf(view As ToolStripItem) As ToolStripItemCollection
-            Dim dropDown = TryCast(view, ToolStripDropDownItem)
-            If dropDown IsNot Nothing Then Return dropDown.DropDownItems
-            Dim host = TryCast(view, ToolStripControlHost)
-            If host IsNot Nothing AndAlso TypeOf host.Control Is ToolStrip Then Return DirectCast(host.Control, ToolStrip).Items
-            Return Nothing
+        ' Shows the sub-items in a new view (placed already).
+        Private Sub FillChildren(view As ToolStripItem)
+            If TypeOf view Is GroupEnd Then
+                If view.Owner Is Nothing Then Return
+                For Each child In SubItems
+                    AddChildView(view.Owner.Items, child, TypeOf view.Owner Is ToolStripDropDown, Nothing, view)
+                Next
+            ElseIf TypeOf view Is ToolStripDropDownItem Then
+                For Each child In SubItems
+                    AddChildView(DirectCast(view, ToolStripDropDownItem).DropDownItems, child, True, Nothing, Nothing)
+                Next
+            End If
+        End Sub
+
+        Private Function IsWithin(item As BaseItem) As Boolean
+            Dim current = Me
+            Do While current IsNot Nothing
+                If current Is item Then Return True
+                current = current.Parent
+            Loop
+            Return False
         End Function
 
-        ' Shows child in target, before the views of the item "before" (or at the end).
-        Friend Shared Sub AddChildView(target As ToolStripItemCollection, child As BaseItem, inMenu As Boolean, before As BaseItem)
-            Dim index = target.Count
+        ' Shows child in target: before the first view of the item "before", else before endView, else at the end.
+        Friend Shared Sub AddChildView(target As ToolStripItemCollection, child As BaseItem, inMenu As Boolean, before As BaseItem,
+                                       Optional endView As ToolStripItem = Nothing)
+            Dim index = If(endView IsNot Nothing, target.IndexOf(endView), target.Count)
+            If index < 0 Then index = target.Count
             If before IsNot Nothing Then
                 For i = 0 To target.Count - 1
-                    If target(i).Tag Is before Then index = i : Exit For
+                    Dim owner = TryCast(target(i).Tag, BaseItem)
+                    If owner IsNot Nothing AndAlso owner.IsWithin(before) Then index = i : Exit For
                 Next
             End If
             If child.BeginGroup AndAlso index > 0 Then
-                Dim separator As New ToolStripSeparator With {.Tag = child, .Available = child.Visible}
+                Dim separator As New ToolStripSeparator With {.Tag = child, .Available = child.ShownVisible()}
                 child.Views.Add(separator)
                 target.Insert(index, separator)
                 index += 1
             End If
-            target.Insert(index, child.CreateView(inMenu))
+            Dim view = child.CreateView(inMenu)
+            If TypeOf child.Parent Is GalleryContainer Then view.ImageScaling = ToolStripItemImageScaling.None
+            target.Insert(index, view)
+            child.FillChildren(view)
         End Sub
 
         ' Takes every view of item out of target.
@@ -243,10 +271,15 @@ Namespace DevComponents.DotNetBar
 
         Friend Shared Sub DropView(view As ToolStripItem)
             Dim item = TryCast(view.Tag, BaseItem)
-            Dim dropDown = TryCast(view, ToolStripDropDownItem)
-            If dropDown Is Nothing OrElse dropDown.HasDropDownItems Then
-                Dim target = ChildTargetOf(view)
-                If target IsNot Nothing Then DropAll(target)
+            If TypeOf view Is GroupEnd Then
+                If view.Owner IsNot Nothing AndAlso item IsNot Nothing Then
+                    For Each child In item.SubItems
+                        DropViews(view.Owner.Items, child)
+                    Next
+                End If
+            Else
+                Dim dropDown = TryCast(view, ToolStripDropDownItem)
+                If dropDown IsNot Nothing AndAlso dropDown.HasDropDownItems Then DropAll(dropDown.DropDownItems)
             End If
             If view.Owner IsNot Nothing Then view.Owner.Items.Remove(view)
             If item IsNot Nothing Then
@@ -261,6 +294,27 @@ Namespace DevComponents.DotNetBar
             For Each item In items
                 AddChildView(strip.Items, item, False, Nothing)
             Next
+        End Sub
+    End Class
+
+    ' Where sub-items are shown: a collection of ToolStrip items, whether it is a menu, and the item
+    ' before which appended sub-items go (the end of an ItemContainer's group), if any.
+    Friend Structure ChildTarget
+        Public ReadOnly Items As ToolStripItemCollection
+        Public ReadOnly InMenu As Boolean
+        Public ReadOnly EndView As ToolStripItem
+        Public Sub New(items As ToolStripItemCollection, inMenu As Boolean, endView As ToolStripItem)
+            Me.Items = items
+            Me.InMenu = inMenu
+            Me.EndView = endView
+        End Sub
+    End Structure
+
+    ' Marks the end of an ItemContainer's items in the strip or menu that shows them; never seen.
+    Friend Class GroupEnd
+        Inherits ToolStripLabel
+        Public Sub New()
+            Available = False
         End Sub
     End Class
 
@@ -438,9 +492,9 @@ Namespace DevComponents.DotNetBar
             If bar IsNot Nothing Then bar.RaisePopupShowing(Me, e)
         End Sub
 
-        Friend Overrides Function ChildTargets() As List(Of KeyValuePair(Of ToolStripItemCollection, Boolean))
+        Friend Overrides Function ChildTargets() As List(Of ChildTarget)
             Dim list = MyBase.ChildTargets()
-            If m_Menu IsNot Nothing Then list.Add(New KeyValuePair(Of ToolStripItemCollection, Boolean)(m_Menu.Items, True))
+            If m_Menu IsNot Nothing Then list.Add(New ChildTarget(m_Menu.Items, True, Nothing))
             Return list
         End Function
 
@@ -666,6 +720,11 @@ Namespace DevComponents.DotNetBar
         Public Sub New(control As Control)
             MyBase.New(control)
         End Sub
+
+        Public Overrides Function GetPreferredSize(constrainingSize As Size) As Size
+            If AutoSize Then Return MyBase.GetPreferredSize(constrainingSize)
+            Return Size
+        End Function
         Public Overrides Property BackColor As Color
             Get
                 Return If(Owner IsNot Nothing, Owner.BackColor, SystemColors.Control)
@@ -760,35 +819,35 @@ Namespace DevComponents.DotNetBar
         End Property
     End Class
 
-    ' Groups items: they are shown on a small strip of their own, which Visible hides as a whole.
+    ' Groups items: they stand in the strip or menu of the container's host, in a row; Visible hides them all.
     Public Class ItemContainer
         Inherits BaseItem
 
         Protected Overrides Function MakeView(inMenu As Boolean) As ToolStripItem
-            Dim strip As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.None, .AutoSize = True,
-                                             .Renderer = New BorderlessRenderer, .CanOverflow = False}
-            Dim host As New ToolStripControlHost(strip) With {.AutoSize = True}
-            AddHandler strip.LayoutCompleted, Sub() host.Size = strip.PreferredSize
-            Return host
+            Return New GroupEnd
         End Function
+
+        Protected Overrides Sub UpdateView(view As ToolStripItem)
+        End Sub
+
+        Friend Overrides Sub SyncViews()
+            MyBase.SyncViews()
+            For Each child In SubItems
+                child.SyncViews()
+            Next
+        End Sub
     End Class
 
-    ' Draws a ToolStrip without its border line (strips nested in other strips).
+    ' Draws a ToolStrip without its border line.
     Friend Class BorderlessRenderer
         Inherits ToolStripSystemRenderer
         Protected Overrides Sub OnRenderToolStripBorder(e As ToolStripRenderEventArgs)
         End Sub
     End Class
 
-    ' A gallery of image buttons (thumbnails); disposing or hiding a sub-item takes it off.
+    ' A gallery of image buttons (thumbnails, shown at their own size); disposing or hiding a sub-item takes it off.
     Public Class GalleryContainer
         Inherits ItemContainer
-
-        Protected Overrides Function MakeView(inMenu As Boolean) As ToolStripItem
-            Dim host = DirectCast(MyBase.MakeView(inMenu), ToolStripControlHost)
-            DirectCast(host.Control, ToolStrip).ImageScalingSize = New Size(64, 64)
-            Return host
-        End Function
     End Class
 
     Public Class LabelItem
