@@ -76,7 +76,7 @@ Namespace DevComponents.DotNetBar
     Public Class RibbonBar
         Inherits Control
 
-        Private ReadOnly m_Strip As New ToolStrip With {.Dock = DockStyle.Fill, .GripStyle = ToolStripGripStyle.Hidden,
+        Private ReadOnly m_Strip As New ToolStrip With {.Dock = DockStyle.Fill, .GripStyle = ToolStripGripStyle.Hidden, .LayoutStyle = ToolStripLayoutStyle.Flow,
                                                          .Renderer = New BorderlessRenderer}
         Private ReadOnly m_Caption As New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter, .ForeColor = SystemColors.GrayText}
         Private ReadOnly m_Launcher As New Label With {.Dock = DockStyle.Right, .Width = 16, .Text = "»", .TextAlign = ContentAlignment.MiddleCenter,
@@ -128,10 +128,29 @@ Namespace DevComponents.DotNetBar
         Private Sub FitWidth()
             If Dock = DockStyle.Fill OrElse Dock = DockStyle.Top OrElse Dock = DockStyle.Bottom Then Return
             Dim captionWidth = TextRenderer.MeasureText(Text, m_Caption.Font).Width + If(m_Launcher.Visible, m_Launcher.Width, 0) + 8
-            Dim itemsWidth = m_Strip.GetPreferredSize(Size.Empty).Width
-            Dim width = Math.Max(captionWidth, itemsWidth)
+            Dim width = Math.Max(captionWidth, ItemsWidth())
             If width <> Me.Width Then Me.Width = width
         End Sub
+
+        ' The items flow in rows; the bar takes the narrowest width at which the rows fit its height.
+        Private Function ItemsWidth() As Integer
+            Dim sizes = m_Strip.Items.Cast(Of ToolStripItem).Where(Function(i) i.Available).
+                Select(Function(i) i.GetPreferredSize(Size.Empty) + i.Margin.Size).ToList()
+            If sizes.Count = 0 Then Return 0
+            Dim rowHeight = sizes.Max(Function(s) s.Height)
+            Dim rows = Math.Max(1, (ClientSize.Height - m_Bottom.Height - m_Strip.Padding.Vertical) \ Math.Max(1, rowHeight))
+            Dim extra = m_Strip.Padding.Horizontal + 4
+            Dim width = Math.Max(sizes.Max(Function(s) s.Width), sizes.Sum(Function(s) s.Width) \ rows)
+            Do
+                Dim used = 1, x = 0
+                For Each s In sizes
+                    If x > 0 AndAlso x + s.Width > width Then used += 1 : x = 0
+                    x += s.Width
+                Next
+                If used <= rows Then Return width + extra
+                width += 8
+            Loop
+        End Function
 
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e)
