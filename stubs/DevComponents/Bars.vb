@@ -36,10 +36,6 @@ Namespace DevComponents.DotNetBar
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
-        Public Sub RecalcLayout()
-            Strip.PerformLayout()
-        End Sub
-
         Protected Overrides Sub Dispose(disposing As Boolean)
             If disposing Then BaseItem.DropAll(Strip.Items)
             MyBase.Dispose(disposing)
@@ -236,7 +232,6 @@ Namespace DevComponents.DotNetBar
 
         Public Event LocalizeString As LocalizeEventHandler
         Public Event BeforeRibbonPanelPopupClose As RibbonPopupCloseEventHandler
-        Public Event ExpandedChanged As EventHandler
 
         Public Sub New()
             Items = New SubItemsCollection(Me, True)
@@ -259,7 +254,6 @@ Namespace DevComponents.DotNetBar
         Public ReadOnly Property QatFrequentCommands As SubItemsCollection
         Public ReadOnly Property SystemText As New RibbonLocalization
         Public Property Office2007ColorTable As Rendering.eOffice2007ColorScheme = Rendering.eOffice2007ColorScheme.Blue
-        Public Property Style As eDotNetBarStyle = eDotNetBarStyle.Office2007
 
         ' True once the user has changed the quick-access toolbar.
         Public Property QatLayoutChanged As Boolean
@@ -270,7 +264,7 @@ Namespace DevComponents.DotNetBar
             End Get
         End Property
 
-        Public ReadOnly Property SelectedRibbonTabItem As RibbonTabItem
+        Friend ReadOnly Property SelectedRibbonTabItem As RibbonTabItem
             Get
                 Return Items.OfType(Of RibbonTabItem).FirstOrDefault(Function(t) t.Checked)
             End Get
@@ -312,7 +306,6 @@ Namespace DevComponents.DotNetBar
                     Height = m_ExpandedHeight
                 End If
                 UpdatePanels()
-                RaiseEvent ExpandedChanged(Me, EventArgs.Empty)
             End Set
         End Property
 

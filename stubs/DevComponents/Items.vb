@@ -73,7 +73,7 @@ Namespace DevComponents.DotNetBar
         End Property
 
         ' The item that holds this one in its SubItems, if any.
-        Public ReadOnly Property Parent As BaseItem
+        Friend ReadOnly Property Parent As BaseItem
             Get
                 If OwnerCollection Is Nothing Then Return Nothing
                 Return TryCast(OwnerCollection.Owner, BaseItem)
@@ -81,7 +81,7 @@ Namespace DevComponents.DotNetBar
         End Property
 
         ' The control (Bar, RibbonBar, ContextMenuBar...) whose Items hold this item or one of its parents.
-        Public ReadOnly Property ContainerControl As Control
+        Friend ReadOnly Property ContainerControl As Control
             Get
                 Dim item As BaseItem = Me
                 Do While item.Parent IsNot Nothing
@@ -91,10 +91,6 @@ Namespace DevComponents.DotNetBar
                 Return TryCast(item.OwnerCollection.Owner, Control)
             End Get
         End Property
-
-        Public Sub RaiseClick()
-            OnClick(EventArgs.Empty)
-        End Sub
 
         Protected Overridable Sub OnClick(e As EventArgs)
             RaiseEvent Click(Me, e)
@@ -348,12 +344,6 @@ Namespace DevComponents.DotNetBar
             End Get
         End Property
 
-        Default Public ReadOnly Property Item(name As String) As BaseItem
-            Get
-                Return m_List.FirstOrDefault(Function(i) i.Name = name)
-            End Get
-        End Property
-
         Public Function Add(item As BaseItem) As Integer
             Add(item, m_List.Count)
             Return m_List.IndexOf(item)
@@ -400,12 +390,8 @@ Namespace DevComponents.DotNetBar
             Next
         End Sub
 
-        Public Function Contains(item As BaseItem) As Boolean
+        Friend Function Contains(item As BaseItem) As Boolean
             Return m_List.Contains(item)
-        End Function
-
-        Public Function IndexOf(item As BaseItem) As Integer
-            Return m_List.IndexOf(item)
         End Function
 
         Private Sub NotifyAdded(item As BaseItem, before As BaseItem)
@@ -467,16 +453,8 @@ Namespace DevComponents.DotNetBar
             m_Menu.Show(p)
         End Sub
 
-        Public Sub Popup(x As Integer, y As Integer)
-            Popup(New Point(x, y))
-        End Sub
-
         Public Sub PopupMenu(p As Point)
             Popup(p)
-        End Sub
-
-        Public Sub ClosePopup()
-            If m_Menu IsNot Nothing Then m_Menu.Close()
         End Sub
 
         Private Sub CloseMenu()
@@ -522,7 +500,6 @@ Namespace DevComponents.DotNetBar
         Public Property ButtonStyle As eButtonStyle = eButtonStyle.Default
         Public Property AutoExpandOnClick As Boolean
         Public Property ImagePaddingHorizontal As Integer
-        Public Property ImagePaddingVertical As Integer
 
         Public Property Checked As Boolean
             Get
@@ -739,13 +716,10 @@ Namespace DevComponents.DotNetBar
     Public Class ComboBoxItem
         Inherits HostedControlItem
 
-        Public Event SelectedIndexChanged As EventHandler
-
         Public Sub New()
             ComboBoxEx = New Controls.ComboBoxEx With {.Width = 150}
             AddHandler ComboBoxEx.Click, Sub() OnClick(EventArgs.Empty)
             AddHandler ComboBoxEx.GotFocus, Sub() RaiseGotFocus()
-            AddHandler ComboBoxEx.SelectedIndexChanged, Sub(s, e) RaiseEvent SelectedIndexChanged(Me, e)
         End Sub
 
         Public ReadOnly Property ComboBoxEx As Controls.ComboBoxEx
@@ -781,14 +755,6 @@ Namespace DevComponents.DotNetBar
             End Set
         End Property
 
-        Public Property ComboWidth As Integer
-            Get
-                Return ComboBoxEx.Width
-            End Get
-            Set(value As Integer)
-                ComboBoxEx.Width = value
-            End Set
-        End Property
     End Class
 
     ' An item hosting a TextBox (the find box); the box's GotFocus is raised as the item's GotFocus.
@@ -809,14 +775,6 @@ Namespace DevComponents.DotNetBar
             End Get
         End Property
 
-        Public Property TextBoxWidth As Integer
-            Get
-                Return TextBox.Width
-            End Get
-            Set(value As Integer)
-                TextBox.Width = value
-            End Set
-        End Property
     End Class
 
     ' Groups items: they stand in the strip or menu of the container's host, in a row; Visible hides them all.
@@ -871,7 +829,6 @@ Namespace DevComponents.DotNetBar
     Public Class SliderItem
         Inherits BaseItem
 
-        Public Property Minimum As Integer
         Public Property Maximum As Integer = 100
         Public Property [Step] As Integer = 1
         Public Property Value As Integer
@@ -879,10 +836,6 @@ Namespace DevComponents.DotNetBar
 
     Public Class ProgressBarItem
         Inherits BaseItem
-
-        Public Property Minimum As Integer
-        Public Property Maximum As Integer = 100
-        Public Property Value As Integer
     End Class
 
     ' The quick-access toolbar's customize button; the ribbon shows its own at the toolbar's end.
@@ -901,7 +854,6 @@ Namespace DevComponents.DotNetBar
         Private m_Checked As Boolean
 
         Public Property Panel As RibbonPanel
-        Public Property Group As RibbonTabItemGroup
 
         ' True for the selected tab.
         Public Property Checked As Boolean
@@ -944,12 +896,9 @@ Namespace DevComponents.DotNetBar
         End Sub
     End Class
 
-    ' Groups ribbon tabs under a caption; only kept.
+    ' Groups ribbon tabs under a caption (declared by Hydra, never used).
     Public Class RibbonTabItemGroup
         Inherits Component
-
-        Public Property GroupTitle As String = ""
-        Public Property Name As String = ""
     End Class
 
 End Namespace
@@ -959,14 +908,6 @@ Namespace DevComponents.Editors
     ' An entry of an editor combo box (declared by Hydra, never shown).
     Public Class ComboItem
         Inherits System.ComponentModel.Component
-
-        Public Property Text As String = ""
-        Public Property Name As String = ""
-        Public Property Tag As Object
-
-        Public Overrides Function ToString() As String
-            Return Text
-        End Function
     End Class
 
 End Namespace

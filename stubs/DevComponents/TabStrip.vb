@@ -37,7 +37,6 @@ Namespace DevComponents.DotNetBar
         End Sub
 
         Public Property Name As String = ""
-        Public Property Tag As Object
         Public Property Tooltip As String = ""
         Public Property AttachedControl As Control
 
@@ -142,12 +141,6 @@ Namespace DevComponents.DotNetBar
             m_Strip.OnTabRemoved(tab, index)
         End Sub
 
-        Public Sub Clear()
-            For i = m_List.Count - 1 To 0 Step -1
-                RemoveAt(i)
-            Next
-        End Sub
-
         Public Function Contains(tab As TabItem) As Boolean
             Return m_List.Contains(tab)
         End Function
@@ -186,9 +179,7 @@ Namespace DevComponents.DotNetBar
         End Sub
 
         Public ReadOnly Property Tabs As TabsCollection
-        Public Property Style As eTabStripStyle = eTabStripStyle.Office2007Document
-        Public Property CanReorderTabs As Boolean
-        Public Property SelectedTabFont As Font
+        Friend SelectedTabFont As Font
 
         Protected Overrides ReadOnly Property DefaultSize As Size
             Get
