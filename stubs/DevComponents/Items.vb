@@ -577,9 +577,12 @@ Namespace DevComponents.DotNetBar
         End Function
     End Class
 
-    ' The Office button of the ribbon.
+    ' The Office button of the ribbon: a click opens its menu.
     Public Class Office2007StartButton
         Inherits ButtonItem
+        Public Sub New()
+            AutoExpandOnClick = True
+        End Sub
     End Class
 
     ' A button that picks a colour: a click opens a ColorDialog; the picked colour raises ColorPreview
