@@ -478,6 +478,7 @@ Namespace DevComponents.DotNetBar
             MyBase.OnCreateControl()
             If m_Strip.SelectedTab Is Nothing AndAlso Tabs.Count > 0 Then m_Strip.SelectedTab = Tabs(0)
             ShowSelected()
+            PerformLayout()
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
