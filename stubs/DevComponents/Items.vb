@@ -73,7 +73,7 @@ Namespace DevComponents.DotNetBar
         End Property
 
         ' The item that holds this one in its SubItems, if any.
-        Public ReadOnly Property Parent As BaseItem
+        Friend ReadOnly Property Parent As BaseItem
             Get
                 If OwnerCollection Is Nothing Then Return Nothing
                 Return TryCast(OwnerCollection.Owner, BaseItem)
@@ -81,7 +81,7 @@ Namespace DevComponents.DotNetBar
         End Property
 
         ' The control (Bar, RibbonBar, ContextMenuBar...) whose Items hold this item or one of its parents.
-        Public ReadOnly Property ContainerControl As Control
+        Friend ReadOnly Property ContainerControl As Control
             Get
                 Dim item As BaseItem = Me
                 Do While item.Parent IsNot Nothing
@@ -91,10 +91,6 @@ Namespace DevComponents.DotNetBar
                 Return TryCast(item.OwnerCollection.Owner, Control)
             End Get
         End Property
-
-        Public Sub RaiseClick()
-            OnClick(EventArgs.Empty)
-        End Sub
 
         Protected Overridable Sub OnClick(e As EventArgs)
             RaiseEvent Click(Me, e)
@@ -150,30 +146,33 @@ Namespace DevComponents.DotNetBar
             Dim view = MakeView(inMenu)
             view.Tag = Me
             If Not Views.Contains(view) Then Views.Add(view)
-            view.Available = m_Visible
+            view.Available = ShownVisible()
             UpdateView(view)
-            Dim target = ChildTargetOf(view)
-            If target IsNot Nothing Then
-                For Each child In SubItems
-                    AddChildView(target, child, TypeOf view Is ToolStripDropDownItem, Nothing)
-                Next
-            End If
             Return view
         End Function
 
-        Protected Sub SyncViews()
+        ' Visible, and not inside a hidden ItemContainer (whose items stand in their host's strip).
+        Friend Function ShownVisible() As Boolean
+            Dim container = TryCast(Parent, ItemContainer)
+            Return m_Visible AndAlso (container Is Nothing OrElse container.ShownVisible())
+        End Function
+
+        Friend Overridable Sub SyncViews()
             For Each view In Views.ToArray()
-                view.Available = m_Visible
+                If Not TypeOf view Is GroupEnd Then view.Available = ShownVisible()
                 If Not TypeOf view Is ToolStripSeparator Then UpdateView(view)
             Next
         End Sub
 
-        ' The collections that show the sub-items, each with True when it is a drop-down menu.
-        Friend Overridable Function ChildTargets() As List(Of KeyValuePair(Of ToolStripItemCollection, Boolean))
-            Dim list As New List(Of KeyValuePair(Of ToolStripItemCollection, Boolean))
+        ' The collections that show the sub-items.
+        Friend Overridable Function ChildTargets() As List(Of ChildTarget)
+            Dim list As New List(Of ChildTarget)
             For Each view In Views
-                Dim target = ChildTargetOf(view)
-                If target IsNot Nothing Then list.Add(New KeyValuePair(Of ToolStripItemCollection, Boolean)(target, TypeOf view Is ToolStripDropDownItem))
+                If TypeOf view Is GroupEnd Then
+                    If view.Owner IsNot Nothing Then list.Add(New ChildTarget(view.Owner.Items, TypeOf view.Owner Is ToolStripDropDown, view))
+                ElseIf TypeOf view Is ToolStripDropDownItem Then
+                    list.Add(New ChildTarget(DirectCast(view, ToolStripDropDownItem).DropDownItems, True, Nothing))
+                End If
             Next
             Return list
         End Function
@@ -183,13 +182,13 @@ Namespace DevComponents.DotNetBar
             Dim targets = ChildTargets()
             ReplaceStaleViews()
             For Each target In targets
-                AddChildView(target.Key, child, target.Value, before)
+                AddChildView(target.Items, child, target.InMenu, before, target.EndView)
             Next
         End Sub
 
         Friend Sub OnSubItemRemoved(child As BaseItem)
             For Each target In ChildTargets()
-                DropViews(target.Key, child)
+                DropViews(target.Items, child)
             Next
             ReplaceStaleViews()
         End Sub
@@ -198,34 +197,59 @@ Namespace DevComponents.DotNetBar
             For Each view In Views.ToArray()
                 If TypeOf view Is ToolStripSeparator OrElse Not NeedsNewView(view) Then Continue For
                 Dim owner = view.Owner
-                If owner IsNot Nothing Then owner.Items.Insert(owner.Items.IndexOf(view), CreateView(False))
+                If owner IsNot Nothing Then
+                    Dim newView = CreateView(False)
+                    owner.Items.Insert(owner.Items.IndexOf(view), newView)
+                    FillChildren(newView)
+                End If
                 DropView(view)
             Next
         End Sub
 
-        Friend Shared Function ChildTargetOf(view As ToolStripItem) As ToolStripItemCollection
-            Dim dropDown = TryCast(view, ToolStripDropDownItem)
-            If dropDown IsNot Nothing Then Return dropDown.DropDownItems
-            Dim host = TryCast(view, ToolStripControlHost)
-            If host IsNot Nothing AndAlso TypeOf host.Control Is ToolStrip Then Return DirectCast(host.Control, ToolStrip).Items
-            Return Nothing
+        ' Shows the sub-items in a new view (placed already).
+        Private Sub FillChildren(view As ToolStripItem)
+            If TypeOf view Is GroupEnd Then
+                If view.Owner Is Nothing Then Return
+                For Each child In SubItems
+                    AddChildView(view.Owner.Items, child, TypeOf view.Owner Is ToolStripDropDown, Nothing, view)
+                Next
+            ElseIf TypeOf view Is ToolStripDropDownItem Then
+                For Each child In SubItems
+                    AddChildView(DirectCast(view, ToolStripDropDownItem).DropDownItems, child, True, Nothing, Nothing)
+                Next
+            End If
+        End Sub
+
+        Private Function IsWithin(item As BaseItem) As Boolean
+            Dim current = Me
+            Do While current IsNot Nothing
+                If current Is item Then Return True
+                current = current.Parent
+            Loop
+            Return False
         End Function
 
-        ' Shows child in target, before the views of the item "before" (or at the end).
-        Friend Shared Sub AddChildView(target As ToolStripItemCollection, child As BaseItem, inMenu As Boolean, before As BaseItem)
-            Dim index = target.Count
+        ' Shows child in target: before the first view of the item "before", else before endView, else at the end.
+        Friend Shared Sub AddChildView(target As ToolStripItemCollection, child As BaseItem, inMenu As Boolean, before As BaseItem,
+                                       Optional endView As ToolStripItem = Nothing)
+            Dim index = If(endView IsNot Nothing, target.IndexOf(endView), target.Count)
+            If index < 0 Then index = target.Count
             If before IsNot Nothing Then
                 For i = 0 To target.Count - 1
-                    If target(i).Tag Is before Then index = i : Exit For
+                    Dim owner = TryCast(target(i).Tag, BaseItem)
+                    If owner IsNot Nothing AndAlso owner.IsWithin(before) Then index = i : Exit For
                 Next
             End If
             If child.BeginGroup AndAlso index > 0 Then
-                Dim separator As New ToolStripSeparator With {.Tag = child, .Available = child.Visible}
+                Dim separator As New ToolStripSeparator With {.Tag = child, .Available = child.ShownVisible()}
                 child.Views.Add(separator)
                 target.Insert(index, separator)
                 index += 1
             End If
-            target.Insert(index, child.CreateView(inMenu))
+            Dim view = child.CreateView(inMenu)
+            If TypeOf child.Parent Is GalleryContainer Then view.ImageScaling = ToolStripItemImageScaling.None
+            target.Insert(index, view)
+            child.FillChildren(view)
         End Sub
 
         ' Takes every view of item out of target.
@@ -243,10 +267,15 @@ Namespace DevComponents.DotNetBar
 
         Friend Shared Sub DropView(view As ToolStripItem)
             Dim item = TryCast(view.Tag, BaseItem)
-            Dim dropDown = TryCast(view, ToolStripDropDownItem)
-            If dropDown Is Nothing OrElse dropDown.HasDropDownItems Then
-                Dim target = ChildTargetOf(view)
-                If target IsNot Nothing Then DropAll(target)
+            If TypeOf view Is GroupEnd Then
+                If view.Owner IsNot Nothing AndAlso item IsNot Nothing Then
+                    For Each child In item.SubItems
+                        DropViews(view.Owner.Items, child)
+                    Next
+                End If
+            Else
+                Dim dropDown = TryCast(view, ToolStripDropDownItem)
+                If dropDown IsNot Nothing AndAlso dropDown.HasDropDownItems Then DropAll(dropDown.DropDownItems)
             End If
             If view.Owner IsNot Nothing Then view.Owner.Items.Remove(view)
             If item IsNot Nothing Then
@@ -261,6 +290,27 @@ Namespace DevComponents.DotNetBar
             For Each item In items
                 AddChildView(strip.Items, item, False, Nothing)
             Next
+        End Sub
+    End Class
+
+    ' Where sub-items are shown: a collection of ToolStrip items, whether it is a menu, and the item
+    ' before which appended sub-items go (the end of an ItemContainer's group), if any.
+    Friend Structure ChildTarget
+        Public ReadOnly Items As ToolStripItemCollection
+        Public ReadOnly InMenu As Boolean
+        Public ReadOnly EndView As ToolStripItem
+        Public Sub New(items As ToolStripItemCollection, inMenu As Boolean, endView As ToolStripItem)
+            Me.Items = items
+            Me.InMenu = inMenu
+            Me.EndView = endView
+        End Sub
+    End Structure
+
+    ' Marks the end of an ItemContainer's items in the strip or menu that shows them; never seen.
+    Friend Class GroupEnd
+        Inherits ToolStripLabel
+        Public Sub New()
+            Available = False
         End Sub
     End Class
 
@@ -291,12 +341,6 @@ Namespace DevComponents.DotNetBar
         Default Public ReadOnly Property Item(index As Integer) As BaseItem
             Get
                 Return m_List(index)
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(name As String) As BaseItem
-            Get
-                Return m_List.FirstOrDefault(Function(i) i.Name = name)
             End Get
         End Property
 
@@ -346,12 +390,8 @@ Namespace DevComponents.DotNetBar
             Next
         End Sub
 
-        Public Function Contains(item As BaseItem) As Boolean
+        Friend Function Contains(item As BaseItem) As Boolean
             Return m_List.Contains(item)
-        End Function
-
-        Public Function IndexOf(item As BaseItem) As Integer
-            Return m_List.IndexOf(item)
         End Function
 
         Private Sub NotifyAdded(item As BaseItem, before As BaseItem)
@@ -413,16 +453,8 @@ Namespace DevComponents.DotNetBar
             m_Menu.Show(p)
         End Sub
 
-        Public Sub Popup(x As Integer, y As Integer)
-            Popup(New Point(x, y))
-        End Sub
-
         Public Sub PopupMenu(p As Point)
             Popup(p)
-        End Sub
-
-        Public Sub ClosePopup()
-            If m_Menu IsNot Nothing Then m_Menu.Close()
         End Sub
 
         Private Sub CloseMenu()
@@ -438,9 +470,9 @@ Namespace DevComponents.DotNetBar
             If bar IsNot Nothing Then bar.RaisePopupShowing(Me, e)
         End Sub
 
-        Friend Overrides Function ChildTargets() As List(Of KeyValuePair(Of ToolStripItemCollection, Boolean))
+        Friend Overrides Function ChildTargets() As List(Of ChildTarget)
             Dim list = MyBase.ChildTargets()
-            If m_Menu IsNot Nothing Then list.Add(New KeyValuePair(Of ToolStripItemCollection, Boolean)(m_Menu.Items, True))
+            If m_Menu IsNot Nothing Then list.Add(New ChildTarget(m_Menu.Items, True, Nothing))
             Return list
         End Function
 
@@ -468,7 +500,6 @@ Namespace DevComponents.DotNetBar
         Public Property ButtonStyle As eButtonStyle = eButtonStyle.Default
         Public Property AutoExpandOnClick As Boolean
         Public Property ImagePaddingHorizontal As Integer
-        Public Property ImagePaddingVertical As Integer
 
         Public Property Checked As Boolean
             Get
@@ -546,9 +577,12 @@ Namespace DevComponents.DotNetBar
         End Function
     End Class
 
-    ' The Office button of the ribbon.
+    ' The Office button of the ribbon: a click opens its menu.
     Public Class Office2007StartButton
         Inherits ButtonItem
+        Public Sub New()
+            AutoExpandOnClick = True
+        End Sub
     End Class
 
     ' A button that picks a colour: a click opens a ColorDialog; the picked colour raises ColorPreview
@@ -666,6 +700,11 @@ Namespace DevComponents.DotNetBar
         Public Sub New(control As Control)
             MyBase.New(control)
         End Sub
+
+        Public Overrides Function GetPreferredSize(constrainingSize As Size) As Size
+            If AutoSize Then Return MyBase.GetPreferredSize(constrainingSize)
+            Return Size
+        End Function
         Public Overrides Property BackColor As Color
             Get
                 Return If(Owner IsNot Nothing, Owner.BackColor, SystemColors.Control)
@@ -680,13 +719,10 @@ Namespace DevComponents.DotNetBar
     Public Class ComboBoxItem
         Inherits HostedControlItem
 
-        Public Event SelectedIndexChanged As EventHandler
-
         Public Sub New()
             ComboBoxEx = New Controls.ComboBoxEx With {.Width = 150}
             AddHandler ComboBoxEx.Click, Sub() OnClick(EventArgs.Empty)
             AddHandler ComboBoxEx.GotFocus, Sub() RaiseGotFocus()
-            AddHandler ComboBoxEx.SelectedIndexChanged, Sub(s, e) RaiseEvent SelectedIndexChanged(Me, e)
         End Sub
 
         Public ReadOnly Property ComboBoxEx As Controls.ComboBoxEx
@@ -722,14 +758,6 @@ Namespace DevComponents.DotNetBar
             End Set
         End Property
 
-        Public Property ComboWidth As Integer
-            Get
-                Return ComboBoxEx.Width
-            End Get
-            Set(value As Integer)
-                ComboBoxEx.Width = value
-            End Set
-        End Property
     End Class
 
     ' An item hosting a TextBox (the find box); the box's GotFocus is raised as the item's GotFocus.
@@ -750,45 +778,37 @@ Namespace DevComponents.DotNetBar
             End Get
         End Property
 
-        Public Property TextBoxWidth As Integer
-            Get
-                Return TextBox.Width
-            End Get
-            Set(value As Integer)
-                TextBox.Width = value
-            End Set
-        End Property
     End Class
 
-    ' Groups items: they are shown on a small strip of their own, which Visible hides as a whole.
+    ' Groups items: they stand in the strip or menu of the container's host, in a row; Visible hides them all.
     Public Class ItemContainer
         Inherits BaseItem
 
         Protected Overrides Function MakeView(inMenu As Boolean) As ToolStripItem
-            Dim strip As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.None, .AutoSize = True,
-                                             .Renderer = New BorderlessRenderer, .CanOverflow = False}
-            Dim host As New ToolStripControlHost(strip) With {.AutoSize = True}
-            AddHandler strip.LayoutCompleted, Sub() host.Size = strip.PreferredSize
-            Return host
+            Return New GroupEnd
         End Function
+
+        Protected Overrides Sub UpdateView(view As ToolStripItem)
+        End Sub
+
+        Friend Overrides Sub SyncViews()
+            MyBase.SyncViews()
+            For Each child In SubItems
+                child.SyncViews()
+            Next
+        End Sub
     End Class
 
-    ' Draws a ToolStrip without its border line (strips nested in other strips).
+    ' Draws a ToolStrip without its border line.
     Friend Class BorderlessRenderer
         Inherits ToolStripSystemRenderer
         Protected Overrides Sub OnRenderToolStripBorder(e As ToolStripRenderEventArgs)
         End Sub
     End Class
 
-    ' A gallery of image buttons (thumbnails); disposing or hiding a sub-item takes it off.
+    ' A gallery of image buttons (thumbnails, shown at their own size); disposing or hiding a sub-item takes it off.
     Public Class GalleryContainer
         Inherits ItemContainer
-
-        Protected Overrides Function MakeView(inMenu As Boolean) As ToolStripItem
-            Dim host = DirectCast(MyBase.MakeView(inMenu), ToolStripControlHost)
-            DirectCast(host.Control, ToolStrip).ImageScalingSize = New Size(64, 64)
-            Return host
-        End Function
     End Class
 
     Public Class LabelItem
@@ -812,7 +832,6 @@ Namespace DevComponents.DotNetBar
     Public Class SliderItem
         Inherits BaseItem
 
-        Public Property Minimum As Integer
         Public Property Maximum As Integer = 100
         Public Property [Step] As Integer = 1
         Public Property Value As Integer
@@ -820,10 +839,6 @@ Namespace DevComponents.DotNetBar
 
     Public Class ProgressBarItem
         Inherits BaseItem
-
-        Public Property Minimum As Integer
-        Public Property Maximum As Integer = 100
-        Public Property Value As Integer
     End Class
 
     ' The quick-access toolbar's customize button; the ribbon shows its own at the toolbar's end.
@@ -842,7 +857,6 @@ Namespace DevComponents.DotNetBar
         Private m_Checked As Boolean
 
         Public Property Panel As RibbonPanel
-        Public Property Group As RibbonTabItemGroup
 
         ' True for the selected tab.
         Public Property Checked As Boolean
@@ -885,12 +899,9 @@ Namespace DevComponents.DotNetBar
         End Sub
     End Class
 
-    ' Groups ribbon tabs under a caption; only kept.
+    ' Groups ribbon tabs under a caption (declared by Hydra, never used).
     Public Class RibbonTabItemGroup
         Inherits Component
-
-        Public Property GroupTitle As String = ""
-        Public Property Name As String = ""
     End Class
 
 End Namespace
@@ -900,14 +911,6 @@ Namespace DevComponents.Editors
     ' An entry of an editor combo box (declared by Hydra, never shown).
     Public Class ComboItem
         Inherits System.ComponentModel.Component
-
-        Public Property Text As String = ""
-        Public Property Name As String = ""
-        Public Property Tag As Object
-
-        Public Overrides Function ToString() As String
-            Return Text
-        End Function
     End Class
 
 End Namespace
