@@ -88,9 +88,10 @@ Partial Public Class frmBrowser
     Private Sub wb_ProgressChanged(ByVal sender As Object, ByVal e As WebBrowserProgressChangedEventArgs) Handles wb.ProgressChanged
         Try
             If HydraMain.ActiveMdiChild IsNot Me Then Exit Sub
+            ' The status bar's progress item shows how much of the page has loaded; nothing once done.
             Dim p As Integer = 0
             If e.MaximumProgress > 0 AndAlso e.CurrentProgress > 0 Then p = CInt(Math.Min(100, e.CurrentProgress * 100 \ e.MaximumProgress))
-            HydraMain.ProgressBarItem1.Value = p
+            HydraMain.ProgressBarItem1.Text = If(p > 0 AndAlso p < 100, p & " %", "")
         Catch
         End Try
     End Sub
@@ -98,7 +99,7 @@ Partial Public Class frmBrowser
     Private Sub wb_FileDownload(ByVal sender As Object, ByVal e As EventArgs) Handles wb.FileDownload
         ' The address was a file, not a page: the page load it started is over.
         Try
-            If HydraMain.ActiveMdiChild Is Me Then HydraMain.ProgressBarItem1.Value = 0
+            If HydraMain.ActiveMdiChild Is Me Then HydraMain.ProgressBarItem1.Text = ""
         Catch
         End Try
     End Sub
