@@ -161,6 +161,7 @@ Partial Public Class HydraMain
 
         treeRSS.Nodes.Clear()
         TreeRSSList.Nodes.Clear()
+        treeRSSVirtual.Nodes.Clear()
 
         While typeReader.Read()
             ' OLE DB binds ? placeholders by position and ignores the parameter name, so the one

@@ -193,6 +193,7 @@ Partial Public Class HydraMain
         Dim i As Integer
 
         For i = 1 To Me.rssFeeds.Count
+            If BackgroundWorker1.CancellationPending Then Exit For
             DownloadRSS(Me.rssFeeds.Item(i).ToString)
             ' The balloon is shown only while the ShowRSSTooltips setting is on. Downloads happen
             ' either way.

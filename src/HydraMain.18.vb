@@ -104,6 +104,8 @@ Partial Public Class HydraMain
     End Sub
 
     Private Sub bbtnUpdateAllRSS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bbtnUpdateAllRSS.Click
+        If BackgroundWorker1.IsBusy Then Exit Sub
+        btnStoprefreshRSS.Enabled = True
         BackgroundWorker1.RunWorkerAsync()
     End Sub
 

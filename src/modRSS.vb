@@ -373,7 +373,7 @@ Module modRSS
             feed.Username = ""
             feed.Webmaster = ""
             Dim itemdr As OleDbDataReader
-            dr = icmd.ExecuteReader
+            dr = cmd.ExecuteReader
             Do Until dr.Read = False
                 Dim newItem As New RssItem1
                 newItem.Author = dr.Item("Author").ToString
@@ -426,7 +426,7 @@ Module modRSS
             ' Parameters follow the placeholder order: URL first, then Title.
             uCmd.Parameters.AddWithValue("@URL", If(url, ""))
             uCmd.Parameters.AddWithValue("@Title", If(title, ""))
-            Exit Sub
+            uCmd.ExecuteNonQuery()
 
         Catch ex As Exception
 
