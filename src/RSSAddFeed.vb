@@ -126,6 +126,7 @@ Public Class RSSAddFeed
             If Not bFound Then
                 NewRssCategoryNodeID = AddNewRSSCategory(Me.lkpType.Text)
                 Me.lkpType.Items.Add(Me.lkpType.Text)
+                RssCategories.Add(NewRssCategoryNodeID, Me.lkpType.Text)
 
                 Dim newnode As New TreeNode
 

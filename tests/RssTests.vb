@@ -1,0 +1,240 @@
+Imports System.Net
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+
+' The tests share the AppDomain's DataDirectory and the program's default forms: one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' The RSS jobs (J29 to J32) through the program's own forms and handlers, on a fresh HydraDB in a
+' temporary folder and feeds served by an HttpListener on 127.0.0.1.
+Public Class RssTests
+    Implements IDisposable
+
+    Private ReadOnly dataDir As String = Path.Combine(Path.GetTempPath(), "hydra-rss-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly listener As New HttpListener
+    Private ReadOnly feeds As New Dictionary(Of String, String)
+    Private ReadOnly baseUrl As String
+
+    Public Sub New()
+        Directory.CreateDirectory(dataDir)
+        AppDomain.CurrentDomain.SetData("DataDirectory", dataDir)
+        Dim port As Integer = New Random().Next(20000, 60000)
+        baseUrl = "http://127.0.0.1:" & port & "/"
+        listener.Prefixes.Add(baseUrl)
+        listener.Start()
+        Dim worker As New Thread(AddressOf Serve) With {.IsBackground = True}
+        worker.Start()
+        feeds("news.xml") = NewsFeed(3)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        listener.Close()
+        AppDomain.CurrentDomain.SetData("DataDirectory", Nothing)
+        Try
+            Directory.Delete(dataDir, True)
+        Catch
+        End Try
+    End Sub
+
+    Private Sub Serve()
+        While listener.IsListening
+            Try
+                Dim ctx As HttpListenerContext = listener.GetContext()
+                Dim name As String = ctx.Request.Url.AbsolutePath.TrimStart("/"c)
+                Dim body As Byte() = Text.Encoding.UTF8.GetBytes(If(feeds.ContainsKey(name), feeds(name), ""))
+                ctx.Response.StatusCode = If(feeds.ContainsKey(name), 200, 404)
+                ctx.Response.ContentType = "application/rss+xml"
+                ctx.Response.OutputStream.Write(body, 0, body.Length)
+                ctx.Response.Close()
+            Catch
+            End Try
+        End While
+    End Sub
+
+    Private Function NewsFeed(ByVal count As Integer) As String
+        Dim items As New Text.StringBuilder
+        For i As Integer = 1 To count
+            items.AppendFormat("<item><title>Story {0}</title><link>{1}s{0}.html</link><description>Text of &lt;b&gt;story {0}&lt;/b&gt;</description><author>a{0}@example.org</author></item>", i, baseUrl)
+        Next
+        Return "<?xml version=""1.0""?><rss version=""2.0""><channel><title>Local News</title><link>" & baseUrl & "</link><description>Loopback news</description>" & items.ToString() & "</channel></rss>"
+    End Function
+
+    Private Function Url(ByVal name As String) As String
+        Return baseUrl & name
+    End Function
+
+    Private Shared Function Query(ByVal sql As String) As List(Of String)
+        ' One column a row (several joined with || '|' ||).
+        Dim rows As New List(Of String)
+        ' The program's OleDb replacement (its type names clash with System.Data's here).
+        Dim oledb As Assembly = GetType(Hydra.Globales).Assembly
+        Dim cn As Object = Activator.CreateInstance(oledb.GetType("System.Data.OleDb.OleDbConnection"), Hydra.My.MySettings.Default.HydraDBConnectionString)
+        cn.Open()
+        Dim cmd As Object = Activator.CreateInstance(oledb.GetType("System.Data.OleDb.OleDbCommand"))
+        cmd.Connection = cn
+        cmd.CommandText = sql
+        Dim rd As Object = cmd.ExecuteReader()
+        While rd.Read()
+            rows.Add(rd.Item(0).ToString())
+        End While
+        rd.Close()
+        cn.Close()
+        Return rows
+    End Function
+
+    ' Subscribes as RSSAddFeed's Save does (the program's FillChannel + RSSFeed2Database).
+    Private Sub Subscribe(ByVal name As String, ByVal keep As Integer)
+        Hydra.modRSS.RSSFeed2Database(Hydra.modRSS.FillChannel(Url(name), 1, "", "", 60), keep)
+    End Sub
+
+    ' A DotNetBar item is clicked as its host does (its OnClick raises Click).
+    Private Shared Sub ClickItem(ByVal item As Object)
+        item.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(item, New Object() {EventArgs.Empty})
+    End Sub
+
+    Private Shared Sub AnswerNextBox(ByVal text As String)
+        Dim answer As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler answer.Tick, Sub()
+                                    For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                        For Each b In box.Controls.OfType(Of Button)().Where(Function(x) x.Text = text).ToList()
+                                            answer.Stop()
+                                            b.PerformClick()
+                                        Next
+                                    Next
+                                End Sub
+        answer.Start()
+    End Sub
+
+    Private Shared Sub WaitForRefresh(ByVal hm As Hydra.HydraMain)
+        Dim until As DateTime = Now.AddSeconds(20)
+        While hm.BackgroundWorker1.IsBusy AndAlso Now < until
+            Application.DoEvents()
+            Thread.Sleep(20)
+        End While
+    End Sub
+
+    Private Shared Function Main() As Hydra.HydraMain
+        Return Hydra.My.MyProject.Forms.HydraMain
+    End Function
+
+    ' J29: the add dialog reads the feed's title, keeps itself open on a non-numeric refresh, and on
+    ' Save stores the feed and its items under a new category and adds it to the feed tree.
+    <Fact>
+    Public Sub J29_SubscribeUnderANewCategory()
+        Using dlg As New Hydra.RSSAddFeed("Tech", Url("news.xml"))
+            dlg.Show()
+            Application.DoEvents()
+            Assert.Equal("Local News", dlg.txRssFeedDescription.Text)
+            dlg.txRefresh.Text = "soon"
+            dlg.txKeepItems.Text = "2"
+            dlg.btnSave.PerformClick()
+            Assert.True(dlg.Visible)
+            Assert.Empty(Query("SELECT Title FROM RSSFeeds"))
+            dlg.txRefresh.Text = "30"
+            dlg.btnSave.PerformClick()
+            Assert.False(dlg.Visible)
+        End Using
+        Assert.Equal({"Local News|" & Url("news.xml") & "|30|2|2"}, Query("SELECT Title || '|' || Address || '|' || TimeToLive || '|' || KeepItems || '|' || Type FROM RSSFeeds").ToArray())
+        Assert.Contains("2|Tech", Query("SELECT FeedTypeID || '|' || Description FROM FeedTypes"))
+        Assert.Equal(3, Query("SELECT Title FROM RSSItems").Count)
+        Dim tech As TreeNode = Main().treeRSS.Nodes.Cast(Of TreeNode)().Last(Function(n) n.Text = "Tech")
+        Assert.Equal(Url("news.xml"), tech.Nodes(0).ToolTipText)
+    End Sub
+
+    ' J30: the reader lists the items with the unread count; selecting one marks it read and renders
+    ' it with the template into <template folder>\<title>.htm; next/last move on; a read item is
+    ' marked unread again; closing deletes the rendered files.
+    <Fact>
+    Public Sub J30_ReadAFeedInTheReaderTab()
+        Subscribe("news.xml", 10)
+        Dim folder As String = Path.Combine(dataDir, "Classic") & "/"
+        Directory.CreateDirectory(folder)
+        Main().RSSTemplate = folder
+        Dim reader As New Hydra.frmRSS(Url("news.xml"), "RSS")
+        reader.Show()
+        Application.DoEvents()
+        ' The shipped template, as the program finds it beside itself (the test host lives elsewhere).
+        reader.GetType().GetField("curTemplate", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(reader, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RSS", "Reader Templates", "Classic", "classic.htm"))
+        Assert.Equal(3, reader.ListView1.Items.Count)
+        Assert.Equal("3", reader.Unread.Text)
+        reader.ListView1.Items(0).Focused = True
+        reader.ListView1.Items(0).Selected = True
+        Application.DoEvents()
+        Assert.Equal("2", reader.Unread.Text)
+        Assert.Equal({"Story 1|T", "Story 2|F", "Story 3|F"}, Query("SELECT Title || '|' || read FROM RSSItems ORDER BY ItemID").ToArray())
+        Dim page As String = File.ReadAllText(folder & "Story1.htm")
+        Assert.Contains("Story 1", page)
+        Assert.Contains("<b>story 1</b>", page)
+        ClickItem(reader.btnLastItem)
+        Assert.Contains("<b>story 3</b>", File.ReadAllText(folder & "Story3.htm"))
+        reader.ListView1.Items(0).Focused = True
+        ClickItem(reader.GetType().GetProperty("btnMarkRead", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(reader))
+        Assert.Equal("Story 1|F", Query("SELECT Title || '|' || read FROM RSSItems ORDER BY ItemID")(0))
+        reader.Close()
+        Assert.False(File.Exists(folder & "Story1.htm"))
+    End Sub
+
+    ' J31: "Update all" downloads every subscribed feed in the background, adds the new items and
+    ' trims each feed to its newest KeepItems.
+    <Fact>
+    Public Sub J31_UpdateAllAddsNewItemsAndKeepsTheNewest()
+        Subscribe("news.xml", 2)
+        Assert.Equal(3, Query("SELECT ItemID FROM RSSItems").Count)
+        feeds("news.xml") = NewsFeed(4)
+        Dim hm As Hydra.HydraMain = Main()
+        hm.rssFeeds.Clear()
+        hm.rssFeeds.Add(Url("news.xml"))
+        ClickItem(hm.bbtnUpdateAllRSS)
+        WaitForRefresh(hm)
+        Assert.Equal({"Story 3", "Story 4"}, Query("SELECT Title FROM RSSItems ORDER BY ItemID").ToArray())
+    End Sub
+
+    ' J32: catch up marks every item of the selected feed read; the channel properties save refresh
+    ' and keep; a flag made in the flags editor shows its flagged item in the virtual folder;
+    ' unsubscribing (answered Yes) removes the feed and its items.
+    <Fact>
+    Public Sub J32_OrganiseFeeds()
+        Subscribe("news.xml", 10)
+        Dim hm As Hydra.HydraMain = Main()
+        hm.treeRSS.Nodes.Clear()
+        Dim cat As TreeNode = hm.treeRSS.Nodes.Add("Business")
+        Dim feedNode As TreeNode = cat.Nodes.Add("Local News")
+        feedNode.ToolTipText = Url("news.xml")
+        hm.treeRSS.SelectedNode = feedNode
+        ClickItem(hm.btnCatchUpRSS)
+        Assert.Equal({"T"}, Query("SELECT DISTINCT read FROM RSSItems").ToArray())
+
+        Using props As New Hydra.RSSChannelProperties(Url("news.xml"))
+            props.Show()
+            Assert.Equal("Local News", props.txTitle.Text)
+            props.txRefreshInterval.Text = "15"
+            props.txKeepLast.Text = "5"
+            props.btnUpdate.PerformClick()
+        End Using
+        Assert.Equal({"15|5"}, Query("SELECT TimeToLive || '|' || KeepItems FROM RSSFeeds").ToArray())
+
+        Using flags As New Hydra.RSSAddFlags
+            flags.Show()
+            flags.txFlagName.Text = "Later"
+            flags.btnAdd.PerformClick()
+        End Using
+        Dim reader As New Hydra.frmRSS(Url("news.xml"), "RSS")
+        reader.Show()
+        reader.ListView1.Items(1).Selected = True
+        ClickItem(reader.btnSetFlag.SubItems(0))
+        reader.Close()
+        hm.LoadRSS()
+        WaitForRefresh(hm)
+        hm.treeRSSVirtual.SelectedNode = hm.treeRSSVirtual.Nodes(0)
+        Assert.Equal("Later/1", hm.treeRSSVirtual.Nodes(0).Text)
+        Dim virtualFeed = Hydra.modRSS.getVirtualFeed(CInt(hm.treeRSSVirtual.Nodes(0).Tag))
+        Assert.Equal("Story 2", virtualFeed.Items(1).Title)
+
+        hm.treeRSS.SelectedNode = hm.treeRSS.Nodes(0).Nodes(0)
+        AnswerNextBox("Yes")
+        ClickItem(hm.btnDeleteChannel)
+        Assert.Empty(Query("SELECT * FROM RSSFeeds"))
+        Assert.Empty(Query("SELECT * FROM RSSItems"))
+    End Sub
+End Class
