@@ -545,7 +545,8 @@ Partial Public Class HydraMain
         Do While readStationNames.Read
             cbStation.Items.Add(readStationNames(0))
         Loop
-        cbStation.Text = cbStation.Items.Item(0).ToString
+        ' A category no station has (typed in the box) leaves the station list empty.
+        If cbStation.Items.Count > 0 Then cbStation.Text = cbStation.Items.Item(0).ToString
         StationList.Close()
 
     End Sub
