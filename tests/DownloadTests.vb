@@ -1,0 +1,89 @@
+Imports System.Net
+Imports System.Windows.Forms
+
+' The download manager (Download form with HTTP_Download/FTP_Download) against servers on 127.0.0.1
+' that the tests start themselves.
+Public Class DownloadTests
+    Implements IDisposable
+
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "hydra-dl-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly data As Byte() = Enumerable.Range(0, 300000).Select(Function(i) CByte(i Mod 251)).ToArray()
+    Private ReadOnly http As New HttpListener
+    Private ReadOnly httpBase As String
+
+    Public Sub New()
+        Directory.CreateDirectory(dir)
+        httpBase = "http://127.0.0.1:" & FreePort() & "/"
+        http.Prefixes.Add(httpBase)
+        http.Start()
+        http.BeginGetContext(AddressOf Serve, Nothing)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        http.Close()
+        Directory.Delete(dir, True)
+    End Sub
+
+    Private Shared Function FreePort() As Integer
+        Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        Return port
+    End Function
+
+    ' Serves data under any name ending in .bin (honouring "Range: bytes=N-"), 404 for anything else.
+    Private Sub Serve(ByVal ar As IAsyncResult)
+        Dim ctx As HttpListenerContext
+        Try
+            ctx = http.EndGetContext(ar)
+            http.BeginGetContext(AddressOf Serve, Nothing)
+        Catch
+            Exit Sub
+        End Try
+        Using ctx.Response
+            If Not ctx.Request.Url.AbsolutePath.EndsWith(".bin") Then
+                ctx.Response.StatusCode = 404
+                Exit Sub
+            End If
+            Dim from As Integer = 0
+            Dim range As String = ctx.Request.Headers("Range")
+            If range IsNot Nothing Then
+                from = CInt(range.Substring(6).TrimEnd("-"c))
+                ctx.Response.StatusCode = 206
+                ctx.Response.AddHeader("Content-Range", "bytes " & from & "-" & (data.Length - 1) & "/" & data.Length)
+            End If
+            ctx.Response.ContentLength64 = data.Length - from
+            ctx.Response.OutputStream.Write(data, from, data.Length - from)
+        End Using
+    End Sub
+
+    ' Pumps messages until every row of the list has left "Downloading"/"Download".
+    Private Shared Sub WaitForRows(ByVal grid As DataGridView)
+        Dim until As Date = Now.AddSeconds(20)
+        Do While Now < until AndAlso grid.Rows.Cast(Of DataGridViewRow)().Any(Function(r) CStr(r.Cells(5).Value).StartsWith("Download"))
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ' J34: two HTTP transfers through the manager's list; the second resumes a partFile file with a Range request.
+    <Fact>
+    Public Sub HttpDownloads_AddedToTheList_RunToDone_AndResume()
+        Hydra.Module1.GLO_MAX_CLIENT = 2
+        Dim partFile As String = Path.Combine(dir, "b.bin")
+        File.WriteAllBytes(partFile, data.Take(100000).ToArray())
+        Using manager As New Hydra.Download
+            manager.refreshList({httpBase & "a.bin", Path.Combine(dir, "a.bin"), "", "", "HTTP"})
+            manager.refreshList({httpBase & "b.bin", partFile, "", "", "HTTP"})
+            Assert.Equal(2, manager.dgvDownloads.Rows.Count)
+            Assert.Equal("a.bin", manager.dgvDownloads.Rows(0).Cells(0).Value)
+            WaitForRows(manager.dgvDownloads)
+            Assert.Equal({"Done", "Done"}, manager.dgvDownloads.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(5).Value)))
+            Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "a.bin")))
+            Assert.Equal(data, File.ReadAllBytes(partFile))
+            Assert.Contains("Resume at", CStr(manager.dgvDownloads.Rows(1).Cells(9).Value))
+            Assert.Equal("100 %", manager.dgvDownloads.Rows(1).Cells(3).Value)
+        End Using
+    End Sub
+End Class
