@@ -67,6 +67,52 @@ Public Class DownloadTests
         Loop
     End Sub
 
+    ' Starts an anonymous read-only FTP server (Debian's python3-pyftpdlib, under /usr/bin/python3) on a free port, serving dir\ftp.
+    Private Function StartFtp(ByRef port As Integer) As Process
+        Dim root As String = Path.Combine(dir, "ftp")
+        Directory.CreateDirectory(root)
+        port = FreePort()
+        Dim server As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m pyftpdlib -i 127.0.0.1 -p " & port & " -d " & root) With {.UseShellExecute = False, .RedirectStandardError = True})
+        server.BeginErrorReadLine()
+        Dim until As Date = Now.AddSeconds(10)
+        Do
+            Try
+                Using c As New Sockets.TcpClient("127.0.0.1", port)
+                End Using
+                Return server
+            Catch ex As Sockets.SocketException
+                If Now > until Then Throw
+                Threading.Thread.Sleep(100)
+            End Try
+        Loop
+    End Function
+
+    ' J35: FTP transfers through the same list (anonymous, as winLogin proposes); a file the server
+    ' lacks ends as "Error" with the exception in the row's log.
+    <Fact>
+    Public Sub FtpDownloads_RunToDone_AndAMissingFileEndsAsError()
+        Dim port As Integer
+        Using server As Process = StartFtp(port)
+            Try
+                File.WriteAllBytes(Path.Combine(dir, "ftp", "c.bin"), data)
+                File.WriteAllBytes(Path.Combine(dir, "ftp", "d.bin"), data.Reverse().ToArray())
+                Hydra.Module1.GLO_MAX_CLIENT = 3
+                Using manager As New Hydra.Download
+                    For Each name As String In {"c.bin", "d.bin", "missing.bin"}
+                        manager.refreshList({"ftp://127.0.0.1:" & port & "/" & name, Path.Combine(dir, name), "anonymous", "", "FTP"})
+                    Next
+                    WaitForRows(manager.dgvDownloads)
+                    Assert.Equal({"Done", "Done", "Error"}, manager.dgvDownloads.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(5).Value)))
+                    Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "c.bin")))
+                    Assert.Equal(data.Reverse().ToArray(), File.ReadAllBytes(Path.Combine(dir, "d.bin")))
+                    Assert.Contains("Exception on Download", CStr(manager.dgvDownloads.Rows(2).Cells(9).Value))
+                End Using
+            Finally
+                server.Kill()
+            End Try
+        End Using
+    End Sub
+
     ' J34: two HTTP transfers through the manager's list; the second resumes a partFile file with a Range request.
     <Fact>
     Public Sub HttpDownloads_AddedToTheList_RunToDone_AndResume()
