@@ -132,4 +132,37 @@ Public Class DownloadTests
             Assert.Equal("100 %", manager.dgvDownloads.Rows(1).Cells(3).Value)
         End Using
     End Sub
+    ' J36: two plain links added through AddLink to the Hydra Download window, started with Start all,
+    ' end in My Downloads and move from the Downloads table to the Downloaded one.
+    <Fact>
+    Public Sub HydraDownload_AddLinkStartAll_FilesMoveToDownloaded()
+        AppDomain.CurrentDomain.SetData("DataDirectory", dir)
+        Hydra.Globales.sTemp = Path.Combine(dir, "Temp") & "\"
+        Hydra.Globales.sMyDown = Path.Combine(dir, "My Downloads")
+        Dim window As Hydra.RapidVideo = Hydra.My.MyProject.Forms.RapidVideo
+        Try
+            window.Show()
+            For Each name As String In {"e.bin", "f.bin"}
+                Dim add As New Hydra.AddLink
+                add.Show()
+                add.txt_link.Text = httpBase & name
+                Assert.Equal(Path.Combine(dir, "My Downloads") & "\" & name, add.txt_dest.Text)
+                add.ButtonX1.PerformClick()
+            Next
+            Assert.Equal(2, window.ListView1.Items.Count)
+            window.StartPauseAll(False)
+            Dim until As Date = Now.AddSeconds(20)
+            Do While Now < until AndAlso window.ListView1.Items.Cast(Of Hydra.FileDownloadItem)().Any(Function(i) i.Status <> Hydra.FileDownloadItem.eStatus.Completed)
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "My Downloads", "e.bin")))
+            Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "My Downloads", "f.bin")))
+            window.LoadDownloaded()
+            Assert.Equal({"e.bin", "f.bin"}, window.ListView2.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(t) t))
+        Finally
+            window.Dispose()
+            AppDomain.CurrentDomain.SetData("DataDirectory", Nothing)
+        End Try
+    End Sub
 End Class
