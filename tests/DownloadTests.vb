@@ -32,7 +32,7 @@ Public Class DownloadTests
         Return port
     End Function
 
-    ' Serves data under any name ending in .bin (honouring "Range: bytes=N-"), 404 for anything else.
+    ' Serves data under any name ending in .bin or .zip (honouring "Range: bytes=N-"), 404 for anything else.
     Private Sub Serve(ByVal ar As IAsyncResult)
         Dim ctx As HttpListenerContext
         Try
@@ -42,7 +42,7 @@ Public Class DownloadTests
             Exit Sub
         End Try
         Using ctx.Response
-            If Not ctx.Request.Url.AbsolutePath.EndsWith(".bin") Then
+            If Not (ctx.Request.Url.AbsolutePath.EndsWith(".bin") OrElse ctx.Request.Url.AbsolutePath.EndsWith(".zip")) Then
                 ctx.Response.StatusCode = 404
                 Exit Sub
             End If
@@ -53,8 +53,9 @@ Public Class DownloadTests
                 ctx.Response.StatusCode = 206
                 ctx.Response.AddHeader("Content-Range", "bytes " & from & "-" & (data.Length - 1) & "/" & data.Length)
             End If
+            ctx.Response.ContentType = "application/octet-stream"
             ctx.Response.ContentLength64 = data.Length - from
-            ctx.Response.OutputStream.Write(data, from, data.Length - from)
+            If ctx.Request.HttpMethod <> "HEAD" Then ctx.Response.OutputStream.Write(data, from, data.Length - from)
         End Using
     End Sub
 
@@ -86,6 +87,34 @@ Public Class DownloadTests
             End Try
         Loop
     End Function
+
+    ' J34 from browsing: the tab's navigation to a .zip (the handler the page engine calls) is cancelled
+    ' and opens the manager with the address; OK in its add dialog (pressed by a timer) starts the transfer
+    ' into the download folder.
+    <Fact>
+    Public Sub NavigatingToAZip_OpensTheManager_WhichDownloadsIt()
+        Dim main As Hydra.HydraMain = Hydra.My.MyProject.Forms.HydraMain
+        main.UseDownloadManager = True
+        main.DownloaderRunning = False
+        main.DownloadSavePath = dir
+        Using tab As New Hydra.frmBrowser, answer As New Timer With {.Interval = 300}
+            AddHandler answer.Tick, Sub()
+                                        For Each w In Application.OpenForms.OfType(Of Hydra.winAdd_HttpDownload)().ToList()
+                                            w.btnOK.PerformClick()
+                                        Next
+                                    End Sub
+            answer.Start()
+            Dim args As New Hydra.exBrowser.WebBrowserNavigatingExtendedEventArgs(New Uri(httpBase & "g.zip"), "")
+            GetType(Hydra.frmBrowser).GetMethod("wb_NavigatingExtended", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tab, {tab.wb, args})
+            Assert.True(args.Cancel)
+        End Using
+        Using manager As Hydra.Download = Application.OpenForms.OfType(Of Hydra.Download)().Single()
+            Assert.Equal(1, manager.dgvDownloads.Rows.Count)
+            WaitForRows(manager.dgvDownloads)
+            Assert.Equal("Done", manager.dgvDownloads.Rows(0).Cells(5).Value)
+            Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "g.zip")))
+        End Using
+    End Sub
 
     ' J35: FTP transfers through the same list (anonymous, as winLogin proposes); a file the server
     ' lacks ends as "Error" with the exception in the row's log.
