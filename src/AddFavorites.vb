@@ -100,7 +100,7 @@ Public Class AddFavorites
                 Dim catNode As Chilkat.Xml
                 ' Groups are the children of the Category element whose CategoryName equals the
                 ' chosen text.
-                catNode = xmlId.SearchForAttribute(Nothing, "Category", "CategoryName", cbCategory.Text)
+                catNode = xmlId.SearchForAttribute(Nothing, "category", "CategoryName", cbCategory.Text)
                 If Not catNode Is Nothing Then
                     Dim xmlChild As Chilkat.Xml
                     xmlChild = catNode.FirstChild

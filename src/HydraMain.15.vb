@@ -683,7 +683,7 @@ Partial Public Class HydraMain
         ImportIEFavorites()
     End Sub
 
-    Private Sub btnmanageFavorites_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnmanageFavorites.Click, btnOrganizefavorites.Click
+    Private Sub btnmanageFavorites_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnmanageFavorites.Click, btnOrganizefavorites.Click, btnManagefavoritesShortcut.Click
         Dim newFavManager As New FavoritesManager
         newFavManager.ShowDialog()
 

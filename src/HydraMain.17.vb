@@ -709,7 +709,7 @@ Error_Renamed:
 		End If
 	End Sub
 
-	Private Sub btnLoadCollector_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoadCollector.Click
+	Private Sub btnLoadCollector_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoadCollector.Click, btnClipBoardContainer.Click
 		Collector.Show()
 	End Sub
 

@@ -609,6 +609,7 @@ Partial Class HydraMain
         Me.msgLoggedIn1 = New System.Windows.Forms.Label
         Me.msgLoggedIn2 = New System.Windows.Forms.Label
         Me.msgDeleteFavorite = New System.Windows.Forms.Label
+        Me.msgClearCollector = New System.Windows.Forms.Label
         Me.msgDeleteStation = New System.Windows.Forms.Label
         Me.msgNoStation = New System.Windows.Forms.Label
         Me.msgValidRestoreFile = New System.Windows.Forms.Label
@@ -3840,6 +3841,11 @@ Partial Class HydraMain
         '
         Me.msgDeleteFavorite.Name = "msgDeleteFavorite"
         Me.msgDeleteFavorite.Text = "Delete "
+        '
+        'msgClearCollector
+        '
+        Me.msgClearCollector.Name = "msgClearCollector"
+        Me.msgClearCollector.Text = "Remove all clips from the collector?"
         '
         'msgDeleteStation
         '

@@ -355,7 +355,7 @@ Partial Public Class frmBrowser
     End Sub
 
 
-    Private Sub tsmAddToModule1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmAddToModule1.Click
+    Friend Sub tsmAddToModule1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmAddToModule1.Click
         On Error Resume Next
         Dim sSelectedText As String = ""
         Dim FullCode As String = ""

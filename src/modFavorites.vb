@@ -272,6 +272,7 @@ Module modFavorites
             fav.NewChild("icon", iconFile)
             objxml.SaveXml(path)
             ShowFavorite(category, group, title, url, iconFile)
+            If [alias] <> "" AndAlso Not HydraMain.urlAliases.Contains([alias]) Then HydraMain.urlAliases.Add(url, [alias])
         Catch ex As Exception
         End Try
     End Sub
@@ -290,6 +291,7 @@ Module modFavorites
             For i As Integer = HydraMain.treefavorites.Nodes.Count - 1 To 0 Step -1
                 If TypeOf HydraMain.treefavorites.Nodes(i).Tag Is String AndAlso CStr(HydraMain.treefavorites.Nodes(i).Tag) = "Category" Then HydraMain.treefavorites.Nodes.RemoveAt(i)
             Next
+            HydraMain.urlAliases.Clear()
             Dim path As String = Application.StartupPath & "\profiles\" & username & "\MyFavorites.xml"
             If Not File.Exists(path) Then Exit Sub
             Dim objxml As New Chilkat.Xml()
@@ -305,6 +307,9 @@ Module modFavorites
                     Dim fav As Chilkat.Xml = grp.FirstChild()
                     While fav IsNot Nothing
                         ShowFavorite(categoryName, groupName, fav.GetAttrValue("title"), fav.GetChildContent("URL"), fav.GetChildContent("icon"))
+                        ' The address bar resolves a typed alias through urlAliases (alias as key).
+                        Dim favAlias As String = fav.GetChildContent("alias")
+                        If favAlias <> "" AndAlso Not HydraMain.urlAliases.Contains(favAlias) Then HydraMain.urlAliases.Add(fav.GetChildContent("URL"), favAlias)
                         fav = fav.NextSibling()
                     End While
                     grp = grp.NextSibling()
