@@ -125,7 +125,8 @@ Partial Public Class HydraMain
     End Sub
 
     Private Sub treeRSS_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles treeRSS.AfterSelect
-
+        ' The feed commands follow the selection (a click reports before it moves on Mono).
+        EnableRSSButtons()
     End Sub
 
     'Responsable for loading RSS objects to the treeview
