@@ -1,6 +1,10 @@
 Imports System.Net
 Imports System.Windows.Forms
 
+' The forms' default instances (My.Forms) belong to the thread that uses them, and the
+' DataDirectory is one per process: test classes run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' The download manager (Download form with HTTP_Download/FTP_Download) against servers on 127.0.0.1
 ' that the tests start themselves.
 Public Class DownloadTests
@@ -168,6 +172,7 @@ Public Class DownloadTests
         AppDomain.CurrentDomain.SetData("DataDirectory", dir)
         Hydra.Globales.sTemp = Path.Combine(dir, "Temp") & "\"
         Hydra.Globales.sMyDown = Path.Combine(dir, "My Downloads")
+        Clipboard.Clear() ' a URL on the clipboard would open AddLink as the window loads
         Dim window As Hydra.RapidVideo = Hydra.My.MyProject.Forms.RapidVideo
         Try
             window.Show()
