@@ -267,7 +267,16 @@ Public Class FileDownloadItem
     ''' A failed download changes nothing here. On success, DownloadCompleted is raised before the
     ''' temp file is moved and before Status becomes Completed.
     ''' </summary>
+    ' FileDownload reports from its own thread; the row and its progress bar are changed on the
+    ' list's thread (two downloads changing them at once break the list).
+    Private Function OnListThread(ByVal report As MethodInvoker) As Boolean
+        If ListView Is Nothing OrElse Not ListView.InvokeRequired Then Return False
+        ListView.BeginInvoke(report)
+        Return True
+    End Function
+
     Private Sub Fld_DownloadCompleted(ByVal bSuccess As Boolean) Handles Fld.DownloadCompleted
+        If OnListThread(Sub() Fld_DownloadCompleted(bSuccess)) Then Exit Sub
         If bSuccess = True Then
             RaiseEvent DownloadCompleted()
             If Not IsVideo Then
@@ -285,15 +294,18 @@ Public Class FileDownloadItem
     End Sub
 
     Private Sub Fld_Progress(ByVal iProgress As Integer) Handles Fld.Progress
+        If OnListThread(Sub() Fld_Progress(iProgress)) Then Exit Sub
         Me.Progress = iProgress
        
     End Sub
 
     Private Sub Fld_Received(ByVal iBytes As Long) Handles Fld.Received
+        If OnListThread(Sub() Fld_Received(iBytes)) Then Exit Sub
         Me.Received = iBytes
     End Sub
 
     Private Sub Fld_Speed(ByVal sKb As String) Handles Fld.Speed
+        If OnListThread(Sub() Fld_Speed(sKb)) Then Exit Sub
         Me.Speed = sKb
     End Sub
 End Class
