@@ -484,7 +484,20 @@ Partial Public Class HydraMain
     Private Sub btnDownloadEmbedded_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDownloadEmbedded.Click
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             Dim ActiveTab As frmBrowser = CType(Me.ActiveMdiChild, Hydra.frmBrowser)
-
+            ' The page's embedded objects (<embed src>, <object data>) go to the Hydra Download
+            ' window, one address per line as its Paste takes them from the clipboard.
+            If ActiveTab.wb.Document Is Nothing Then Exit Sub
+            Dim links As New List(Of String)
+            For Each tagName As String In {"embed|src", "object|data"}
+                For Each el As HtmlElement In ActiveTab.wb.Document.GetElementsByTagName(tagName.Split("|"c)(0))
+                    Dim src As String = el.GetAttribute(tagName.Split("|"c)(1))
+                    If src <> "" Then links.Add(New Uri(ActiveTab.wb.Url, src).ToString)
+                Next
+            Next
+            If links.Count = 0 Then Exit Sub
+            RapidVideo.Show()
+            Clipboard.SetText(String.Join(vbCrLf, links.ToArray))
+            RapidVideo.Paste()
         End If
     End Sub
 
