@@ -10,6 +10,10 @@ Imports System.Threading
 Public Class Download
     ' The rows being transferred, with their threads.
     Private ReadOnly running As New Dictionary(Of DataGridViewRow, Thread)
+    ' Each running row's working copy, outside the grid: the transfer writes into the copy on its
+    ' thread, and SyncRows carries the values over on the window's thread (a grid changed from
+    ' two threads at once breaks under Mono).
+    Private ReadOnly copies As New Dictionary(Of DataGridViewRow, DataGridViewRow)
 
     ''' <summary>
     ''' Adds a transfer to the list and starts it when a client is free. k is {source, target, user,
@@ -26,19 +30,35 @@ Public Class Download
     ''' GLO_MAX_CLIENT run.
     ''' </summary>
     Private Sub StartQueued()
+        SyncRows()
         For Each finished As DataGridViewRow In running.Where(Function(p) Not p.Value.IsAlive).Select(Function(p) p.Key).ToList()
             running.Remove(finished)
+            copies.Remove(finished)
         Next
         For Each row As DataGridViewRow In dgvDownloads.Rows
             If running.Count >= Math.Max(1, GLO_MAX_CLIENT) Then Exit For
             If CStr(row.Cells(8).Value) = "Start" AndAlso CStr(row.Cells(5).Value) = "Download" AndAlso Not running.ContainsKey(row) Then
                 row.Cells(5).Value = "Downloading"
-                Dim target As DataGridViewRow = row
+                Dim target As DataGridViewRow = CType(row.Clone(), DataGridViewRow)
+                For i As Integer = 0 To row.Cells.Count - 1
+                    target.Cells(i).Value = row.Cells(i).Value
+                Next
                 Dim t As New Thread(Sub() RunTransfer(target))
                 t.IsBackground = True
                 running.Add(row, t)
+                copies.Add(row, target)
                 t.Start()
             End If
+        Next
+    End Sub
+
+    ' The command (cell 8) goes to the copies; sizes, %, speed, status and log come back.
+    Private Sub SyncRows()
+        For Each pair As KeyValuePair(Of DataGridViewRow, DataGridViewRow) In copies
+            pair.Value.Cells(8).Value = pair.Key.Cells(8).Value
+            For Each i As Integer In {1, 2, 3, 4, 5, 9}
+                pair.Key.Cells(i).Value = pair.Value.Cells(i).Value
+            Next
         Next
     End Sub
 
@@ -133,5 +153,6 @@ Public Class Download
         For Each row As DataGridViewRow In dgvDownloads.Rows
             row.Cells(8).Value = "Pause"
         Next
+        SyncRows()
     End Sub
 End Class

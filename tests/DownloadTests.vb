@@ -63,6 +63,15 @@ Public Class DownloadTests
         End Using
     End Sub
 
+    ' The manager as the program shows it (its timer starts queued transfers and shows their
+    ' progress); an empty clipboard, which it would otherwise offer as a new download.
+    Private Shared Function ShownManager() As Hydra.Download
+        Clipboard.Clear()
+        Dim manager As New Hydra.Download
+        manager.Show()
+        Return manager
+    End Function
+
     ' Pumps messages until every row of the list has left "Downloading"/"Download".
     Private Shared Sub WaitForRows(ByVal grid As DataGridView)
         Dim until As Date = Now.AddSeconds(20)
@@ -129,8 +138,8 @@ Public Class DownloadTests
             Try
                 File.WriteAllBytes(Path.Combine(dir, "ftp", "c.bin"), data)
                 File.WriteAllBytes(Path.Combine(dir, "ftp", "d.bin"), data.Reverse().ToArray())
-                Hydra.Module1.GLO_MAX_CLIENT = 3
-                Using manager As New Hydra.Download
+                Using manager As Hydra.Download = ShownManager()
+                    Hydra.Module1.GLO_MAX_CLIENT = 3
                     For Each name As String In {"c.bin", "d.bin", "missing.bin"}
                         manager.refreshList({"ftp://127.0.0.1:" & port & "/" & name, Path.Combine(dir, name), "anonymous", "", "FTP"})
                     Next
@@ -149,10 +158,10 @@ Public Class DownloadTests
     ' J34: two HTTP transfers through the manager's list; the second resumes a partFile file with a Range request.
     <Fact>
     Public Sub HttpDownloads_AddedToTheList_RunToDone_AndResume()
-        Hydra.Module1.GLO_MAX_CLIENT = 2
         Dim partFile As String = Path.Combine(dir, "b.bin")
         File.WriteAllBytes(partFile, data.Take(100000).ToArray())
-        Using manager As New Hydra.Download
+        Using manager As Hydra.Download = ShownManager()
+            Hydra.Module1.GLO_MAX_CLIENT = 2
             manager.refreshList({httpBase & "a.bin", Path.Combine(dir, "a.bin"), "", "", "HTTP"})
             manager.refreshList({httpBase & "b.bin", partFile, "", "", "HTTP"})
             Assert.Equal(2, manager.dgvDownloads.Rows.Count)
