@@ -34,6 +34,8 @@ Public Class Download
         For Each finished As DataGridViewRow In running.Where(Function(p) Not p.Value.IsAlive).Select(Function(p) p.Key).ToList()
             running.Remove(finished)
             copies.Remove(finished)
+            ' Stopped short (paused, or refused input): it waits for Start instead of being retried.
+            If CStr(finished.Cells(5).Value) = "Download" Then finished.Cells(8).Value = "Pause"
         Next
         For Each row As DataGridViewRow In dgvDownloads.Rows
             If running.Count >= Math.Max(1, GLO_MAX_CLIENT) Then Exit For

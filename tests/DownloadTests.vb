@@ -36,7 +36,8 @@ Public Class DownloadTests
         Return port
     End Function
 
-    ' Serves data under any name ending in .bin or .zip (honouring "Range: bytes=N-"), 404 for anything else.
+    ' Serves data under any name ending in .bin or .zip (honouring "Range: bytes=N-" unless the name
+    ' has "norange"), 404 for anything else.
     Private Sub Serve(ByVal ar As IAsyncResult)
         Dim ctx As HttpListenerContext
         Try
@@ -52,7 +53,7 @@ Public Class DownloadTests
             End If
             Dim from As Integer = 0
             Dim range As String = ctx.Request.Headers("Range")
-            If range IsNot Nothing Then
+            If range IsNot Nothing AndAlso Not ctx.Request.Url.AbsolutePath.Contains("norange") Then
                 from = CInt(range.Substring(6).TrimEnd("-"c))
                 ctx.Response.StatusCode = 206
                 ctx.Response.AddHeader("Content-Range", "bytes " & from & "-" & (data.Length - 1) & "/" & data.Length)
@@ -100,6 +101,30 @@ Public Class DownloadTests
             End Try
         Loop
     End Function
+
+    ' J34's checks: a blank target is refused (the row stays "Download"), a missing file ends as
+    ' "Error", and a partial file whose server ignores Range counts as done, left as it was.
+    <Fact>
+    Public Sub HttpDownloads_BlankTargetMissingFileAndNoResume()
+        Dim partFile As String = Path.Combine(dir, "norange.bin")
+        File.WriteAllBytes(partFile, data.Take(1000).ToArray())
+        Using manager As Hydra.Download = ShownManager()
+            Hydra.Module1.GLO_MAX_CLIENT = 3
+            manager.refreshList({httpBase & "a.bin", "", "", "", "HTTP"})
+            manager.refreshList({httpBase & "missing.txt", Path.Combine(dir, "missing.txt"), "", "", "HTTP"})
+            manager.refreshList({httpBase & "norange.bin", partFile, "", "", "HTTP"})
+            Dim until As Date = Now.AddSeconds(20)
+            Do While Now < until AndAlso manager.dgvDownloads.Rows.Cast(Of DataGridViewRow)().Any(Function(r) CStr(r.Cells(5).Value) = "Downloading")
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Dim rows = manager.dgvDownloads.Rows.Cast(Of DataGridViewRow)().ToList()
+            Assert.Equal({"Download", "Error", "Done"}, rows.Select(Function(r) CStr(r.Cells(5).Value)))
+            Assert.Contains("Source/Target Cannot be Blank", CStr(rows(0).Cells(9).Value))
+            Assert.Contains("Exception on Download", CStr(rows(1).Cells(9).Value))
+            Assert.Equal(1000, New FileInfo(partFile).Length)
+        End Using
+    End Sub
 
     ' J34 from browsing: the tab's navigation to a .zip (the handler the page engine calls) is cancelled
     ' and opens the manager with the address; OK in its add dialog (pressed by a timer) starts the transfer
