@@ -233,4 +233,70 @@ Public Class DownloadTests
             AppDomain.CurrentDomain.SetData("DataDirectory", Nothing)
         End Try
     End Sub
+    ' J36, RapidShare: a pasted link fetched through a proxy on 127.0.0.1 (the item's proxy, as the
+    ' Downloads table stores it) that serves the old wait page: size, counter, captcha (typed into
+    ' ImageCode) and the form's address, whose POST brings the file.
+    <Fact>
+    Public Sub RapidShareLink_WaitPageParsed_CaptchaSent_FileSaved()
+        AppDomain.CurrentDomain.SetData("DataDirectory", dir)
+        Hydra.Globales.sTemp = Path.Combine(dir, "Temp") & "\"
+        Hydra.Globales.sMyDown = Path.Combine(dir, "My Downloads")
+        Dim port As Integer = FreePort()
+        Dim posted As New List(Of String)
+        Dim proxy As New HttpListener
+        proxy.Prefixes.Add("http://*:" & port & "/")
+        proxy.Start()
+        Dim serve As AsyncCallback = Nothing
+        serve = Sub(ar)
+                    Dim ctx As HttpListenerContext
+                    Try
+                        ctx = proxy.EndGetContext(ar)
+                        proxy.BeginGetContext(serve, Nothing)
+                    Catch
+                        Exit Sub
+                    End Try
+                    Using resp As HttpListenerResponse = ctx.Response, reader As New StreamReader(ctx.Request.InputStream)
+                        SyncLock posted
+                            posted.Add(ctx.Request.Url.Host & ctx.Request.Url.AbsolutePath & " " & reader.ReadToEnd())
+                        End SyncLock
+                        Dim body As Byte() = data
+                        If ctx.Request.Url.AbsolutePath = "/" Then
+                            body = Text.Encoding.ASCII.GetBytes("<p>file.zip (2 KB)</p>" & vbLf &
+                                "<script>var c = 2; fc()</script>" & vbLf &
+                                "<script>document.write(unescape('%3Cform name=%22dl%22 action=%22http://rapidshare.com/dl/file.zip%22 method=%22post%22%3EPlease enter <img src=%22127.0.0.1:1/c.png%22>%3C/form%3E'))</script>")
+                        End If
+                        ctx.Response.OutputStream.Write(body, 0, body.Length)
+                    End Using
+                End Sub
+        proxy.BeginGetContext(serve, Nothing)
+        Clipboard.Clear()
+        Dim window As Hydra.RapidVideo = Hydra.My.MyProject.Forms.RapidVideo
+        Try
+            window.Show()
+            Clipboard.SetText("http://rapidshare.com/files/123/file.zip.html")
+            window.Paste()
+            Dim item As Hydra.RapidShareItem = window.ListView1.Items.OfType(Of Hydra.RapidShareItem)().Single()
+            item.Downloader.Proxy = "127.0.0.1"
+            item.Downloader.ProxyPort = port
+            item.Downloader.UseProxy = True
+            item.Start()
+            Dim until As Date = Now.AddSeconds(15)
+            Do While Now < until AndAlso item.Status <> Hydra.RsDownloader._Status.Completed
+                For Each captcha In Application.OpenForms.OfType(Of Hydra.ImageCode)().Where(Function(f) f.txt_code.Text = "").ToList()
+                    captcha.txt_code.Text = "abcd"
+                    captcha.Button1.PerformClick()
+                Next
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Assert.Equal("2048", item.Downloader.Size)
+            Assert.Contains(posted, Function(p) p.StartsWith("rapidshare.com/ uri=/files/123/file.zip.html&dl.start=Free"))
+            Assert.Contains(posted, Function(p) p.StartsWith("rapidshare.com/dl/file.zip mirror=on&captcha=abcd"))
+            Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "My Downloads", "file.zip")))
+        Finally
+            window.Dispose()
+            proxy.Close()
+            AppDomain.CurrentDomain.SetData("DataDirectory", Nothing)
+        End Try
+    End Sub
 End Class
