@@ -36,6 +36,9 @@ Public Class DownloadTests
         Return port
     End Function
 
+    ' The page served under any name ending in .html.
+    Private page As String = ""
+
     ' Serves data under any name ending in .bin or .zip (honouring "Range: bytes=N-" unless the name
     ' has "norange"), 404 for anything else.
     Private Sub Serve(ByVal ar As IAsyncResult)
@@ -47,6 +50,11 @@ Public Class DownloadTests
             Exit Sub
         End Try
         Using ctx.Response
+            If ctx.Request.Url.AbsolutePath.EndsWith(".html") Then
+                Dim body As Byte() = Text.Encoding.UTF8.GetBytes(page)
+                ctx.Response.OutputStream.Write(body, 0, body.Length)
+                Exit Sub
+            End If
             If Not (ctx.Request.Url.AbsolutePath.EndsWith(".bin") OrElse ctx.Request.Url.AbsolutePath.EndsWith(".zip")) Then
                 ctx.Response.StatusCode = 404
                 Exit Sub
@@ -298,5 +306,20 @@ Public Class DownloadTests
             proxy.Close()
             AppDomain.CurrentDomain.SetData("DataDirectory", Nothing)
         End Try
+    End Sub
+    ' J36, video links: the watch page (served here; its address names the site, as IsVideo asks)
+    ' gives the FLV address, the title and a valid file name.
+    <Fact>
+    Public Sub VideoLink_WatchPageGivesAddressTitleAndFileName()
+        page = "<html><head><title>YouTube - My Clip: Part 1</title></head><body>" & vbLf &
+            "<script>var u = '/watch_fullscreen?video_id=abc123&t=XYZ&title=My Clip';</script>" & vbLf &
+            "<span id=""vidDescRemain"">first<br/>second</span></body></html>"
+        Dim link As String = httpBase & "youtube.com/watch.html"
+        Assert.True(Hydra.GetVideoLink.IsVideo(link))
+        Dim info As Hydra.GetVideoLink.VideoFileInfo = New Hydra.GetVideoLink().GetVideo(link)
+        Assert.Equal("http://www.youtube.com/get_video?video_id=abc123&t=XYZ&title", info.Url)
+        Assert.Equal("my clip: part 1", info.Title)
+        Assert.Equal("my clip part 1.flv", info.SuggestedFilename)
+        Assert.Equal("first" & vbCrLf & "second", info.Description)
     End Sub
 End Class
