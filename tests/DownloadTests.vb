@@ -1,6 +1,10 @@
 Imports System.Net
 Imports System.Windows.Forms
 
+' The forms' default instances (My.Forms) belong to the thread that uses them, and the
+' DataDirectory is one per process: test classes run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' The download manager (Download form with HTTP_Download/FTP_Download) against servers on 127.0.0.1
 ' that the tests start themselves.
 Public Class DownloadTests
@@ -32,7 +36,11 @@ Public Class DownloadTests
         Return port
     End Function
 
-    ' Serves data under any name ending in .bin or .zip (honouring "Range: bytes=N-"), 404 for anything else.
+    ' The page served under any name ending in .html.
+    Private page As String = ""
+
+    ' Serves data under any name ending in .bin or .zip (honouring "Range: bytes=N-" unless the name
+    ' has "norange"), 404 for anything else.
     Private Sub Serve(ByVal ar As IAsyncResult)
         Dim ctx As HttpListenerContext
         Try
@@ -42,13 +50,18 @@ Public Class DownloadTests
             Exit Sub
         End Try
         Using ctx.Response
+            If ctx.Request.Url.AbsolutePath.EndsWith(".html") Then
+                Dim body As Byte() = Text.Encoding.UTF8.GetBytes(page)
+                ctx.Response.OutputStream.Write(body, 0, body.Length)
+                Exit Sub
+            End If
             If Not (ctx.Request.Url.AbsolutePath.EndsWith(".bin") OrElse ctx.Request.Url.AbsolutePath.EndsWith(".zip")) Then
                 ctx.Response.StatusCode = 404
                 Exit Sub
             End If
             Dim from As Integer = 0
             Dim range As String = ctx.Request.Headers("Range")
-            If range IsNot Nothing Then
+            If range IsNot Nothing AndAlso Not ctx.Request.Url.AbsolutePath.Contains("norange") Then
                 from = CInt(range.Substring(6).TrimEnd("-"c))
                 ctx.Response.StatusCode = 206
                 ctx.Response.AddHeader("Content-Range", "bytes " & from & "-" & (data.Length - 1) & "/" & data.Length)
@@ -58,6 +71,15 @@ Public Class DownloadTests
             If ctx.Request.HttpMethod <> "HEAD" Then ctx.Response.OutputStream.Write(data, from, data.Length - from)
         End Using
     End Sub
+
+    ' The manager as the program shows it (its timer starts queued transfers and shows their
+    ' progress); an empty clipboard, which it would otherwise offer as a new download.
+    Private Shared Function ShownManager() As Hydra.Download
+        Clipboard.Clear()
+        Dim manager As New Hydra.Download
+        manager.Show()
+        Return manager
+    End Function
 
     ' Pumps messages until every row of the list has left "Downloading"/"Download".
     Private Shared Sub WaitForRows(ByVal grid As DataGridView)
@@ -87,6 +109,30 @@ Public Class DownloadTests
             End Try
         Loop
     End Function
+
+    ' J34's checks: a blank target is refused (the row stays "Download"), a missing file ends as
+    ' "Error", and a partial file whose server ignores Range counts as done, left as it was.
+    <Fact>
+    Public Sub HttpDownloads_BlankTargetMissingFileAndNoResume()
+        Dim partFile As String = Path.Combine(dir, "norange.bin")
+        File.WriteAllBytes(partFile, data.Take(1000).ToArray())
+        Using manager As Hydra.Download = ShownManager()
+            Hydra.Module1.GLO_MAX_CLIENT = 3
+            manager.refreshList({httpBase & "a.bin", "", "", "", "HTTP"})
+            manager.refreshList({httpBase & "missing.txt", Path.Combine(dir, "missing.txt"), "", "", "HTTP"})
+            manager.refreshList({httpBase & "norange.bin", partFile, "", "", "HTTP"})
+            Dim until As Date = Now.AddSeconds(20)
+            Do While Now < until AndAlso manager.dgvDownloads.Rows.Cast(Of DataGridViewRow)().Any(Function(r) CStr(r.Cells(5).Value) = "Downloading")
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Dim rows = manager.dgvDownloads.Rows.Cast(Of DataGridViewRow)().ToList()
+            Assert.Equal({"Download", "Error", "Done"}, rows.Select(Function(r) CStr(r.Cells(5).Value)))
+            Assert.Contains("Source/Target Cannot be Blank", CStr(rows(0).Cells(9).Value))
+            Assert.Contains("Exception on Download", CStr(rows(1).Cells(9).Value))
+            Assert.Equal(1000, New FileInfo(partFile).Length)
+        End Using
+    End Sub
 
     ' J34 from browsing: the tab's navigation to a .zip (the handler the page engine calls) is cancelled
     ' and opens the manager with the address; OK in its add dialog (pressed by a timer) starts the transfer
@@ -125,8 +171,8 @@ Public Class DownloadTests
             Try
                 File.WriteAllBytes(Path.Combine(dir, "ftp", "c.bin"), data)
                 File.WriteAllBytes(Path.Combine(dir, "ftp", "d.bin"), data.Reverse().ToArray())
-                Hydra.Module1.GLO_MAX_CLIENT = 3
-                Using manager As New Hydra.Download
+                Using manager As Hydra.Download = ShownManager()
+                    Hydra.Module1.GLO_MAX_CLIENT = 3
                     For Each name As String In {"c.bin", "d.bin", "missing.bin"}
                         manager.refreshList({"ftp://127.0.0.1:" & port & "/" & name, Path.Combine(dir, name), "anonymous", "", "FTP"})
                     Next
@@ -145,10 +191,10 @@ Public Class DownloadTests
     ' J34: two HTTP transfers through the manager's list; the second resumes a partFile file with a Range request.
     <Fact>
     Public Sub HttpDownloads_AddedToTheList_RunToDone_AndResume()
-        Hydra.Module1.GLO_MAX_CLIENT = 2
         Dim partFile As String = Path.Combine(dir, "b.bin")
         File.WriteAllBytes(partFile, data.Take(100000).ToArray())
-        Using manager As New Hydra.Download
+        Using manager As Hydra.Download = ShownManager()
+            Hydra.Module1.GLO_MAX_CLIENT = 2
             manager.refreshList({httpBase & "a.bin", Path.Combine(dir, "a.bin"), "", "", "HTTP"})
             manager.refreshList({httpBase & "b.bin", partFile, "", "", "HTTP"})
             Assert.Equal(2, manager.dgvDownloads.Rows.Count)
@@ -168,6 +214,7 @@ Public Class DownloadTests
         AppDomain.CurrentDomain.SetData("DataDirectory", dir)
         Hydra.Globales.sTemp = Path.Combine(dir, "Temp") & "\"
         Hydra.Globales.sMyDown = Path.Combine(dir, "My Downloads")
+        Clipboard.Clear() ' a URL on the clipboard would open AddLink as the window loads
         Dim window As Hydra.RapidVideo = Hydra.My.MyProject.Forms.RapidVideo
         Try
             window.Show()
@@ -193,5 +240,86 @@ Public Class DownloadTests
             window.Dispose()
             AppDomain.CurrentDomain.SetData("DataDirectory", Nothing)
         End Try
+    End Sub
+    ' J36, RapidShare: a pasted link fetched through a proxy on 127.0.0.1 (the item's proxy, as the
+    ' Downloads table stores it) that serves the old wait page: size, counter, captcha (typed into
+    ' ImageCode) and the form's address, whose POST brings the file.
+    <Fact>
+    Public Sub RapidShareLink_WaitPageParsed_CaptchaSent_FileSaved()
+        AppDomain.CurrentDomain.SetData("DataDirectory", dir)
+        Hydra.Globales.sTemp = Path.Combine(dir, "Temp") & "\"
+        Hydra.Globales.sMyDown = Path.Combine(dir, "My Downloads")
+        Dim port As Integer = FreePort()
+        Dim posted As New List(Of String)
+        Dim proxy As New HttpListener
+        proxy.Prefixes.Add("http://*:" & port & "/")
+        proxy.Start()
+        Dim serve As AsyncCallback = Nothing
+        serve = Sub(ar)
+                    Dim ctx As HttpListenerContext
+                    Try
+                        ctx = proxy.EndGetContext(ar)
+                        proxy.BeginGetContext(serve, Nothing)
+                    Catch
+                        Exit Sub
+                    End Try
+                    Using resp As HttpListenerResponse = ctx.Response, reader As New StreamReader(ctx.Request.InputStream)
+                        SyncLock posted
+                            posted.Add(ctx.Request.Url.Host & ctx.Request.Url.AbsolutePath & " " & reader.ReadToEnd())
+                        End SyncLock
+                        Dim body As Byte() = data
+                        If ctx.Request.Url.AbsolutePath = "/" Then
+                            body = Text.Encoding.ASCII.GetBytes("<p>file.zip (2 KB)</p>" & vbLf &
+                                "<script>var c = 2; fc()</script>" & vbLf &
+                                "<script>document.write(unescape('%3Cform name=%22dl%22 action=%22http://rapidshare.com/dl/file.zip%22 method=%22post%22%3EPlease enter <img src=%22127.0.0.1:1/c.png%22>%3C/form%3E'))</script>")
+                        End If
+                        ctx.Response.OutputStream.Write(body, 0, body.Length)
+                    End Using
+                End Sub
+        proxy.BeginGetContext(serve, Nothing)
+        Clipboard.Clear()
+        Dim window As Hydra.RapidVideo = Hydra.My.MyProject.Forms.RapidVideo
+        Try
+            window.Show()
+            Clipboard.SetText("http://rapidshare.com/files/123/file.zip.html")
+            window.Paste()
+            Dim item As Hydra.RapidShareItem = window.ListView1.Items.OfType(Of Hydra.RapidShareItem)().Single()
+            item.Downloader.Proxy = "127.0.0.1"
+            item.Downloader.ProxyPort = port
+            item.Downloader.UseProxy = True
+            item.Start()
+            Dim until As Date = Now.AddSeconds(15)
+            Do While Now < until AndAlso item.Status <> Hydra.RsDownloader._Status.Completed
+                For Each captcha In Application.OpenForms.OfType(Of Hydra.ImageCode)().Where(Function(f) f.txt_code.Text = "").ToList()
+                    captcha.txt_code.Text = "abcd"
+                    captcha.Button1.PerformClick()
+                Next
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Assert.Equal("2048", item.Downloader.Size)
+            Assert.Contains(posted, Function(p) p.StartsWith("rapidshare.com/ uri=/files/123/file.zip.html&dl.start=Free"))
+            Assert.Contains(posted, Function(p) p.StartsWith("rapidshare.com/dl/file.zip mirror=on&captcha=abcd"))
+            Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "My Downloads", "file.zip")))
+        Finally
+            window.Dispose()
+            proxy.Close()
+            AppDomain.CurrentDomain.SetData("DataDirectory", Nothing)
+        End Try
+    End Sub
+    ' J36, video links: the watch page (served here; its address names the site, as IsVideo asks)
+    ' gives the FLV address, the title and a valid file name.
+    <Fact>
+    Public Sub VideoLink_WatchPageGivesAddressTitleAndFileName()
+        page = "<html><head><title>YouTube - My Clip: Part 1</title></head><body>" & vbLf &
+            "<script>var u = '/watch_fullscreen?video_id=abc123&t=XYZ&title=My Clip';</script>" & vbLf &
+            "<span id=""vidDescRemain"">first<br/>second</span></body></html>"
+        Dim link As String = httpBase & "youtube.com/watch.html"
+        Assert.True(Hydra.GetVideoLink.IsVideo(link))
+        Dim info As Hydra.GetVideoLink.VideoFileInfo = New Hydra.GetVideoLink().GetVideo(link)
+        Assert.Equal("http://www.youtube.com/get_video?video_id=abc123&t=XYZ&title", info.Url)
+        Assert.Equal("my clip: part 1", info.Title)
+        Assert.Equal("my clip part 1.flv", info.SuggestedFilename)
+        Assert.Equal("first" & vbCrLf & "second", info.Description)
     End Sub
 End Class
