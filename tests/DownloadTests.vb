@@ -1,42 +1,325 @@
-' The browser hands a file address to the download manager, which adds a row with refreshList and
-' fetches it (HTTP_Download) into the target; the server here is on 127.0.0.1.
+Imports System.Net
+Imports System.Windows.Forms
+
+' The forms' default instances (My.Forms) belong to the thread that uses them, and the
+' DataDirectory is one per process: test classes run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' The download manager (Download form with HTTP_Download/FTP_Download) against servers on 127.0.0.1
+' that the tests start themselves.
 Public Class DownloadTests
-    <Fact>
-    Public Sub RefreshList_AddsARowAndDownloadsTheFile()
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "hydra-dl-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(folder)
-        Dim listener As New System.Net.HttpListener()
-        Dim port As Integer = New Random().Next(20000, 40000)
-        listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
-        listener.Start()
-        Dim server As New Threading.Thread(Sub()
-                                               Dim ctx = listener.GetContext()
-                                               Dim data = System.Text.Encoding.ASCII.GetBytes("file body")
-                                               ctx.Response.ContentLength64 = data.Length
-                                               ctx.Response.OutputStream.Write(data, 0, data.Length)
-                                               ctx.Response.Close()
-                                           End Sub)
-        server.IsBackground = True
-        server.Start()
-        Dim target As String = Path.Combine(folder, "report.txt")
+    Implements IDisposable
+
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "hydra-dl-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly data As Byte() = Enumerable.Range(0, 300000).Select(Function(i) CByte(i Mod 251)).ToArray()
+    Private ReadOnly http As New HttpListener
+    Private ReadOnly httpBase As String
+
+    Public Sub New()
+        Directory.CreateDirectory(dir)
+        httpBase = "http://127.0.0.1:" & FreePort() & "/"
+        http.Prefixes.Add(httpBase)
+        http.Start()
+        http.BeginGetContext(AddressOf Serve, Nothing)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        http.Close()
+        Directory.Delete(dir, True)
+    End Sub
+
+    Private Shared Function FreePort() As Integer
+        Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        Return port
+    End Function
+
+    ' The page served under any name ending in .html.
+    Private page As String = ""
+
+    ' Serves data under any name ending in .bin or .zip (honouring "Range: bytes=N-" unless the name
+    ' has "norange"), 404 for anything else.
+    Private Sub Serve(ByVal ar As IAsyncResult)
+        Dim ctx As HttpListenerContext
         Try
-            Using manager As New Hydra.Download
-                manager.refreshList({"http://127.0.0.1:" & port & "/report.txt", target, "", "", "HTTP"})
-                Assert.Equal(1, manager.dgvDownloads.Rows.Count)
-                Dim row = manager.dgvDownloads.Rows(0)
-                Assert.Equal("report.txt", row.Cells(0).Value)
-                Assert.Equal(target, row.Cells(7).Value)
-                Dim waited = Stopwatch.StartNew()
-                While CStr(row.Cells(5).Value) = "Downloading" AndAlso waited.Elapsed.TotalSeconds < 20
-                    System.Windows.Forms.Application.DoEvents()
-                    Threading.Thread.Sleep(50)
-                End While
-                Assert.Equal("Done", row.Cells(5).Value)
-            End Using
-            Assert.Equal("file body", File.ReadAllText(target))
-        Finally
-            listener.Close()
-            Directory.Delete(folder, True)
+            ctx = http.EndGetContext(ar)
+            http.BeginGetContext(AddressOf Serve, Nothing)
+        Catch
+            Exit Sub
         End Try
+        Using ctx.Response
+            If ctx.Request.Url.AbsolutePath.EndsWith(".html") Then
+                Dim body As Byte() = Text.Encoding.UTF8.GetBytes(page)
+                ctx.Response.OutputStream.Write(body, 0, body.Length)
+                Exit Sub
+            End If
+            If Not (ctx.Request.Url.AbsolutePath.EndsWith(".bin") OrElse ctx.Request.Url.AbsolutePath.EndsWith(".zip")) Then
+                ctx.Response.StatusCode = 404
+                Exit Sub
+            End If
+            Dim from As Integer = 0
+            Dim range As String = ctx.Request.Headers("Range")
+            If range IsNot Nothing AndAlso Not ctx.Request.Url.AbsolutePath.Contains("norange") Then
+                from = CInt(range.Substring(6).TrimEnd("-"c))
+                ctx.Response.StatusCode = 206
+                ctx.Response.AddHeader("Content-Range", "bytes " & from & "-" & (data.Length - 1) & "/" & data.Length)
+            End If
+            ctx.Response.ContentType = "application/octet-stream"
+            ctx.Response.ContentLength64 = data.Length - from
+            If ctx.Request.HttpMethod <> "HEAD" Then ctx.Response.OutputStream.Write(data, from, data.Length - from)
+        End Using
+    End Sub
+
+    ' The manager as the program shows it (its timer starts queued transfers and shows their
+    ' progress); an empty clipboard, which it would otherwise offer as a new download.
+    Private Shared Function ShownManager() As Hydra.Download
+        Clipboard.Clear()
+        Dim manager As New Hydra.Download
+        manager.Show()
+        Return manager
+    End Function
+
+    ' Pumps messages until every row of the list has left "Downloading"/"Download".
+    Private Shared Sub WaitForRows(ByVal grid As DataGridView)
+        Dim until As Date = Now.AddSeconds(20)
+        Do While Now < until AndAlso grid.Rows.Cast(Of DataGridViewRow)().Any(Function(r) CStr(r.Cells(5).Value).StartsWith("Download"))
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ' Starts an anonymous read-only FTP server (Debian's python3-pyftpdlib, under /usr/bin/python3) on a free port, serving dir\ftp.
+    Private Function StartFtp(ByRef port As Integer) As Process
+        Dim root As String = Path.Combine(dir, "ftp")
+        Directory.CreateDirectory(root)
+        port = FreePort()
+        Dim server As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m pyftpdlib -i 127.0.0.1 -p " & port & " -d " & root) With {.UseShellExecute = False, .RedirectStandardError = True})
+        server.BeginErrorReadLine()
+        Dim until As Date = Now.AddSeconds(10)
+        Do
+            Try
+                Using c As New Sockets.TcpClient("127.0.0.1", port)
+                End Using
+                Return server
+            Catch ex As Sockets.SocketException
+                If Now > until Then Throw
+                Threading.Thread.Sleep(100)
+            End Try
+        Loop
+    End Function
+
+    ' J34's checks: a blank target is refused (the row stays "Download"), a missing file ends as
+    ' "Error", and a partial file whose server ignores Range counts as done, left as it was.
+    <Fact>
+    Public Sub HttpDownloads_BlankTargetMissingFileAndNoResume()
+        Dim partFile As String = Path.Combine(dir, "norange.bin")
+        File.WriteAllBytes(partFile, data.Take(1000).ToArray())
+        Using manager As Hydra.Download = ShownManager()
+            Hydra.Module1.GLO_MAX_CLIENT = 3
+            manager.refreshList({httpBase & "a.bin", "", "", "", "HTTP"})
+            manager.refreshList({httpBase & "missing.txt", Path.Combine(dir, "missing.txt"), "", "", "HTTP"})
+            manager.refreshList({httpBase & "norange.bin", partFile, "", "", "HTTP"})
+            Dim until As Date = Now.AddSeconds(20)
+            Do While Now < until AndAlso manager.dgvDownloads.Rows.Cast(Of DataGridViewRow)().Any(Function(r) CStr(r.Cells(5).Value) = "Downloading")
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Dim rows = manager.dgvDownloads.Rows.Cast(Of DataGridViewRow)().ToList()
+            Assert.Equal({"Download", "Error", "Done"}, rows.Select(Function(r) CStr(r.Cells(5).Value)))
+            Assert.Contains("Source/Target Cannot be Blank", CStr(rows(0).Cells(9).Value))
+            Assert.Contains("Exception on Download", CStr(rows(1).Cells(9).Value))
+            Assert.Equal(1000, New FileInfo(partFile).Length)
+        End Using
+    End Sub
+
+    ' J34 from browsing: the tab's navigation to a .zip (the handler the page engine calls) is cancelled
+    ' and opens the manager with the address; OK in its add dialog (pressed by a timer) starts the transfer
+    ' into the download folder.
+    <Fact>
+    Public Sub NavigatingToAZip_OpensTheManager_WhichDownloadsIt()
+        Dim main As Hydra.HydraMain = Hydra.My.MyProject.Forms.HydraMain
+        main.UseDownloadManager = True
+        main.DownloaderRunning = False
+        main.DownloadSavePath = dir
+        Using tab As New Hydra.frmBrowser, answer As New Timer With {.Interval = 300}
+            AddHandler answer.Tick, Sub()
+                                        For Each w In Application.OpenForms.OfType(Of Hydra.winAdd_HttpDownload)().ToList()
+                                            w.btnOK.PerformClick()
+                                        Next
+                                    End Sub
+            answer.Start()
+            Dim args As New Hydra.exBrowser.WebBrowserNavigatingExtendedEventArgs(New Uri(httpBase & "g.zip"), "")
+            GetType(Hydra.frmBrowser).GetMethod("wb_NavigatingExtended", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tab, {tab.wb, args})
+            Assert.True(args.Cancel)
+        End Using
+        Using manager As Hydra.Download = Application.OpenForms.OfType(Of Hydra.Download)().Single()
+            Assert.Equal(1, manager.dgvDownloads.Rows.Count)
+            WaitForRows(manager.dgvDownloads)
+            Assert.Equal("Done", manager.dgvDownloads.Rows(0).Cells(5).Value)
+            Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "g.zip")))
+        End Using
+    End Sub
+
+    ' J35: FTP transfers through the same list (anonymous, as winLogin proposes); a file the server
+    ' lacks ends as "Error" with the exception in the row's log.
+    <Fact>
+    Public Sub FtpDownloads_RunToDone_AndAMissingFileEndsAsError()
+        Dim port As Integer
+        Using server As Process = StartFtp(port)
+            Try
+                File.WriteAllBytes(Path.Combine(dir, "ftp", "c.bin"), data)
+                File.WriteAllBytes(Path.Combine(dir, "ftp", "d.bin"), data.Reverse().ToArray())
+                Using manager As Hydra.Download = ShownManager()
+                    Hydra.Module1.GLO_MAX_CLIENT = 3
+                    For Each name As String In {"c.bin", "d.bin", "missing.bin"}
+                        manager.refreshList({"ftp://127.0.0.1:" & port & "/" & name, Path.Combine(dir, name), "anonymous", "", "FTP"})
+                    Next
+                    WaitForRows(manager.dgvDownloads)
+                    Assert.Equal({"Done", "Done", "Error"}, manager.dgvDownloads.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(5).Value)))
+                    Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "c.bin")))
+                    Assert.Equal(data.Reverse().ToArray(), File.ReadAllBytes(Path.Combine(dir, "d.bin")))
+                    Assert.Contains("Exception on Download", CStr(manager.dgvDownloads.Rows(2).Cells(9).Value))
+                End Using
+            Finally
+                server.Kill()
+            End Try
+        End Using
+    End Sub
+
+    ' J34: two HTTP transfers through the manager's list; the second resumes a partFile file with a Range request.
+    <Fact>
+    Public Sub HttpDownloads_AddedToTheList_RunToDone_AndResume()
+        Dim partFile As String = Path.Combine(dir, "b.bin")
+        File.WriteAllBytes(partFile, data.Take(100000).ToArray())
+        Using manager As Hydra.Download = ShownManager()
+            Hydra.Module1.GLO_MAX_CLIENT = 2
+            manager.refreshList({httpBase & "a.bin", Path.Combine(dir, "a.bin"), "", "", "HTTP"})
+            manager.refreshList({httpBase & "b.bin", partFile, "", "", "HTTP"})
+            Assert.Equal(2, manager.dgvDownloads.Rows.Count)
+            Assert.Equal("a.bin", manager.dgvDownloads.Rows(0).Cells(0).Value)
+            WaitForRows(manager.dgvDownloads)
+            Assert.Equal({"Done", "Done"}, manager.dgvDownloads.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(5).Value)))
+            Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "a.bin")))
+            Assert.Equal(data, File.ReadAllBytes(partFile))
+            Assert.Contains("Resume at", CStr(manager.dgvDownloads.Rows(1).Cells(9).Value))
+            Assert.Equal("100 %", manager.dgvDownloads.Rows(1).Cells(3).Value)
+        End Using
+    End Sub
+    ' J36: two plain links added through AddLink to the Hydra Download window, started with Start all,
+    ' end in My Downloads and move from the Downloads table to the Downloaded one.
+    <Fact>
+    Public Sub HydraDownload_AddLinkStartAll_FilesMoveToDownloaded()
+        AppDomain.CurrentDomain.SetData("DataDirectory", dir)
+        Hydra.Globales.sTemp = Path.Combine(dir, "Temp") & "\"
+        Hydra.Globales.sMyDown = Path.Combine(dir, "My Downloads")
+        Clipboard.Clear() ' a URL on the clipboard would open AddLink as the window loads
+        Dim window As Hydra.RapidVideo = Hydra.My.MyProject.Forms.RapidVideo
+        Try
+            window.Show()
+            For Each name As String In {"e.bin", "f.bin"}
+                Dim add As New Hydra.AddLink
+                add.Show()
+                add.txt_link.Text = httpBase & name
+                Assert.Equal(Path.Combine(dir, "My Downloads") & "\" & name, add.txt_dest.Text)
+                add.ButtonX1.PerformClick()
+            Next
+            Assert.Equal(2, window.ListView1.Items.Count)
+            window.StartPauseAll(False)
+            Dim until As Date = Now.AddSeconds(20)
+            Do While Now < until AndAlso window.ListView1.Items.Cast(Of Hydra.FileDownloadItem)().Any(Function(i) i.Status <> Hydra.FileDownloadItem.eStatus.Completed)
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "My Downloads", "e.bin")))
+            Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "My Downloads", "f.bin")))
+            window.LoadDownloaded()
+            Assert.Equal({"e.bin", "f.bin"}, window.ListView2.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(t) t))
+        Finally
+            window.Dispose()
+            AppDomain.CurrentDomain.SetData("DataDirectory", Nothing)
+        End Try
+    End Sub
+    ' J36, RapidShare: a pasted link fetched through a proxy on 127.0.0.1 (the item's proxy, as the
+    ' Downloads table stores it) that serves the old wait page: size, counter, captcha (typed into
+    ' ImageCode) and the form's address, whose POST brings the file.
+    <Fact>
+    Public Sub RapidShareLink_WaitPageParsed_CaptchaSent_FileSaved()
+        AppDomain.CurrentDomain.SetData("DataDirectory", dir)
+        Hydra.Globales.sTemp = Path.Combine(dir, "Temp") & "\"
+        Hydra.Globales.sMyDown = Path.Combine(dir, "My Downloads")
+        Dim port As Integer = FreePort()
+        Dim posted As New List(Of String)
+        Dim proxy As New HttpListener
+        proxy.Prefixes.Add("http://*:" & port & "/")
+        proxy.Start()
+        Dim serve As AsyncCallback = Nothing
+        serve = Sub(ar)
+                    Dim ctx As HttpListenerContext
+                    Try
+                        ctx = proxy.EndGetContext(ar)
+                        proxy.BeginGetContext(serve, Nothing)
+                    Catch
+                        Exit Sub
+                    End Try
+                    Using resp As HttpListenerResponse = ctx.Response, reader As New StreamReader(ctx.Request.InputStream)
+                        SyncLock posted
+                            posted.Add(ctx.Request.Url.Host & ctx.Request.Url.AbsolutePath & " " & reader.ReadToEnd())
+                        End SyncLock
+                        Dim body As Byte() = data
+                        If ctx.Request.Url.AbsolutePath = "/" Then
+                            body = Text.Encoding.ASCII.GetBytes("<p>file.zip (2 KB)</p>" & vbLf &
+                                "<script>var c = 2; fc()</script>" & vbLf &
+                                "<script>document.write(unescape('%3Cform name=%22dl%22 action=%22http://rapidshare.com/dl/file.zip%22 method=%22post%22%3EPlease enter <img src=%22127.0.0.1:1/c.png%22>%3C/form%3E'))</script>")
+                        End If
+                        ctx.Response.OutputStream.Write(body, 0, body.Length)
+                    End Using
+                End Sub
+        proxy.BeginGetContext(serve, Nothing)
+        Clipboard.Clear()
+        Dim window As Hydra.RapidVideo = Hydra.My.MyProject.Forms.RapidVideo
+        Try
+            window.Show()
+            Clipboard.SetText("http://rapidshare.com/files/123/file.zip.html")
+            window.Paste()
+            Dim item As Hydra.RapidShareItem = window.ListView1.Items.OfType(Of Hydra.RapidShareItem)().Single()
+            item.Downloader.Proxy = "127.0.0.1"
+            item.Downloader.ProxyPort = port
+            item.Downloader.UseProxy = True
+            item.Start()
+            Dim until As Date = Now.AddSeconds(15)
+            Do While Now < until AndAlso item.Status <> Hydra.RsDownloader._Status.Completed
+                For Each captcha In Application.OpenForms.OfType(Of Hydra.ImageCode)().Where(Function(f) f.txt_code.Text = "").ToList()
+                    captcha.txt_code.Text = "abcd"
+                    captcha.Button1.PerformClick()
+                Next
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Assert.Equal("2048", item.Downloader.Size)
+            Assert.Contains(posted, Function(p) p.StartsWith("rapidshare.com/ uri=/files/123/file.zip.html&dl.start=Free"))
+            Assert.Contains(posted, Function(p) p.StartsWith("rapidshare.com/dl/file.zip mirror=on&captcha=abcd"))
+            Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "My Downloads", "file.zip")))
+        Finally
+            window.Dispose()
+            proxy.Close()
+            AppDomain.CurrentDomain.SetData("DataDirectory", Nothing)
+        End Try
+    End Sub
+    ' J36, video links: the watch page (served here; its address names the site, as IsVideo asks)
+    ' gives the FLV address, the title and a valid file name.
+    <Fact>
+    Public Sub VideoLink_WatchPageGivesAddressTitleAndFileName()
+        page = "<html><head><title>YouTube - My Clip: Part 1</title></head><body>" & vbLf &
+            "<script>var u = '/watch_fullscreen?video_id=abc123&t=XYZ&title=My Clip';</script>" & vbLf &
+            "<span id=""vidDescRemain"">first<br/>second</span></body></html>"
+        Dim link As String = httpBase & "youtube.com/watch.html"
+        Assert.True(Hydra.GetVideoLink.IsVideo(link))
+        Dim info As Hydra.GetVideoLink.VideoFileInfo = New Hydra.GetVideoLink().GetVideo(link)
+        Assert.Equal("http://www.youtube.com/get_video?video_id=abc123&t=XYZ&title", info.Url)
+        Assert.Equal("my clip: part 1", info.Title)
+        Assert.Equal("my clip part 1.flv", info.SuggestedFilename)
+        Assert.Equal("first" & vbCrLf & "second", info.Description)
     End Sub
 End Class

@@ -1,7 +1,3 @@
-' The program keeps the current user (CurUserName) and its windows in shared state that several tests
-' set, so the tests run one at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ' The settings dialog applies a changed switch at once: HydraMain's flag, the profile's Settings.xml
 ' (read again at the next login) and My.Settings.
 Public Class HydraOptionsTests
