@@ -3,9 +3,6 @@ Imports System.Reflection
 Imports System.Threading
 Imports System.Windows.Forms
 
-' The tests share the AppDomain's DataDirectory and the program's default forms: one at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ' The RSS jobs (J29 to J32) through the program's own forms and handlers, on a fresh HydraDB in a
 ' temporary folder and feeds served by an HttpListener on 127.0.0.1.
 Public Class RssTests
@@ -23,8 +20,7 @@ Public Class RssTests
         baseUrl = "http://127.0.0.1:" & port & "/"
         listener.Prefixes.Add(baseUrl)
         listener.Start()
-        Dim worker As New Thread(AddressOf Serve) With {.IsBackground = True}
-        worker.Start()
+        listener.BeginGetContext(AddressOf Serve, Nothing)
         feeds("news.xml") = NewsFeed(3)
     End Sub
 
@@ -37,19 +33,19 @@ Public Class RssTests
         End Try
     End Sub
 
-    Private Sub Serve()
-        While listener.IsListening
-            Try
-                Dim ctx As HttpListenerContext = listener.GetContext()
-                Dim name As String = ctx.Request.Url.AbsolutePath.TrimStart("/"c)
-                Dim body As Byte() = Text.Encoding.UTF8.GetBytes(If(feeds.ContainsKey(name), feeds(name), ""))
-                ctx.Response.StatusCode = If(feeds.ContainsKey(name), 200, 404)
-                ctx.Response.ContentType = "application/rss+xml"
-                ctx.Response.OutputStream.Write(body, 0, body.Length)
-                ctx.Response.Close()
-            Catch
-            End Try
-        End While
+    ' Answers one request and waits for the next (no thread is left blocked when the listener closes).
+    Private Sub Serve(ByVal ar As IAsyncResult)
+        Try
+            Dim ctx As HttpListenerContext = listener.EndGetContext(ar)
+            listener.BeginGetContext(AddressOf Serve, Nothing)
+            Dim name As String = ctx.Request.Url.AbsolutePath.TrimStart("/"c)
+            Dim body As Byte() = Text.Encoding.UTF8.GetBytes(If(feeds.ContainsKey(name), feeds(name), ""))
+            ctx.Response.StatusCode = If(feeds.ContainsKey(name), 200, 404)
+            ctx.Response.ContentType = "application/rss+xml"
+            ctx.Response.OutputStream.Write(body, 0, body.Length)
+            ctx.Response.Close()
+        Catch
+        End Try
     End Sub
 
     Private Function NewsFeed(ByVal count As Integer) As String
