@@ -183,6 +183,9 @@ Public Class Login
             HydraMain.RSSTemplate = xdom.GetChildContent("rsstemplate")
             HydraMain.simplified = xdom.GetChildContent("simplified")
             HydraMain.SpeedBrowsing = xdom.GetChildContent("speedbrowsing")
+            HydraMain.BG_Images = (xdom.GetChildContent("bg_images") = "True")
+            HydraMain.BG_Sounds = (xdom.GetChildContent("bg_sounds") = "True")
+            HydraMain.BG_Videos = (xdom.GetChildContent("bg_videos") = "True")
 
         End If
         ' Without Settings.xml these fields keep whatever InitializeSettings or the previous user
@@ -195,6 +198,9 @@ Public Class Login
         HydraMain.chkPhish.Checked = HydraMain.phishingfilter
         HydraMain.chkSimple.Checked = HydraMain.simplified
         HydraMain.chkSpeedBrowsing.Checked = HydraMain.SpeedBrowsing
+        HydraMain.chkDownloadImages.Checked = HydraMain.BG_Images
+        HydraMain.chkDownloadSounds.Checked = HydraMain.BG_Sounds
+        HydraMain.chkDownloadVideos.Checked = HydraMain.BG_Videos
 
 
         If System.IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml") = True Then

@@ -81,37 +81,37 @@ Partial Public Class frmBrowser
             ' --- Block  ActiveX ---
             If HydraMain.DisableActiveX <> 0 Then
                 webController = New WebBrowserControler(wb)
-                webController.DlControl = webController.DlControl And DLCTL.NO_DLACTIVEXCTLS And DLCTL.NO_RUNACTIVEXCTLS
+                webController.DlControl = webController.DlControl Or DLCTL.NO_DLACTIVEXCTLS Or DLCTL.NO_RUNACTIVEXCTLS
             End If
 
             ' --- Block  Behaviors ---
             If HydraMain.DisableBehaviors <> 0 Then
                 webController = New WebBrowserControler(wb)
-                webController.DlControl = webController.DlControl And DLCTL.NO_BEHAVIORS
+                webController.DlControl = webController.DlControl Or DLCTL.NO_BEHAVIORS
             End If
 
             ' --- Block  Client pull ---
             If HydraMain.DisableClientPull <> 0 Then
                 webController = New WebBrowserControler(wb)
-                webController.DlControl = webController.DlControl And DLCTL.NO_CLIENTPULL
+                webController.DlControl = webController.DlControl Or DLCTL.NO_CLIENTPULL
             End If
 
             ' --- Block  Frames ---
             If HydraMain.DisableFrames <> 0 Then
                 webController = New WebBrowserControler(wb)
-                webController.DlControl = webController.DlControl And DLCTL.NO_FRAMEDOWNLOAD
+                webController.DlControl = webController.DlControl Or DLCTL.NO_FRAMEDOWNLOAD
             End If
 
             ' --- Block  Java ---
             If HydraMain.DisableJava <> 0 Then
                 webController = New WebBrowserControler(wb)
-                webController.DlControl = webController.DlControl And DLCTL.NO_JAVA
+                webController.DlControl = webController.DlControl Or DLCTL.NO_JAVA
             End If
 
             ' --- Block  scripts ---
             If HydraMain.DisableScripts <> 0 Then
                 webController = New WebBrowserControler(wb)
-                webController.DlControl = webController.DlControl And DLCTL.NO_SCRIPTS
+                webController.DlControl = webController.DlControl Or DLCTL.NO_SCRIPTS
             End If
             Exit Sub
 

@@ -78,6 +78,22 @@ Partial Public Class frmBrowser
         If My.Settings.BlockedSites.Contains(e.Url.Host) OrElse My.Settings.BlockedSites.Contains(e.Url.ToString) Then e.Cancel = True
     End Sub
 
+    Private Sub wb_NewWindowExtended(ByVal sender As Object, ByVal e As exBrowser.WebBrowserNewWindowExtendedEventArgs) Handles wb.NewWindowExtended
+        ' A page's new window opens as a tab; with pop-up blocking on, one whose address contains an
+        ' entry of blockedpopups.xml is held back on the info bar, unless this site is allowed for now.
+        e.Cancel = True
+        If HydraMain.popupblocker AndAlso Not (wb.Url IsNot Nothing AndAlso HydraMain.TempPopups.Contains(wb.Url.Host)) Then
+            For Each st As String In HydraMain.PopupsFilter
+                If e.Url.Contains(st) Then
+                    InfoBar1.Tag = e.Url
+                    InfoBar1.Visible = True
+                    Exit Sub
+                End If
+            Next
+        End If
+        HydraMain.CreateNewTab(e.Url)
+    End Sub
+
     Private Sub wb_Navigated(ByVal sender As Object, ByVal e As WebBrowserNavigatedEventArgs) Handles wb.Navigated
         Try
             If HydraMain.ActiveMdiChild Is Me AndAlso e.Url IsNot Nothing Then HydraMain.txAddress.ComboBoxEx.Text = e.Url.ToString
