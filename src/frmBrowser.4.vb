@@ -55,19 +55,19 @@ Partial Public Class frmBrowser
     End Sub
 
     Private Sub btnTemporarilyAllowPopups_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTemporarilyAllowPopups.Click
-        HydraMain.TempPopups.Add(wb.Document.Url.ToString, wb.Document.Domain)
+        HydraMain.TempPopups.Add(wb.Url.ToString, wb.Url.Host)
     End Sub
 
     Private Sub ButtonItem50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem50.Click
         ' Stores the full URL rather than the domain, so only that exact address matches the
         ' lookup in the shortcut handler.
-        My.Settings.BlockedSites.Add(wb.Document.Url.ToString)
+        My.Settings.BlockedSites.Add(wb.Url.ToString)
     End Sub
 
     Private Sub btnAllowPopupsForThisSiteShortcut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAllowPopupsForThisSiteShortcut.Click
         ' Matching is by the exact URL string, so other pages of the same site stay listed.
-        If My.Settings.BlockedSites.Contains(wb.Document.Url.ToString) Then
-            My.Settings.BlockedSites.Remove(wb.Document.Url.ToString)
+        If My.Settings.BlockedSites.Contains(wb.Url.ToString) Then
+            My.Settings.BlockedSites.Remove(wb.Url.ToString)
         End If
     End Sub
 
