@@ -82,6 +82,9 @@ Partial Public Class HydraMain
             UseGestures = CBool(xml.GetChildContent("usegestures"))
             simplified = CBool(xml.GetChildContent("simplified"))
             SpeedBrowsing = CBool(xml.GetChildContent("speedbrowsing"))
+            BG_Images = (xml.GetChildContent("bg_images") = "True")
+            BG_Sounds = (xml.GetChildContent("bg_sounds") = "True")
+            BG_Videos = (xml.GetChildContent("bg_videos") = "True")
             UseDownloadManager = CBool(xml.GetChildContent("usedownloadmanager"))
             hydrausername = xml.GetChildContent("hydrausername")
             DownloadSavePath = xml.GetChildContent("downloadsavepath")
@@ -100,6 +103,9 @@ Partial Public Class HydraMain
         chkBlockPopups.Checked = popupblocker
         chkPhish.Checked = phishingfilter
         chkSpeedBrowsing.Checked = SpeedBrowsing
+        chkDownloadImages.Checked = BG_Images
+        chkDownloadSounds.Checked = BG_Sounds
+        chkDownloadVideos.Checked = BG_Videos
         chkSimple.Checked = simplified
 
         expSplit.Width = My.Settings.SidebarSplitterWidth
