@@ -345,7 +345,7 @@ Partial Class HydraOptions
         Me.chkBGImages.Name = "chkBGImages"
         Me.chkBGImages.Size = New System.Drawing.Size(440, 20)
         Me.chkBGImages.TabIndex = 1
-        Me.chkBGImages.Text = "Show pictures in pages"
+        Me.chkBGImages.Text = "Block pictures in pages"
         '
         'chkBGSounds
         '
@@ -354,7 +354,7 @@ Partial Class HydraOptions
         Me.chkBGSounds.Name = "chkBGSounds"
         Me.chkBGSounds.Size = New System.Drawing.Size(440, 20)
         Me.chkBGSounds.TabIndex = 2
-        Me.chkBGSounds.Text = "Play sounds in pages"
+        Me.chkBGSounds.Text = "Block sounds in pages"
         '
         'chkBGVideos
         '
@@ -363,7 +363,7 @@ Partial Class HydraOptions
         Me.chkBGVideos.Name = "chkBGVideos"
         Me.chkBGVideos.Size = New System.Drawing.Size(440, 20)
         Me.chkBGVideos.TabIndex = 3
-        Me.chkBGVideos.Text = "Play videos in pages"
+        Me.chkBGVideos.Text = "Block videos in pages"
         '
         'chkBlockAds
         '
