@@ -151,7 +151,7 @@ Partial Public Class HydraMain
 #End Region
 
 
-    Private Sub btnSetHomepage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetHomepage.Click
+    Private Sub btnSetHomepage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetHomepage.Click, bbtnHomePageCurTab.Click
 
         ' If the current page has no URL, the error is skipped and actWebURL stays empty, so the
         ' dialog opens without a suggested address.
@@ -267,6 +267,12 @@ Partial Public Class HydraMain
             sender.Stop()
 
         End Try
+    End Sub
+
+    ' The ribbon's Tabs item also shows the open tabs as thumbnails.
+    Private Sub btnTabs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTabs.Click
+        Dim thumbs As New frmActiveTabs
+        thumbs.Show(Me)
     End Sub
 
     Private Sub btnRemoveTab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemoveTab.Click, btnCloseTab1.Click

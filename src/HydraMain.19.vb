@@ -419,7 +419,7 @@ Partial Public Class HydraMain
         DecreaseStep = 1
     End Sub
 
-    Private Sub btnDecreaseby5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDecreaseby5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDecreaseby5.Click
         DecreaseStep = 5
     End Sub
 
