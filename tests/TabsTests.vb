@@ -240,12 +240,15 @@ Public Class TabsTests
                         If home Is Nothing Then
                             messages.Add(Texts(f))
                             f.Close()
-                        ElseIf offered Is Nothing Then
+                        Else
                             offered = home.TextBox1.Text
                             home.TextBox1.Text = "not a url"
-                            home.btnOk.PerformClick()
-                            home.TextBox1.Text = offered
-                            home.btnOk.PerformClick()
+                            ' Outside the timer's tick, so the refusal's message box meets the timer.
+                            home.BeginInvoke(Sub()
+                                                 home.btnOk.PerformClick()
+                                                 home.TextBox1.Text = offered
+                                                 home.btnOk.PerformClick()
+                                             End Sub)
                         End If
                     End Sub,
                     Sub() Click("btnSetHomepage_Click"))
