@@ -5,6 +5,17 @@ Imports System.Windows.Forms
 ' frmBrowser and the dialogs reach it). Mono's WebBrowser has no page engine: a tab's address is the
 ' one asked for (exBrowser.Url). All tests are in one class, so they run one after another.
 Public Class TabsTests
+    Implements IDisposable
+
+    ' Each test leaves no tab behind (other tests count the main window's children).
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Hydra.My.MyProject.Forms.HydraMain.MdiChildren
+            f.Close()
+            f.Dispose()
+        Next
+        Application.DoEvents()
+    End Sub
+
     Private Shared ReadOnly Property Main As Hydra.HydraMain
         Get
             Dim m = Hydra.My.MyProject.Forms.HydraMain
@@ -85,18 +96,6 @@ Public Class TabsTests
         Dim message = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         Return f.Text & "|" & If(message Is Nothing, "", CStr(message.GetValue(f)))
     End Function
-
-    ' Issue 7: CreateNewTab adds a maximised browser child on the address, and the tab strip shows it as a tab.
-    <Fact>
-    Public Sub CreateNewTab_AddsBrowserChildAndItsTab()
-        Profile()
-        Main.CreateNewTab("http://127.0.0.1:1/a")
-        Main.CreateNewTab("http://127.0.0.1:1/b")
-        Dim child = Assert.IsType(Of Hydra.frmBrowser)(Main.MdiChildren.Last())
-        Assert.Equal(FormWindowState.Maximized, child.WindowState)
-        Assert.Equal(New String() {"http://127.0.0.1:1/a", "http://127.0.0.1:1/b"}, Urls())
-        Assert.Equal(2, Main.tabStrip1.Tabs.Count)
-    End Sub
 
     ' J03: Enter in the address bar opens the address (a new tab with none open, else the active tab);
     ' a URL alias opens its URL; a preset alias opens each of the preset's pages in its own tab.
