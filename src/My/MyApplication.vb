@@ -8,6 +8,7 @@ Namespace My
             Licenser.LicenseKey = "YOUR-XCEED-FTP-LICENSE-KEY"
             Dim si As New HydraSplash()
             si.Show()
+            si.Refresh()
             ' Both branches change the UI culture, so en-US is set explicitly even when it is the
             ' saved choice.
             If My.Settings.LanguageSel <> "en-US" Then
