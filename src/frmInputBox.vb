@@ -14,6 +14,7 @@ Public Class frmInputBox
             NewProfileCategory = txInput.Text
 
         End If
+        Me.Close()
 
 
     End Sub

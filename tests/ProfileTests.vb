@@ -1,0 +1,137 @@
+Imports System.Windows.Forms
+
+' A user's profile folder (profiles\<name>) and the Extras packs, driven through the main window's buttons.
+Public Class ProfileTests
+    Implements IDisposable
+
+    Private ReadOnly user As String = "prof-" & Guid.NewGuid().ToString("N").Substring(0, 8)
+    Private ReadOnly folder As String = Path.Combine(Application.StartupPath, "profiles", user)
+    Private ReadOnly category As String = "Cat" & Guid.NewGuid().ToString("N").Substring(0, 8)
+    Private ReadOnly main As Hydra.HydraMain = Hydra.My.MyProject.Forms.HydraMain
+
+    Public Sub New()
+        Directory.CreateDirectory(folder)
+        For Each f In Hydra.BackupSynchronize.ProfileFiles
+            File.WriteAllText(Path.Combine(folder, f), "<data><v>" & f & "</v></data>")
+        Next
+        Hydra.ModDeclarations.CurUserName = user
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Hydra.ModDeclarations.CurUserName = ""
+        Directory.Delete(folder, True)
+        Dim extras = Path.Combine(Application.StartupPath, "Extras", category)
+        If Directory.Exists(extras) Then Directory.Delete(extras, True)
+        If Hydra.My.MyProject.Forms.Login IsNot Nothing Then Hydra.My.MyProject.Forms.Login.Close()
+    End Sub
+
+    ' Runs action and, while it runs, does answer every moment on the open forms (message boxes, dialogs).
+    Private Shared Sub WithAnswer(ByVal answer As Action, ByVal action As Action)
+        Using t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub() answer()
+            t.Start()
+            action()
+        End Using
+    End Sub
+
+    ' The main window is not shown here, so its ribbon items are clicked as their OnClick does.
+    Private Sub ClickItem(ByVal name As String)
+        Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+        Dim item = GetType(Hydra.HydraMain).GetProperty(name, flags).GetValue(main)
+        item.GetType().GetMethod("OnClick", flags).Invoke(item, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Sub Click(ByVal text As String)
+        For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            For Each b In box.Controls.OfType(Of Button)().Where(Function(x) x.Text = text).ToList()
+                b.PerformClick()
+            Next
+        Next
+    End Sub
+
+    ' J61: "Back up my data" zips the profile files; "Restore backup" puts them back and opens Login;
+    ' "Restore original settings" without Restore.zip only shows the program's message.
+    <Fact>
+    Public Sub BackupAndRestore_PutTheProfileFilesBack()
+        ClickItem("btnBackupMyData")
+        Assert.True(File.Exists(Path.Combine(folder, user & "_backup.zip")))
+
+        File.WriteAllText(Path.Combine(folder, "Presets.xml"), "<changed />")
+        File.Delete(Path.Combine(folder, "MyFavorites.xml"))
+        ClickItem("btnRestoreBackup")
+        Assert.Equal("<data><v>Presets.xml</v></data>", File.ReadAllText(Path.Combine(folder, "Presets.xml")))
+        Assert.True(File.Exists(Path.Combine(folder, "MyFavorites.xml")))
+        Assert.True(Hydra.My.MyProject.Forms.Login.Visible)
+
+        Dim zip = Path.Combine(Application.StartupPath, "Restore.zip")
+        If Not File.Exists(zip) Then
+            Dim shown As String = Nothing
+            WithAnswer(Sub()
+                           If shown Is Nothing Then shown = Application.OpenForms.Cast(Of Form)().Last().Text
+                           Click("OK")
+                       End Sub, Sub() ClickItem("btnRestoreOriginal"))
+            Assert.Equal("Hydra", shown)
+        End If
+    End Sub
+
+    ' J60: a new Extras category from frmInputBox (a repeated name is refused), a pack archive extracted
+    ' into it by frmExtractProfile, and the pack loaded over the user's presets and favorites.
+    <Fact>
+    Public Sub ExtrasPacks_AddCategoryExtractAndLoad()
+        For Each attempt In {1, 2}                                  ' the second time the name exists
+            WithAnswer(Sub()
+                           For Each box In Application.OpenForms.OfType(Of Hydra.frmInputBox)().ToList()
+                               box.txInput.Text = category & "!"
+                           Next
+                           Click("OK")
+                       End Sub, Sub() ClickItem("btnAddExtraProfile"))
+        Next
+        Dim categoryDir = Path.Combine(Application.StartupPath, "Extras", category)
+        Assert.True(Directory.Exists(categoryDir))
+        Assert.Equal(1, main.btnLoadProfiles.SubItems.Cast(Of DevComponents.DotNetBar.BaseItem)().Count(Function(i) i.Text = category))
+
+        Dim archive = Path.Combine(Path.GetTempPath(), category & ".zip")
+        Using zip As New Ionic.Zip.ZipFile()
+            zip.AddEntry("Pack1/Presets.xml", "<presets><preset>pack</preset></presets>")
+            zip.AddEntry("Pack1/MyFavorites.xml", "<favorites><f>pack</f></favorites>")
+            zip.Save(archive)
+        End Using
+        Using extract As New Hydra.frmExtractProfile
+            extract.Show()
+            extract.cbCategories.SelectedItem = category
+            extract.txArchive.Text = archive & ".missing"
+            WithAnswer(Sub() Click("OK"), Sub() extract.btnOK.PerformClick())
+            Assert.False(Directory.Exists(Path.Combine(categoryDir, "Pack1")))
+            extract.txArchive.Text = archive
+            extract.btnOK.PerformClick()
+        End Using
+        File.Delete(archive)
+        Assert.True(File.Exists(Path.Combine(categoryDir, "Pack1", "Presets.xml")))
+
+        Dim pack As New DevComponents.DotNetBar.ButtonItem With {.Tag = Path.Combine(categoryDir, "Pack1")}
+        GetType(Hydra.HydraMain).GetMethod("LoadProfile", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {pack, EventArgs.Empty})
+        Assert.Contains("pack", File.ReadAllText(Path.Combine(folder, "Presets.xml")))
+        Assert.Contains("pack", File.ReadAllText(Path.Combine(folder, "MyFavorites.xml")))
+    End Sub
+
+    ' J48: the language buttons keep the choice for the next start and switch the UI culture; with no
+    ' hr-HR or it-IT resources the forms keep their neutral texts.
+    <Fact>
+    Public Sub LanguageChoice_IsSavedAndFallsBackToNeutralTexts()
+        Dim before = Threading.Thread.CurrentThread.CurrentUICulture
+        Try
+            For Each pair In {Tuple.Create("btnHrvatski", "hr-HR"), Tuple.Create("btnItalianLang", "it-IT")}
+                WithAnswer(Sub() Click("OK"), Sub() ClickItem(pair.Item1))
+                Assert.Equal(pair.Item2, Hydra.My.MySettings.Default.LanguageSel)
+                Assert.Equal(pair.Item2, Threading.Thread.CurrentThread.CurrentUICulture.Name)
+                Using login As New Hydra.Login
+                    Assert.Equal("Log in", login.btnOK.Text)
+                End Using
+            Next
+        Finally
+            WithAnswer(Sub() Click("OK"), Sub() ClickItem("btnEnglish"))
+            Threading.Thread.CurrentThread.CurrentUICulture = before
+        End Try
+        Assert.Equal("en-US", Hydra.My.MySettings.Default.LanguageSel)
+    End Sub
+End Class
