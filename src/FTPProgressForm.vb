@@ -46,7 +46,7 @@ Public Class FTPProgressForm
         If export = True Then
           Try
             Dim req As HttpWebRequest
-            req = HttpWebRequest.Create("http://www.profilesync.example/profiles/" & username & "/reg.html")
+            req = HttpWebRequest.Create(My.Settings.ProfileSyncServer & "/profiles/" & username & "/reg.html")
             req.Timeout = 1000
             Dim resp As HttpWebResponse
             resp = req.GetResponse
@@ -69,7 +69,7 @@ Public Class FTPProgressForm
               Dim sourceFiles As String()
               sourceFiles = New String() {filesfolder & "blockedpopups.xml", filesfolder & "blockedads.xml", filesfolder & "Settings.xml", filesfolder & "bookmarklets.xml", filesfolder & "history.xml", filesfolder & "Identities.xml", filesfolder & "logins.xml", filesfolder & "MyFavorites.xml", filesfolder & "Presets.xml", filesfolder & "Providers.xml", filesfolder & "Search Items.xml", filesfolder & "Session.xml", filesfolder & "Tabs.xml", filesfolder & "WebForms.xml"}
               QuickZip.Zip(backuppath, password, encryption, overwriteExistingFiles, recurseDirectories, includeDirectoryNames, spanSize, spanNamingScheme, sfxPrefix, New QuickZip.DiskRequiredCallback(AddressOf OnDiskRequired), New QuickZip.ByteProgressionCallback(AddressOf OnByteProgression), New QuickZip.ItemProgressionCallback(AddressOf OnItemProgression), Nothing, sourceFiles)
-              My.Computer.Network.UploadFile(Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip", "http://www.profilesync.example/receiver.php")
+              My.Computer.Network.UploadFile(Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip", My.Settings.ProfileSyncServer & "/receiver.php")
             Else
               DevComponents.DotNetBar.MessageBoxEx.Show("There is no such user on server! Please register with www.profilesync.example in order to use this functionality! Thank you!", "Invalid user!", MessageBoxButtons.OK)
               Exit Sub
@@ -84,7 +84,7 @@ Public Class FTPProgressForm
             task = DevComponents.DotNetBar.MessageBoxEx.Show("It seems that the backup file already exists in your profile folder. Overwrite?", "OverWrite file?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If task = Windows.Forms.DialogResult.Yes Then
               My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip")
-              My.Computer.Network.DownloadFile("http://profilesync.example/profiles/" & username & "_backup.zip", Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip", "backup@profilesync.example", "YOUR_DOWNLOAD_PASSWORD")
+              My.Computer.Network.DownloadFile(My.Settings.ProfileSyncServer & "/profiles/" & username & "_backup.zip", Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip", "backup@profilesync.example", "YOUR_DOWNLOAD_PASSWORD")
               Dim zipname As String = Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip"
               Dim filestoun As String() = New String() {"blockedpopups.xml", "blockedads.xml", "Settings.xml", "bookmarklets.xml", "history.xml", "Identities.xml", "logins.xml", "MyFavorites.xml", "Presets.xml", "Providers.xml", "Search Items.xml", "Session.xml", "Tabs.xml", "WebForms.xml"}
               QuickZip.Unzip(zipname, Application.StartupPath & "\profiles\" & CurUserName & "\", password, True, True, False, filestoun)
@@ -92,7 +92,7 @@ Public Class FTPProgressForm
               Login.Show()
             End If
           Else
-            My.Computer.Network.DownloadFile("http://profilesync.example/profiles/" & username & "_backup.zip", Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip", "backup@profilesync.example", "YOUR_DOWNLOAD_PASSWORD")
+            My.Computer.Network.DownloadFile(My.Settings.ProfileSyncServer & "/profiles/" & username & "_backup.zip", Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip", "backup@profilesync.example", "YOUR_DOWNLOAD_PASSWORD")
             Dim zipname As String = Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip"
             Dim filestoun As String() = New String() {"blockedpopups.xml", "blockedads.xml", "Settings.xml", "bookmarklets.xml", "history.xml", "Identities.xml", "logins.xml", "MyFavorites.xml", "Presets.xml", "Providers.xml", "Search Items.xml", "Session.xml", "Tabs.xml", "WebForms.xml"}
             QuickZip.Unzip(zipname, Application.StartupPath & "\profiles\" & CurUserName & "\", password, True, True, False, filestoun)

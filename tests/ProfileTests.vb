@@ -134,4 +134,64 @@ Public Class ProfileTests
         End Try
         Assert.Equal("en-US", Hydra.My.MySettings.Default.LanguageSel)
     End Sub
+
+    ' J62: the synchronization wizard, against the profile service's stand-in on 127.0.0.1: without a
+    ' password it only asks for the data; export uploads the profile as a password zip for a registered
+    ' user; import downloads it back over the changed profile (after asking to overwrite the local copy).
+    <Fact>
+    Public Sub SyncWizard_ExportsAndImportsTheProfile()
+        Dim serverRoot = Path.Combine(Path.GetTempPath(), "sync-" & user)
+        Directory.CreateDirectory(Path.Combine(serverRoot, "profiles", "webuser"))
+        File.WriteAllText(Path.Combine(serverRoot, "profiles", "webuser", "reg.html"), "<html>registered</html>")
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim uploaded = Path.Combine(serverRoot, "profiles", "webuser_backup.zip")
+        Try
+            Using server As New ProfileSync.ProfileSyncServer(serverRoot, port)
+                Hydra.My.MySettings.Default.ProfileSyncServer = server.Address
+                RunWizard(True, "webuser", "", "OK")
+                Assert.False(File.Exists(uploaded))
+
+                RunWizard(True, "webuser", "zip-pw", "OK")
+                Using zip = Ionic.Zip.ZipFile.Read(uploaded)
+                    Assert.Equal(Hydra.BackupSynchronize.ProfileFiles.Length, zip.Count)
+                    Assert.True(zip.All(Function(entry) entry.UsesEncryption))
+                End Using
+                Assert.Contains("webuser", File.ReadAllText(Path.Combine(folder, "Settings.xml")))
+
+                File.WriteAllText(Path.Combine(folder, "Presets.xml"), "<changed />")
+                RunWizard(False, "webuser", "zip-pw", "Yes")
+                Assert.Equal("<data><v>Presets.xml</v></data>", File.ReadAllText(Path.Combine(folder, "Presets.xml")))
+                Assert.True(Hydra.My.MyProject.Forms.Login.Visible)
+            End Using
+        Finally
+            Hydra.My.MySettings.Default.ProfileSyncServer = "http://www.profilesync.example"
+            Directory.Delete(serverRoot, True)
+        End Try
+    End Sub
+
+    Private Sub RunWizard(ByVal exporting As Boolean, ByVal name As String, ByVal password As String, ByVal answer As String)
+        Using wizard As New Hydra.FTPProgressForm
+            wizard.Show()
+            ClickNext(wizard)
+            wizard.chkExport.Checked = exporting
+            wizard.chkImport.Checked = Not exporting
+            ClickNext(wizard)
+            wizard.txUserName.Text = name
+            wizard.txPassword.Text = password
+            WithAnswer(Sub() Click(answer), Sub() ClickNext(wizard))
+        End Using
+    End Sub
+
+    Private Shared Sub ClickNext(ByVal parent As Control)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is Button AndAlso c.Text = "Next >" Then
+                CType(c, Button).PerformClick()
+                Return
+            End If
+            ClickNext(c)
+        Next
+    End Sub
 End Class

@@ -531,6 +531,18 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.profilesync.example")> _
+        Public Property ProfileSyncServer() As String
+            Get
+                Return CType(Me("ProfileSyncServer"),String)
+            End Get
+            Set
+                Me("ProfileSyncServer") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("10")> _
         Public Property SidebarSplitterWidth() As Integer
             Get
