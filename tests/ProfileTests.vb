@@ -1,6 +1,7 @@
 Imports System.Windows.Forms
 
 ' A user's profile folder (profiles\<name>) and the Extras packs, driven through the main window's buttons.
+<Collection("Profiles")>
 Public Class ProfileTests
     Implements IDisposable
 

@@ -1,6 +1,7 @@
 Imports System.Windows.Forms
 
 ' Users and their profiles in the program's folder: users.xml and profiles\<name>, seeded from Restore.zip.
+<Collection("Profiles")>
 Public Class UsersTests
     Implements IDisposable
 
