@@ -554,6 +554,17 @@ Partial Public Class HydraMain
         End Try
     End Sub
 
+    ' Tab colour and Tab colour 2 of the tab menu colour the selected (right-clicked) tab's header,
+    ' a gradient from the first colour to the second.
+    Private Sub colTabColor_SelectedColorChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles colTabColor.SelectedColorChanged, colTabColor2.SelectedColorChanged
+        If tabStrip1.SelectedTab Is Nothing Then Exit Sub
+        If sender Is colTabColor Then
+            tabStrip1.SelectedTab.BackColor = colTabColor.SelectedColor
+        Else
+            tabStrip1.SelectedTab.BackColor2 = colTabColor2.SelectedColor
+        End If
+    End Sub
+
     Private Sub btnAddTab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddTab.Click
         CreateNewTab("about:blank")
     End Sub

@@ -40,6 +40,28 @@ Namespace DevComponents.DotNetBar
         Public Property Tooltip As String = ""
         Public Property AttachedControl As Control
 
+        ' The header's own colours, a gradient from BackColor to BackColor2 (Empty: the strip's colours).
+        Private m_BackColor As Color = Color.Empty
+        Private m_BackColor2 As Color = Color.Empty
+        Public Property BackColor As Color
+            Get
+                Return m_BackColor
+            End Get
+            Set(value As Color)
+                m_BackColor = value
+                Changed()
+            End Set
+        End Property
+        Public Property BackColor2 As Color
+            Get
+                Return m_BackColor2
+            End Get
+            Set(value As Color)
+                m_BackColor2 = value
+                Changed()
+            End Set
+        End Property
+
         Public Property Text As String
             Get
                 Return m_Text
@@ -292,6 +314,11 @@ Namespace DevComponents.DotNetBar
                 Dim r = m_Bounds(i)
                 Dim selected = tab Is m_Selected
                 g.FillRectangle(If(selected, SystemBrushes.Window, SystemBrushes.ControlLight), r)
+                If Not tab.BackColor.IsEmpty AndAlso r.Height > 0 Then
+                    Using b As New Drawing2D.LinearGradientBrush(r, tab.BackColor, If(tab.BackColor2.IsEmpty, tab.BackColor, tab.BackColor2), Drawing2D.LinearGradientMode.Vertical)
+                        g.FillRectangle(b, r)
+                    End Using
+                End If
                 g.DrawRectangle(SystemPens.ControlDark, r.X, r.Y, r.Width - 1, r.Height - 1)
                 If selected Then g.DrawLine(SystemPens.Window, r.X + 1, r.Bottom - 1, r.Right - 2, r.Bottom - 1)
                 Dim textLeft = r.X + 6
