@@ -505,9 +505,8 @@ Partial Public Class HydraMain
 
     Private Sub chkSimple_CheckedChanged(ByVal sender As Object, ByVal e As DevComponents.DotNetBar.CheckBoxChangeEventArgs) Handles chkSimple.CheckedChanged
         Try
-            ' The same loading guard as speed browsing; the panel list below must stay identical
-            ' in both branches.
-            If loading = False Then
+            ' Also runs while the saved setting is restored at start, so simple mode comes back
+            ' with it. The panel list below must stay identical in both branches.
                 If chkSimple.Checked = True Then
                     ribPresets.Visible = False
                     ButtonItem1.Visible = False
@@ -545,9 +544,7 @@ Partial Public Class HydraMain
                     ExpandablePanel1.Visible = True
                     ribbonControl1.RecalcLayout()
                 End If
-            End If
-            ' This toggle sits outside the loading guard, so it runs even while loading is set.
-            simplified = Not simplified
+            simplified = chkSimple.Checked
 
             If File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml") Then
                 Dim xml As Chilkat.Xml
