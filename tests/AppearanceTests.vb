@@ -1,15 +1,13 @@
 Imports System.Drawing
-Imports Microsoft.Win32
 
 Public Class AppearanceTests
     ' The quick-access layout, the colour style and simple mode chosen in one session are saved
     ' when the window closes (the layout in the registry, the rest in Settings.xml) and come back
-    ' at the next start. The layout saved before is put back afterwards.
+    ' at the next start. The registry values closing writes are put back afterwards.
     <Fact>
     Public Sub QatLayoutStyleAndSimpleMode_ComeBackAtTheNextStart()
         Dim folder As String = NewProfile()
-        Dim ribbonKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\Ribbon")
-        Dim earlier As Object = ribbonKey.GetValue("RibbonLayout")
+        Dim earlier = SaveRegistry()
         Try
             Dim main As Hydra.HydraMain = StartMain()
             Assert.Equal("0,btnAddSiteToFavorites,btnFavorites,btnGoHome,btnHydraHome,btnSettings,btnTranslationGoogle", main.ribbonControl1.QatLayout)
@@ -35,8 +33,7 @@ Public Class AppearanceTests
                 main.Dispose()
             End Try
         Finally
-            If earlier Is Nothing Then ribbonKey.DeleteValue("RibbonLayout", False) Else ribbonKey.SetValue("RibbonLayout", earlier)
-            ribbonKey.Close()
+            RestoreRegistry(earlier)
             Directory.Delete(folder, True)
         End Try
     End Sub

@@ -38,6 +38,35 @@ Friend Module MainWindowStart
         Return folder
     End Function
 
+    ' The values of the keys under HKCU\Software\Hydra that closing the main window writes.
+    Private ReadOnly ClosingKeys As String() = {"Ribbon", "State", "Security"}
+
+    Friend Function SaveRegistry() As Dictionary(Of String, Dictionary(Of String, Object))
+        Dim copy As New Dictionary(Of String, Dictionary(Of String, Object))
+        For Each name As String In ClosingKeys
+            copy(name) = New Dictionary(Of String, Object)
+            Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\" & name)
+                For Each value As String In key.GetValueNames()
+                    copy(name)(value) = key.GetValue(value)
+                Next
+            End Using
+        Next
+        Return copy
+    End Function
+
+    Friend Sub RestoreRegistry(ByVal copy As Dictionary(Of String, Dictionary(Of String, Object)))
+        For Each name As String In ClosingKeys
+            Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\" & name)
+                For Each value As String In key.GetValueNames()
+                    If Not copy(name).ContainsKey(value) Then key.DeleteValue(value, False)
+                Next
+                For Each value As KeyValuePair(Of String, Object) In copy(name)
+                    key.SetValue(value.Key, value.Value)
+                Next
+            End Using
+        Next
+    End Sub
+
     Friend Function Saved(ByVal folder As String, ByVal key As String) As String
         Dim xml As New System.Xml.XmlDocument()
         xml.Load(Path.Combine(folder, "Settings.xml"))
