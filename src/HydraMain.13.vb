@@ -340,7 +340,7 @@ Partial Public Class HydraMain
                 Try
                     ' The last path segment is the name shown, e.g. a path ending in \News gives
                     ' News.
-                    strArr = Split(entry, "\", -1, CompareMethod.Text)
+                    strArr = Split(entry, IO.Path.DirectorySeparatorChar, -1, CompareMethod.Text)
                     endIndex = UBound(strArr)
                     folder = treefavorites.Nodes.Add(CStr(strArr(endIndex)))
                     If HasFiles(entry) = True Then
@@ -417,7 +417,7 @@ Partial Public Class HydraMain
         AddCategory("IE Favorites")
         For Each IEdir In IEfiles
             'Give me path and I show you files
-            IEPath = Split(IEdir, "\", -1, CompareMethod.Text)
+            IEPath = Split(IEdir, IO.Path.DirectorySeparatorChar, -1, CompareMethod.Text)
             Dim count As Int16 = CShort(UBound(IEPath))
             AddGroup("IE Favorites", IEPath(count))
             IEcategory = IEPath(count)

@@ -101,7 +101,7 @@ Public Class WebQuickSiteAdd
                 Do Until cur Is Nothing
                     If cur.GetAttrValue("name") = PresetName Then
                         Dim n As New Chilkat.Xml
-                        exists = cur.HasChildWithContent(Url)
+                        exists = cur.SearchForContent(Nothing, "url", Url) IsNot Nothing
                         Exit Do
                     End If
                     cur = cur.NextSibling

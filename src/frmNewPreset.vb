@@ -51,11 +51,7 @@ Public Class frmNewPreset
                     AddPreset()
                 End If
 
-                'add menu item in hydra main and close this form
-                Dim ba As New DevComponents.DotNetBar.ButtonItem
-                ba.Text = txName.Text
-                HydraMain.colCategories.Add(Me, txName.Text, Nothing, Nothing)
-                HydraMain.btnPresets.SubItems.Add(ba)
+                'the menu item was added in hydra main by AddPreset: close this form
                 ' Cleared so the next preset does not record window addresses unless asked again.
                 HydraMain.NewPreset = False
                 Me.Close()

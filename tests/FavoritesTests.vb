@@ -1,0 +1,155 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+
+' The program's forms share globals (CurUserName, HydraMain's default instance): tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' A fresh profile folder for one test, with the files a job reads; calls into private handlers; answers
+' message boxes from a timer.
+Friend Module FavsHelpers
+    Friend Function NewProfile(ByVal ParamArray files() As String) As String
+        Dim user As String = "favs-" & Guid.NewGuid().ToString("N")
+        Dim folder As String = Path.Combine(Application.StartupPath, "profiles", user)
+        Directory.CreateDirectory(Path.Combine(folder, "favicons"))
+        For i As Integer = 0 To files.Length - 1 Step 2
+            System.IO.File.WriteAllText(Path.Combine(folder, files(i)), files(i + 1))
+        Next
+        Hydra.ModDeclarations.CurUserName = user
+        Return folder
+    End Function
+
+    Friend ReadOnly Property Main As Hydra.HydraMain
+        Get
+            Return Hydra.My.MyProject.Forms.HydraMain
+        End Get
+    End Property
+
+    Friend Function CallPrivate(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, args)
+    End Function
+
+    ' Runs the action while a timer presses the button with this text on any open dialog.
+    Friend Sub Answering(ByVal button As String, ByVal action As Action)
+        Using answer As New Timer With {.Interval = 200}
+            AddHandler answer.Tick, Sub()
+                                        For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                            For Each b In box.Controls.OfType(Of Button)().Where(Function(x) x.Text = button).ToList()
+                                                b.PerformClick()
+                                            Next
+                                        Next
+                                    End Sub
+            answer.Start()
+            action()
+        End Using
+    End Sub
+
+    Friend Function MenuTexts(ByVal items As DevComponents.DotNetBar.SubItemsCollection) As List(Of String)
+        Return items.Cast(Of DevComponents.DotNetBar.BaseItem)().Select(Function(i) i.Text).ToList()
+    End Function
+End Module
+
+Public Class FavoritesTests
+    Private Const TwoFavorites As String = "<favorites><category CategoryName=""News""><group GroupName=""Daily"">" &
+        "<favorite title=""Site A""><URL>http://127.0.0.1:1/a</URL><alias>sa</alias></favorite>" &
+        "<favorite title=""Site B""><URL>http://127.0.0.1:1/b</URL><alias/></favorite></group>" &
+        "<group GroupName=""Weekly""/></category></favorites>"
+
+    ' J20: the manager's Save writes the favorite; InitializeFavorites (as at start and login) shows it in the
+    ' favorites menu and the side-panel tree, and its alias becomes a URL alias (J22).
+    <Fact>
+    Public Sub ManagerSave_ThenInitializeFavorites_ShowsTheFavoriteInMenuTreeAndAliases()
+        Dim folder = NewProfile("MyFavorites.xml", "<favorites/>")
+        Using manager As New Hydra.FavoritesManager()
+            manager.Show()
+            manager.cbCategories.Text = "Work"
+            manager.cbGroups.Text = "Tools"
+            manager.txUrl.Text = "http://127.0.0.1:1/c"
+            manager.txTitle.Text = "Site C"
+            manager.txAlias.Text = "sc"
+            manager.ButtonX2.PerformClick()
+        End Using
+        Dim saved = XDocument.Load(Path.Combine(folder, "MyFavorites.xml"))
+        Assert.Equal("http://127.0.0.1:1/c", saved...<category>.<group>.<favorite>.<URL>.Value)
+
+        Main.urlAliases.Clear()
+        Hydra.modFavorites.InitializeFavorites(Hydra.ModDeclarations.CurUserName)
+        Dim work = Main.btnFavorites.SubItems.Cast(Of DevComponents.DotNetBar.BaseItem)().Single(Function(i) i.Text = "Work")
+        Dim tools = work.SubItems.Cast(Of DevComponents.DotNetBar.BaseItem)().Single(Function(i) i.Text = "Tools")
+        Assert.Equal({"Site C"}, MenuTexts(tools.SubItems))
+        Assert.Equal("http://127.0.0.1:1/c", tools.SubItems(0).Tag)
+        Dim node = Main.treefavorites.Nodes.Cast(Of TreeNode)().Single(Function(n) n.Text = "Work").Nodes(0).Nodes(0)
+        Assert.Equal("Site C", node.Text)
+        Assert.Equal("http://127.0.0.1:1/c", node.Tag)
+        Assert.Equal("http://127.0.0.1:1/c", Main.urlAliases("sc"))
+    End Sub
+
+    ' The rules the favorites rest on: a malformed URL saves nothing; the side panel's Delete removes the
+    ' selected favorite after the confirm; AddFavorites finds a category's groups under the tag modFavorites writes.
+    <Fact>
+    Public Sub BadUrlSavesNothing_DeleteRemovesTheSelectedFavorite_AddFavoritesListsTheGroups()
+        Dim folder = NewProfile("MyFavorites.xml", TwoFavorites)
+        Dim file = Path.Combine(folder, "MyFavorites.xml")
+        Using manager As New Hydra.FavoritesManager()
+            manager.Show()
+            manager.txUrl.Text = "not a url"
+            manager.txTitle.Text = "Broken"
+            manager.ButtonX2.PerformClick()
+        End Using
+        Assert.DoesNotContain("Broken", System.IO.File.ReadAllText(file))
+
+        Hydra.modFavorites.InitializeFavorites(Hydra.ModDeclarations.CurUserName)
+        Dim news = Main.treefavorites.Nodes.Cast(Of TreeNode)().Single(Function(n) n.Text = "News")
+        Main.treefavorites.SelectedNode = news.Nodes(0).Nodes(1)
+        Answering("Yes", Sub() CallPrivate(Main, "btnDeleteFavorite_Click", Main.btnDeleteFavorite, EventArgs.Empty))
+        Assert.DoesNotContain("Site B", System.IO.File.ReadAllText(file))
+        Assert.Contains("Site A", System.IO.File.ReadAllText(file))
+        Assert.Equal(1, news.Nodes(0).Nodes.Count)
+
+        Dim ctor = GetType(Hydra.AddFavorites).GetConstructor(BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(String), GetType(String)}, Nothing)
+        Using add As Hydra.AddFavorites = ctor.Invoke({"http://127.0.0.1:1/d", "Site D"})
+            add.Show()
+            add.cbCategory.SelectedItem = "News"
+            Assert.Equal({"Daily", "Weekly"}, add.cbGroup.Items.Cast(Of String)().ToArray())
+        End Using
+    End Sub
+
+    ' J21: with no Favorites folder (Mono) the import still makes its category and "Uncategorized" group; the
+    ' folder reader lists a folder of .url files with the address from each file's URL= line.
+    <Fact>
+    Public Sub ImportIEFavorites_AndTheFolderReaderOnUrlFiles()
+        Dim folder = NewProfile("MyFavorites.xml", "<favorites/>")
+        Main.ImportIEFavorites()
+        Dim saved = XDocument.Load(Path.Combine(folder, "MyFavorites.xml"))
+        Assert.Equal("IE Favorites", saved.Root.<category>.@CategoryName)
+        Assert.Contains("Uncategorized", saved.Root.<category>.<group>.Select(Function(g) g.@GroupName))
+
+        Dim urls = Path.Combine(folder, "ie")
+        Directory.CreateDirectory(Path.Combine(urls, "Links"))
+        System.IO.File.WriteAllText(Path.Combine(urls, "One.url"), "[InternetShortcut]" & vbCrLf & "URL=http://127.0.0.1:1/one" & vbCrLf)
+        System.IO.File.WriteAllText(Path.Combine(urls, "Two.url"), "[InternetShortcut]" & vbCrLf & "URL=http://127.0.0.1:1/two" & vbCrLf)
+        System.IO.File.WriteAllText(Path.Combine(urls, "desktop.ini"), "[x]")
+        Main.treefavorites.Nodes.Clear()
+        CallPrivate(Main, "FavInitFolders", urls)
+        Dim nodes = Main.treefavorites.Nodes.Cast(Of TreeNode)().ToDictionary(Function(n) n.Text, Function(n) n.Tag)
+        Assert.Equal(3, nodes.Count)
+        Assert.True(nodes.ContainsKey("Links"))
+        Assert.Equal("http://127.0.0.1:1/one", nodes("One"))
+        Assert.Equal("http://127.0.0.1:1/two", nodes("Two"))
+    End Sub
+
+    ' J22: the alias list shows favorites' URL aliases and presets' aliases, skipping entries without one.
+    <Fact>
+    Public Sub UrlAliases_ListsFavoriteAndPresetAliases()
+        NewProfile("MyFavorites.xml", TwoFavorites,
+                   "Presets.xml", "<presets><preset name=""Morning"" alias=""am"" default=""0""/><preset name=""Night"" alias="""" default=""0""/></presets>")
+        Using aliases As New Hydra.UrlAliases()
+            aliases.Show()
+            Assert.Equal(1, aliases.lstUrlAlias.Items.Count)
+            Assert.Equal("http://127.0.0.1:1/a", aliases.lstUrlAlias.Items(0).Text)
+            Assert.Equal("sa", aliases.lstUrlAlias.Items(0).SubItems(1).Text)
+            Assert.Equal(1, aliases.lstPresetAlias.Items.Count)
+            Assert.Equal("Morning", aliases.lstPresetAlias.Items(0).Text)
+            Assert.Equal("am", aliases.lstPresetAlias.Items(0).SubItems(1).Text)
+        End Using
+    End Sub
+End Class

@@ -1,0 +1,46 @@
+Imports System.Windows.Forms
+
+Public Class PresetsTests
+    ' J23: a new preset is saved and put once in the presets menu; the quick-add dialog puts a site in it,
+    ' and refuses the same site twice.
+    <Fact>
+    Public Sub NewPreset_ThenQuickSiteAdd_SavesThePresetAndItsSiteOnce()
+        Dim folder = NewProfile("Presets.xml", "<presets/>")
+        Dim file = Path.Combine(folder, "Presets.xml")
+        Dim before = Main.btnPresets.SubItems.Count
+        Main.NewPreset = False
+        Using preset As New Hydra.frmNewPreset()
+            preset.Show()
+            preset.txName.Text = "Morning"
+            preset.txDescription.Text = "news to read"
+            preset.txAlias.Text = "am"
+            preset.ButtonX1.PerformClick()
+            Assert.False(preset.Visible)
+        End Using
+        Assert.Equal(before + 1, Main.btnPresets.SubItems.Count)
+        Assert.Equal("Morning", Main.btnPresets.SubItems(Main.btnPresets.SubItems.Count - 1).Text)
+
+        For i As Integer = 1 To 2
+            Using quick As New Hydra.WebQuickSiteAdd("http://127.0.0.1:1/news")
+                quick.Show()
+                Assert.Equal("Morning", quick.cbPresets.Text)
+                Answering("OK", Sub() quick.btnAddSite.PerformClick())
+            End Using
+        Next
+        Dim saved = XDocument.Load(file)
+        Assert.Equal("am", saved.Root.<preset>.@alias)
+        Assert.Equal({"http://127.0.0.1:1/news"}, saved.Root.<preset>.<item>.<url>.Select(Function(u) u.Value).ToArray())
+    End Sub
+
+    ' A preset needs a name and a description: without one nothing is saved.
+    <Fact>
+    Public Sub NewPreset_WithoutDescription_SavesNothing()
+        Dim folder = NewProfile("Presets.xml", "<presets/>")
+        Using preset As New Hydra.frmNewPreset()
+            preset.Show()
+            preset.txName.Text = "Evening"
+            Answering("OK", Sub() preset.ButtonX1.PerformClick())
+        End Using
+        Assert.DoesNotContain("Evening", System.IO.File.ReadAllText(Path.Combine(folder, "Presets.xml")))
+    End Sub
+End Class
