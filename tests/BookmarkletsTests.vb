@@ -1,5 +1,6 @@
 Imports System.Windows.Forms
 
+<Collection("Favs profile")>
 Public Class BookmarkletsTests
     ' J24: the quick-add dialog saves a javascript: link as a bookmarklet in its category, and the main
     ' window's bookmarklets menu then offers it with its script.

@@ -1,5 +1,6 @@
 Imports System.Windows.Forms
 
+<Collection("Favs profile")>
 Public Class CollectorTests
     ' J19: the collector steps through the collected clips and deletes the one shown; the Collector menu's
     ' Clear empties them after the confirm (answered No first, then Yes).

@@ -1,9 +1,6 @@
 Imports System.Reflection
 Imports System.Windows.Forms
 
-' The program's forms share globals (CurUserName, HydraMain's default instance): tests run one at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ' A fresh profile folder for one test, with the files a job reads; calls into private handlers; answers
 ' message boxes from a timer.
 Friend Module FavsHelpers
@@ -48,6 +45,8 @@ Friend Module FavsHelpers
     End Function
 End Module
 
+' These tests switch the global CurUserName: they run one at a time.
+<Collection("Favs profile")>
 Public Class FavoritesTests
     Private Const TwoFavorites As String = "<favorites><category CategoryName=""News""><group GroupName=""Daily"">" &
         "<favorite title=""Site A""><URL>http://127.0.0.1:1/a</URL><alias>sa</alias></favorite>" &

@@ -1,5 +1,6 @@
 Imports System.Windows.Forms
 
+<Collection("Favs profile")>
 Public Class PresetsTests
     ' J23: a new preset is saved and put once in the presets menu; the quick-add dialog puts a site in it,
     ' and refuses the same site twice.
