@@ -24,7 +24,7 @@ Partial Public Class HydraMain
     Public SearchString As String
     Public numOfChars As Integer
     Private searchItems As String
-    Public newLogin As clAutoLogins
+    Public newLogin As New clAutoLogins
     Public typedItems As New Collection
     Public dragging As Boolean
     Public draggedLink As String

@@ -99,7 +99,7 @@ Public Class clAutoLogins
             If IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\" & "logins.xml") = True Then
                 mXml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\" & "logins.xml")
                 ' A login already stored with the same starturl triggers the confirmation below.
-                Chld = mXml.FindNextRecord("starturl", StartURL)
+                Chld = mXml.SearchForContent(Nothing, "starturl", StartURL)
                 If Not Chld Is Nothing Then
                     ' Yes stores a second record for the same URL; No returns before anything is
                     ' saved.

@@ -23,7 +23,7 @@ Public Class frmGallery
                         dgItems.Rows.Add()
                         ' With AllowUserToAddRows off there is no placeholder row, so the last row
                         ' is the one just added.
-                        rowI = dgItems.Rows.GetLastRow(DataGridViewElementStates.None)
+                        rowI = dgItems.Rows.Count - 1 ' Mono's GetLastRow(None) matches no row
                         row = dgItems.Rows(rowI)
                         row.Cells(0).Value = str
                     End If

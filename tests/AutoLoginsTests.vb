@@ -31,3 +31,48 @@ Public Class AutoLoginsTests
         End Try
     End Sub
 End Class
+
+' J41: the auto-login manager lists logins.xml by start address, shows one and removes it (the main
+' window's list of login pages is read again); a second login for the same start address is saved only
+' when the user confirms.
+Public Class LoginsManagerTests
+    <Fact>
+    Public Sub LoginsManager_ListsShowsAndRemoves_AndReloadsTheLoginPages()
+        Using p As New ProfileFolder
+            Dim file As String = p.FilePath("logins.xml")
+            Dim data As String = "user|" & Hydra.Encrypt("alice", p.User) & "$"
+            System.IO.File.WriteAllText(file, "<logins><login><entereddata>" & data & "</entereddata><starturl>http://127.0.0.1/a</starturl><endurl>http://127.0.0.1/a/home</endurl><clickon>go</clickon></login>" &
+                "<login><entereddata /><starturl>http://127.0.0.1/b</starturl><endurl>http://127.0.0.1/b/home</endurl><clickon>go</clickon></login></logins>")
+            Using dialog As New Hydra.frmLogins
+                dialog.Show()
+                Assert.Equal(New String() {"http://127.0.0.1/a", "http://127.0.0.1/b"}, dialog.lstForms.Items.Cast(Of System.Windows.Forms.ListViewItem)().Select(Function(i) i.Text).ToArray())
+                dialog.lstForms.Items(0).Selected = True
+                Dim shown = dialog.lstFormContents.Items(0)
+                Assert.Equal(New String() {data, "http://127.0.0.1/a", "http://127.0.0.1/a/home"}, shown.SubItems.Cast(Of System.Windows.Forms.ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray())
+                dialog.btnRemove.PerformClick()
+                Assert.Equal(1, dialog.lstForms.Items.Count)
+            End Using
+            Dim saved As New System.Xml.XmlDocument()
+            saved.Load(file)
+            Assert.Equal("http://127.0.0.1/b", saved.SelectSingleNode("/logins/login/starturl").InnerText)
+            Assert.Equal(New Object() {"http://127.0.0.1/b"}, Hydra.My.MyProject.Forms.HydraMain.loginPages.Cast(Of Object)().ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SaveToDatabase_SameStartAddress_SavedOnlyWhenConfirmed()
+        Using p As New ProfileFolder
+            Dim file As String = p.FilePath("logins.xml")
+            System.IO.File.WriteAllText(file, "<logins />")
+            Dim login As New Hydra.clAutoLogins With {.StartURL = "http://127.0.0.1/a", .EndURL = "http://127.0.0.1/a/home"}
+            login.SaveToDatabase()
+            ProfileFolder.Answer("No", Sub() login.SaveToDatabase())
+            Dim saved As New System.Xml.XmlDocument()
+            saved.Load(file)
+            Assert.Equal(1, saved.SelectNodes("/logins/login").Count)
+            ProfileFolder.Answer("Yes", Sub() login.SaveToDatabase())
+            saved.Load(file)
+            Assert.Equal(2, saved.SelectNodes("/logins/login").Count)
+        End Using
+    End Sub
+End Class
