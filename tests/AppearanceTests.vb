@@ -6,7 +6,7 @@ Public Class AppearanceTests
     ' at the next start. The registry values closing writes are put back afterwards.
     <Fact>
     Public Sub QatLayoutStyleAndSimpleMode_ComeBackAtTheNextStart()
-        Dim folder As String = NewProfile()
+        Dim folder As String = MainWindowStart.NewProfile()
         Dim earlier = SaveRegistry()
         Try
             Dim main As Hydra.HydraMain = StartMain()

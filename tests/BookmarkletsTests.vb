@@ -6,7 +6,7 @@ Public Class BookmarkletsTests
     ' window's bookmarklets menu then offers it with its script.
     <Fact>
     Public Sub QuickAdd_SavesTheBookmarklet_AndTheMenuOffersIt()
-        Dim folder = NewProfile("bookmarklets.xml", "<bookmarklets/>")
+        Dim folder = FavsHelpers.NewProfile("bookmarklets.xml", "<bookmarklets/>")
         Using add As New Hydra.BookmarkletQuickAdd("javascript:alert(1)")
             add.Show()
             add.cbCategories.Text = "Tools"
@@ -26,7 +26,7 @@ Public Class BookmarkletsTests
     ' A bookmarklet needs code, a name and a category: without a name nothing is saved.
     <Fact>
     Public Sub QuickAdd_WithoutName_SavesNothing()
-        Dim folder = NewProfile("bookmarklets.xml", "<bookmarklets/>")
+        Dim folder = FavsHelpers.NewProfile("bookmarklets.xml", "<bookmarklets/>")
         Using add As New Hydra.BookmarkletQuickAdd("javascript:alert(2)")
             add.Show()
             add.cbCategories.Text = "Tools"

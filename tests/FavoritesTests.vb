@@ -57,7 +57,7 @@ Public Class FavoritesTests
     ' favorites menu and the side-panel tree, and its alias becomes a URL alias (J22).
     <Fact>
     Public Sub ManagerSave_ThenInitializeFavorites_ShowsTheFavoriteInMenuTreeAndAliases()
-        Dim folder = NewProfile("MyFavorites.xml", "<favorites/>")
+        Dim folder = FavsHelpers.NewProfile("MyFavorites.xml", "<favorites/>")
         Using manager As New Hydra.FavoritesManager()
             manager.Show()
             manager.cbCategories.Text = "Work"
@@ -86,7 +86,7 @@ Public Class FavoritesTests
     ' selected favorite after the confirm; AddFavorites finds a category's groups under the tag modFavorites writes.
     <Fact>
     Public Sub BadUrlSavesNothing_DeleteRemovesTheSelectedFavorite_AddFavoritesListsTheGroups()
-        Dim folder = NewProfile("MyFavorites.xml", TwoFavorites)
+        Dim folder = FavsHelpers.NewProfile("MyFavorites.xml", TwoFavorites)
         Dim file = Path.Combine(folder, "MyFavorites.xml")
         Using manager As New Hydra.FavoritesManager()
             manager.Show()
@@ -116,7 +116,7 @@ Public Class FavoritesTests
     ' folder reader lists a folder of .url files with the address from each file's URL= line.
     <Fact>
     Public Sub ImportIEFavorites_AndTheFolderReaderOnUrlFiles()
-        Dim folder = NewProfile("MyFavorites.xml", "<favorites/>")
+        Dim folder = FavsHelpers.NewProfile("MyFavorites.xml", "<favorites/>")
         Main.ImportIEFavorites()
         Dim saved = XDocument.Load(Path.Combine(folder, "MyFavorites.xml"))
         Assert.Equal("IE Favorites", saved.Root.<category>.@CategoryName)
@@ -139,7 +139,7 @@ Public Class FavoritesTests
     ' J22: the alias list shows favorites' URL aliases and presets' aliases, skipping entries without one.
     <Fact>
     Public Sub UrlAliases_ListsFavoriteAndPresetAliases()
-        NewProfile("MyFavorites.xml", TwoFavorites,
+        FavsHelpers.NewProfile("MyFavorites.xml", TwoFavorites,
                    "Presets.xml", "<presets><preset name=""Morning"" alias=""am"" default=""0""/><preset name=""Night"" alias="""" default=""0""/></presets>")
         Using aliases As New Hydra.UrlAliases()
             aliases.Show()

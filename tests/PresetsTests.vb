@@ -6,7 +6,7 @@ Public Class PresetsTests
     ' and refuses the same site twice.
     <Fact>
     Public Sub NewPreset_ThenQuickSiteAdd_SavesThePresetAndItsSiteOnce()
-        Dim folder = NewProfile("Presets.xml", "<presets/>")
+        Dim folder = FavsHelpers.NewProfile("Presets.xml", "<presets/>")
         Dim file = Path.Combine(folder, "Presets.xml")
         Dim before = Main.btnPresets.SubItems.Count
         Main.NewPreset = False
@@ -36,7 +36,7 @@ Public Class PresetsTests
     ' A preset needs a name and a description: without one nothing is saved.
     <Fact>
     Public Sub NewPreset_WithoutDescription_SavesNothing()
-        Dim folder = NewProfile("Presets.xml", "<presets/>")
+        Dim folder = FavsHelpers.NewProfile("Presets.xml", "<presets/>")
         Using preset As New Hydra.frmNewPreset()
             preset.Show()
             preset.txName.Text = "Evening"

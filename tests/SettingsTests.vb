@@ -79,7 +79,7 @@ Public Class SettingsTests
     ' into the flags and the boxes.
     <Fact>
     Public Sub RibbonSettingBoxes_AreSavedAndReadBackAtTheNextStart()
-        Dim folder As String = NewProfile()
+        Dim folder As String = MainWindowStart.NewProfile()
         Try
             Dim main As Hydra.HydraMain = Hydra.My.MyProject.Forms.HydraMain
             main.chkPhish.Checked = True
