@@ -266,6 +266,8 @@ Public Class Login
         ' Close the previous user's pages before the new session or preset opens its own.
         For Each Form As Form In HydraMain.MdiChildren
             Form.Close()
+            ' Mono ignores Close on a form disabled by this modal dialog; Dispose removes the page.
+            Form.Dispose()
         Next
 
         ' With restore on but no session.xml, no tabs are opened and the default preset is not

@@ -114,4 +114,70 @@ Public Class UsersTests
             Assert.Equal({"Bob"}, Users().Keys.ToArray())
         End Using
     End Sub
+
+    ' J01 at a later start and when switching user: Login finds the stored password again and refuses a
+    ' wrong one; "Log in" while a user is logged in (after "Yes") loads the other user's profile in place
+    ' of the previous user's pages (his presets, his default preset's tabs), all as modal dialogs.
+    <Fact>
+    Public Sub Login_LaterStartAndSwitchingUser_LoadTheUsersProfile()
+        Dim main = Hydra.My.MyProject.Forms.HydraMain
+        If Not main.Visible Then LogIn(New Queue(Of String()), Sub() main.Show())   ' as at start; its Login is closed
+        File.WriteAllText(usersFile, "<users><user><name>Admin</name><pwd>" & Hydra.mEncryption.Encrypt("secret1", "Hydra") & "</pwd></user>" &
+                          "<user><name>Bob</name><pwd>" & Hydra.mEncryption.Encrypt("b1", "Hydra") & "</pwd></user></users>")
+        Dim bob = Path.Combine(appDir, "profiles", "Bob")
+        Directory.CreateDirectory(bob)
+        File.WriteAllText(Path.Combine(bob, "Settings.xml"), "<settings><home>about:blank</home><sessionrestore>False</sessionrestore></settings>")
+        File.WriteAllText(Path.Combine(bob, "Presets.xml"), "<presets><preset name=""BobNews"" alias="""" default=""1""><item><url>http://127.0.0.1:1/bob1</url></item>" &
+                          "<item><url>http://127.0.0.1:1/bob2</url></item></preset></presets>")
+        main.FirstRun = False
+        Hydra.ModDeclarations.CurUserName = ""
+
+        Dim attempts As New Queue(Of String())({New String() {"Admin", "wrong"}, New String() {"Admin", "secret1"}})
+        LogIn(attempts, Sub() Assert.Equal(DialogResult.OK, Hydra.My.MyProject.Forms.Login.ShowDialog()))
+        Assert.Empty(attempts)
+        Assert.Equal("Admin", Hydra.ModDeclarations.CurUserName)
+
+        Dim adminPage As Form = Nothing
+        Try
+            main.CreateNewTab("http://127.0.0.1:1/admin")
+            adminPage = main.ActiveMdiChild
+            attempts.Enqueue({"Bob", "b1"})
+            LogIn(attempts, Sub() GetType(Hydra.HydraMain).GetMethod("btnLogin_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main, {main.btnLogin, EventArgs.Empty}))
+            Assert.Equal("Bob", Hydra.ModDeclarations.CurUserName)
+            Assert.False(main.btnUsers.Enabled)
+            Assert.Contains("BobNews", main.btnPresets.SubItems.Cast(Of DevComponents.DotNetBar.BaseItem)().Select(Function(i) i.Text))
+            Assert.DoesNotContain(adminPage, main.MdiChildren)
+            Dim urls = main.MdiChildren.OfType(Of Hydra.frmBrowser)().Select(Function(f) f.wb.Url.ToString).ToList()
+            Assert.Contains("http://127.0.0.1:1/bob1", urls)
+            Assert.Contains("http://127.0.0.1:1/bob2", urls)
+        Finally
+            For Each f As Form In main.MdiChildren
+                f.Close()
+                f.Dispose()
+            Next
+        End Try
+    End Sub
+
+    ' While action runs: answers "Yes"/"OK" on the program's message boxes and fills the open Login
+    ' with the next name and password of attempts, then presses its Log in button (none left: closes it).
+    Private Shared Sub LogIn(ByVal attempts As Queue(Of String()), ByVal action As Action)
+        Using t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   Dim forms = Application.OpenForms.Cast(Of Form)().ToList()
+                                   Dim answers = forms.SelectMany(Function(f) f.Controls.OfType(Of Button)()).Where(Function(b) b.Text = "Yes" OrElse b.Text = "OK").ToList()
+                                   answers.ForEach(Sub(b) b.PerformClick())
+                                   Dim login = forms.OfType(Of Hydra.Login)().FirstOrDefault(Function(f) f.Visible)
+                                   If answers.Count = 0 AndAlso login IsNot Nothing AndAlso attempts.Count > 0 Then
+                                       Dim a = attempts.Dequeue()
+                                       login.txUsername.Text = a(0)
+                                       login.txPassword.Text = a(1)
+                                       login.BeginInvoke(New Action(AddressOf login.btnOK.PerformClick))   ' after this tick
+                                   ElseIf answers.Count = 0 AndAlso login IsNot Nothing Then
+                                       login.Close()
+                                   End If
+                               End Sub
+            t.Start()
+            action()
+        End Using
+    End Sub
 End Class
