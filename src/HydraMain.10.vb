@@ -203,6 +203,13 @@ Partial Public Class HydraMain
             If Not activeDoc Is Nothing Then
                 Me.FindFirst(activeDoc.wb, sFindText)
             End If
+        ElseIf TypeOf Me.ActiveMdiChild Is frmDocument Then
+            ' A document window is searched by the find balloon, which stays open for the next match.
+            SearchActiveDocument(sFindText)
+            CloseSearch()
+            m_Search = New BalloonSearch
+            m_Search.txSearch.Text = sFindText
+            m_Search.Show(Me)
         End If
     End Sub
     Private Sub FindFirst(ByRef wb As exBrowser, ByVal ToFind As String)
@@ -355,7 +362,12 @@ Partial Public Class HydraMain
             cdlOpen.ShowDialog()
             ' Nothing compares as an empty string, so this is true for any non-empty file name.
             If cdlOpen.FileName > Nothing Then
-                CreateNewTab(cdlOpen.FileName)
+                ' A rich-text document is no page for the browser: it opens in a document window.
+                If LCase(Path.GetExtension(cdlOpen.FileName)) = ".rtf" Then
+                    OpenDocument(cdlOpen.FileName)
+                Else
+                    CreateNewTab(cdlOpen.FileName)
+                End If
             End If
         Catch exp As Exception
             MsgBox(exp.Message.ToString, MsgBoxStyle.Information)

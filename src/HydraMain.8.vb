@@ -263,18 +263,21 @@ Partial Public Class HydraMain
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub OpenDocument()
+    Private Sub OpenDocument(Optional ByVal fileName As String = "")
         Try
-            ' Cleared first, so a cancelled dialog reads as "" rather than the previous file.
-            openFileDialog1.FileName = ""
-            openFileDialog1.ShowDialog()
-            If openFileDialog1.FileName = "" Then Exit Sub
+            If fileName = "" Then
+                ' Cleared first, so a cancelled dialog reads as "" rather than the previous file.
+                openFileDialog1.FileName = ""
+                openFileDialog1.ShowDialog()
+                fileName = openFileDialog1.FileName
+            End If
+            If fileName = "" Then Exit Sub
 
             Dim child As New frmDocument
-            child.Text = openFileDialog1.FileName
+            child.Text = fileName
             child.MdiParent = Me
             child.Show()
-            child.OpenFile(openFileDialog1.FileName)
+            child.OpenFile(fileName)
         Catch ex As Exception
         End Try
     End Sub

@@ -294,4 +294,29 @@ Public Class TabsTests
         WithDialogs(Sub(f) f.Close(), Sub() Click("buttonFileOpen_Click"))
         Assert.Equal(New Uri(page).ToString, Urls().Single())
     End Sub
+
+    ' J10 (issue 8): File > Open puts a rich-text file in a document window; Find on it selects the text
+    ' and leaves the find balloon open, whose Find goes on to the next match.
+    <Fact>
+    Public Sub OpenFile_RichTextInADocumentWindow_FindByTheBalloon()
+        Dim rtf = Path.Combine(Profile(), "notes.rtf")
+        System.IO.File.WriteAllText(rtf, "{\rtf1\ansi apple pie and apple tart\par}")
+        Main.cdlOpen.FileName = rtf
+        WithDialogs(Sub(f) f.Close(), Sub() Click("buttonFileOpen_Click"))
+        Dim doc = CType(Main.MdiChildren.Single(), Hydra.frmDocument)
+        Assert.Equal(rtf, doc.FileName)
+        Assert.False(doc.DocumentChanged)
+        Main.txFind.TextBox.Text = "apple"
+        Click("btnInlineFind_Click")
+        Dim balloon = Application.OpenForms.OfType(Of Hydra.BalloonSearch)().Single()
+        Try
+            Assert.Equal("apple", balloon.txSearch.Text)
+            Assert.Equal(0, doc.rtbDocument.SelectionStart)
+            balloon.btnFind.PerformClick()
+            Assert.Equal(doc.rtbDocument.Text.LastIndexOf("apple"), doc.rtbDocument.SelectionStart)
+            Assert.Equal(5, doc.rtbDocument.SelectionLength)
+        Finally
+            balloon.Dispose()
+        End Try
+    End Sub
 End Class
