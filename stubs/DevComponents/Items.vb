@@ -543,7 +543,7 @@ Namespace DevComponents.DotNetBar
                 view = New ToolStripDropDownButton
                 AddHandler view.Click, Sub() OnClick(EventArgs.Empty)
             Else
-                Dim split = New SplitView
+                Dim split = New ToolStripSplitButton
                 AddHandler split.ButtonClick, Sub() OnClick(EventArgs.Empty)
                 view = split
             End If
@@ -575,22 +575,6 @@ Namespace DevComponents.DotNetBar
             If TypeOf view Is ToolStripMenuItem Then Return False
             Return (SubItems.Count > 0) <> (TypeOf view Is ToolStripDropDownItem)
         End Function
-    End Class
-
-    ' A split button whose arrow opens its menu on any row of a wrapping (Flow) strip: Mono puts the arrow's
-    ' area at the strip's top (y 0) but the button's area at the item's own place, so a click on the arrow of
-    ' an item on a later row falls in neither area.
-    Friend Class SplitView
-        Inherits ToolStripSplitButton
-        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
-            If ButtonBounds.Contains(e.Location) OrElse DropDownButtonBounds.Contains(e.Location) Then
-                MyBase.OnMouseDown(e)
-            ElseIf DropDown.Visible Then
-                HideDropDown()
-            Else
-                ShowDropDown()
-            End If
-        End Sub
     End Class
 
     ' The Office button of the ribbon: a click opens its menu.
