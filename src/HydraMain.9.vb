@@ -718,12 +718,18 @@ Partial Public Class HydraMain
             Dim activeC As frmBrowser
             activeC = Me.ActiveMdiChild
 
-            If Not activeC Is Nothing Then
+            If Not activeC Is Nothing AndAlso activeC.wb.Document IsNot Nothing Then
 
                 activeC.wb.Document.ExecCommand("Cut", False, DBNull.Value)
 
             End If
 
+        End If
+    End Sub
+    Private Sub btnPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPaste.Click
+        If TypeOf Me.ActiveMdiChild Is frmBrowser Then
+            Dim activeC As frmBrowser = CType(Me.ActiveMdiChild, frmBrowser)
+            If activeC.wb.Document IsNot Nothing Then activeC.wb.Document.ExecCommand("Paste", False, DBNull.Value)
         End If
     End Sub
 

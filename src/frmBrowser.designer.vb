@@ -406,6 +406,7 @@ Partial Class frmBrowser
         '
         'btnLeftToRightShortcut
         '
+        Me.btnLeftToRightShortcut.AutoCheckOnClick = True
         Me.btnLeftToRightShortcut.BeginGroup = True
         Me.btnLeftToRightShortcut.Name = "btnLeftToRightShortcut"
         Me.btnLeftToRightShortcut.Text = "Left to right"

@@ -64,7 +64,7 @@ Private Function MakeSafeFilename(ByVal strAny As String) As String
 
     End Sub
 
-    Private Sub UrlTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UrlTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles urlTextBox.TextChanged
 
         AutoGenerateFilename()
 

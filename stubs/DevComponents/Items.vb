@@ -499,6 +499,8 @@ Namespace DevComponents.DotNetBar
 
         Public Property ButtonStyle As eButtonStyle = eButtonStyle.Default
         Public Property AutoExpandOnClick As Boolean
+        ' A click toggles Checked (raising CheckedChanged) before Click is raised.
+        Public Property AutoCheckOnClick As Boolean
         Public Property ImagePaddingHorizontal As Integer
 
         Public Property Checked As Boolean
@@ -569,6 +571,11 @@ Namespace DevComponents.DotNetBar
                     If view.ToolTipText Is Nothing Then view.ToolTipText = Text
                 End If
             End If
+        End Sub
+
+        Protected Overrides Sub OnClick(e As EventArgs)
+            If AutoCheckOnClick Then Checked = Not Checked
+            MyBase.OnClick(e)
         End Sub
 
         Protected Overrides Function NeedsNewView(view As ToolStripItem) As Boolean
