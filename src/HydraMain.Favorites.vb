@@ -34,6 +34,11 @@ Partial Public Class HydraMain
     ''' <summary>
     ''' Open and Delete apply to the selected node only; category and group nodes do not open.
     ''' </summary>
+    ' Favorites ribbon: Categories opens the groups and categories form.
+    Private Sub btnFavoriteCategories_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFavoriteCategories.Click
+        FavoritesOrganizer.ShowDialog()
+    End Sub
+
     Private Sub bFavorites_PopupShowing(ByVal sender As Object, ByVal e As System.EventArgs) Handles bFavorites.PopupShowing
         Dim node As TreeNode = treefavorites.SelectedNode
         btnDeletefavoriteShortcut.Enabled = node IsNot Nothing

@@ -162,7 +162,10 @@ Public Class Configurator
     Sub SavePreset()
         Try
             'Delete preset if exists - this is also a possible overwrite method.
-            DeletePreset(Me.cbPresets.Text)
+            Dim name As String = Me.cbPresets.Text, description As String = Me.txDescription.Text, presetAlias As String = Me.txAlias.Text, isDefault As Boolean = Me.chkDefault.Checked
+            DeletePreset(name)
+            ' DeletePreset takes the name out of the list, which clears or reselects the fields.
+            Me.cbPresets.Text = name : Me.txDescription.Text = description : Me.txAlias.Text = presetAlias : Me.chkDefault.Checked = isDefault
             If System.IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml") Then
                 Dim xml As New Chilkat.Xml
                 Dim Preset As Chilkat.Xml
@@ -181,12 +184,12 @@ Public Class Configurator
                     Preset.AddAttribute("default", "0")
                 End If
 
+                xml.AddChildTree(Preset)
+                xml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
                 Dim subItem As New DevComponents.DotNetBar.ButtonItem
                 subItem.Text = Me.cbPresets.Text
                 HydraMain.colCategories.Add(Me, Me.cbPresets.Text, Nothing, Nothing)
                 HydraMain.btnPresets.SubItems.Add(subItem)
-                xml.AddChildTree(Preset)
-                xml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
             Else
 
             End If
@@ -234,8 +237,8 @@ Public Class Configurator
 
     Private Sub btnSaveProvider_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveProvider.Click
         SavePreset()
-        ' An alias is registered with the main window only when one was typed.
-        If Me.txAlias.Text <> "" Then
+        ' An alias is registered with the main window only when one was typed and is not registered yet.
+        If Me.txAlias.Text <> "" AndAlso Not HydraMain.PresetAliases.Contains(Me.txAlias.Text) Then
             HydraMain.PresetAliases.Add(Me.cbPresets.Text, Me.txAlias.Text, Nothing, Nothing)
         End If
     End Sub

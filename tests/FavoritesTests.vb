@@ -151,4 +151,21 @@ Public Class FavoritesTests
             Assert.Equal("am", aliases.lstPresetAlias.Items(0).SubItems(1).Text)
         End Using
     End Sub
+
+    ' J20: the Favorites ribbon's Categories opens the groups and categories form.
+    <Fact>
+    Public Sub Categories_OpensTheFavoritesOrganizer()
+        Dim shown As Boolean
+        Using close As New Timer With {.Interval = 200}
+            AddHandler close.Tick, Sub()
+                                       For Each organizer In Application.OpenForms.OfType(Of Hydra.FavoritesOrganizer)().ToList()
+                                           shown = organizer.Visible
+                                           organizer.Close()
+                                       Next
+                                   End Sub
+            close.Start()
+            GetType(DevComponents.DotNetBar.BaseItem).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Main.btnFavoriteCategories, {EventArgs.Empty})
+        End Using
+        Assert.True(shown)
+    End Sub
 End Class

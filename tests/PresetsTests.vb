@@ -44,4 +44,29 @@ Public Class PresetsTests
         End Using
         Assert.DoesNotContain("Evening", System.IO.File.ReadAllText(Path.Combine(folder, "Presets.xml")))
     End Sub
+
+    ' J23: the Configurator edits a preset among others: Save (Yes to its overwrite question) keeps the
+    ' preset's name with the new alias, description and default flag, and saving it again does the same.
+    <Fact>
+    Public Sub Configurator_SaveTwice_KeepsTheEditedPresetUnderItsName()
+        Dim folder = FavsHelpers.NewProfile("Presets.xml", "<presets><preset name=""Morning"" description=""news"" alias=""am"" default=""0"">" &
+            "<item><url>http://127.0.0.1:1/a</url></item></preset><preset name=""Evening"" description=""reading"" alias="""" default=""0""/>" &
+            "<preset name=""Night"" description=""late"" alias="""" default=""0""/></presets>")
+        Main.PresetAliases.Clear()
+        Using conf As New Hydra.Configurator()
+            conf.Show()
+            Assert.Equal("Morning", conf.cbPresets.Text)
+            conf.txAlias.Text = "mo"
+            conf.txDescription.Text = "daily news"
+            conf.chkDefault.Checked = True
+            For i As Integer = 1 To 2
+                Answering("Yes", Sub() conf.btnSaveProvider.PerformClick())
+            Next
+        End Using
+        Dim saved = XDocument.Load(Path.Combine(folder, "Presets.xml"))
+        Assert.Equal({"Evening", "Night", "Morning"}, saved.Root.<preset>.Select(Function(p) p.@name).ToArray())
+        Dim morning = saved.Root.<preset>.Last()
+        Assert.Equal({"mo", "daily news", "1"}, {morning.@alias, morning.@description, morning.@default})
+        Assert.Equal("Morning", Main.PresetAliases("mo"))
+    End Sub
 End Class
