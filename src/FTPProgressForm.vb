@@ -51,6 +51,7 @@ Public Class FTPProgressForm
             Dim resp As HttpWebResponse
             resp = req.GetResponse
             If resp.ContentLength > 0 Then
+              resp.Close() ' frees the connection for the upload (two per server)
               Dim backuppath As String = Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip"
               Dim filesfolder As String = Application.StartupPath & "\profiles\" & CurUserName & "\"
               Dim encryption As EncryptionMethod

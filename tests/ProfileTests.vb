@@ -138,12 +138,15 @@ Public Class ProfileTests
 
     ' J62: the synchronization wizard, against the profile service's stand-in on 127.0.0.1: without a
     ' password it only asks for the data; export uploads the profile as a password zip for a registered
-    ' user; import downloads it back over the changed profile (after asking to overwrite the local copy).
+    ' user (again for a second user); import downloads it back over the changed profile (after asking to
+    ' overwrite the local copy).
     <Fact>
     Public Sub SyncWizard_ExportsAndImportsTheProfile()
         Dim serverRoot = Path.Combine(Path.GetTempPath(), "sync-" & user)
         Directory.CreateDirectory(Path.Combine(serverRoot, "profiles", "webuser"))
         File.WriteAllText(Path.Combine(serverRoot, "profiles", "webuser", "reg.html"), "<html>registered</html>")
+        Directory.CreateDirectory(Path.Combine(serverRoot, "profiles", "otheruser"))
+        File.WriteAllText(Path.Combine(serverRoot, "profiles", "otheruser", "reg.html"), "<html>registered</html>")
         Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         probe.Start()
         Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
@@ -161,6 +164,8 @@ Public Class ProfileTests
                     Assert.True(zip.All(Function(entry) entry.UsesEncryption))
                 End Using
                 Assert.Contains("webuser", File.ReadAllText(Path.Combine(folder, "Settings.xml")))
+                RunWizard(True, "otheruser", "zip-pw2", "OK")                ' a second export in the same run
+                Assert.True(File.Exists(Path.Combine(serverRoot, "profiles", "otheruser_backup.zip")))
 
                 File.WriteAllText(Path.Combine(folder, "Presets.xml"), "<changed />")
                 RunWizard(False, "webuser", "zip-pw", "Yes")
