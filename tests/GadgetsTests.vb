@@ -199,6 +199,36 @@ Public Class GadgetsTests
         Assert.Equal(New String() {"http://www.geoiptool.com/en/?IP=127.0.0.1", "http://www.geoiptool.com/en/?IP=127.0.0.1"}, Urls())
     End Sub
 
+    ' J53/J55/J57 without a page engine: the utilities that run script in the shown page (page to PDF,
+    ' Digg/del.icio.us/Technorati this page) and those whose helper file is missing leave the tab as it
+    ' is; mailing the page's link reports that no mail program could be started.
+    <Fact>
+    Public Sub PageUtilities_WithoutAPageLeaveTheTabAndMailReportsFailure()
+        ' Shown as at start (the active tab is only known to a shown window); the start's dialogs are closed.
+        WithDialogs(Sub(f) f.Close(), Sub()
+                                          main.Show()
+                                          For i As Integer = 1 To 20
+                                              Application.DoEvents()
+                                          Next
+                                      End Sub)
+        For Each f As Form In main.MdiChildren
+            f.Close()
+        Next
+        main.CreateNewTab("http://127.0.0.1:9/page.html")
+        Assert.IsType(Of Hydra.frmBrowser)(main.ActiveMdiChild)
+        For Each item As DevComponents.DotNetBar.BaseItem In {main.btnPageToPDF, main.btnDiggThis, main.btnAddThisToDelicious, main.btnTechnoratiThis,
+                                                              main.btnGoogleThumbnails, main.btnRSS2PDF1}
+            ClickItem(item)
+        Next
+        Assert.Equal(New String() {"http://127.0.0.1:9/page.html"}, Urls())
+        Dim said As New List(Of String)
+        WithDialogs(Sub(f)
+                        said.Add(BoxText(f))
+                        f.Close()
+                    End Sub, Sub() ClickItem(main.btnDocumentSendMail))
+        Assert.StartsWith("|Could not start the default mail program." & vbNewLine, Assert.Single(said))
+    End Sub
+
     ' J58: a page sent to the desktop becomes an Internet shortcut named after its site; Internet
     ' options (a Windows control panel) that cannot start shows why.
     <Fact>
