@@ -15,8 +15,8 @@ Public Class AppManager
                 mail.Subject = "Error report: " & message
                 mail.Body = "Message: " & message & vbNewLine & "Target site: " & targetSite & vbNewLine & vbNewLine & "Stack trace:" & vbNewLine & stackTrace
                 mail.IsBodyHtml = False
-                Dim smtp As New System.Net.Mail.SmtpClient("mail.feedback-service.example")
-                smtp.Port = 26
+                Dim smtp As New System.Net.Mail.SmtpClient(My.Settings.FeedbackMailServer)
+                smtp.Port = My.Settings.FeedbackMailPort
                 smtp.DeliveryMethod = Net.Mail.SmtpDeliveryMethod.Network
                 smtp.Send(mail)
             End Using

@@ -1,7 +1,7 @@
 Imports DevComponents.DotNetBar
 
 Public Class Feedback
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If IsValid() Then
             If SendMail() Then
                 MsgBox(msgBoxThankyouForFeedback.Text, MsgBoxStyle.Exclamation)
@@ -10,7 +10,7 @@ Public Class Feedback
         End If
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Me.Close()
     End Sub
     ''' <summary>
@@ -65,8 +65,8 @@ Public Class Feedback
             MailM.Subject = combo_subject.Text
             MailM.Body = txt_content.Text & vbNewLine & vbNewLine & "Web: " & txt_web.Text & vbNewLine & "Email: " & txt_mail.Text
             MailM.IsBodyHtml = False
-            Dim sMTP As New System.Net.Mail.SmtpClient("mail.feedback-service.example")
-            sMTP.Port = 26
+            Dim sMTP As New System.Net.Mail.SmtpClient(My.Settings.FeedbackMailServer)
+            sMTP.Port = My.Settings.FeedbackMailPort
             sMTP.DeliveryMethod = Net.Mail.SmtpDeliveryMethod.Network
             sMTP.Send(MailM)
             Return True
@@ -83,7 +83,7 @@ Public Class Feedback
     Private Sub Feedback_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
     End Sub
 
-    Private Sub Button1_Click_1(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click_1(sender As System.Object, e As System.EventArgs)
 
     End Sub
 

@@ -363,7 +363,7 @@ Partial Public Class HydraMain
             End If
 
             Dim wclient As New System.Net.WebClient
-            wclient.DownloadFile("http://updates.example/HydraDownload/version.txt", _
+            wclient.DownloadFile(My.Settings.UpdateServer & "/version.txt", _
             Application.StartupPath + "\version.txt")
 
             Dim new_version As String = My.Computer.FileSystem.ReadAllText(Application.StartupPath + "\version.txt")
@@ -381,7 +381,7 @@ Partial Public Class HydraMain
                 'show message
                 If MessageBoxEx.Show(msgPerformUpdate.Text, "Hydra Update", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                     'Download Update.zip
-                    wclient.DownloadFileAsync(New System.Uri("http://updates.example/HydraDownload/Updates/Update.zip"), "Update.zip")
+                    wclient.DownloadFileAsync(New System.Uri(My.Settings.UpdateServer & "/Updates/Update.zip"), Application.StartupPath + "\Update.zip")
                     AddHandler wclient.DownloadFileCompleted, AddressOf NewVersionDownloaded
                 Else
                     'return back the version file
@@ -430,7 +430,7 @@ Partial Public Class HydraMain
             'Get all directories in Temp and replace them in the Application folder
             Dim extractList As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetDirectories(Application.StartupPath + "\Temp")
             For i As Integer = 0 To extractList.Count - 1
-                My.Computer.FileSystem.CopyDirectory(extractList.Item(i).ToString, Application.StartupPath, True)
+                My.Computer.FileSystem.CopyDirectory(extractList.Item(i).ToString, Application.StartupPath + "\" + IO.Path.GetFileName(extractList.Item(i).ToString), True)
             Next
             MessageBoxEx.Show(msgUpdateComplete.Text, "Hydra browser", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception

@@ -310,7 +310,7 @@ Partial Public Class HydraMain
         End Try
     End Sub
 
-    Private Sub buttonOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonOptions.Click
+    Private Sub buttonOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonOptions.Click, SettingsToolStripMenuItem.Click
         HydraOptions.ShowDialog()
     End Sub
 

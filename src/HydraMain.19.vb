@@ -98,6 +98,27 @@ Partial Public Class HydraMain
         End If
     End Sub
 
+    ' Tray menu: Minimize hides the window to the tray icon; Restore Hydra brings back the full window,
+    ' Hydra mini a normal-sized one with the ribbon collapsed.
+    Private Sub MinimiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MinimiToolStripMenuItem.Click
+        Me.WindowState = FormWindowState.Minimized
+        Me.Hide()
+    End Sub
+
+    Private Sub RestoreHydraToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestoreHydraToolStripMenuItem.Click
+        Me.Show()
+        Me.WindowState = FormWindowState.Maximized
+        If Not ribbonControl1.Expanded Then minRibbons_Click(sender, e)
+        Me.Activate()
+    End Sub
+
+    Private Sub HydraMiniToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HydraMiniToolStripMenuItem.Click
+        Me.Show()
+        Me.WindowState = FormWindowState.Normal
+        If ribbonControl1.Expanded Then minRibbons_Click(sender, e)
+        Me.Activate()
+    End Sub
+
     Private Sub btnUpToDomain_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpToDomain.Click
         Try
             If TypeOf Me.ActiveMdiChild Is frmBrowser Then
@@ -189,6 +210,10 @@ Partial Public Class HydraMain
 
     Private Sub btnAboutHydra_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAboutHydra.Click
         frmAbout.ShowDialog()
+    End Sub
+
+    Private Sub btnFeedback_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFeedback.Click
+        Feedback.ShowDialog()
     End Sub
 
     ''' <summary>

@@ -50,6 +50,7 @@ Partial Public Class HydraMain
     'About
     Friend WithEvents ribbAbout As DevComponents.DotNetBar.RibbonBar
     Friend WithEvents btnAboutHydra As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnFeedback As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents btnHydraprofilePage As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents RibbonBar4 As DevComponents.DotNetBar.RibbonBar
     'Gallery

@@ -286,7 +286,7 @@ Partial Public Class HydraMain
         End Try
     End Sub
 
-    Private Sub buttonExit_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonExit.Click
+    Private Sub buttonExit_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonExit.Click, CloseToolStripMenuItem.Click
         Me.Close()
     End Sub
     Private Sub hydramain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing

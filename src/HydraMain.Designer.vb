@@ -265,6 +265,7 @@ Partial Class HydraMain
         Me.btnAboutHydra = New DevComponents.DotNetBar.ButtonItem
         Me.btnHydraprofilePage = New DevComponents.DotNetBar.ButtonItem
         Me.btnUpdateAplication = New DevComponents.DotNetBar.ButtonItem
+        Me.btnFeedback = New DevComponents.DotNetBar.ButtonItem
         Me.btnCustomizeQuickAccess = New DevComponents.DotNetBar.ButtonItem
         Me.btnLanguages = New DevComponents.DotNetBar.ButtonItem
         Me.btnEnglish = New DevComponents.DotNetBar.ButtonItem
@@ -1955,7 +1956,7 @@ Partial Class HydraMain
         '
         'ribbAbout
         '
-        Me.ribbAbout.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnHelp, Me.btnAboutHydra, Me.btnHydraprofilePage, Me.btnUpdateAplication, Me.btnCustomizeQuickAccess, Me.btnLanguages})
+        Me.ribbAbout.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnHelp, Me.btnAboutHydra, Me.btnHydraprofilePage, Me.btnUpdateAplication, Me.btnFeedback, Me.btnCustomizeQuickAccess, Me.btnLanguages})
         Me.ribbAbout.Name = "ribbAbout"
         Me.ribbAbout.Text = "Help"
         '
@@ -1978,6 +1979,11 @@ Partial Class HydraMain
         '
         Me.btnUpdateAplication.Name = "btnUpdateAplication"
         Me.btnUpdateAplication.Text = "Check for updates"
+        '
+        'btnFeedback
+        '
+        Me.btnFeedback.Name = "btnFeedback"
+        Me.btnFeedback.Text = "Send feedback"
         '
         'btnCustomizeQuickAccess
         '

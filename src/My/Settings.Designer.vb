@@ -543,6 +543,42 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://updates.example/HydraDownload")> _
+        Public Property UpdateServer() As String
+            Get
+                Return CType(Me("UpdateServer"),String)
+            End Get
+            Set
+                Me("UpdateServer") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("mail.feedback-service.example")> _
+        Public Property FeedbackMailServer() As String
+            Get
+                Return CType(Me("FeedbackMailServer"),String)
+            End Get
+            Set
+                Me("FeedbackMailServer") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("26")> _
+        Public Property FeedbackMailPort() As Integer
+            Get
+                Return CType(Me("FeedbackMailPort"),Integer)
+            End Get
+            Set
+                Me("FeedbackMailPort") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("10")> _
         Public Property SidebarSplitterWidth() As Integer
             Get
