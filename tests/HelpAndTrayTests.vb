@@ -107,9 +107,15 @@ Public Class HelpAndTrayTests
     ' given buttons; returns the title and message of each form answered.
     Private Shared Function Answering(ByVal buttons As String(), ByVal action As Action, Optional ByVal onForm As Action(Of Form) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
+        Dim until As Date = Date.Now.AddSeconds(30)
         Using t As New Timer With {.Interval = 100}
             AddHandler t.Tick, Sub()
                                    For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       ' A test that goes wrong leaves no dialog open.
+                                       If Date.Now > until Then
+                                           If box.Modal Then box.Close()
+                                           Continue For
+                                       End If
                                        If onForm IsNot Nothing Then onForm(box)
                                        Dim b = box.Controls.OfType(Of Button)().FirstOrDefault(Function(x) buttons.Contains(x.Text))
                                        If b IsNot Nothing Then
