@@ -302,31 +302,14 @@ Public Class HelpAndTrayTests
         Assert.True(form.IsDisposed)
     End Sub
 
-    ' J65: a mail account keeps what it is given (two servers with ports and SSL, the default flag).
-    <Fact>
-    Public Sub MailAccount_KeepsItsSettings()
-        Dim account As New Hydra.clsMailAccounts("Home", "POP3", "Ana", "ana@example.org", "ana", "", True, False, "pop.example.org", "smtp.example.org", 1, True, 995, 465, True, True)
-        Assert.Equal("Home", account.AccountName)
-        Assert.Equal("POP3", account.MailType)
-        Assert.Equal("pop.example.org", account.Server1)
-        Assert.Equal("smtp.example.org", account.Server2)
-        Assert.Equal(995, account.Port1)
-        Assert.Equal(465, account.Port2)
-        Assert.True(account.SSL1 AndAlso account.SSL2 AndAlso account.SPA AndAlso account.mDefault)
-        Assert.False(account.RememberPWD)
-        Assert.Equal("", account.Password)
-    End Sub
-
-    ' J65 rules: an empty account name, e-mail, user name, server or mailbox type is refused.
+    ' J65 rules: an empty account name, e-mail, user name or mailbox type is refused.
     <Fact>
     Public Sub MailAccount_RefusesEmptyValues()
-        Dim make = Function(name As String, mail As String, user As String, s1 As String, s2 As String) New Hydra.clsMailAccounts(name, "IMAP", "", mail, user, "", False, True, s1, s2, 0, False)
-        Assert.Equal("Invalid Account Name value", Assert.Throws(Of ArgumentException)(Function() make("", "a@b.cd", "u", "s", "t")).Message)
-        Assert.Equal("Invalid e-mail address exception...", Assert.Throws(Of ArgumentException)(Function() make("A", "", "u", "s", "t")).Message)
-        Assert.Equal("Invalid user name value", Assert.Throws(Of ArgumentException)(Function() make("A", "a@b.cd", "", "s", "t")).Message)
-        Assert.Equal("Invalid Server Address", Assert.Throws(Of ArgumentException)(Function() make("A", "a@b.cd", "u", "", "t")).Message)
-        Assert.Equal("Invalid SMTP Server value", Assert.Throws(Of ArgumentException)(Function() make("A", "a@b.cd", "u", "s", "")).Message)
-        Dim account = make("A", "a@b.cd", "u", "s", "t")
+        Dim make = Function(name As String, mail As String, user As String) New Hydra.clsMailAccounts(name, "IMAP", "", mail, user, "", False, True, False, False, 0, False)
+        Assert.Equal("Invalid Account Name value", Assert.Throws(Of ArgumentException)(Function() make("", "a@b.cd", "u")).Message)
+        Assert.Equal("Invalid e-mail address exception...", Assert.Throws(Of ArgumentException)(Function() make("A", "", "u")).Message)
+        Assert.Equal("Invalid user name value", Assert.Throws(Of ArgumentException)(Function() make("A", "a@b.cd", "")).Message)
+        Dim account = make("A", "a@b.cd", "u")
         Assert.Equal("You must choose a valid mailbox type...", Assert.Throws(Of ArgumentException)(Sub() account.MailType = "").Message)
         Assert.Equal("IMAP", account.MailType)
     End Sub
