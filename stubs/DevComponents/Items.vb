@@ -543,7 +543,7 @@ Namespace DevComponents.DotNetBar
                 view = New ToolStripDropDownButton
                 AddHandler view.Click, Sub() OnClick(EventArgs.Empty)
             Else
-                Dim split = New ToolStripSplitButton
+                Dim split = New SplitButtonView
                 AddHandler split.ButtonClick, Sub() OnClick(EventArgs.Empty)
                 view = split
             End If
@@ -575,6 +575,20 @@ Namespace DevComponents.DotNetBar
             If TypeOf view Is ToolStripMenuItem Then Return False
             Return (SubItems.Count > 0) <> (TypeOf view Is ToolStripDropDownItem)
         End Function
+    End Class
+
+    ' Mono's ToolStripSplitButton looks for its arrow at the strip's top (Y from 0) while the mouse comes in strip
+    ' coordinates, so on a second row of a ribbon bar a click on the arrow fell nowhere; there it opens the drop-down.
+    Friend Class SplitButtonView
+        Inherits ToolStripSplitButton
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            Dim arrow = DropDownButtonBounds
+            If Not arrow.Contains(e.Location) AndAlso Not ButtonBounds.Contains(e.Location) AndAlso e.X >= arrow.Left AndAlso e.X < arrow.Right Then
+                If DropDown.Visible Then HideDropDown() Else ShowDropDown()
+            Else
+                MyBase.OnMouseDown(e)
+            End If
+        End Sub
     End Class
 
     ' The Office button of the ribbon: a click opens its menu.
