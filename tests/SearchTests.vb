@@ -163,6 +163,38 @@ Public Class SearchTests
         End Using
     End Sub
 
+    ' J28: a Babel Fish item (German to English) sends the active tab's page to babelfish, in that tab
+    ' (the active tab needs the shown window: its default instance, shown once, the start's dialogs closed).
+    <Fact>
+    Public Sub Babelfish_TranslatesTheActiveTabsPageInPlace()
+        Dim main = Hydra.My.MyProject.Forms.HydraMain
+        If Not main.Visible Then
+            Using t As New Timer With {.Interval = 150}
+                AddHandler t.Tick, Sub()
+                                       For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                           f.Close()
+                                       Next
+                                   End Sub
+                t.Start()
+                main.Show()
+                For i As Integer = 1 To 20
+                    Application.DoEvents()
+                Next
+            End Using
+        End If
+        Hydra.ModDeclarations.CurUserName = user
+        main.CreateNewTab("http://127.0.0.1/seite.html")
+        Dim tab = main.ActiveMdiChild
+        Try
+            Handler(main, "btnAltGermanToEng_Click")
+            Assert.Equal("http://babelfish.altavista.com/babelfish/trurl_pagecontent?lp=de_en&url=http://127.0.0.1/seite.html",
+                         CType(tab, Hydra.frmBrowser).wb.Url.OriginalString)
+        Finally
+            tab.Close()
+            tab.Dispose()
+        End Try
+    End Sub
+
     ' J28 check: with no language chosen InterTran says so and gives the "NoLanguage" sentinel.
     <Fact>
     Public Sub InterTran_WithoutLanguages_AsksForThem()
