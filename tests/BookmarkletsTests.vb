@@ -23,6 +23,34 @@ Public Class BookmarkletsTests
         Assert.Equal("javascript:alert(1)", tools.SubItems(0).Tag)
     End Sub
 
+    ' J24 at start: hydramain_Shown loads the bookmarklets on a worker thread; the ribbon's category menu then
+    ' opens on its bookmarklets (at full size: a menu made off the UI thread stayed a few pixels high at 0,0).
+    <Fact>
+    Public Sub BookmarkletsLoadedOnAWorkerThread_CategoryMenuOpens()
+        FavsHelpers.NewProfile("bookmarklets.xml", "<bookmarklets><category name=""Tools"">" &
+            "<bookmarklet title=""A""><script>javascript:1</script></bookmarklet>" &
+            "<bookmarklet title=""B""><script>javascript:2</script></bookmarklet></category></bookmarklets>")
+        Main.btnBookmarklets.SubItems.Clear()
+        Dim loader As New Threading.Thread(AddressOf Main.LoadBookmarklets)
+        loader.Start()
+        loader.Join()
+        Dim views = GetType(DevComponents.DotNetBar.BaseItem).GetField("Views", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Dim tools = Main.btnBookmarklets.SubItems.Cast(Of DevComponents.DotNetBar.BaseItem)().Single(Function(i) i.Text = "Tools")
+        Dim button = CType(views.GetValue(Main.btnBookmarklets), List(Of ToolStripItem)).OfType(Of ToolStripDropDownItem)().First()
+        Dim menu = CType(views.GetValue(tools), List(Of ToolStripItem)).OfType(Of ToolStripMenuItem)().First()
+        button.Owner.PerformLayout()
+        Try
+            button.ShowDropDown()
+            menu.ShowDropDown()
+            Application.DoEvents()
+            Assert.Equal({"A", "B"}, menu.DropDownItems.Cast(Of ToolStripItem)().Select(Function(i) i.Text))
+            Assert.True(menu.DropDown.Height >= menu.DropDownItems(1).Bounds.Bottom, "menu height " & menu.DropDown.Height)
+        Finally
+            menu.HideDropDown()
+            button.HideDropDown()
+        End Try
+    End Sub
+
     ' A bookmarklet needs code, a name and a category: without a name nothing is saved.
     <Fact>
     Public Sub QuickAdd_WithoutName_SavesNothing()

@@ -481,10 +481,20 @@ Namespace DevComponents.DotNetBar
             MyBase.Dispose(disposing)
         End Sub
 
-        ' A drop-down view raises PopupShowing before it opens.
+        ' A drop-down view raises PopupShowing before it opens. Mono makes a drop-down's window as soon as the
+        ' drop-down is made, tied to the making thread's message queue; one made off the UI thread (sub-items
+        ' added on a worker thread) never shows, so it is swapped here for a new one holding the same items.
         Protected Sub WireDropDown(view As ToolStripItem)
             Dim dropDown = TryCast(view, ToolStripDropDownItem)
-            If dropDown IsNot Nothing Then AddHandler dropDown.DropDownOpening, Sub() If SubItems.Count > 0 Then OnPopupShowing(EventArgs.Empty)
+            If dropDown Is Nothing Then Return
+            AddHandler dropDown.DropDownOpening, Sub()
+                                                     If dropDown.DropDown.InvokeRequired Then
+                                                         Dim items = dropDown.DropDownItems.Cast(Of ToolStripItem).ToArray()
+                                                         dropDown.DropDown = New ToolStripDropDownMenu
+                                                         dropDown.DropDownItems.AddRange(items)
+                                                     End If
+                                                     If SubItems.Count > 0 Then OnPopupShowing(EventArgs.Empty)
+                                                 End Sub
         End Sub
     End Class
 
