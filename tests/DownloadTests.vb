@@ -68,6 +68,17 @@ Public Class DownloadTests
             End If
             ctx.Response.ContentType = "application/octet-stream"
             ctx.Response.ContentLength64 = data.Length - from
+            If ctx.Request.Url.AbsolutePath.Contains("slow") AndAlso from = 0 Then
+                ' A first request for a "slow" name gets its bytes over some seconds (a resume at once).
+                Try
+                    For i As Integer = 0 To data.Length - 1 Step 4096
+                        ctx.Response.OutputStream.Write(data, i, Math.Min(4096, data.Length - i))
+                        Threading.Thread.Sleep(40)
+                    Next
+                Catch ' the client went away (paused)
+                End Try
+                Exit Sub
+            End If
             If ctx.Request.HttpMethod <> "HEAD" Then ctx.Response.OutputStream.Write(data, from, data.Length - from)
         End Using
     End Sub
@@ -159,6 +170,124 @@ Public Class DownloadTests
             WaitForRows(manager.dgvDownloads)
             Assert.Equal("Done", manager.dgvDownloads.Rows(0).Cells(5).Value)
             Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "g.zip")))
+        End Using
+    End Sub
+
+    ' J34, Stop all: with a row selected, winStopDownload sets every row's command to "Pause"; the
+    ' transfers stop short and wait ("Download"), and Start on the selected rows resumes them where
+    ' they stopped (Range) to the whole file.
+    <Fact>
+    Public Sub StopAll_PausesEveryRow_StartResumesThem()
+        Dim waitStop As Integer = Hydra.Module1.GLO_TIME_WAIT_STOP
+        Using manager As Hydra.Download = ShownManager()
+            Try
+                Hydra.Module1.GLO_MAX_CLIENT = 2
+                Hydra.Module1.GLO_TIME_WAIT_STOP = 750
+                Dim targets As String() = {Path.Combine(dir, "slow1.bin"), Path.Combine(dir, "slow2.bin")}
+                For Each target As String In targets
+                    manager.refreshList({httpBase & Path.GetFileName(target), target, "", "", "HTTP"})
+                Next
+                Dim until As Date = Now.AddSeconds(10)
+                Do While Now < until AndAlso Not targets.All(Function(t) File.Exists(t) AndAlso New FileInfo(t).Length > 0)
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(20)
+                Loop
+                Dim rows = manager.dgvDownloads.Rows.Cast(Of DataGridViewRow)().ToList()
+                rows(0).Selected = True
+                manager.btnStop.PerformClick()
+                Assert.Equal({"Pause", "Pause"}, rows.Select(Function(r) CStr(r.Cells(8).Value)))
+                until = Now.AddSeconds(10)
+                Do While Now < until AndAlso rows.Any(Function(r) CStr(r.Cells(5).Value) = "Downloading")
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(20)
+                Loop
+                Assert.Equal({"Download", "Download"}, rows.Select(Function(r) CStr(r.Cells(5).Value)))
+                Assert.All(rows, Sub(r) Assert.Contains("Download Paused", CStr(r.Cells(9).Value)))
+                Assert.All(targets, Sub(t) Assert.InRange(New FileInfo(t).Length, 1, data.Length - 1))
+                rows(1).Selected = True
+                manager.btnStart.PerformClick()
+                WaitForRows(manager.dgvDownloads)
+                Assert.Equal({"Done", "Done"}, rows.Select(Function(r) CStr(r.Cells(5).Value)))
+                Assert.All(rows, Sub(r) Assert.Contains("Resume at", CStr(r.Cells(9).Value)))
+                Assert.All(targets, Sub(t) Assert.Equal(data, File.ReadAllBytes(t)))
+            Finally
+                Hydra.Module1.GLO_TIME_WAIT_STOP = waitStop
+            End Try
+        End Using
+    End Sub
+
+    ' J34, Details: the window shows the current row's name, source, target and log, and each tick
+    ' of its timer follows the row (log, received / size, %).
+    <Fact>
+    Public Sub Details_ShowTheCurrentRow_AndFollowIt()
+        Using manager As Hydra.Download = ShownManager()
+            Hydra.Module1.GLO_MAX_CLIENT = 2
+            manager.refreshList({httpBase & "h.bin", Path.Combine(dir, "h.bin"), "", "", "HTTP"})
+            manager.refreshList({httpBase & "i.bin", Path.Combine(dir, "i.bin"), "", "", "HTTP"})
+            WaitForRows(manager.dgvDownloads)
+            manager.dgvDownloads.CurrentCell = manager.dgvDownloads.Rows(1).Cells(0)
+            manager.btnDetails.PerformClick()
+            Using details As Hydra.winDetailDownload = Application.OpenForms.OfType(Of Hydra.winDetailDownload)().Single()
+                Dim row As DataGridViewRow = manager.dgvDownloads.Rows(1)
+                Assert.Equal("i.bin", details.Text)
+                Assert.Equal(httpBase & "i.bin", details.txtSource.Text)
+                Assert.Equal(Path.Combine(dir, "i.bin"), details.txtTarget.Text)
+                Assert.Contains("Finished Downloading", details.txtLog.Text)
+                row.Cells(9).Value &= "more" & vbNewLine
+                ProfileFolder.Handle(details, "timer_refresh_Tick", EventArgs.Empty)
+                Assert.EndsWith("more", details.txtLog.Text.TrimEnd())
+                Assert.Equal(CStr(row.Cells(2).Value) & " / " & CStr(row.Cells(1).Value), details.txtDownLoad.Text)
+                Assert.Equal(100, details.txtProgess.Value)
+                details.btnClose.PerformClick()
+                Assert.False(details.Visible)
+            End Using
+        End Using
+    End Sub
+
+    ' J34, Preferences: a missing folder is refused with the message (the dialog stays); a new folder
+    ' and a count are saved (folder made, GLO_*, My.Settings, the main window, the profile's
+    ' Settings.xml) and come back in the next dialog and as the next add dialog's target.
+    <Fact>
+    Public Sub Preferences_MissingFolderRefused_SavedAndReadBack()
+        Dim main As Hydra.HydraMain = Hydra.My.MyProject.Forms.HydraMain
+        Dim before As Integer = Hydra.My.MySettings.Default.DownloadMaxClients
+        Dim savePath As String = main.DownloadSavePath
+        Dim folder As String = Path.Combine(dir, "saved here")
+        Using profile As New ProfileFolder
+            File.WriteAllText(profile.FilePath("Settings.xml"), "<settings><downloadsavepath>/tmp/</downloadsavepath></settings>")
+            Try
+                Using prefs As New Hydra.winPref
+                    prefs.Show()
+                    prefs.txtSavePath.Text = ""
+                    prefs.txMaxClients.Text = "3"
+                    ProfileFolder.Answer("OK", Sub() prefs.btnSave1.PerformClick())
+                    Assert.True(prefs.Visible)
+                    prefs.txtSavePath.Text = folder
+                    prefs.btnSave1.PerformClick()
+                    Assert.False(prefs.Visible)
+                End Using
+                Assert.True(Directory.Exists(folder))
+                Assert.Equal(3, Hydra.My.MySettings.Default.DownloadMaxClients)
+                Assert.Equal(folder, main.DownloadSavePath)
+                Dim saved As New System.Xml.XmlDocument()
+                saved.Load(profile.FilePath("Settings.xml"))
+                Assert.Equal(folder, saved.SelectSingleNode("/settings/downloadsavepath").InnerText)
+                Hydra.Module1.GLO_PATH_SAVE = ""
+                Hydra.Module1.GLO_MAX_CLIENT = 1
+                Hydra.Module1.load_Preference()
+                Using prefs As New Hydra.winPref
+                    prefs.Show()
+                    Assert.Equal(folder, prefs.txtSavePath.Text)
+                    Assert.Equal("3", prefs.txMaxClients.Text)
+                End Using
+                Using add As New Hydra.winAdd_HttpDownload(httpBase & "p.zip")
+                    add.Show()
+                    Assert.Equal(Path.Combine(folder, "p.zip"), add.txtTarget.Text)
+                End Using
+            Finally
+                Hydra.My.MySettings.Default.DownloadMaxClients = before
+                main.DownloadSavePath = savePath
+            End Try
         End Using
     End Sub
 
