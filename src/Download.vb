@@ -1,19 +1,13 @@
-Imports System.Threading
-
 ''' <summary>
 ''' The HTTP/FTP download manager. Each grid row is one transfer; HTTP_Download and FTP_Download
 ''' read and write its cells by position: 0 name, 1 source size, 2 target size, 3 %, 4 speed,
 ''' 5 status ("Download", "Downloading", "Done", "Error"), 6 source, 7 target, 8 command ("Start" or
-''' "Pause"), 9 log, 10 user, 11 password. Up to GLO_MAX_CLIENT transfers run at once, each on its
-''' own thread; the others wait in the list.
+''' "Pause"), 9 log, 10 user, 11 password. Up to GLO_MAX_CLIENT transfers run at once; the others
+''' wait in the list.
 ''' </summary>
 Public Class Download
-    ' The rows being transferred, with their threads.
-    Private ReadOnly running As New Dictionary(Of DataGridViewRow, Thread)
-    ' Each running row's working copy, outside the grid: the transfer writes into the copy on its
-    ' thread, and SyncRows carries the values over on the window's thread (a grid changed from
-    ' two threads at once breaks under Mono).
-    Private ReadOnly copies As New Dictionary(Of DataGridViewRow, DataGridViewRow)
+    ' The rows being transferred.
+    Private ReadOnly running As New List(Of DataGridViewRow)
 
     ''' <summary>
     ''' Adds a transfer to the list and starts it when a client is free. k is {source, target, user,
@@ -27,46 +21,24 @@ Public Class Download
 
     ''' <summary>
     ''' Starts waiting transfers (command "Start", status "Download") while fewer than
-    ''' GLO_MAX_CLIENT run.
+    ''' GLO_MAX_CLIENT run. Each starts from this window's message loop, after the caller returns.
     ''' </summary>
     Private Sub StartQueued()
-        SyncRows()
-        For Each finished As DataGridViewRow In running.Where(Function(p) Not p.Value.IsAlive).Select(Function(p) p.Key).ToList()
-            running.Remove(finished)
-            copies.Remove(finished)
-            ' Stopped short (paused, or refused input): it waits for Start instead of being retried.
-            If CStr(finished.Cells(5).Value) = "Download" Then finished.Cells(8).Value = "Pause"
-        Next
         For Each row As DataGridViewRow In dgvDownloads.Rows
             If running.Count >= Math.Max(1, GLO_MAX_CLIENT) Then Exit For
-            If CStr(row.Cells(8).Value) = "Start" AndAlso CStr(row.Cells(5).Value) = "Download" AndAlso Not running.ContainsKey(row) Then
+            If CStr(row.Cells(8).Value) = "Start" AndAlso CStr(row.Cells(5).Value) = "Download" AndAlso Not running.Contains(row) Then
                 row.Cells(5).Value = "Downloading"
-                Dim target As DataGridViewRow = CType(row.Clone(), DataGridViewRow)
-                For i As Integer = 0 To row.Cells.Count - 1
-                    target.Cells(i).Value = row.Cells(i).Value
-                Next
-                Dim t As New Thread(Sub() RunTransfer(target))
-                t.IsBackground = True
-                running.Add(row, t)
-                copies.Add(row, target)
-                t.Start()
+                running.Add(row)
+                BeginInvoke(New Action(Of DataGridViewRow)(AddressOf RunTransfer), row)
             End If
         Next
     End Sub
 
-    ' The command (cell 8) goes to the copies; sizes, %, speed, status and log come back.
-    Private Sub SyncRows()
-        For Each pair As KeyValuePair(Of DataGridViewRow, DataGridViewRow) In copies
-            pair.Value.Cells(8).Value = pair.Key.Cells(8).Value
-            For Each i As Integer In {1, 2, 3, 4, 5, 9}
-                pair.Key.Cells(i).Value = pair.Value.Cells(i).Value
-            Next
-        Next
-    End Sub
-
     ''' <summary>
-    ''' Runs one transfer on its own thread. An error the transfer does not handle itself ends
-    ''' it as "Error", with the message in its log.
+    ''' Runs one transfer on this window's thread, as HTTP_Download and FTP_Download are written: their
+    ''' read loop calls Application.DoEvents, so the window, its timer and the other transfers go on
+    ''' meanwhile (a grid or window changed from other threads breaks under Mono). An error the
+    ''' transfer does not handle itself ends it as "Error", with the message in its log.
     ''' </summary>
     Private Sub RunTransfer(ByVal row As DataGridViewRow)
         Try
@@ -81,6 +53,9 @@ Public Class Download
             row.Cells(9).Value &= ex.Message & vbNewLine
             row.Cells(5).Value = "Error"
         End Try
+        running.Remove(row)
+        ' Stopped short (paused, or refused input): it waits for Start instead of being retried.
+        If CStr(row.Cells(5).Value) = "Download" Then row.Cells(8).Value = "Pause"
     End Sub
 
     Private Sub Download_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
@@ -113,7 +88,7 @@ Public Class Download
 
     Private Sub btnStart_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnStart.Click
         For Each row As DataGridViewRow In dgvDownloads.SelectedRows
-            If CStr(row.Cells(5).Value) <> "Done" AndAlso Not running.ContainsKey(row) Then
+            If CStr(row.Cells(5).Value) <> "Done" AndAlso Not running.Contains(row) Then
                 row.Cells(8).Value = "Start"
                 row.Cells(5).Value = "Download"
             End If
@@ -129,7 +104,7 @@ Public Class Download
 
     Private Sub btnRemove_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRemove.Click
         For Each row As DataGridViewRow In dgvDownloads.SelectedRows.Cast(Of DataGridViewRow).ToList()
-            If Not running.ContainsKey(row) Then dgvDownloads.Rows.Remove(row)
+            If Not running.Contains(row) Then dgvDownloads.Rows.Remove(row)
         Next
     End Sub
 
@@ -155,6 +130,5 @@ Public Class Download
         For Each row As DataGridViewRow In dgvDownloads.Rows
             row.Cells(8).Value = "Pause"
         Next
-        SyncRows()
     End Sub
 End Class

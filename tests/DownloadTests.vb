@@ -179,28 +179,32 @@ Public Class DownloadTests
     <Fact>
     Public Sub StopAll_PausesEveryRow_StartResumesThem()
         Dim waitStop As Integer = Hydra.Module1.GLO_TIME_WAIT_STOP
-        Using manager As Hydra.Download = ShownManager()
+        Using manager As Hydra.Download = ShownManager(), user As New Timer With {.Interval = 100}
             Try
                 Hydra.Module1.GLO_MAX_CLIENT = 2
-                Hydra.Module1.GLO_TIME_WAIT_STOP = 750
+                Hydra.Module1.GLO_TIME_WAIT_STOP = 500
                 Dim targets As String() = {Path.Combine(dir, "slow1.bin"), Path.Combine(dir, "slow2.bin")}
+                Dim rows As New List(Of DataGridViewRow)
+                Dim commands As String() = Nothing
+                ' The user presses Stop all once data comes in (the transfers' loops pump the window's messages).
+                AddHandler user.Tick, Sub()
+                                          If Not targets.Any(Function(t) File.Exists(t) AndAlso New FileInfo(t).Length > 0) Then Exit Sub
+                                          user.Stop()
+                                          rows(0).Selected = True
+                                          manager.btnStop.PerformClick()
+                                          commands = rows.Select(Function(r) CStr(r.Cells(8).Value)).ToArray()
+                                      End Sub
                 For Each target As String In targets
                     manager.refreshList({httpBase & Path.GetFileName(target), target, "", "", "HTTP"})
                 Next
+                rows.AddRange(manager.dgvDownloads.Rows.Cast(Of DataGridViewRow)())
+                user.Start()
                 Dim until As Date = Now.AddSeconds(10)
-                Do While Now < until AndAlso Not targets.All(Function(t) File.Exists(t) AndAlso New FileInfo(t).Length > 0)
+                Do While Now < until AndAlso (commands Is Nothing OrElse rows.Any(Function(r) CStr(r.Cells(5).Value) = "Downloading"))
                     Application.DoEvents()
                     Threading.Thread.Sleep(20)
                 Loop
-                Dim rows = manager.dgvDownloads.Rows.Cast(Of DataGridViewRow)().ToList()
-                rows(0).Selected = True
-                manager.btnStop.PerformClick()
-                Assert.Equal({"Pause", "Pause"}, rows.Select(Function(r) CStr(r.Cells(8).Value)))
-                until = Now.AddSeconds(10)
-                Do While Now < until AndAlso rows.Any(Function(r) CStr(r.Cells(5).Value) = "Downloading")
-                    Application.DoEvents()
-                    Threading.Thread.Sleep(20)
-                Loop
+                Assert.Equal({"Pause", "Pause"}, commands)
                 Assert.Equal({"Download", "Download"}, rows.Select(Function(r) CStr(r.Cells(5).Value)))
                 Assert.All(rows, Sub(r) Assert.Contains("Download Paused", CStr(r.Cells(9).Value)))
                 Assert.All(targets, Sub(t) Assert.InRange(New FileInfo(t).Length, 1, data.Length - 1))
