@@ -44,26 +44,6 @@ Public Class GadgetsTests
         Return main.MdiChildren.OfType(Of Hydra.frmBrowser)().Select(Function(f) f.wb.Url.ToString).ToArray()
     End Function
 
-    ' Runs the action while a timer hands each modal dialog that opens to answer, once.
-    Private Shared Sub WithDialogs(ByVal answer As Action(Of Form), ByVal action As Action)
-        Dim seen As New List(Of Form)
-        Using t As New Timer With {.Interval = 150}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If f.Modal AndAlso Not seen.Contains(f) Then seen.Add(f) : answer(f)
-                                   Next
-                               End Sub
-            t.Start()
-            action()
-        End Using
-    End Sub
-
-    ' A message box's caption and text (Mono's message box keeps its text in a field); other dialogs give their caption.
-    Private Shared Function BoxText(ByVal f As Form) As String
-        Dim message = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Return f.Text & "|" & If(message Is Nothing, "", CStr(message.GetValue(f)))
-    End Function
-
     ' J50-J52: each gadget button opens its page under Helpers\SideBars (or its web address) in a new
     ' side-panel tab, which is selected, and the side panel is expanded.
     <Fact>
@@ -146,13 +126,13 @@ Public Class GadgetsTests
         Dim shown As New List(Of String)
         Try
             Dim before As Integer = main.TabControl1.Tabs.Count
-            WithDialogs(Sub(f)
+            TabsTests.WithDialogs(Sub(f)
                             Dim d As Hydra.ebaywatchParameters = DirectCast(f, Hydra.ebaywatchParameters)
                             d.txKeywords.Text = "vintage camera"
                             d.txMaxPrice.Text = "50"
                             d.btnOK.PerformClick()
                         End Sub, Sub() ClickItem(main.btnebaywatcher))
-            WithDialogs(Sub(f)
+            TabsTests.WithDialogs(Sub(f)
                             Dim d As Hydra.ebaywatchParameters = DirectCast(f, Hydra.ebaywatchParameters)
                             shown.Add(d.txKeywords.Text & "|" & d.txMaxPrice.Text)
                             d.txKeywords.Text = "changed"
@@ -175,7 +155,7 @@ Public Class GadgetsTests
     <Fact>
     Public Sub GeoIPAndSendToNewTab_OpenTheirAddressesInNewTabs()
         Dim said As New List(Of String)
-        WithDialogs(Sub(f)
+        TabsTests.WithDialogs(Sub(f)
                         If TypeOf f Is Hydra.GeoIPDialog Then
                             Dim d As Hydra.GeoIPDialog = DirectCast(f, Hydra.GeoIPDialog)
                             ' Clicked from the dialog's own loop, so the warning opens over it, not inside the timer.
@@ -186,7 +166,7 @@ Public Class GadgetsTests
                                                          d.btnShow.PerformClick()
                                                      End Sub))
                         Else
-                            said.Add(BoxText(f))
+                            said.Add(TabsTests.Texts(f))
                             f.Close()
                         End If
                     End Sub, Sub() ClickItem(main.btnGeoIP))
@@ -205,7 +185,7 @@ Public Class GadgetsTests
     <Fact>
     Public Sub PageUtilities_WithoutAPageLeaveTheTabAndMailReportsFailure()
         ' Shown as at start (the active tab is only known to a shown window); the start's dialogs are closed.
-        WithDialogs(Sub(f) f.Close(), Sub()
+        TabsTests.WithDialogs(Sub(f) f.Close(), Sub()
                                           main.Show()
                                           For i As Integer = 1 To 20
                                               Application.DoEvents()
@@ -222,8 +202,8 @@ Public Class GadgetsTests
         Next
         Assert.Equal(New String() {"http://127.0.0.1:9/page.html"}, Urls())
         Dim said As New List(Of String)
-        WithDialogs(Sub(f)
-                        said.Add(BoxText(f))
+        TabsTests.WithDialogs(Sub(f)
+                        said.Add(TabsTests.Texts(f))
                         f.Close()
                     End Sub, Sub() ClickItem(main.btnDocumentSendMail))
         Assert.StartsWith("|Could not start the default mail program." & vbNewLine, Assert.Single(said))
@@ -247,8 +227,8 @@ Public Class GadgetsTests
         End Try
 
         Dim said As New List(Of String)
-        WithDialogs(Sub(f)
-                        said.Add(BoxText(f))
+        TabsTests.WithDialogs(Sub(f)
+                        said.Add(TabsTests.Texts(f))
                         f.Close()
                     End Sub, Sub() ClickItem(main.btnInternetOptionsIE))
         ' The message is the reason the control panel did not start.
@@ -265,8 +245,8 @@ Public Class GadgetsTests
             IO.File.WriteAllText(IO.Path.Combine(folder, "putty.exe"), "#!/bin/sh" & vbLf & "echo started > '" & marker & "'" & vbLf)
             Process.Start("chmod", "+x """ & IO.Path.Combine(folder, "putty.exe") & """").WaitForExit()
             Dim said As New List(Of String)
-            WithDialogs(Sub(f)
-                            said.Add(BoxText(f))
+            TabsTests.WithDialogs(Sub(f)
+                            said.Add(TabsTests.Texts(f))
                             f.Close()
                         End Sub, Sub()
                                      ClickItem(main.bntPutty)

@@ -72,7 +72,7 @@ Public Class PageTests
             Dim m = Hydra.My.MyProject.Forms.HydraMain
             If Not m.Visible Then
                 ' Shown as at start; the start's dialogs (login, restore prompt) are closed.
-                WithDialogs(Sub(f) f.Close(), Sub()
+                TabsTests.WithDialogs(Sub(f) f.Close(), Sub()
                                                   m.Show()
                                                   For i As Integer = 1 To 20
                                                       Application.DoEvents()
@@ -93,20 +93,6 @@ Public Class PageTests
     Private Shared Sub ClickItem(ByVal item As DevComponents.DotNetBar.BaseItem)
         GetType(DevComponents.DotNetBar.BaseItem).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(item, New Object() {EventArgs.Empty})
         Application.DoEvents()
-    End Sub
-
-    ' Runs the action while a timer hands each modal dialog that opens to answer (which closes it).
-    Private Shared Sub WithDialogs(ByVal answer As Action(Of Form), ByVal action As Action)
-        Dim seen As New List(Of Form)
-        Using t As New Timer With {.Interval = 150}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If f.Modal AndAlso Not seen.Contains(f) Then seen.Add(f) : answer(f)
-                                   Next
-                               End Sub
-            t.Start()
-            action()
-        End Using
     End Sub
 
     ' A dialog's caption and message (Mono's message box keeps its message in a field).
@@ -150,7 +136,7 @@ Public Class PageTests
             Assert.True(dlg.btnViewText.Enabled)
 
             Dim shown As String = Nothing
-            WithDialogs(Sub(f)
+            TabsTests.WithDialogs(Sub(f)
                             shown = CType(f, Hydra.Form2).Data
                             f.Close()
                         End Sub, Sub() ProfileFolder.Handle(dlg, "BuildMhtMemorybtn_Click", EventArgs.Empty))
@@ -257,7 +243,7 @@ Public Class PageTests
         Assert.True(tab.btnLeftToRightShortcut.Checked)
 
         Dim shown As New List(Of String)
-        WithDialogs(Sub(f)
+        TabsTests.WithDialogs(Sub(f)
                         shown.Add(Texts(f))
                         f.Close()
                     End Sub, Sub()

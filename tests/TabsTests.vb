@@ -78,7 +78,7 @@ Public Class TabsTests
     End Function
 
     ' Runs the action while a timer hands each dialog that opens to answer (which closes it).
-    Private Shared Sub WithDialogs(ByVal answer As Action(Of Form), ByVal action As Action)
+    Friend Shared Sub WithDialogs(ByVal answer As Action(Of Form), ByVal action As Action)
         Dim seen As New List(Of Form)
         Using t As New Timer With {.Interval = 150}
             AddHandler t.Tick, Sub()
@@ -92,7 +92,7 @@ Public Class TabsTests
     End Sub
 
     ' A dialog's caption and message (Mono's message box keeps its message in a field and paints it).
-    Private Shared Function Texts(ByVal f As Form) As String
+    Friend Shared Function Texts(ByVal f As Form) As String
         Dim message = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         Return f.Text & "|" & If(message Is Nothing, "", CStr(message.GetValue(f)))
     End Function
