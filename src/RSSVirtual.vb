@@ -389,13 +389,14 @@ Public Class RSSVirtual
         LoadFlagItems()
     End Sub
 
-    Private Sub btnAddRSSUrlToFavorites_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnAddRSSUrlToFavorites_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddRSSUrlToFavorites.Click
         Try
 
 
             If Not ListView1.FocusedItem Is Nothing Then
                 Dim rw As RssItem1 = (ListView1.FocusedItem.Tag)
                 Dim mnfav As New FavoritesManager("Uncategorized", "Uncategorized", rw.Title, rw.URL)
+                mnfav.ShowDialog()
 
             End If
         Catch

@@ -417,6 +417,7 @@ Public Class frmRSS
             If ListView1.FocusedItem Is Nothing Then Exit Sub
             Dim ri As RssItem1 = ListView1.FocusedItem.Tag
             Dim FM As New FavoritesManager("Uncategorized", "Uncategorized", ri.Title, ri.URL)
+            FM.ShowDialog()
         Catch
         End Try
 

@@ -167,6 +167,14 @@ Public Class RssTests
         reader.ListView1.Items(0).Focused = True
         ClickItem(reader.GetType().GetProperty("btnMarkRead", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(reader))
         Assert.Equal("Story 1|F", Query("SELECT Title || '|' || read FROM RSSItems ORDER BY ItemID")(0))
+        ' "Add to favorites" on an item offers it in the favorites dialog.
+        Dim offered As String = Nothing
+        TabsTests.WithDialogs(Sub(f)
+                                  Dim fm = CType(f, Hydra.FavoritesManager)
+                                  offered = fm.txTitle.Text & "|" & fm.txUrl.Text
+                                  f.Close()
+                              End Sub, Sub() ClickItem(reader.btnAddRSSUrlToFavorites))
+        Assert.Equal("Story 1|" & Url("s1.html"), offered)
         reader.Close()
         Assert.False(File.Exists(folder & "Story1.htm"))
     End Sub
