@@ -67,71 +67,53 @@ Public Class HydraOptions
 #End Region
 
 #Region "Check boxes"
+    ' These switches stand on the main window too: setting its switch runs the main window's own handler,
+    ' which sets HydraMain's flag, writes the profile's Settings.xml and loads the ads or popups filter.
     Private Sub chkBlockAds_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkBlockAds.CheckedChanged
         If loading Then Exit Sub
-        Dim main As HydraMain = My.Forms.HydraMain
-        main.adblocker = chkBlockAds.Checked
         My.Settings.AdBlocker = chkBlockAds.Checked
-        SaveToProfile("adblocker", chkBlockAds.Checked)
-        If main.adblocker AndAlso main.adsFilter.Count = 0 Then main.LoadAdsFilter()
-        main.chkBlockAds.Checked = chkBlockAds.Checked
+        My.Forms.HydraMain.chkBlockAds.Checked = chkBlockAds.Checked
     End Sub
 
     Private Sub chkBlockPopups_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkBlockPopups.CheckedChanged
         If loading Then Exit Sub
-        Dim main As HydraMain = My.Forms.HydraMain
-        main.popupblocker = chkBlockPopups.Checked
         My.Settings.PopupBlocker = chkBlockPopups.Checked
-        SaveToProfile("popupblocker", chkBlockPopups.Checked)
-        If main.popupblocker AndAlso main.PopupsFilter.Count = 0 Then main.LoadPopupsFilter()
-        main.chkBlockPopups.Checked = chkBlockPopups.Checked
+        My.Forms.HydraMain.chkBlockPopups.Checked = chkBlockPopups.Checked
     End Sub
 
     Private Sub chkPhishingFilter_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkPhishingFilter.CheckedChanged
         If loading Then Exit Sub
-        My.Forms.HydraMain.phishingfilter = chkPhishingFilter.Checked
         My.Settings.PhishingFilter = chkPhishingFilter.Checked
-        SaveToProfile("phishingfilter", chkPhishingFilter.Checked)
         My.Forms.HydraMain.chkPhish.Checked = chkPhishingFilter.Checked
     End Sub
 
     Private Sub chkBGImages_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkBGImages.CheckedChanged
         If loading Then Exit Sub
-        My.Forms.HydraMain.BG_Images = chkBGImages.Checked
         My.Settings.BG_Images = chkBGImages.Checked
-        SaveToProfile("bg_images", chkBGImages.Checked)
         My.Forms.HydraMain.chkDownloadImages.Checked = chkBGImages.Checked
     End Sub
 
     Private Sub chkBGSounds_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkBGSounds.CheckedChanged
         If loading Then Exit Sub
-        My.Forms.HydraMain.BG_Sounds = chkBGSounds.Checked
         My.Settings.BG_Sounds = chkBGSounds.Checked
-        SaveToProfile("bg_sounds", chkBGSounds.Checked)
         My.Forms.HydraMain.chkDownloadSounds.Checked = chkBGSounds.Checked
     End Sub
 
     Private Sub chkBGVideos_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkBGVideos.CheckedChanged
         If loading Then Exit Sub
-        My.Forms.HydraMain.BG_Videos = chkBGVideos.Checked
         My.Settings.BG_Videos = chkBGVideos.Checked
-        SaveToProfile("bg_videos", chkBGVideos.Checked)
         My.Forms.HydraMain.chkDownloadVideos.Checked = chkBGVideos.Checked
     End Sub
 
     Private Sub chkAutoFillForms_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkAutoFillForms.CheckedChanged
         If loading Then Exit Sub
-        My.Forms.HydraMain.fillforms = chkAutoFillForms.Checked
         My.Settings.FillForms = chkAutoFillForms.Checked
-        SaveToProfile("fillforms", chkAutoFillForms.Checked)
         My.Forms.HydraMain.chkAutoFill.Checked = chkAutoFillForms.Checked
     End Sub
 
     Private Sub chkAutoLogins_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkAutoLogins.CheckedChanged
         If loading Then Exit Sub
-        My.Forms.HydraMain.autologin = chkAutoLogins.Checked
         My.Settings.AutoLogin = chkAutoLogins.Checked
-        SaveToProfile("autologin", chkAutoLogins.Checked)
         My.Forms.HydraMain.chkUseAutoLogin.Checked = chkAutoLogins.Checked
     End Sub
 
