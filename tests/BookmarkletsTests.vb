@@ -59,7 +59,7 @@ Public Class BookmarkletsTests
             add.Show()
             add.cbCategories.Text = "Tools"
             add.txname.Text = ""
-            Answering("OK", Sub() add.btnSave.PerformClick())
+            ProfileFolder.Answer("OK", Sub() add.btnSave.PerformClick())
         End Using
         Assert.DoesNotContain("alert(2)", System.IO.File.ReadAllText(Path.Combine(folder, "bookmarklets.xml")))
     End Sub

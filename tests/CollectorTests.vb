@@ -17,9 +17,9 @@ Public Class CollectorTests
         End Using
         Assert.Equal({"<HTML><BODY>one</BODY></HTML>", "<HTML><BODY>three</BODY></HTML>"}, Main.Clips.Cast(Of String)().ToArray())
 
-        Answering("No", Sub() CallPrivate(Main, "btnclearContainer_Click", Main.btnclearContainer, EventArgs.Empty))
+        ProfileFolder.Answer("No", Sub() CallPrivate(Main, "btnclearContainer_Click", Main.btnclearContainer, EventArgs.Empty))
         Assert.Equal(2, Main.Clips.Count)
-        Answering("Yes", Sub() CallPrivate(Main, "btnclearContainer_Click", Main.btnclearContainer, EventArgs.Empty))
+        ProfileFolder.Answer("Yes", Sub() CallPrivate(Main, "btnclearContainer_Click", Main.btnclearContainer, EventArgs.Empty))
         Assert.Equal(0, Main.Clips.Count)
     End Sub
 End Class

@@ -28,7 +28,7 @@ Public Class DownloadTests
         Directory.Delete(dir, True)
     End Sub
 
-    Private Shared Function FreePort() As Integer
+    Friend Shared Function FreePort() As Integer
         Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
         l.Start()
         Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port

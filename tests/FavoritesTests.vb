@@ -1,8 +1,7 @@
 Imports System.Reflection
 Imports System.Windows.Forms
 
-' A fresh profile folder for one test, with the files a job reads; calls into private handlers; answers
-' message boxes from a timer.
+' A fresh profile folder for one test, with the files a job reads and calls into private handlers.
 Friend Module FavsHelpers
     Friend Function NewProfile(ByVal ParamArray files() As String) As String
         Dim user As String = "favs-" & Guid.NewGuid().ToString("N")
@@ -24,21 +23,6 @@ Friend Module FavsHelpers
     Friend Function CallPrivate(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
         Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, args)
     End Function
-
-    ' Runs the action while a timer presses the button with this text on any open dialog.
-    Friend Sub Answering(ByVal button As String, ByVal action As Action)
-        Using answer As New Timer With {.Interval = 200}
-            AddHandler answer.Tick, Sub()
-                                        For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                            For Each b In box.Controls.OfType(Of Button)().Where(Function(x) x.Text = button).ToList()
-                                                b.PerformClick()
-                                            Next
-                                        Next
-                                    End Sub
-            answer.Start()
-            action()
-        End Using
-    End Sub
 
     Friend Function MenuTexts(ByVal items As DevComponents.DotNetBar.SubItemsCollection) As List(Of String)
         Return items.Cast(Of DevComponents.DotNetBar.BaseItem)().Select(Function(i) i.Text).ToList()
@@ -99,7 +83,7 @@ Public Class FavoritesTests
         Hydra.modFavorites.InitializeFavorites(Hydra.ModDeclarations.CurUserName)
         Dim news = Main.treefavorites.Nodes.Cast(Of TreeNode)().Single(Function(n) n.Text = "News")
         Main.treefavorites.SelectedNode = news.Nodes(0).Nodes(1)
-        Answering("Yes", Sub() CallPrivate(Main, "btnDeleteFavorite_Click", Main.btnDeleteFavorite, EventArgs.Empty))
+        ProfileFolder.Answer("Yes", Sub() CallPrivate(Main, "btnDeleteFavorite_Click", Main.btnDeleteFavorite, EventArgs.Empty))
         Assert.DoesNotContain("Site B", System.IO.File.ReadAllText(file))
         Assert.Contains("Site A", System.IO.File.ReadAllText(file))
         Assert.Equal(1, news.Nodes(0).Nodes.Count)

@@ -23,12 +23,6 @@ Public Class GadgetsTests
         Return Application.StartupPath & "\Helpers\" & String.Join("\", parts)
     End Function
 
-    ' Clicks a ribbon item: its Click event runs the handlers wired to it.
-    Private Shared Sub ClickItem(ByVal item As DevComponents.DotNetBar.BaseItem)
-        GetType(DevComponents.DotNetBar.BaseItem).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(item, New Object() {EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
-
     ' The side-panel tabs added since the count given: title, page (the panel's Tag) and its browser's address.
     Private Function SideTabs(ByVal before As Integer) As List(Of String)
         Dim list As New List(Of String)
@@ -50,10 +44,10 @@ Public Class GadgetsTests
     Public Sub SidebarGadgets_OpenTheirPagesInSidePanelTabs()
         main.expSplit.Expanded = False
         Dim before As Integer = main.TabControl1.Tabs.Count
-        ClickItem(main.btnCalculator)
-        ClickItem(main.btnChess)
-        ClickItem(main.btnBBCNews)
-        ClickItem(main.btnAnswerCom)
+        TabsTests.ClickItem(main.btnCalculator)
+        TabsTests.ClickItem(main.btnChess)
+        TabsTests.ClickItem(main.btnBBCNews)
+        TabsTests.ClickItem(main.btnAnswerCom)
         Dim megacalc As String = Page("SideBars", "Tools", "MegaCalcOffline", "megacalc.htm")
         Dim chess As String = Page("SideBars", "Games", "Chess", "Chess.htm")
         Dim bbc As String = Page("SideBars", "News", "BBCNews", "bbcnews.htm")
@@ -107,13 +101,13 @@ Public Class GadgetsTests
     Public Sub WebServices_OpenTheirPagesInNewTabs()
         For Each item As DevComponents.DotNetBar.BaseItem In {main.btnGMailWindow, main.btnYahooMusic, main.btnMeebo, main.btnHotmailInbox,
                                                               main.btnDeliciousPopular, main.btnDiggVideos, main.btnBloglinesFeeds, main.btnTechnoratiWTF}
-            ClickItem(item)
+            TabsTests.ClickItem(item)
         Next
         Assert.Equal(New String() {"http://www.gmail.com/", "http://music.yahoo.com/", "http://www.meebo.com/", "http://www.hotmail.com/",
                                    "http://del.icio.us/popular", "http://www.digg.com/videos", "http://www.bloglines.com/myblogs", "http://technorati.com/wtf/"}, Urls())
         Dim before As Integer = main.TabControl1.Tabs.Count
-        ClickItem(main.btnGTalk1)
-        ClickItem(main.btnYahooMessenger1)
+        TabsTests.ClickItem(main.btnGTalk1)
+        TabsTests.ClickItem(main.btnYahooMessenger1)
         Assert.Equal(New String() {"GTalk|http://talkgadget.google.com/talkgadget/popout|http://talkgadget.google.com/talkgadget/popout",
                                    "Yahoo! Messenger|http://webmessenger.yahoo.com/|http://webmessenger.yahoo.com/"}, SideTabs(before))
     End Sub
@@ -131,13 +125,13 @@ Public Class GadgetsTests
                             d.txKeywords.Text = "vintage camera"
                             d.txMaxPrice.Text = "50"
                             d.btnOK.PerformClick()
-                        End Sub, Sub() ClickItem(main.btnebaywatcher))
+                        End Sub, Sub() TabsTests.ClickItem(main.btnebaywatcher))
             TabsTests.WithDialogs(Sub(f)
                             Dim d As Hydra.ebaywatchParameters = DirectCast(f, Hydra.ebaywatchParameters)
                             shown.Add(d.txKeywords.Text & "|" & d.txMaxPrice.Text)
                             d.txKeywords.Text = "changed"
                             d.btnCancel.PerformClick()
-                        End Sub, Sub() ClickItem(main.btnebaywatcher))
+                        End Sub, Sub() TabsTests.ClickItem(main.btnebaywatcher))
             Assert.Equal(New String() {"vintage camera|50"}, shown)
             Dim saved = XDocument.Load(IO.Path.Combine(folder, "parameters.xml")).Root
             Assert.Equal("vintage camera", CStr(saved.Element("keywords")))
@@ -169,13 +163,13 @@ Public Class GadgetsTests
                             said.Add(TabsTests.Texts(f))
                             f.Close()
                         End If
-                    End Sub, Sub() ClickItem(main.btnGeoIP))
+                    End Sub, Sub() TabsTests.ClickItem(main.btnGeoIP))
         Assert.Equal(New String() {"Address is missing!|Please fill in the address field! Thank you!", "open:True"}, said)
         Assert.Equal(New String() {"http://www.geoiptool.com/en/?IP=127.0.0.1"}, Urls())
 
         Dim tab As Hydra.frmBrowser = main.MdiChildren.OfType(Of Hydra.frmBrowser)().Single()
         Dim tabWindow As IntPtr = tab.Handle
-        ClickItem(tab.btnSendToNewtab)
+        TabsTests.ClickItem(tab.btnSendToNewtab)
         Assert.Equal(New String() {"http://www.geoiptool.com/en/?IP=127.0.0.1", "http://www.geoiptool.com/en/?IP=127.0.0.1"}, Urls())
     End Sub
 
@@ -198,14 +192,14 @@ Public Class GadgetsTests
         Assert.IsType(Of Hydra.frmBrowser)(main.ActiveMdiChild)
         For Each item As DevComponents.DotNetBar.BaseItem In {main.btnPageToPDF, main.btnDiggThis, main.btnAddThisToDelicious, main.btnTechnoratiThis,
                                                               main.btnGoogleThumbnails, main.btnRSS2PDF1}
-            ClickItem(item)
+            TabsTests.ClickItem(item)
         Next
         Assert.Equal(New String() {"http://127.0.0.1:9/page.html"}, Urls())
         Dim said As New List(Of String)
         TabsTests.WithDialogs(Sub(f)
                         said.Add(TabsTests.Texts(f))
                         f.Close()
-                    End Sub, Sub() ClickItem(main.btnDocumentSendMail))
+                    End Sub, Sub() TabsTests.ClickItem(main.btnDocumentSendMail))
         Assert.StartsWith("|Could not start the default mail program." & vbNewLine, Assert.Single(said))
     End Sub
 
@@ -220,7 +214,7 @@ Public Class GadgetsTests
         Dim shortcut As String = IO.Path.Combine(desktop, "127.0.0.1.url")
         Try
             IO.Directory.CreateDirectory(desktop)
-            ClickItem(tab.btnSendToDesktopContext)
+            TabsTests.ClickItem(tab.btnSendToDesktopContext)
             Assert.Equal("[InternetShortcut]" & vbCrLf & "URL=http://127.0.0.1:9/page.html" & vbCrLf, IO.File.ReadAllText(shortcut))
         Finally
             If made Then IO.Directory.Delete(desktop, True) Else IO.File.Delete(shortcut)
@@ -230,7 +224,7 @@ Public Class GadgetsTests
         TabsTests.WithDialogs(Sub(f)
                         said.Add(TabsTests.Texts(f))
                         f.Close()
-                    End Sub, Sub() ClickItem(main.btnInternetOptionsIE))
+                    End Sub, Sub() TabsTests.ClickItem(main.btnInternetOptionsIE))
         ' The message is the reason the control panel did not start.
         Assert.NotEqual("", Assert.Single(said).Split("|"c)(1))
     End Sub
@@ -249,9 +243,9 @@ Public Class GadgetsTests
                             said.Add(TabsTests.Texts(f))
                             f.Close()
                         End Sub, Sub()
-                                     ClickItem(main.bntPutty)
-                                     ClickItem(main.btnFilezilla)
-                                     ClickItem(main.btnXNews)
+                                     TabsTests.ClickItem(main.bntPutty)
+                                     TabsTests.ClickItem(main.btnFilezilla)
+                                     TabsTests.ClickItem(main.btnXNews)
                                  End Sub)
             Assert.Equal(New String() {"Hydra|Filezilla.exe was not found in the Helpers folder.", "Hydra|XNews.exe was not found in the Helpers folder."}, said)
             Dim waited As Integer = 0

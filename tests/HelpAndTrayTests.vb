@@ -32,7 +32,7 @@ Public Class HelpAndTrayTests
         Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\Update")
             lastCheck = key.GetValue("LastUpdateCheck")
         End Using
-        httpBase = "http://127.0.0.1:" & FreePort() & "/"
+        httpBase = "http://127.0.0.1:" & DownloadTests.FreePort() & "/"
         http.Prefixes.Add(httpBase)
         http.Start()
         http.BeginGetContext(AddressOf Serve, Nothing)
@@ -57,14 +57,6 @@ Public Class HelpAndTrayTests
             Next
         End If
     End Sub
-
-    Private Shared Function FreePort() As Integer
-        Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        Return port
-    End Function
 
     Private Sub Serve(ByVal ar As IAsyncResult)
         Dim ctx As HttpListenerContext
@@ -207,7 +199,7 @@ Public Class HelpAndTrayTests
             Assert.Equal(Date.Today, CDate(key.GetValue("LastUpdateCheck")))
         End Using
 
-        settings.UpdateServer = "http://127.0.0.1:" & FreePort() & "/HydraDownload"
+        settings.UpdateServer = "http://127.0.0.1:" & DownloadTests.FreePort() & "/HydraDownload"
         Assert.Empty(Answering({"No", "OK"}, Sub() main.CheckForNewVersion()))
         Assert.False(File.Exists(versionFile))
         Assert.Equal("1050", File.ReadAllText(oldVersionFile))
@@ -279,7 +271,7 @@ Public Class HelpAndTrayTests
     <Fact>
     Public Sub SendFeedback_WithTheServerDown_ShowsTheErrorAndKeepsTheForm()
         settings.FeedbackMailServer = "127.0.0.1"
-        settings.FeedbackMailPort = FreePort()
+        settings.FeedbackMailPort = DownloadTests.FreePort()
         Dim form As Hydra.Feedback = Nothing
         Dim openAfterError As Boolean
         Dim seen = Answering({"OK"}, Sub() ClickItem("btnFeedback"),

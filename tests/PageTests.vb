@@ -16,10 +16,7 @@ Public Class PageTests
 
     Public Sub New()
         Directory.CreateDirectory(dir)
-        Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        base = "http://127.0.0.1:" & CType(l.LocalEndpoint, IPEndPoint).Port & "/"
-        l.Stop()
+        base = "http://127.0.0.1:" & DownloadTests.FreePort() & "/"
         http.Prefixes.Add(base)
         http.Start()
         http.BeginGetContext(AddressOf Serve, Nothing)
@@ -88,12 +85,6 @@ Public Class PageTests
         Main.CreateNewTab(url)
         Return CType(Main.ActiveMdiChild, Hydra.frmBrowser)
     End Function
-
-    ' Clicks a ribbon or menu item as the user does: its Click event runs the handlers wired to it.
-    Private Shared Sub ClickItem(ByVal item As DevComponents.DotNetBar.BaseItem)
-        GetType(DevComponents.DotNetBar.BaseItem).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(item, New Object() {EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
 
     ' A dialog's caption and message (Mono's message box keeps its message in a field).
     Private Shared Function Texts(ByVal f As Form) As String
@@ -186,14 +177,14 @@ Public Class PageTests
         Dim tab = OpenTab(base & "a.html")
         Dim picture As String = Path.Combine(dir, "page.png")
         tab.saveFileDialog1.FileName = picture
-        ProfileFolder.Answer("Save", Sub() ClickItem(tab.btnsaveAsImageShortcut))
+        ProfileFolder.Answer("Save", Sub() TabsTests.ClickItem(tab.btnsaveAsImageShortcut))
         Using img As Image = Image.FromFile(picture)
             Assert.Equal(tab.wb.Size, img.Size)
         End Using
 
         Dim other As String = Path.Combine(dir, "cancelled.png")
         tab.saveFileDialog1.FileName = other
-        ProfileFolder.Answer("Cancel", Sub() ClickItem(tab.btnsaveAsImageShortcut))
+        ProfileFolder.Answer("Cancel", Sub() TabsTests.ClickItem(tab.btnsaveAsImageShortcut))
         Assert.False(System.IO.File.Exists(other))
     End Sub
 
@@ -214,16 +205,16 @@ Public Class PageTests
                 m.btnFontSize, m.btnLarge, m.btnLarger, m.btnNormalFont, m.btnSmaller, m.btnSmallest,
                 m.btnCut, m.btnCopy, m.btnPaste, m.btnSelectAll, m.btnExtractLinks,
                 tab.bCut, tab.bCopy, tab.bPaste, tab.bSelectAll, tab.mnuPaste1}
-            ClickItem(item)
+            TabsTests.ClickItem(item)
         Next
         Assert.Same(tab, Assert.Single(m.MdiChildren))
 
-        ClickItem(m.btnViewSource)
-        ClickItem(tab.btnPageSourceShortcut)
-        ClickItem(m.btnDocExplorer)
-        ClickItem(tab.ElemToolStripMenuItem1)
-        ClickItem(tab.btnLinkPropertiesShortcut)
-        ClickItem(tab.btnImagePropertiesShortcut)
+        TabsTests.ClickItem(m.btnViewSource)
+        TabsTests.ClickItem(tab.btnPageSourceShortcut)
+        TabsTests.ClickItem(m.btnDocExplorer)
+        TabsTests.ClickItem(tab.ElemToolStripMenuItem1)
+        TabsTests.ClickItem(tab.btnLinkPropertiesShortcut)
+        TabsTests.ClickItem(tab.btnImagePropertiesShortcut)
         Dim opened = Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot m AndAlso f.MdiParent Is Nothing AndAlso f.Visible).ToList()
         Try
             Assert.Equal(2, opened.Where(Function(f) f.Text = "Source: " & base & "a.html").Count())
@@ -235,10 +226,10 @@ Public Class PageTests
             opened.ForEach(Sub(f) f.Dispose())
         End Try
 
-        ClickItem(tab.btnLeftToRightShortcut)
+        TabsTests.ClickItem(tab.btnLeftToRightShortcut)
         Assert.True(tab.btnRightToLeftShortcut.Checked)
         Assert.False(tab.btnLeftToRightShortcut.Checked)
-        ClickItem(tab.btnLeftToRightShortcut)
+        TabsTests.ClickItem(tab.btnLeftToRightShortcut)
         Assert.False(tab.btnRightToLeftShortcut.Checked)
         Assert.True(tab.btnLeftToRightShortcut.Checked)
 
@@ -247,9 +238,9 @@ Public Class PageTests
                         shown.Add(Texts(f))
                         f.Close()
                     End Sub, Sub()
-                                 ClickItem(CType(GetType(Hydra.HydraMain).GetProperty("btnExtractImages", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m), DevComponents.DotNetBar.BaseItem))
-                                 ClickItem(tab.btnSaveAllImagesShortcut)
-                                 ClickItem(tab.mnuCopy1)
+                                 TabsTests.ClickItem(CType(GetType(Hydra.HydraMain).GetProperty("btnExtractImages", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m), DevComponents.DotNetBar.BaseItem))
+                                 TabsTests.ClickItem(tab.btnSaveAllImagesShortcut)
+                                 TabsTests.ClickItem(tab.mnuCopy1)
                              End Sub)
         Assert.Equal(3, shown.Count)
         Assert.Contains("System exception. Description: ", shown(0))
@@ -264,13 +255,13 @@ Public Class PageTests
         OpenTab(base & "a.html")
         Dim m = Main
         m.txFind.TextBox.Text = "Alpha"
-        ClickItem(m.btnInlineFind)
+        TabsTests.ClickItem(m.btnInlineFind)
         m.txFind.TextBox.Text = ""
-        ClickItem(m.btnFindDown)
-        ClickItem(m.btnHighlight)
+        TabsTests.ClickItem(m.btnFindDown)
+        TabsTests.ClickItem(m.btnHighlight)
         Assert.Equal("Alpha", Hydra.ModDeclarations.sFindText)
         m.txFind.TextBox.Text = "Beta"
-        ClickItem(m.btnFindUp)
+        TabsTests.ClickItem(m.btnFindUp)
         Assert.Equal("Beta", Hydra.ModDeclarations.sFindText)
 
         Dim stored = Function() Global.Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\Hydra\Settings", "Highlight", Nothing)

@@ -25,7 +25,7 @@ Public Class PresetsTests
             Using quick As New Hydra.WebQuickSiteAdd("http://127.0.0.1:1/news")
                 quick.Show()
                 Assert.Equal("Morning", quick.cbPresets.Text)
-                Answering("OK", Sub() quick.btnAddSite.PerformClick())
+                ProfileFolder.Answer("OK", Sub() quick.btnAddSite.PerformClick())
             End Using
         Next
         Dim saved = XDocument.Load(file)
@@ -40,7 +40,7 @@ Public Class PresetsTests
         Using preset As New Hydra.frmNewPreset()
             preset.Show()
             preset.txName.Text = "Evening"
-            Answering("OK", Sub() preset.ButtonX1.PerformClick())
+            ProfileFolder.Answer("OK", Sub() preset.ButtonX1.PerformClick())
         End Using
         Assert.DoesNotContain("Evening", System.IO.File.ReadAllText(Path.Combine(folder, "Presets.xml")))
     End Sub
@@ -60,7 +60,7 @@ Public Class PresetsTests
             conf.txDescription.Text = "daily news"
             conf.chkDefault.Checked = True
             For i As Integer = 1 To 2
-                Answering("Yes", Sub() conf.btnSaveProvider.PerformClick())
+                ProfileFolder.Answer("Yes", Sub() conf.btnSaveProvider.PerformClick())
             Next
         End Using
         Dim saved = XDocument.Load(Path.Combine(folder, "Presets.xml"))

@@ -162,11 +162,7 @@ Public Class PrivacyTests
     ' back" cancels the navigation; an address it does not list opens without asking.
     <Fact>
     Public Sub PhishingFilter_WarnsAndCancelsAReportedAddress()
-        Dim port As Integer
-        Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        port = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
+        Dim port As Integer = DownloadTests.FreePort()
         Dim proxy As New HttpListener
         proxy.Prefixes.Add("http://*:" & port & "/")
         proxy.Start()

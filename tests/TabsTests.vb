@@ -63,7 +63,7 @@ Public Class TabsTests
     End Sub
 
     ' Clicks a ribbon item as the user does: its Click event runs the handlers wired to it.
-    Private Shared Sub ClickItem(ByVal item As DevComponents.DotNetBar.BaseItem)
+    Friend Shared Sub ClickItem(ByVal item As DevComponents.DotNetBar.BaseItem)
         GetType(DevComponents.DotNetBar.BaseItem).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(item, New Object() {EventArgs.Empty})
         Application.DoEvents()
     End Sub

@@ -41,21 +41,6 @@ Public Class UsersTests
                                                        Function(u) Hydra.mEncryption.Decrypt(u.Element("pwd").Value, "Hydra"))
     End Function
 
-    ' Clicks the given button of every open message box a moment after the modal call starts.
-    Friend Shared Sub Answer(ByVal text As String, ByVal action As Action)
-        Using t As New Timer With {.Interval = 200}
-            AddHandler t.Tick, Sub()
-                                   For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       For Each b In box.Controls.OfType(Of Button)().Where(Function(x) x.Text = text).ToList()
-                                           b.PerformClick()
-                                       Next
-                                   Next
-                               End Sub
-            t.Start()
-            action()
-        End Using
-    End Sub
-
     ' J01, first run: Login only lets "Admin" in with a password; then it writes Admin to users.xml,
     ' seeds profiles\Admin from Restore.zip and logs Admin in.
     <Fact>
@@ -67,10 +52,10 @@ Public Class UsersTests
             Assert.Equal("Admin", login.txUsername.Text)
             Assert.False(login.btnCancel.Enabled)
 
-            Answer("OK", Sub() login.btnOK.PerformClick())          ' empty password
+            ProfileFolder.Answer("OK", Sub() login.btnOK.PerformClick())          ' empty password
             login.txUsername.Text = "Bob"
             login.txPassword.Text = "pw1"
-            Answer("OK", Sub() login.btnOK.PerformClick())          ' first user must be Admin
+            ProfileFolder.Answer("OK", Sub() login.btnOK.PerformClick())          ' first user must be Admin
             Assert.Equal("Admin", login.txUsername.Text)
             Assert.Empty(Users())
 
