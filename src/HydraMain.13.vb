@@ -35,7 +35,7 @@ Partial Public Class HydraMain
 
     End Sub
 
-    Private Sub treeRSS_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles treeRSS.DragEnter
+    Private Sub treeRSS_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles treeRSS.DragEnter, treefavorites.DragEnter
         ' Every drag is accepted as a link here; its content is read in DragOver.
         e.Effect = DragDropEffects.Link
     End Sub

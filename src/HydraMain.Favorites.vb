@@ -31,22 +31,18 @@ Partial Public Class HydraMain
         If treefavorites.SelectedNode IsNot Nothing Then DisplayFavorite(CStr(treefavorites.SelectedNode.Tag))
     End Sub
 
-    ''' <summary>
-    ''' Open and Delete apply to the selected node only; category and group nodes do not open.
-    ''' </summary>
     ' Favorites ribbon: Categories opens the groups and categories form.
     Private Sub btnFavoriteCategories_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFavoriteCategories.Click
         FavoritesOrganizer.ShowDialog()
     End Sub
 
+    ''' <summary>
+    ''' Open and Delete apply to the selected node only; category and group nodes do not open.
+    ''' </summary>
     Private Sub bFavorites_PopupShowing(ByVal sender As Object, ByVal e As System.EventArgs) Handles bFavorites.PopupShowing
         Dim node As TreeNode = treefavorites.SelectedNode
         btnDeletefavoriteShortcut.Enabled = node IsNot Nothing
         btnOpenFavoriteShortcut.Enabled = node IsNot Nothing AndAlso CStr(node.Tag) <> "Group" AndAlso CStr(node.Tag) <> "Category"
-    End Sub
-
-    Private Sub treefavorites_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles treefavorites.DragEnter
-        e.Effect = DragDropEffects.Link
     End Sub
 
     ' The dragged link is kept in draggedLink, read from the URL drag format as the RSS tree does.
