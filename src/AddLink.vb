@@ -80,6 +80,7 @@ Public Class AddLink
                 r.Status = RsDownloader._Status.Ready
                 RapidVideo.ListView1.Items.Add(r)
                 r.Bound()
+                AddHandler r.DownloadCompleted, AddressOf RapidVideo.Item_DownloadCompleted
                 AddNewDownload(txt_link.Text, txt_dest.Text, 0, r.Status, Now, "", 0, "", "", "RS", True, False)
             Else
 
@@ -106,6 +107,7 @@ Public Class AddLink
                 f.Status = FileDownloadItem.eStatus.Ready
                 RapidVideo.ListView1.Items.Add(f)
                 f.Bound()
+                AddHandler f.DownloadCompleted, AddressOf RapidVideo.Item_DownloadCompleted
             End If
             ' Only reached when every step succeeded; any exception is swallowed and the dialog
             ' stays open.

@@ -16,7 +16,7 @@ Public Class FileDownloadItem
     Private _Progress As Integer
     Private _Received As Long
     Private _Date As Date
-    Public Event DownloadCompleted()
+    Public Event DownloadCompleted(ByVal sender As FileDownloadItem)
     Private _Tag As String
     Private _Description As String
 
@@ -108,6 +108,7 @@ Public Class FileDownloadItem
     End Property
     Public WriteOnly Property StatusText() As String
         Set(ByVal Value As String)
+            Me.SubItems(5).Text = Value
         End Set
     End Property
 
@@ -264,8 +265,8 @@ Public Class FileDownloadItem
 
     End Sub
     ''' <summary>
-    ''' A failed download changes nothing here. On success, DownloadCompleted is raised before the
-    ''' temp file is moved and before Status becomes Completed.
+    ''' A failed download changes nothing here. On success, DownloadCompleted is raised once the
+    ''' file is in place, recorded in Downloaded and Completed (its handler removes the row).
     ''' </summary>
     ' FileDownload reports from its own thread; the row and its progress bar are changed on the
     ' list's thread (two downloads changing them at once break the list).
@@ -278,7 +279,6 @@ Public Class FileDownloadItem
     Private Sub Fld_DownloadCompleted(ByVal bSuccess As Boolean) Handles Fld.DownloadCompleted
         If OnListThread(Sub() Fld_DownloadCompleted(bSuccess)) Then Exit Sub
         If bSuccess = True Then
-            RaiseEvent DownloadCompleted()
             If Not IsVideo Then
                 ' AllDialogs lets the system show its progress and overwrite dialogs during the
                 ' move.
@@ -289,7 +289,7 @@ Public Class FileDownloadItem
             AddNewDownloaded(Me.Url, Me.FileName, Me.Size, Me.dDate, "", "")
 
             Me.Status = eStatus.Completed
-
+            RaiseEvent DownloadCompleted(Me)
         End If
     End Sub
 

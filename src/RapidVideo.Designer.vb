@@ -31,6 +31,7 @@ Partial Class RapidVideo
         Me.context1_del = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.context1_proxy = New System.Windows.Forms.ToolStripMenuItem()
+        Me.context1_filename = New System.Windows.Forms.ToolStripMenuItem()
         Me.context1_properties = New System.Windows.Forms.ToolStripMenuItem()
         Me.NotifyIcon1 = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.Context_Task = New System.Windows.Forms.ContextMenuStrip(Me.components)
@@ -81,7 +82,7 @@ Partial Class RapidVideo
         resources.ApplyResources(Me.Context1, "Context1")
         Me.Context1.BackgroundImage = Nothing
         Me.Context1.Font = Nothing
-        Me.Context1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.context1_resume, Me.context1_pause, Me.ToolStripSeparator1, Me.context1_del, Me.ToolStripSeparator2, Me.context1_proxy, Me.context1_properties})
+        Me.Context1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.context1_resume, Me.context1_pause, Me.ToolStripSeparator1, Me.context1_del, Me.ToolStripSeparator2, Me.context1_proxy, Me.context1_filename, Me.context1_properties})
         Me.Context1.Name = "Context1"
         '
         'context1_resume
@@ -133,6 +134,15 @@ Partial Class RapidVideo
         Me.context1_proxy.BackgroundImage = Nothing
         Me.context1_proxy.Name = "context1_proxy"
         Me.context1_proxy.ShortcutKeyDisplayString = Nothing
+        '
+        'context1_filename
+        '
+        Me.context1_filename.AccessibleDescription = Nothing
+        Me.context1_filename.AccessibleName = Nothing
+        resources.ApplyResources(Me.context1_filename, "context1_filename")
+        Me.context1_filename.BackgroundImage = Nothing
+        Me.context1_filename.Name = "context1_filename"
+        Me.context1_filename.ShortcutKeyDisplayString = Nothing
         '
         'context1_properties
         '
@@ -437,6 +447,7 @@ Partial Class RapidVideo
     Friend WithEvents context1_del As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents context1_proxy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents context1_filename As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
     Friend WithEvents Context_Task As System.Windows.Forms.ContextMenuStrip

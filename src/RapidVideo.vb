@@ -79,6 +79,8 @@ Public Class RapidVideo
                 If Not ListView1.FocusedItem.Selected = True Then
                     Exit Sub
                 End If
+                ' Rename only for RapidShareItem rows: context1_filename_Click and ChangeFilename take one.
+                context1_filename.Enabled = (ListView1.FocusedItem.Tag = "RS")
                 If ListView1.FocusedItem.Tag = "RS" Then
                     Dim rt As RapidShareItem = ListView1.FocusedItem
                     ' Delete and proxy are disabled while a transfer is running.
@@ -246,7 +248,7 @@ Public Class RapidVideo
         End If
     End Sub
 
-    Private Sub context1_filename_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub context1_filename_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles context1_filename.Click
         Dim rt As RapidShareItem = ListView1.FocusedItem
         ChangeFilename.Mostrar(rt.Text, rt)
     End Sub
@@ -363,6 +365,7 @@ Public Class RapidVideo
 
                     ListView1.Items.Add(rs)
                     rs.Bound()
+                    AddHandler rs.DownloadCompleted, AddressOf Item_DownloadCompleted
                 Else
                     Dim fd As New FileDownloadItem(reader.Item("Url").ToString)
                     fd.FileName = reader.Item("Filename").ToString
@@ -387,6 +390,7 @@ Public Class RapidVideo
                     End Select
                     ListView1.Items.Add(fd)
                     fd.Bound()
+                    AddHandler fd.DownloadCompleted, AddressOf Item_DownloadCompleted
                 End If
             End While
         End Using
@@ -419,6 +423,20 @@ Public Class RapidVideo
                 dbcon.Close()
             End Try
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' A finished row leaves ListView1 and shows in ListView2. A FileDownloadItem has recorded
+    ''' itself in Downloaded already; a RapidShareItem does so when its Status is set to Completed,
+    ''' which also deletes the row.
+    ''' </summary>
+    Public Sub Item_DownloadCompleted(ByVal sender As ListViewItem)
+        If sender.Tag = "RS" Then
+            CType(sender, RapidShareItem).Status = RsDownloader._Status.Completed
+        Else
+            CType(sender, FileDownloadItem).Delete()
+        End If
+        LoadDownloaded()
     End Sub
 
     Private Sub NotifyIcon1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NotifyIcon1.DoubleClick
@@ -460,6 +478,7 @@ Public Class RapidVideo
                             rt.Status = RsDownloader._Status.Paused
                             ListView1.Items.Add(rt)
                             rt.Bound()
+                            AddHandler rt.DownloadCompleted, AddressOf Item_DownloadCompleted
                         End If
                     Else
                         Dim fd As FileDownloadItem
@@ -486,6 +505,7 @@ Public Class RapidVideo
                         If created Then
                             ListView1.Items.Add(fd)
                             fd.Bound()
+                            AddHandler fd.DownloadCompleted, AddressOf Item_DownloadCompleted
                         End If
                     End If
 

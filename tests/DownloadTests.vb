@@ -340,8 +340,17 @@ Public Class DownloadTests
             Assert.Equal("100 %", manager.dgvDownloads.Rows(1).Cells(3).Value)
         End Using
     End Sub
-    ' J36: two plain links added through AddLink to the Hydra Download window, started with Start all,
-    ' end in My Downloads and move from the Downloads table to the Downloaded one.
+    ' Right-clicks the row as the user would: ListView1_MouseUp sets the row's menu (then closed again).
+    Private Shared Sub RightClick(ByVal window As Hydra.RapidVideo, ByVal row As ListViewItem)
+        row.Focused = True
+        row.Selected = True
+        ProfileFolder.Handle(window, "ListView1_MouseUp", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+        window.Context1.Close()
+    End Sub
+
+    ' J36: two plain links added through AddLink to the Hydra Download window show "Ready.." (and no
+    ' Rename, which is for RapidShare rows), are started with Start all, end in My Downloads and move
+    ' from the Downloads list and table to the Downloaded ones.
     <Fact>
     Public Sub HydraDownload_AddLinkStartAll_FilesMoveToDownloaded()
         AppDomain.CurrentDomain.SetData("DataDirectory", dir)
@@ -358,7 +367,9 @@ Public Class DownloadTests
                 Assert.Equal(Path.Combine(dir, "My Downloads") & "\" & name, add.txt_dest.Text)
                 add.ButtonX1.PerformClick()
             Next
-            Assert.Equal(2, window.ListView1.Items.Count)
+            Assert.Equal({"Ready..", "Ready.."}, window.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(5).Text))
+            RightClick(window, window.ListView1.Items(0))
+            Assert.False(window.context1_filename.Enabled)
             window.StartPauseAll(False)
             Dim until As Date = Now.AddSeconds(20)
             Do While Now < until AndAlso window.ListView1.Items.Cast(Of Hydra.FileDownloadItem)().Any(Function(i) i.Status <> Hydra.FileDownloadItem.eStatus.Completed)
@@ -367,16 +378,17 @@ Public Class DownloadTests
             Loop
             Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "My Downloads", "e.bin")))
             Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "My Downloads", "f.bin")))
-            window.LoadDownloaded()
+            Assert.Empty(window.ListView1.Items)
             Assert.Equal({"e.bin", "f.bin"}, window.ListView2.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(t) t))
         Finally
             window.Dispose()
             AppDomain.CurrentDomain.SetData("DataDirectory", Nothing)
         End Try
     End Sub
-    ' J36, RapidShare: a pasted link fetched through a proxy on 127.0.0.1 (the item's proxy, as the
-    ' Downloads table stores it) that serves the old wait page: size, counter, captcha (typed into
-    ' ImageCode) and the form's address, whose POST brings the file.
+    ' J36, RapidShare: a pasted link, renamed from its menu (an empty name is refused), fetched through
+    ' a proxy on 127.0.0.1 (the item's proxy, as the Downloads table stores it) that serves the old wait
+    ' page: size, counter, captcha (typed into ImageCode) and the form's address, whose POST brings the
+    ' file; the finished row moves to the Downloaded list.
     <Fact>
     Public Sub RapidShareLink_WaitPageParsed_CaptchaSent_FileSaved()
         AppDomain.CurrentDomain.SetData("DataDirectory", dir)
@@ -417,9 +429,21 @@ Public Class DownloadTests
             Clipboard.SetText("http://rapidshare.com/files/123/file.zip.html")
             window.Paste()
             Dim item As Hydra.RapidShareItem = window.ListView1.Items.OfType(Of Hydra.RapidShareItem)().Single()
-            item.Downloader.Proxy = "127.0.0.1"
-            item.Downloader.ProxyPort = port
-            item.Downloader.UseProxy = True
+            RightClick(window, item)
+            Dim refused As String = Nothing
+            TabsTests.WithDialogs(Sub(f)
+                                      Dim rename As Hydra.ChangeFilename = f
+                                      rename.ButtonX1.PerformClick()
+                                      refused = rename.ErrorP.GetError(rename.txt_new) & " " & rename.Visible
+                                      rename.txt_new.Text = "renamed.zip"
+                                      rename.ButtonX1.PerformClick()
+                                  End Sub, Sub() window.context1_filename.PerformClick())
+            Assert.Equal("Please enter the new file name. True", refused)
+            Assert.Equal("renamed.zip", item.Text)
+            Dim downloader As Hydra.RsDownloader = item.Downloader ' the finished row lets it go
+            downloader.Proxy = "127.0.0.1"
+            downloader.ProxyPort = port
+            downloader.UseProxy = True
             item.Start()
             Dim until As Date = Now.AddSeconds(15)
             Do While Now < until AndAlso item.Status <> Hydra.RsDownloader._Status.Completed
@@ -430,10 +454,12 @@ Public Class DownloadTests
                 Application.DoEvents()
                 Threading.Thread.Sleep(20)
             Loop
-            Assert.Equal("2048", item.Downloader.Size)
+            Assert.Equal("2048", downloader.Size)
             Assert.Contains(posted, Function(p) p.StartsWith("rapidshare.com/ uri=/files/123/file.zip.html&dl.start=Free"))
             Assert.Contains(posted, Function(p) p.StartsWith("rapidshare.com/dl/file.zip mirror=on&captcha=abcd"))
             Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "My Downloads", "file.zip")))
+            Assert.Empty(window.ListView1.Items)
+            Assert.Equal("file.zip", window.ListView2.Items.Cast(Of ListViewItem)().Single().Text)
         Finally
             window.Dispose()
             proxy.Close()
