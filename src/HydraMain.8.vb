@@ -180,7 +180,7 @@ Partial Public Class HydraMain
                     For Each tabItem In Me.TabControl1.Tabs
 
 
-                        tabSession.NewChild("tab", tabItem.AttachedControl.Tag)
+                        tabSession.NewChild("tab", tabItem.AttachedControl.Tag).AddAttribute("title", tabItem.Text)
                         ' The whole file is saved again after each tab. The last save lists every
                         ' open tab, in tab order, with each tab's Tag as its content.
                         tabSession.SaveXml((Application.StartupPath & "\profiles\" & CurUserName & "\Tabs.xml"))

@@ -98,8 +98,12 @@ Public Class RSSVirtual
                 AddHandler tcat.Click, AddressOf Changestyle
             End While
             conCategories.Close()
-            curTemplate = (btnStyle.SubItems.Item(0).Tag).ToString
-            DirectCast(btnStyle.SubItems.Item(0), ButtonItem).Checked = True
+            ' The chosen template (else the first), as the feed reader (frmRSS) opens with.
+            Dim chosen As BaseItem = btnStyle.SubItems.Item(0)
+            For Each tcat As BaseItem In btnStyle.SubItems
+                If tcat.Text = My.Forms.HydraMain.chosentemplate Then chosen = tcat
+            Next
+            Changestyle(chosen, EventArgs.Empty)
 
             LoadFlagItems()
             Me.Tag = "RSS"
@@ -166,6 +170,8 @@ Public Class RSSVirtual
             Next
             sender.checked = True
             curTemplate = sender.tag.ToString
+            ' Items are rendered into the chosen template's folder, as frmRSS does.
+            FoldPath = curTemplate.Substring(0, curTemplate.LastIndexOf("\") + 1)
 
         Catch ex As Exception
         End Try

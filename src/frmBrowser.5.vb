@@ -40,7 +40,10 @@ Partial Public Class frmBrowser
 
     Private Sub wb_DocumentCompleted(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs) Handles wb.DocumentCompleted
         ' Frames complete on their own; the page is done when its own address completes.
-        If wb.Document Is Nothing OrElse e.Url Is Nothing OrElse Not e.Url.Equals(wb.Url) Then Exit Sub
+        If e.Url Is Nothing OrElse Not e.Url.Equals(wb.Url) Then Exit Sub
+        ' The session is rebuilt from every tab (and saved) each time a page is done.
+        HydraMain.SurfingDone()
+        If wb.Document Is Nothing Then Exit Sub
         Try
             Me.Text = If(wb.DocumentTitle <> "", wb.DocumentTitle, wb.Url.ToString)
             wb.Tag = wb.Tag & " " & wb.Url.ToString
@@ -66,10 +69,32 @@ Partial Public Class frmBrowser
                     AddHandler el.LosingFocus, AddressOf frmElemLosingFocus
                 Next
             Next
-            If IsFormWebForm() Then LoadFormData()
+            If HydraMain.fillforms AndAlso IsFormWebForm() Then LoadFormData()
+            If HydraMain.autologin AndAlso HydraMain.logins.Contains(wb.Url.ToString) Then AutoLogin()
             RunBookmarklets()
         Catch
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Replays the login recorded (logins.xml) for this page's address: each recorded field
+    ''' ("name|encrypted value$", as CatchData writes them) gets its value back, then the recorded
+    ''' element (clickon) is clicked.
+    ''' </summary>
+    Private Sub AutoLogin()
+        For Each page As String In HydraMain.loginPages
+            If page = wb.Url.ToString Then
+                Dim xfile As New Chilkat.Xml
+                xfile.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\logins.xml")
+                Dim login As Chilkat.Xml = xfile.SearchForContent(Nothing, "starturl", page).GetParent
+                For Each s As String In login.GetChildContent("entereddata").Split("$"c)
+                    Dim field() As String = s.Split("|"c)
+                    If field.Length = 2 AndAlso wb.Document.All(field(0)) IsNot Nothing Then wb.Document.All(field(0)).SetAttribute("value", Decrypt(field(1), CurUserName))
+                Next
+                If login.GetChildContent("clickon") <> "" Then wb.Document.All(login.GetChildContent("clickon")).InvokeMember("click")
+                Exit For
+            End If
+        Next
     End Sub
 
     Private Sub wb_Navigating(ByVal sender As Object, ByVal e As WebBrowserNavigatingEventArgs) Handles wb.Navigating
