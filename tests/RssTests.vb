@@ -241,4 +241,48 @@ Public Class RssTests
         Assert.Empty(Query("SELECT * FROM RSSFeeds"))
         Assert.Empty(Query("SELECT * FROM RSSItems"))
     End Sub
+
+    ' J32: the flags reader (opened from the Flags tree) renders a flagged item into the folder of the
+    ' chosen template and deletes it on close; a chosen template that is no longer listed gives the first.
+    <Fact>
+    Public Sub J32_FlagsReaderRendersIntoTheChosenTemplatesFolder()
+        Subscribe("news.xml", 10)
+        ' Two templates of its own beside the program (the folder it makes is removed at the end).
+        Dim name As String = "t" & Guid.NewGuid().ToString("N")
+        Dim templates As String = Path.Combine(Application.StartupPath, "RSS", "Reader Templates")
+        Dim made As String = {Path.Combine(Application.StartupPath, "RSS"), templates, Path.Combine(templates, name)}.First(Function(d) Not Directory.Exists(d))
+        Dim hm As Hydra.HydraMain = TabsTests.Main ' shown, as the reader's MDI parent is
+        Dim chosen As String = hm.chosentemplate
+        Try
+            Query("DELETE FROM RSSTemplates")
+            For Each t In {"First", "Plain"}
+                Directory.CreateDirectory(Path.Combine(templates, name, t))
+                File.WriteAllText(Path.Combine(templates, name, t, "t.htm"), "<h1>[ItemTitle]</h1>")
+                Query("INSERT INTO RSSTemplates (TemplateName, TemplatePath) VALUES ('" & t & "', '" & name & "\" & t & "\t.htm')")
+            Next
+            Query("INSERT INTO FeedFlags (FlagName) VALUES ('Later')")
+            Query("INSERT INTO RSSFlags (ItemID, FlagID) VALUES (2, 1)")
+            hm.treeRSSVirtual.Nodes.Clear()
+            Dim flag As TreeNode = hm.treeRSSVirtual.Nodes.Add("Later/1")
+            flag.Tag = 1
+            hm.treeRSSVirtual.SelectedNode = flag
+            For Each choice In {"Plain|Plain", "Gone|First"}
+                hm.chosentemplate = choice.Split("|"c)(0)
+                Dim page As String = Path.Combine(templates, name, choice.Split("|"c)(1), "Story2.htm")
+                hm.GetType().GetMethod("treeRSSVirtual_AfterSelect", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(hm, New Object() {hm.treeRSSVirtual, New TreeViewEventArgs(flag)})
+                Dim reader As Hydra.RSSVirtual = hm.MdiChildren.OfType(Of Hydra.RSSVirtual)().Single()
+                reader.ListView1.Items(0).Focused = True
+                reader.ListView1.Items(0).Selected = True
+                Application.DoEvents()
+                Assert.True(File.Exists(page), page)
+                reader.Close()
+                reader.Dispose()
+                Assert.False(File.Exists(page))
+            Next
+        Finally
+            hm.chosentemplate = chosen
+            hm.treeRSSVirtual.Nodes.Clear()
+            Directory.Delete(made, True)
+        End Try
+    End Sub
 End Class

@@ -16,7 +16,7 @@ Public Class TabsTests
         Application.DoEvents()
     End Sub
 
-    Private Shared ReadOnly Property Main As Hydra.HydraMain
+    Friend Shared ReadOnly Property Main As Hydra.HydraMain
         Get
             Dim m = Hydra.My.MyProject.Forms.HydraMain
             If Not m.Visible Then
@@ -262,7 +262,7 @@ Public Class TabsTests
     End Sub
 
     ' J09: the session (the tabs' addresses) is written to Session.xml; closing with session restore on
-    ' writes Tabs.xml with one entry per side-panel tab.
+    ' writes Tabs.xml with one entry per side-panel tab (its location, and its title as the start reads it).
     <Fact>
     Public Sub Session_SavedToSessionXml_SidebarTabsToTabsXml()
         Dim folder = Profile("Session.xml", "<session><url>http://127.0.0.1:1/old</url></session>", "Tabs.xml", "<tabs><tab>Old</tab></tabs>")
@@ -273,15 +273,35 @@ Public Class TabsTests
         Dim session = XDocument.Load(Path.Combine(folder, "Session.xml"))
         Assert.Equal(New String() {"http://127.0.0.1:1/a", "http://127.0.0.1:1/b"}, session.Root.Elements("url").Select(Function(x) x.Value).ToArray())
 
+        Main.CreateSidebar("http://127.0.0.1:1/notes.htm", "Notes")
+        Dim notes = Main.TabControl1.Tabs(Main.TabControl1.Tabs.Count - 1)
         Main.SessionRestore = True
         Try
             Run("HydraMain_FormClosing", Main, New FormClosingEventArgs(CloseReason.UserClosing, False))
         Finally
             Main.ClosingHydra = False
             Main.SessionRestore = False
+            Main.TabControl1.Tabs.Remove(notes)
         End Try
         Dim tabs = XDocument.Load(Path.Combine(folder, "Tabs.xml"))
-        Assert.Equal(New String() {"Favorites", "RSS", "Radio", "History"}, tabs.Root.Elements("tab").Select(Function(x) x.Value).ToArray())
+        Dim written = tabs.Root.Elements("tab").Select(Function(x) x.Value & "|" & x.@title).ToList()
+        Assert.Equal(New String() {"Favorites|Favorites", "RSS|RSS", "Radio|Radio", "History|History"}, written.Take(4).ToArray())
+        Assert.Equal("http://127.0.0.1:1/notes.htm|Notes", written.Last())
+    End Sub
+
+    ' J09: a tab's page that has finished loading rebuilds the session from the open tabs and saves it
+    ' (with no page engine no tab has a document, so none is kept); a frame's completion does not.
+    <Fact>
+    Public Sub Session_RebuiltWhenATabsPageIsDone_NotWhenAFrameIs()
+        Dim folder = Profile()
+        Main.CreateNewTab("http://127.0.0.1:1/page")
+        System.IO.File.WriteAllText(Path.Combine(folder, "Session.xml"), "<session><url>http://127.0.0.1:1/old</url></session>")
+        Dim tab = CType(Main.ActiveMdiChild, Hydra.frmBrowser)
+        Dim completed = GetType(Hydra.frmBrowser).GetMethod("wb_DocumentCompleted", BindingFlags.NonPublic Or BindingFlags.Instance)
+        completed.Invoke(tab, New Object() {tab.wb, New WebBrowserDocumentCompletedEventArgs(New Uri("http://127.0.0.1:1/frame"))})
+        Assert.Equal(New String() {"http://127.0.0.1:1/old"}, XDocument.Load(Path.Combine(folder, "Session.xml")).Root.Elements("url").Select(Function(x) x.Value).ToArray())
+        completed.Invoke(tab, New Object() {tab.wb, New WebBrowserDocumentCompletedEventArgs(tab.wb.Url)})
+        Assert.Empty(XDocument.Load(Path.Combine(folder, "Session.xml")).Root.Elements("url"))
     End Sub
 
     ' J10: File > Open puts the chosen local file in a new tab.
