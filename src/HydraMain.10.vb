@@ -318,7 +318,7 @@ Partial Public Class HydraMain
                 ' Highlight holds a packed ARGB integer, and only R, G and B are used. For
                 ' example, 16776960 (&H00FFFF00) gives "RGB(255,255,0)". A value that CInt cannot
                 ' convert throws to the outer Catch, and then nothing is highlighted.
-                thecol = Color.FromArgb(CInt(regKey.GetValue("Highlight")))
+                thecol = Color.FromArgb(CInt(regKey.GetValue("Highlight", Color.Yellow.ToArgb)))
             Finally
                 ' Closes the key even when the conversion fails.
                 regKey.Close()
@@ -359,6 +359,7 @@ Partial Public Class HydraMain
         Try
             cdlOpen.Filter = "HTML Files (*.htm)|*.htm|HTML Files (*.html)|*.html|TextFiles(*.txt)|*.txt|Gif image (*.gif)|*.gif|JPEG image (*.jpg)|*.jpeg|PNG image (*.png)|*.png|XML Files (*.xml)|*.xml|PDF Document (*.pdf)|*.pdf|Excel Workbook (*.xls)|*.xls|XBM Files (*.xbm)|*.xbm|All Files (*.*)|*.*"
             cdlOpen.Title = "Open File"
+            cdlOpen.FileName = ""
             cdlOpen.ShowDialog()
             ' Nothing compares as an empty string, so this is true for any non-empty file name.
             If cdlOpen.FileName > Nothing Then

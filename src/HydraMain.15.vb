@@ -349,9 +349,7 @@ Partial Public Class HydraMain
                         Dim num As Long = CLng(NumberFromEnd)
                         If Direction = "F" Then
                             num = num + IncreaseStep
-                            ' Replace changes every occurrence of the digit string anywhere in the
-                            ' URL, not only in the last segment.
-                            NewURL = ActiveUrl.Replace(NumberFromEnd, CStr(num))
+                            NewURL = ActiveUrl.Substring(0, ActiveUrl.Length - LastPart.Length) & LastPart.Replace(NumberFromEnd, CStr(num))
                             activeDoc.wb.Navigate2(NewURL)
 
                         Else
@@ -362,7 +360,7 @@ Partial Public Class HydraMain
                                 Exit Sub
 
                             End If
-                            NewURL = ActiveUrl.Replace(NumberFromEnd, CStr(num))
+                            NewURL = ActiveUrl.Substring(0, ActiveUrl.Length - LastPart.Length) & LastPart.Replace(NumberFromEnd, CStr(num))
                             activeDoc.wb.Navigate2(NewURL)
 
                         End If

@@ -147,7 +147,7 @@ Public Class UserManager
                     If xmlNode IsNot Nothing Then
                         xmlNode.RemoveFromTree()
                         xmlDoc.SaveXml(Application.StartupPath & "\users.xml")
-                        Me.lstUsers.SelectedItems(0).Remove()
+                        Me.lstUsers.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = sUserName).Remove()
                     End If
                 End If
             End If

@@ -196,6 +196,7 @@ Partial Public Class frmBrowser
 
     Private Sub btnLeftToRightShortcut_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles btnLeftToRightShortcut.CheckedChanged, btnRightToLeftShortcut.Click
         'direction
+        If sender Is Me.btnRightToLeftShortcut Then Me.btnLeftToRightShortcut.Checked = Not Me.btnLeftToRightShortcut.Checked
         Me.btnRightToLeftShortcut.Checked = Not Me.btnLeftToRightShortcut.Checked
         Me.btnLeftToRightShortcut.Checked = Not Me.btnRightToLeftShortcut.Checked
 

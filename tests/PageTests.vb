@@ -226,7 +226,7 @@ Public Class PageTests
             opened.ForEach(Sub(f) f.Dispose())
         End Try
 
-        TabsTests.ClickItem(tab.btnLeftToRightShortcut)
+        TabsTests.ClickItem(tab.btnRightToLeftShortcut)
         Assert.True(tab.btnRightToLeftShortcut.Checked)
         Assert.False(tab.btnLeftToRightShortcut.Checked)
         TabsTests.ClickItem(tab.btnLeftToRightShortcut)

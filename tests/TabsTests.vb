@@ -91,6 +91,13 @@ Public Class TabsTests
         End Using
     End Sub
 
+    ' Chooses a file in Mono's file dialog as a user does: its name typed in the box, then Open.
+    Friend Shared Sub ChooseFile(ByVal dialog As FileDialog, ByVal file As String)
+        Dim field = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
+        CType(field("fileNameComboBox"), ComboBox).Text = file
+        CType(field("openSaveButton"), Button).PerformClick()
+    End Sub
+
     ' A dialog's caption and message (Mono's message box keeps its message in a field and paints it).
     Friend Shared Function Texts(ByVal f As Form) As String
         Dim message = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
@@ -214,16 +221,16 @@ Public Class TabsTests
     <Fact>
     Public Sub NumberedPages_StepForwardAndBack()
         Profile()
-        Main.CreateNewTab("http://127.0.0.1:1/list/page5.html")
+        Main.CreateNewTab("http://127.0.0.1:5/list/page5.html")
         ClickItem(Main.btnIncreaseby5)
         Click("btnFastForward_Click")
-        Assert.Equal("http://127.0.0.1:1/list/page10.html", ActiveUrl())
+        Assert.Equal("http://127.0.0.1:5/list/page10.html", ActiveUrl())
         ClickItem(Main.btnDecreaseby5)
         Click("btnFastBackward_Click")
-        Assert.Equal("http://127.0.0.1:1/list/page5.html", ActiveUrl())
+        Assert.Equal("http://127.0.0.1:5/list/page5.html", ActiveUrl())
         ClickItem(Main.btnDecreaseBy10)
         Click("btnFastBackward_Click")
-        Assert.Equal("http://127.0.0.1:1/list/page5.html", ActiveUrl())
+        Assert.Equal("http://127.0.0.1:5/list/page5.html", ActiveUrl())
     End Sub
 
     ' J08: "set as home page" on the current tab offers its address; OK keeps it as the home page
@@ -284,15 +291,16 @@ Public Class TabsTests
         Assert.Equal(New String() {"Favorites", "RSS", "Radio", "History"}, tabs.Root.Elements("tab").Select(Function(x) x.Value).ToArray())
     End Sub
 
-    ' J10: File > Open puts the chosen local file in a new tab.
+    ' J10: File > Open puts the chosen local file in a new tab; Cancel then opens nothing.
     <Fact>
     Public Sub OpenFile_OpensTheLocalFileInATab()
         Dim folder = Profile()
         Dim page = Path.Combine(folder, "page.htm")
         System.IO.File.WriteAllText(page, "<html><body>local</body></html>")
-        Main.cdlOpen.FileName = page
-        WithDialogs(Sub(f) f.Close(), Sub() Click("buttonFileOpen_Click"))
+        WithDialogs(Sub(f) ChooseFile(Main.cdlOpen, page), Sub() Click("buttonFileOpen_Click"))
         Assert.Equal(New Uri(page).ToString, Urls().Single())
+        WithDialogs(Sub(f) f.Close(), Sub() Click("buttonFileOpen_Click"))
+        Assert.Single(Urls())
     End Sub
 
     ' J10 (issue 8): File > Open puts a rich-text file in a document window; Find on it selects the text
@@ -301,8 +309,7 @@ Public Class TabsTests
     Public Sub OpenFile_RichTextInADocumentWindow_FindByTheBalloon()
         Dim rtf = Path.Combine(Profile(), "notes.rtf")
         System.IO.File.WriteAllText(rtf, "{\rtf1\ansi apple pie and apple tart\par}")
-        Main.cdlOpen.FileName = rtf
-        WithDialogs(Sub(f) f.Close(), Sub() Click("buttonFileOpen_Click"))
+        WithDialogs(Sub(f) ChooseFile(Main.cdlOpen, rtf), Sub() Click("buttonFileOpen_Click"))
         Dim doc = CType(Main.MdiChildren.Single(), Hydra.frmDocument)
         Assert.Equal(rtf, doc.FileName)
         Assert.False(doc.DocumentChanged)

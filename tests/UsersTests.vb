@@ -92,6 +92,9 @@ Public Class UsersTests
             manager.txPassword.Text = "new-pw"
             manager.btnSave.PerformClick()
             Assert.Equal("new-pw", Users()("Bob"))
+            manager.txPassword.Text = "newer-pw"                     ' again: his row is no longer the selected one
+            manager.btnSave.PerformClick()
+            Assert.Equal({"Carol", "Bob"}, manager.lstUsers.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
 
             manager.lstUsers.SelectedItems.Cast(Of ListViewItem)().ToList().ForEach(Sub(i) i.Selected = False)
             manager.lstUsers.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "Carol").Selected = True
