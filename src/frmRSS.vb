@@ -235,6 +235,7 @@ Public Class frmRSS
     End Sub
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
         Try
+            If ListView1.SelectedItems.Count = 0 Then Exit Sub
             If Not ListView1.FocusedItem Is Nothing Then
                 Dim ri As RssItem1 = ListView1.FocusedItem.Tag
                 If ri.read = "F" Then
@@ -284,8 +285,8 @@ Public Class frmRSS
         Try
             Dim currentIndex As Integer = ListView1.FocusedItem.Index
             If currentIndex = ListView1.Items.Count - 1 Then Exit Sub
-            ListView1.Items(currentIndex + 1).Selected = True
             ListView1.Items(currentIndex + 1).Focused = True
+            ListView1.Items(currentIndex + 1).Selected = True
             ChangeFocusItem()
         Catch ex As Exception
         End Try
@@ -294,8 +295,8 @@ Public Class frmRSS
         Try
             Dim currentIndex As Integer = ListView1.FocusedItem.Index
             If currentIndex = 0 Then Exit Sub
-            ListView1.Items(currentIndex - 1).Selected = True
             ListView1.Items(currentIndex - 1).Focused = True
+            ListView1.Items(currentIndex - 1).Selected = True
             ChangeFocusItem()
         Catch ex As Exception
         End Try
@@ -303,8 +304,8 @@ Public Class frmRSS
 
     Private Sub btnFirstItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFirstItem.Click
         Try
-            ListView1.Items(0).Selected = True
             ListView1.Items(0).Focused = True
+            ListView1.Items(0).Selected = True
             ListView1.EnsureVisible(0)
             ChangeFocusItem()
         Catch ex As Exception
@@ -313,8 +314,8 @@ Public Class frmRSS
 
     Private Sub btnLastItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLastItem.Click
         Try
-            ListView1.Items(ListView1.Items.Count - 1).Selected = True
             ListView1.Items(ListView1.Items.Count - 1).Focused = True
+            ListView1.Items(ListView1.Items.Count - 1).Selected = True
             ListView1.EnsureVisible(ListView1.Items.Count - 1)
             ChangeFocusItem()
         Catch ex As Exception

@@ -139,8 +139,9 @@ Public Class RssTests
     End Sub
 
     ' J30: the reader lists the items with the unread count; selecting one marks it read and renders
-    ' it with the template into <template folder>\<title>.htm; next/last move on; a read item is
-    ' marked unread again; closing deletes the rendered files.
+    ' it with the template into <template folder>\<title>.htm; next/last move on and mark the item they
+    ' show read (not the one shown before); a read item is marked unread again; closing deletes the
+    ' rendered files.
     <Fact>
     Public Sub J30_ReadAFeedInTheReaderTab()
         Subscribe("news.xml", 10)
@@ -164,6 +165,9 @@ Public Class RssTests
         Assert.Contains("<b>story 1</b>", page)
         ClickItem(reader.btnLastItem)
         Assert.Contains("<b>story 3</b>", File.ReadAllText(folder & "Story3.htm"))
+        Assert.Equal({"Story 1|T", "Story 2|F", "Story 3|T"}, Query("SELECT Title || '|' || read FROM RSSItems ORDER BY ItemID").ToArray())
+        Assert.Equal("1", reader.Unread.Text)
+        Assert.True(reader.ListView1.Items(2).Checked)
         reader.ListView1.Items(0).Focused = True
         ClickItem(reader.GetType().GetProperty("btnMarkRead", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(reader))
         Assert.Equal("Story 1|F", Query("SELECT Title || '|' || read FROM RSSItems ORDER BY ItemID")(0))
