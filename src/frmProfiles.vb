@@ -127,6 +127,7 @@ Public Class frmProfiles
         txCountry.Text = ""
         txAddress.Text = ""
         txPhone.Text = ""
+        txUsername.Text = ""
         txPassword.Text = ""
         txMobile.Text = ""
         txfax.Text = ""

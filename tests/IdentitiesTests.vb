@@ -18,9 +18,11 @@ Public Class IdentitiesTests
                 dialog.txProfileName.Text = "Home"
                 dialog.txName.Text = "Alice"
                 dialog.txMail.Text = "alice@127.0.0.1"
+                dialog.txUsername.Text = "alice"
                 dialog.chkDefault.Checked = True
                 dialog.btnSaveProfile.PerformClick()
                 dialog.btnAddProfile.PerformClick()
+                Assert.Equal("", dialog.txUsername.Text)                 ' New starts with every field empty
                 dialog.txProfileName.Text = "Work"
                 dialog.txName.Text = "Bob"
                 dialog.btnSaveProfile.PerformClick()

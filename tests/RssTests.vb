@@ -184,7 +184,7 @@ Public Class RssTests
     End Sub
 
     ' J31: "Update all" downloads every subscribed feed in the background, adds the new items and
-    ' trims each feed to its newest KeepItems.
+    ' trims each feed to its newest KeepItems; the tray balloon tells of each feed updated.
     <Fact>
     Public Sub J31_UpdateAllAddsNewItemsAndKeepsTheNewest()
         Subscribe("news.xml", 2)
@@ -193,9 +193,11 @@ Public Class RssTests
         Dim hm As Hydra.HydraMain = Main()
         hm.rssFeeds.Clear()
         hm.rssFeeds.Add(Url("news.xml"))
+        hm.notIcon.BalloonTipText = ""
         ClickItem(hm.bbtnUpdateAllRSS)
         WaitForRefresh(hm)
         Assert.Equal({"Story 3", "Story 4"}, Query("SELECT Title FROM RSSItems ORDER BY ItemID").ToArray())
+        Assert.Equal("Updating " & Url("news.xml"), hm.notIcon.BalloonTipText)
     End Sub
 
     ' J32: catch up marks every item of the selected feed read; the channel properties save refresh

@@ -591,7 +591,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("False")> _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")> _
         Public Property ShowRSSTooltips() As Boolean
             Get
                 Return CType(Me("ShowRSSTooltips"),Boolean)
