@@ -297,6 +297,7 @@ Public Class TabsTests
         Dim folder = Profile()
         Dim page = Path.Combine(folder, "page.htm")
         System.IO.File.WriteAllText(page, "<html><body>local</body></html>")
+        Main.cdlOpen.InitialDirectory = folder                        ' Mono's remembered folder may not exist here
         WithDialogs(Sub(f) ChooseFile(Main.cdlOpen, page), Sub() Click("buttonFileOpen_Click"))
         Assert.Equal(New Uri(page).ToString, Urls().Single())
         WithDialogs(Sub(f) f.Close(), Sub() Click("buttonFileOpen_Click"))
@@ -309,6 +310,7 @@ Public Class TabsTests
     Public Sub OpenFile_RichTextInADocumentWindow_FindByTheBalloon()
         Dim rtf = Path.Combine(Profile(), "notes.rtf")
         System.IO.File.WriteAllText(rtf, "{\rtf1\ansi apple pie and apple tart\par}")
+        Main.cdlOpen.InitialDirectory = Path.GetDirectoryName(rtf)
         WithDialogs(Sub(f) ChooseFile(Main.cdlOpen, rtf), Sub() Click("buttonFileOpen_Click"))
         Dim doc = CType(Main.MdiChildren.Single(), Hydra.frmDocument)
         Assert.Equal(rtf, doc.FileName)
