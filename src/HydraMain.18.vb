@@ -325,8 +325,11 @@ Partial Public Class HydraMain
             Dim T1 As New System.Threading.Thread(AddressOf RestoreBackup)
             T1.Start()
             ' Join blocks the UI thread until RestoreBackup finishes, so Login only opens after
-            ' the profile files are in place.
-            T1.Join()
+            ' the profile files are in place. It pumps messages meanwhile, since the worker hands
+            ' its tray icon changes and message box to this thread.
+            Do Until T1.Join(50)
+                Application.DoEvents()
+            Loop
             Login.Show()
         Catch ex As Exception
 
@@ -345,30 +348,32 @@ Partial Public Class HydraMain
             T1.Start()
             ' Joined for the same reason: the handler returns only after extraction and the
             ' confirmation box are done.
-            T1.Join()
+            Do Until T1.Join(50)
+                Application.DoEvents()
+            Loop
         End If
     End Sub
 
     Friend Sub UnzipRestore()
         Try
-            notIcon.Text = msgRestoreOriginal.Text
+            Invoke(Sub() notIcon.Text = msgRestoreOriginal.Text)
             Dim zipFile As String = Application.StartupPath & "\Restore.zip"
             Dim files As Object = Nothing
             Dim ff() As String = {"blockedpopups.xml", "blockedads.xml", "Settings.xml", "bookmarklets.xml", "history.xml", "Identities.xml", "logins.xml", "MyFavorites.xml", "Presets.xml", "Providers.xml", "Search Items.xml", "Session.xml", "Tabs.xml", "WebForms.xml"}
             ' Only the entries named in ff are extracted into the current user's profile folder.
             ' Anything else in Restore.zip is left out.
             Xceed.Zip.QuickZip.Unzip(zipFile, Application.StartupPath & "\profiles\" & CurUserName & "\", True, True, False, ff)
-            notIcon.Text = msgRestoredSuccesfully.Text
+            Invoke(Sub() notIcon.Text = msgRestoredSuccesfully.Text)
             ' The tray icon is hidden after a successful extraction.
-            notIcon.Visible = False
-            MessageBoxEx.Show("Original settings restored! Please log in again!", "Hydra", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Invoke(Sub() notIcon.Visible = False)
+            Invoke(Sub() MessageBoxEx.Show("Original settings restored! Please log in again!", "Hydra", MessageBoxButtons.OK, MessageBoxIcon.Information))
         Catch ex As Exception
         End Try
     End Sub
 
     Friend Sub RestoreBackup()
         Try
-            notIcon.Text = msgRestoringBackup.Text
+            Invoke(Sub() notIcon.Text = msgRestoringBackup.Text)
             Dim zipForm As ZipProgessForm = New ZipProgessForm
             Dim backupSync As BackupSynchronize = New BackupSynchronize(zipForm)
             backupSync.UnzipFiles(CurUserName)
@@ -379,8 +384,8 @@ Partial Public Class HydraMain
                 My.Computer.FileSystem.CopyDirectory(Application.StartupPath & "\profiles\Guest\favicons\", Application.StartupPath & "\profiles\" & CurUserName & "\favicons\", True)
             End If
             ' Reached only when unzipping and the Favicons copy did not throw.
-            notIcon.Text = msgRestoredSuccesfully.Text
-            notIcon.Visible = False
+            Invoke(Sub() notIcon.Text = msgRestoredSuccesfully.Text)
+            Invoke(Sub() notIcon.Visible = False)
         Catch ex As Exception
 
         End Try
