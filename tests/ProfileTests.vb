@@ -51,28 +51,60 @@ Public Class ProfileTests
     End Sub
 
     ' J61: "Back up my data" zips the profile files; "Restore backup" puts them back and opens Login;
-    ' "Restore original settings" without Restore.zip only shows the program's message.
+    ' "Restore original settings" puts Restore.zip's files back and says so (without Restore.zip it only
+    ' shows the program's message). The restores run with a system tray present (trayer) and hide the
+    ' tray icon; a restore that hangs ends the run.
     <Fact>
     Public Sub BackupAndRestore_PutTheProfileFilesBack()
-        ClickItem("btnBackupMyData")
-        Assert.True(File.Exists(Path.Combine(folder, user & "_backup.zip")))
+        Dim mainWindow As IntPtr = main.Handle
+        Dim tray = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("trayer") With {.UseShellExecute = False})
+        Dim watchdog As New Threading.Timer(Sub()
+                                                tray.Kill()
+                                                Environment.FailFast("J61: a restore hung with a tray present")
+                                            End Sub, Nothing, 60000, Threading.Timeout.Infinite)
+        Try
+            Threading.Thread.Sleep(1000)
+            main.notIcon.Visible = False                                ' shown again, in the tray
+            main.notIcon.Visible = True
+            Directory.CreateDirectory(Path.Combine(folder, "favicons"))
+            ClickItem("btnBackupMyData")
+            Assert.True(File.Exists(Path.Combine(folder, user & "_backup.zip")))
 
-        File.WriteAllText(Path.Combine(folder, "Presets.xml"), "<changed />")
-        File.Delete(Path.Combine(folder, "MyFavorites.xml"))
-        ClickItem("btnRestoreBackup")
-        Assert.Equal("<data><v>Presets.xml</v></data>", File.ReadAllText(Path.Combine(folder, "Presets.xml")))
-        Assert.True(File.Exists(Path.Combine(folder, "MyFavorites.xml")))
-        Assert.True(Hydra.My.MyProject.Forms.Login.Visible)
+            File.WriteAllText(Path.Combine(folder, "Presets.xml"), "<changed />")
+            File.Delete(Path.Combine(folder, "MyFavorites.xml"))
+            ClickItem("btnRestoreBackup")
+            Assert.Equal("<data><v>Presets.xml</v></data>", File.ReadAllText(Path.Combine(folder, "Presets.xml")))
+            Assert.True(File.Exists(Path.Combine(folder, "MyFavorites.xml")))
+            Assert.True(Hydra.My.MyProject.Forms.Login.Visible)
+            Assert.False(main.notIcon.Visible)
 
-        Dim zip = Path.Combine(Application.StartupPath, "Restore.zip")
-        If Not File.Exists(zip) Then
-            Dim shown As String = Nothing
-            WithAnswer(Sub()
-                           If shown Is Nothing Then shown = Application.OpenForms.Cast(Of Form)().Last().Text
-                           Click("OK")
-                       End Sub, Sub() ClickItem("btnRestoreOriginal"))
-            Assert.Equal("Hydra", shown)
-        End If
+            Dim zip = Path.Combine(Application.StartupPath, "Restore.zip")
+            Dim madeZip = Not File.Exists(zip)
+            If madeZip Then
+                Dim shown As String = Nothing
+                WithAnswer(Sub()
+                               If shown Is Nothing Then shown = Application.OpenForms.Cast(Of Form)().Last().Text
+                               Click("OK")
+                           End Sub, Sub() ClickItem("btnRestoreOriginal"))
+                Assert.Equal("Hydra", shown)
+                Using made As New Ionic.Zip.ZipFile()
+                    made.AddEntry("Presets.xml", "<presets />")
+                    made.Save(zip)
+                End Using
+            End If
+            main.notIcon.Visible = True
+            Try
+                WithAnswer(Sub() Click("OK"), Sub() ClickItem("btnRestoreOriginal"))
+            Finally
+                If madeZip Then File.Delete(zip)
+            End Try
+            Assert.Contains("<presets", File.ReadAllText(Path.Combine(folder, "Presets.xml")))
+            Assert.False(main.notIcon.Visible)
+        Finally
+            watchdog.Dispose()
+            main.notIcon.Visible = False
+            tray.Kill()
+        End Try
     End Sub
 
     ' J60: a new Extras category from frmInputBox (a repeated name is refused), a pack archive extracted
