@@ -9,18 +9,23 @@ Public Class GestureTests
         Dim filter As New GestureFilter
         Dim seen As GestureType = GestureType.None
         AddHandler filter.Gestures, Sub(s, e) seen = e.GestureType
+        ' Not accepted by anyone: the release is not dropped.
+        Assert.False(Release(filter, IntPtr.Zero, points))
+        Return seen
+    End Function
+
+    ' The same drag over the window hwnd; returns whether the filter dropped the button's release.
+    Private Shared Function Release(ByVal filter As GestureFilter, ByVal hwnd As IntPtr, ByVal ParamArray points() As Point) As Boolean
         Cursor.Position = points(0)
-        Dim m As Message = Message.Create(IntPtr.Zero, &H204, IntPtr.Zero, IntPtr.Zero)
+        Dim m As Message = Message.Create(hwnd, &H204, IntPtr.Zero, IntPtr.Zero)
         filter.PreFilterMessage(m)
         For i As Integer = 1 To points.Length - 1
             Cursor.Position = points(i)
-            m = Message.Create(IntPtr.Zero, &H200, IntPtr.Zero, IntPtr.Zero)
+            m = Message.Create(hwnd, &H200, IntPtr.Zero, IntPtr.Zero)
             filter.PreFilterMessage(m)
         Next
-        ' Not accepted by anyone: the release is not dropped.
-        m = Message.Create(IntPtr.Zero, &H205, IntPtr.Zero, IntPtr.Zero)
-        Assert.False(filter.PreFilterMessage(m))
-        Return seen
+        m = Message.Create(hwnd, &H205, IntPtr.Zero, IntPtr.Zero)
+        Return filter.PreFilterMessage(m)
     End Function
 
     ' Vertical moves are named as made; a horizontal move is named by the opposite side (a drag to
@@ -42,7 +47,8 @@ Public Class GestureTests
     End Sub
 
     ' The main window's handler acts on what the filter reports and accepts it: Up opens a new tab,
-    ' Down steps to the previous tab.
+    ' Down steps to the previous tab. The control under the drag (here the tab strip, which took the
+    ' mouse when the button went down) lets it go, so left clicks reach the window again.
     <Fact>
     Public Sub MainWindow_OpensTabsAndStepsBackOnGestures()
         Dim main As Hydra.HydraMain = Hydra.My.MyProject.Forms.HydraMain
@@ -51,15 +57,17 @@ Public Class GestureTests
             main.tabStrip1.MdiForm = main
             main.EnableGestures(True)
             For i As Integer = 1 To 2
-                Dim up As New GestureEventArgs(GestureType.Up, New Point(200, 300), New Point(200, 200))
-                main.GestureFilter_MouseGesture(main.GestureFilter, up)
-                Assert.True(up.AcceptGesture)
+                main.tabStrip1.Capture = True
+                Assert.True(Release(main.GestureFilter, main.tabStrip1.Handle, New Point(200, 300), New Point(200, 250), New Point(200, 200)))
+                Assert.False(main.tabStrip1.Capture)
                 Assert.True(main.GestureMade)
             Next
             Assert.Equal(2, main.MdiChildren.Length)
             Assert.Equal(2, main.tabStrip1.Tabs.Count)
             main.tabStrip1.SelectedTabIndex = 1
-            main.GestureFilter_MouseGesture(main.GestureFilter, New GestureEventArgs(GestureType.Down, New Point(200, 200), New Point(200, 300)))
+            main.tabStrip1.Capture = True
+            Assert.True(Release(main.GestureFilter, main.tabStrip1.Handle, New Point(200, 200), New Point(200, 300)))
+            Assert.False(main.tabStrip1.Capture)
             Assert.Equal(0, main.tabStrip1.SelectedTabIndex)
         Finally
             main.EnableGestures(False)

@@ -43,7 +43,13 @@ Public Class GestureFilter : Implements IMessageFilter
                     gestureIsDone = EndGesture()
                     If gestureIsDone Then
                         Dim lParam As Integer = &H7FFF7FFF
-                        PostMessage(m.HWnd, WM_RBUTTONUP, m.WParam.ToInt32, lParam)
+                        Try
+                            PostMessage(m.HWnd, WM_RBUTTONUP, m.WParam.ToInt32, lParam)
+                        Catch ex As Exception
+                            ' Without user32 the window under the drag lets go of the mouse here.
+                            Dim target As Control = Control.FromHandle(m.HWnd)
+                            If target IsNot Nothing Then target.Capture = False
+                        End Try
                     End If
                 ElseIf m.Msg = WM_ACTIVATE Then
                     ' A change of activation abandons the drag without raising anything.
