@@ -3,7 +3,8 @@ Imports System.Drawing
 Public Class AppearanceTests
     ' The quick-access layout, the colour style and simple mode chosen in one session are saved
     ' when the window closes (the layout in the registry, the rest in Settings.xml) and come back
-    ' at the next start. The registry values closing writes are put back afterwards.
+    ' at the next start. The window takes the style's colour, or the custom colour. The registry
+    ' values closing writes are put back afterwards.
     <Fact>
     Public Sub QatLayoutStyleAndSimpleMode_ComeBackAtTheNextStart()
         Dim folder As String = MainWindowStart.NewProfile()
@@ -12,7 +13,10 @@ Public Class AppearanceTests
             Dim main As Hydra.HydraMain = StartMain()
             Assert.Equal("0,btnAddSiteToFavorites,btnFavorites,btnGoHome,btnHydraHome,btnSettings,btnTranslationGoogle", main.ribbonControl1.QatLayout)
             Assert.True(main.ItemContainer1.Visible)
+            Dim black = main.BackColor
             GetType(DevComponents.DotNetBar.BaseItem).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main.buttonStyleOffice2007Silver, New Object() {EventArgs.Empty})
+            Dim silver = main.BackColor
+            Assert.NotEqual(black.ToArgb(), silver.ToArgb())
             main.chkSimple.Checked = True
             Assert.False(main.ItemContainer1.Visible)
             ' As the customize dialog leaves it.
@@ -26,6 +30,9 @@ Public Class AppearanceTests
             Try
                 Assert.Equal("0,btnFavorites,btnPrintPreview", main.ribbonControl1.QatLayout)
                 Assert.True(main.buttonStyleOffice2007Silver.Checked)
+                Assert.Equal(silver.ToArgb(), main.BackColor.ToArgb())
+                main.buttonStyleCustom.SelectedColor = Color.Teal
+                Assert.Equal(Color.Teal.ToArgb(), main.BackColor.ToArgb())
                 Assert.True(main.chkSimple.Checked)
                 Assert.False(main.ItemContainer1.Visible)
                 Assert.Equal("True", Saved(folder, "simplified"))

@@ -253,7 +253,18 @@ Namespace DevComponents.DotNetBar
         Public ReadOnly Property QuickToolbarItems As SubItemsCollection
         Public ReadOnly Property QatFrequentCommands As SubItemsCollection
         Public ReadOnly Property SystemText As New RibbonLocalization
-        Public Property Office2007ColorTable As Rendering.eOffice2007ColorScheme = Rendering.eOffice2007ColorScheme.Blue
+        Private m_ColorTable As Rendering.eOffice2007ColorScheme = Rendering.eOffice2007ColorScheme.Blue
+
+        ' The scheme's colour goes to the form that holds the ribbon (or to the ribbon alone).
+        Public Property Office2007ColorTable As Rendering.eOffice2007ColorScheme
+            Get
+                Return m_ColorTable
+            End Get
+            Set(value As Rendering.eOffice2007ColorScheme)
+                m_ColorTable = value
+                RibbonPredefinedColorSchemes.Paint(If(FindForm(), CType(Me, Control)), RibbonPredefinedColorSchemes.SchemeColor(value))
+            End Set
+        End Property
 
         ' True once the user has changed the quick-access toolbar.
         Public Property QatLayoutChanged As Boolean

@@ -86,12 +86,46 @@ Namespace DevComponents.DotNetBar
         End Function
     End Class
 
-    ' The Office 2007 colour tables are not drawn by the stand-in, so changing them does nothing.
+    ' The Office 2007 colour tables in their plainest form: one colour per scheme, or the custom base
+    ' colour, that the form and its ribbon take as their background; text turns white on a dark colour.
     Public NotInheritable Class RibbonPredefinedColorSchemes
         Private Sub New()
         End Sub
 
         Public Shared Sub ChangeOffice2007ColorTable(form As Form, scheme As Rendering.eOffice2007ColorScheme, baseColor As Color)
+            Paint(form, If(baseColor.IsEmpty, SchemeColor(scheme), baseColor))
+        End Sub
+
+        Friend Shared Function SchemeColor(scheme As Rendering.eOffice2007ColorScheme) As Color
+            Select Case scheme
+                Case Rendering.eOffice2007ColorScheme.Black
+                    Return Color.FromArgb(83, 83, 83)
+                Case Rendering.eOffice2007ColorScheme.Silver
+                    Return Color.FromArgb(208, 212, 221)
+                Case Else
+                    Return Color.FromArgb(191, 219, 255)
+            End Select
+        End Function
+
+        ' The form's controls that keep no colour of their own follow it; the ribbon's tool strips, which
+        ' keep their own (ToolStrip's BackColor and ForeColor shadow Control's), take it too, with the
+        ' ribbon's text white on a dark colour.
+        Friend Shared Sub Paint(target As Control, color As Color)
+            target.BackColor = color
+            Dim text = If(color.GetBrightness() < 0.4F, Color.White, SystemColors.ControlText)
+            Dim walk As Action(Of Control, Boolean) = Nothing
+            walk = Sub(parent, inRibbon)
+                       For Each child As Control In parent.Controls
+                           Dim ribbon = inRibbon OrElse TypeOf child Is RibbonControl
+                           If TypeOf child Is RibbonControl Then child.ForeColor = text
+                           If ribbon AndAlso TypeOf child Is ToolStrip Then
+                               DirectCast(child, ToolStrip).BackColor = color
+                               DirectCast(child, ToolStrip).ForeColor = text
+                           End If
+                           walk(child, ribbon)
+                       Next
+                   End Sub
+            walk(target, TypeOf target Is RibbonControl)
         End Sub
     End Class
 
