@@ -210,7 +210,7 @@ Public Class FavoritesManager
                     Dim fname As String = domain & ".ico"
                     Dim icobmp As Bitmap = ficon.ToBitmap
                     Dim icopath As String = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & fname
-                    icobmp.Save(icopath)
+                    icobmp.Save(icopath.Replace("\"c, "/"c))
                     AddToFavorites(txUrl.Text, cbCategories.Text, Date.Now.ToString, Date.Now.ToString, cbGroups.Text, txTitle.Text, txAlias.Text, fname)
                 End If
             End If
@@ -247,7 +247,7 @@ Public Class FavoritesManager
             Dim domain As String = New Uri(txUrl.Text).Host
             Dim fname As String = domain & ".ico"
             Try
-                getfavicon(txUrl.Text, domain).ToBitmap.Save(Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & fname)
+                getfavicon(txUrl.Text, domain).ToBitmap.Save((Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & fname).Replace("\"c, "/"c))
             Catch ex As Exception
             End Try
             DeleteFavorite(txTitle.Text)

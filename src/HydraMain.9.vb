@@ -497,7 +497,8 @@ Partial Public Class HydraMain
 
         End If
 
-        PlayStation(mSelectedName, mSelectedLocation, mSelectedFormat, mSelectedWebsite, mSelectedUri)
+        ' The chosen station, when it is already in the player, is stopped or started again; another one is started.
+        If cbStation.Text <> "" AndAlso Player.URL = mSelectedUri Then Play() Else PlayStation(mSelectedName, mSelectedLocation, mSelectedFormat, mSelectedWebsite, mSelectedUri)
 
     End Sub
 

@@ -3429,6 +3429,8 @@ Partial Class HydraMain
         '
         'treefavorites
         '
+        Me.treefavorites.AllowDrop = True
+        Me.treefavorites.ImageList = Me.imgFavorites
         Me.treefavorites.Dock = System.Windows.Forms.DockStyle.Fill
         Me.treefavorites.Name = "treefavorites"
         Me.treefavorites.TabIndex = 1

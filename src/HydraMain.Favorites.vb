@@ -33,7 +33,7 @@ Partial Public Class HydraMain
 
     ' Favorites ribbon: Categories opens the groups and categories form.
     Private Sub btnFavoriteCategories_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFavoriteCategories.Click
-        FavoritesOrganizer.ShowDialog()
+        FavoritesManager.ShowDialog()
     End Sub
 
     ''' <summary>

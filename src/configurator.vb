@@ -39,9 +39,9 @@ Public Class Configurator
                 Me.cbPresets.Items.Add(nextPreset.GetAttrValue("name"))
                 innerPreset = nextPreset.FirstChild
                 Do While Not innerPreset Is Nothing
-                    Dim url1 As String = innerPreset.GetChildContent("url1")
-                    ' The url1 child is what the list shows. The url child rides in Tag, and the
-                    ' site delete later searches the file by that value.
+                    Dim url1 As String = innerPreset.GetChildContent("url")
+                    ' The url child is what the list shows. It also rides in Tag, and the site
+                    ' delete later searches the file by that value.
                     Me.ListViewEx1.Items.Add(url1).Tag = innerPreset.GetChildContent("url")
                     innerPreset = innerPreset.NextSibling()
                 Loop
@@ -91,10 +91,11 @@ Public Class Configurator
                     xml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
 
                     ' The search starts at the file root with no start node, so it covers every
-                    ' preset, not just the selected one.
+                    ' preset, not just the selected one. The match is the url child: its item goes,
+                    ' or the preset would open an empty tab in its place.
                     Preset = xml.SearchAllForContent(Nothing, url1)
                     If Not Preset Is Nothing Then
-                        Preset.RemoveFromTree()
+                        Preset.GetParent().RemoveFromTree()
                     End If
                     Me.ListViewEx1.SelectedItems(0).Remove()
                     xml.GetRoot2()
@@ -163,9 +164,12 @@ Public Class Configurator
         Try
             'Delete preset if exists - this is also a possible overwrite method.
             Dim name As String = Me.cbPresets.Text, description As String = Me.txDescription.Text, presetAlias As String = Me.txAlias.Text, isDefault As Boolean = Me.chkDefault.Checked
+            Dim sites(Me.ListViewEx1.Items.Count - 1) As ListViewItem
+            Me.ListViewEx1.Items.CopyTo(sites, 0)
             DeletePreset(name)
-            ' DeletePreset takes the name out of the list, which clears or reselects the fields.
+            ' DeletePreset takes the name out of the list, which clears or reselects the fields and the sites.
             Me.cbPresets.Text = name : Me.txDescription.Text = description : Me.txAlias.Text = presetAlias : Me.chkDefault.Checked = isDefault
+            Me.ListViewEx1.Items.Clear() : Me.ListViewEx1.Items.AddRange(sites)
             If System.IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml") Then
                 Dim xml As New Chilkat.Xml
                 Dim Preset As Chilkat.Xml
@@ -183,6 +187,10 @@ Public Class Configurator
                 Else
                     Preset.AddAttribute("default", "0")
                 End If
+                ' Each listed site is written back as an item with its url, as the other writers do.
+                For Each site As ListViewItem In Me.ListViewEx1.Items
+                    Preset.NewChild("item", "").NewChild("url", CStr(site.Tag))
+                Next
 
                 xml.AddChildTree(Preset)
                 xml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
@@ -224,7 +232,7 @@ Public Class Configurator
                 End If
                 innerPreset = Preset.FirstChild
                 Do While innerPreset IsNot Nothing
-                    Dim url1 As String = innerPreset.GetChildContent("url1")
+                    Dim url1 As String = innerPreset.GetChildContent("url")
                     Me.ListViewEx1.Items.Add(url1).Tag = innerPreset.GetChildContent("url")
                     innerPreset = innerPreset.NextSibling()
                 Loop

@@ -5,7 +5,8 @@ Imports System.Net
 Public Module modBrowser
 
     ''' <summary>
-    ''' The icon of a site: the page's own favicon (http://domain/favicon.ico). Where there is none,
+    ''' The icon of a site: the page's own favicon (http://domain/favicon.ico, on the page's port when
+    ''' domain is the page's host). Where there is none,
     ''' or it cannot be read, a default icon, never Nothing.
     ''' </summary>
     Public Function getfavicon(ByVal url As String, ByVal domain As String) As Icon
@@ -13,7 +14,7 @@ Public Module modBrowser
             Dim scheme As String = "http"
             Dim u As Uri = Nothing
             If Uri.TryCreate(url, UriKind.Absolute, u) AndAlso (u.Scheme = Uri.UriSchemeHttps OrElse u.Scheme = Uri.UriSchemeHttp) Then scheme = u.Scheme
-            If domain = "" AndAlso u IsNot Nothing Then domain = u.Host
+            If u IsNot Nothing AndAlso (domain = "" OrElse domain = u.Host) Then domain = u.Authority
             If domain <> "" Then
                 Dim data As Byte() = Fetch(scheme & "://" & domain & "/favicon.ico", 5000)
                 If data IsNot Nothing AndAlso data.Length > 0 Then

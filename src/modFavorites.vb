@@ -383,6 +383,7 @@ Module modFavorites
         If iconFile <> "" AndAlso File.Exists(iconPath) Then
             Try
                 favItem.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(iconPath)))
+                HydraMain.imgFavorites.Images.Add(iconFile, favItem.Image)
             Catch ex As Exception
             End Try
         End If
@@ -390,5 +391,7 @@ Module modFavorites
         grpItem.SubItems.Add(favItem)
         Dim favNode As TreeNode = grpNode.Nodes.Add(title)
         favNode.Tag = url
+        ' The tree shows the site's icon from imgFavorites, keyed by the icon's file name.
+        favNode.ImageKey = iconFile : favNode.SelectedImageKey = iconFile
     End Sub
 End Module

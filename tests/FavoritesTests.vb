@@ -27,6 +27,22 @@ Friend Module FavsHelpers
     Friend Function MenuTexts(ByVal items As DevComponents.DotNetBar.SubItemsCollection) As List(Of String)
         Return items.Cast(Of DevComponents.DotNetBar.BaseItem)().Select(Function(i) i.Text).ToList()
     End Function
+
+    ' A site on 127.0.0.1 whose /favicon.ico is a red 16x16 image; the caller closes it.
+    Friend Function IconSite(ByRef address As String) As System.Net.HttpListener
+        address = "http://127.0.0.1:" & DownloadTests.FreePort() & "/"
+        Dim site As New System.Net.HttpListener
+        site.Prefixes.Add(address)
+        site.Start()
+        site.BeginGetContext(Sub(ar)
+                                 Using bmp As New Drawing.Bitmap(16, 16), g = Drawing.Graphics.FromImage(bmp), ms As New MemoryStream, resp = site.EndGetContext(ar).Response
+                                     g.Clear(Drawing.Color.Red)
+                                     bmp.Save(ms, Drawing.Imaging.ImageFormat.Png)
+                                     resp.OutputStream.Write(ms.ToArray(), 0, CInt(ms.Length))
+                                 End Using
+                             End Sub, Nothing)
+        Return site
+    End Function
 End Module
 
 ' These tests switch the global CurUserName: they run one at a time.
@@ -37,33 +53,40 @@ Public Class FavoritesTests
         "<favorite title=""Site B""><URL>http://127.0.0.1:1/b</URL><alias/></favorite></group>" &
         "<group GroupName=""Weekly""/></category></favorites>"
 
-    ' J20: the manager's Save writes the favorite; InitializeFavorites (as at start and login) shows it in the
-    ' favorites menu and the side-panel tree, and its alias becomes a URL alias (J22).
+    ' J20: the manager's Save writes the favorite and puts the site's icon in the profile's favicons folder;
+    ' InitializeFavorites (as at start and login) shows it with its icon in the favorites menu and the
+    ' side-panel tree, and its alias becomes a URL alias (J22).
     <Fact>
     Public Sub ManagerSave_ThenInitializeFavorites_ShowsTheFavoriteInMenuTreeAndAliases()
         Dim folder = FavsHelpers.NewProfile("MyFavorites.xml", "<favorites/>")
-        Using manager As New Hydra.FavoritesManager()
+        Dim site As String = Nothing
+        Using server = IconSite(site), manager As New Hydra.FavoritesManager()
             manager.Show()
             manager.cbCategories.Text = "Work"
             manager.cbGroups.Text = "Tools"
-            manager.txUrl.Text = "http://127.0.0.1:1/c"
+            manager.txUrl.Text = site & "c"
             manager.txTitle.Text = "Site C"
             manager.txAlias.Text = "sc"
             manager.ButtonX2.PerformClick()
         End Using
         Dim saved = XDocument.Load(Path.Combine(folder, "MyFavorites.xml"))
-        Assert.Equal("http://127.0.0.1:1/c", saved...<category>.<group>.<favorite>.<URL>.Value)
+        Assert.Equal(site & "c", saved...<category>.<group>.<favorite>.<URL>.Value)
+        Using icon As New Drawing.Bitmap(New MemoryStream(System.IO.File.ReadAllBytes(Path.Combine(folder, "favicons", "127.0.0.1.ico"))))
+            Assert.Equal(Drawing.Color.Red.ToArgb(), icon.GetPixel(8, 8).ToArgb())
+        End Using
 
         Main.urlAliases.Clear()
         Hydra.modFavorites.InitializeFavorites(Hydra.ModDeclarations.CurUserName)
         Dim work = Main.btnFavorites.SubItems.Cast(Of DevComponents.DotNetBar.BaseItem)().Single(Function(i) i.Text = "Work")
         Dim tools = work.SubItems.Cast(Of DevComponents.DotNetBar.BaseItem)().Single(Function(i) i.Text = "Tools")
         Assert.Equal({"Site C"}, MenuTexts(tools.SubItems))
-        Assert.Equal("http://127.0.0.1:1/c", tools.SubItems(0).Tag)
+        Assert.Equal(site & "c", tools.SubItems(0).Tag)
         Dim node = Main.treefavorites.Nodes.Cast(Of TreeNode)().Single(Function(n) n.Text = "Work").Nodes(0).Nodes(0)
         Assert.Equal("Site C", node.Text)
-        Assert.Equal("http://127.0.0.1:1/c", node.Tag)
-        Assert.Equal("http://127.0.0.1:1/c", Main.urlAliases("sc"))
+        Assert.Equal(site & "c", node.Tag)
+        Assert.Same(Main.imgFavorites, Main.treefavorites.ImageList)
+        Assert.Equal(16, Main.imgFavorites.Images(node.ImageKey).Width)
+        Assert.Equal(site & "c", Main.urlAliases("sc"))
     End Sub
 
     ' The rules the favorites rest on: a malformed URL saves nothing; the side panel's Delete removes the
@@ -136,20 +159,40 @@ Public Class FavoritesTests
         End Using
     End Sub
 
-    ' J20: the Favorites ribbon's Categories opens the groups and categories form.
+    ' J20: the Favorites ribbon's Categories opens the form that organises favorites by category and group.
     <Fact>
-    Public Sub Categories_OpensTheFavoritesOrganizer()
-        Dim shown As Boolean
+    Public Sub Categories_OpensTheFavoritesManager()
+        FavsHelpers.NewProfile("MyFavorites.xml", TwoFavorites)
+        Dim categories As String() = Nothing
         Using close As New Timer With {.Interval = 200}
             AddHandler close.Tick, Sub()
-                                       For Each organizer In Application.OpenForms.OfType(Of Hydra.FavoritesOrganizer)().ToList()
-                                           shown = organizer.Visible
-                                           organizer.Close()
+                                       For Each manager In Application.OpenForms.OfType(Of Hydra.FavoritesManager)().Where(Function(f) f.Visible).ToList()
+                                           categories = manager.cbCategories.Items.Cast(Of String)().ToArray()
+                                           manager.Close()
                                        Next
                                    End Sub
             close.Start()
-            GetType(DevComponents.DotNetBar.BaseItem).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Main.btnFavoriteCategories, {EventArgs.Empty})
+            TabsTests.ClickItem(Main.btnFavoriteCategories)
         End Using
-        Assert.True(shown)
+        Assert.Equal({"News"}, categories)
+    End Sub
+
+    ' J20: a link dragged from a page onto a group of the side panel's tree becomes a favorite in that group.
+    <Fact>
+    Public Sub LinkDroppedOnAGroup_BecomesAFavoriteThere()
+        Dim folder = FavsHelpers.NewProfile("MyFavorites.xml", TwoFavorites)
+        Hydra.modFavorites.InitializeFavorites(Hydra.ModDeclarations.CurUserName)
+        Assert.True(Main.treefavorites.AllowDrop)
+        Dim news = Main.treefavorites.Nodes.Cast(Of TreeNode)().Single(Function(n) n.Text = "News")
+        news.Expand()
+        Dim link As New DataObject(DataFormats.Text, "http://127.0.0.1:1/dropped")
+        link.SetData("UniformResourceLocator", New MemoryStream(Text.Encoding.ASCII.GetBytes("http://127.0.0.1:1/dropped" & Chr(0))))
+        Dim at = Main.treefavorites.PointToScreen(New Drawing.Point(news.Nodes(1).Bounds.X + 2, news.Nodes(1).Bounds.Y + 2))
+        For Each raise In {"OnDragEnter", "OnDragOver", "OnDragDrop"}
+            GetType(Control).GetMethod(raise, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Main.treefavorites, {New DragEventArgs(link, 0, at.X, at.Y, DragDropEffects.All, DragDropEffects.None)})
+        Next
+        Dim weekly = XDocument.Load(Path.Combine(folder, "MyFavorites.xml")).Root.<category>.<group>.Single(Function(g) g.@GroupName = "Weekly")
+        Assert.Equal("http://127.0.0.1:1/dropped", weekly.<favorite>.<URL>.Value)
+        Assert.Equal({"http://127.0.0.1:1/dropped"}, news.Nodes(1).Nodes.Cast(Of TreeNode)().Select(Function(n) CStr(n.Tag)).ToArray())
     End Sub
 End Class

@@ -45,17 +45,23 @@ Public Class PresetsTests
         Assert.DoesNotContain("Evening", System.IO.File.ReadAllText(Path.Combine(folder, "Presets.xml")))
     End Sub
 
-    ' J23: the Configurator edits a preset among others: Save (Yes to its overwrite question) keeps the
-    ' preset's name with the new alias, description and default flag, and saving it again does the same.
+    ' J23: the Configurator edits a preset among others: it lists the preset's sites and Remove site (Yes)
+    ' takes one out of the file; Save (Yes to its overwrite question) keeps the preset's name and its other
+    ' site with the new alias, description and default flag, and saving it again does the same.
     <Fact>
     Public Sub Configurator_SaveTwice_KeepsTheEditedPresetUnderItsName()
         Dim folder = FavsHelpers.NewProfile("Presets.xml", "<presets><preset name=""Morning"" description=""news"" alias=""am"" default=""0"">" &
-            "<item><url>http://127.0.0.1:1/a</url></item></preset><preset name=""Evening"" description=""reading"" alias="""" default=""0""/>" &
+            "<item><url>http://127.0.0.1:1/a</url></item><item><url>http://127.0.0.1:1/b</url></item></preset>" &
+            "<preset name=""Evening"" description=""reading"" alias="""" default=""0""/>" &
             "<preset name=""Night"" description=""late"" alias="""" default=""0""/></presets>")
         Main.PresetAliases.Clear()
         Using conf As New Hydra.Configurator()
             conf.Show()
             Assert.Equal("Morning", conf.cbPresets.Text)
+            Assert.Equal({"http://127.0.0.1:1/a", "http://127.0.0.1:1/b"}, conf.ListViewEx1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
+            conf.ListViewEx1.Items(1).Selected = True
+            ProfileFolder.Answer("Yes", Sub() conf.btnRemoveSearchprovider.PerformClick())
+            Assert.Equal({"http://127.0.0.1:1/a"}, XDocument.Load(Path.Combine(folder, "Presets.xml")).Root.<preset>.First().<item>.Select(Function(i) i.<url>.Value).ToArray())
             conf.txAlias.Text = "mo"
             conf.txDescription.Text = "daily news"
             conf.chkDefault.Checked = True
@@ -67,6 +73,7 @@ Public Class PresetsTests
         Assert.Equal({"Evening", "Night", "Morning"}, saved.Root.<preset>.Select(Function(p) p.@name).ToArray())
         Dim morning = saved.Root.<preset>.Last()
         Assert.Equal({"mo", "daily news", "1"}, {morning.@alias, morning.@description, morning.@default})
+        Assert.Equal({"http://127.0.0.1:1/a"}, morning.<item>.<url>.Select(Function(u) u.Value).ToArray())
         Assert.Equal("Morning", Main.PresetAliases("mo"))
     End Sub
 End Class

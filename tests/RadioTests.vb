@@ -76,6 +76,11 @@ Public Class RadioTests
         Assert.Equal("http://127.0.0.1:8000/blues.mp3", hm.Player.URL)
         Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, hm.Player.playState)
         Assert.Equal("http://127.0.0.1:8000/b", hm.lblWebsite.Text)
+        ' Play again stops the playing station, and once more starts it again.
+        Click(hm.btnPlay)
+        Assert.Equal(WMPLib.WMPPlayState.wmppsStopped, hm.Player.playState)
+        Click(hm.btnPlay)
+        Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, hm.Player.playState)
         Click(hm.btnMute)
         Assert.True(hm.Player.settings.mute)
         hm.trkVolume1.Value = 30

@@ -18,6 +18,7 @@ Public Class UsersTests
             Using zip As New Ionic.Zip.ZipFile()
                 zip.AddEntry("Settings.xml", "<settings><home>about:blank</home><sessionrestore>False</sessionrestore></settings>")
                 zip.AddEntry("Presets.xml", "<presets />")
+                zip.AddDirectoryByName("favicons")
                 zip.Save(zipFile)
             End Using
         End If
@@ -66,6 +67,7 @@ Public Class UsersTests
         Assert.Equal("pw1", Users()("Admin"))
         Assert.Equal("Admin", Hydra.ModDeclarations.CurUserName)
         Assert.True(File.Exists(Path.Combine(appDir, "profiles", "Admin", "Settings.xml")))
+        Assert.True(Directory.Exists(Path.Combine(appDir, "profiles", "Admin", "favicons")))
         Assert.True(Hydra.My.MyProject.Forms.HydraMain.btnUsers.Enabled)
     End Sub
 

@@ -49,14 +49,18 @@ Namespace Xceed.Zip
         End Sub
 
         ' Extracts the entries whose names match a spec (entries in subfolders only when recursive);
-        ' without preservePaths every file lands straight in destFolder.
+        ' without preservePaths every file lands straight in destFolder. Folder entries are made (empty
+        ' ones too) when subfolders and paths are kept.
         Public Shared Sub Unzip(zipFileName As String, destFolder As String, password As String, replaceExistingFiles As Boolean, recursive As Boolean, preservePaths As Boolean, ParamArray filesToUnzip As String())
             Dim dest As String = LocalPath(destFolder)
             If filesToUnzip Is Nothing OrElse filesToUnzip.Length = 0 Then filesToUnzip = New String() {"*"}
             Directory.CreateDirectory(dest)
             Using zip As ZipFile = ZipFile.Read(LocalPath(zipFileName))
                 For Each entry As ZipEntry In zip.Entries
-                    If entry.IsDirectory Then Continue For
+                    If entry.IsDirectory Then
+                        If preservePaths AndAlso recursive Then Directory.CreateDirectory(Path.Combine(dest, entry.FileName.Replace("/"c, Path.DirectorySeparatorChar)))
+                        Continue For
+                    End If
                     Dim inFolder As Boolean = entry.FileName.Contains("/")
                     If inFolder AndAlso Not recursive Then Continue For
                     Dim name As String = entry.FileName.Substring(entry.FileName.LastIndexOf("/"c) + 1)
