@@ -58,7 +58,7 @@ Public Class AddFavorites
                 Dim bm As Bitmap = favicon.ToBitmap
                 Dim sFile As String
                 sFile = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & ficoname
-                bm.Save(sFile.Replace("\"c, "/"c))
+                bm.Save(sFile)
 
                 ' The current time is passed twice. Only the icon's file name, not its full path,
                 ' is stored with the entry.

@@ -164,16 +164,10 @@ Public Class FavoritesTests
     Public Sub Categories_OpensTheFavoritesManager()
         FavsHelpers.NewProfile("MyFavorites.xml", TwoFavorites)
         Dim categories As String() = Nothing
-        Using close As New Timer With {.Interval = 200}
-            AddHandler close.Tick, Sub()
-                                       For Each manager In Application.OpenForms.OfType(Of Hydra.FavoritesManager)().Where(Function(f) f.Visible).ToList()
-                                           categories = manager.cbCategories.Items.Cast(Of String)().ToArray()
-                                           manager.Close()
-                                       Next
-                                   End Sub
-            close.Start()
-            TabsTests.ClickItem(Main.btnFavoriteCategories)
-        End Using
+        TabsTests.WithDialogs(Sub(f)
+                                  If TypeOf f Is Hydra.FavoritesManager Then categories = CType(f, Hydra.FavoritesManager).cbCategories.Items.Cast(Of String)().ToArray()
+                                  f.Close()
+                              End Sub, Sub() TabsTests.ClickItem(Main.btnFavoriteCategories))
         Assert.Equal({"News"}, categories)
     End Sub
 
