@@ -201,7 +201,7 @@ Partial Public Class HydraMain
                 Me.notIcon.BalloonTipText = "Updating " & Me.rssFeeds.Item(i).ToString
                 Me.notIcon.BalloonTipIcon = System.Windows.Forms.ToolTipIcon.Info
                 Me.notIcon.BalloonTipTitle = "RSS Update"
-                Me.notIcon.ShowBalloonTip(100)
+                Me.BeginInvoke(New Action(Of Integer)(AddressOf Me.notIcon.ShowBalloonTip), 100)
             End If
         Next
         Me.ClearRSS()
@@ -274,7 +274,7 @@ Partial Public Class HydraMain
                 Me.notIcon.BalloonTipText = "Updating " & Me.treeRSS.SelectedNode.ToolTipText
                 Me.notIcon.BalloonTipIcon = System.Windows.Forms.ToolTipIcon.Info
                 Me.notIcon.BalloonTipTitle = "RSS Update"
-                Me.notIcon.ShowBalloonTip(100)
+                Me.BeginInvoke(New Action(Of Integer)(AddressOf Me.notIcon.ShowBalloonTip), 100)
             End If
         End If
     End Sub

@@ -250,8 +250,8 @@ Partial Public Class HydraMain
             notIcon.BalloonTipText = msgUpdating.Text & curRSSAddress
             notIcon.BalloonTipIcon = ToolTipIcon.Info
             notIcon.BalloonTipTitle = msgUpdateRSS.Text
-            ' The argument is the balloon timeout in milliseconds.
-            notIcon.ShowBalloonTip(100)
+            ' The argument is the balloon timeout in milliseconds; the balloon is a window, shown on this form's thread.
+            BeginInvoke(New Action(Of Integer)(AddressOf notIcon.ShowBalloonTip), 100)
         End If
 
     End Sub

@@ -194,10 +194,16 @@ Public Class RssTests
         hm.rssFeeds.Clear()
         hm.rssFeeds.Add(Url("news.xml"))
         hm.notIcon.BalloonTipText = ""
+        ' The program's main window has its handle, so the workers can hand the balloon to its thread.
+        Dim window As IntPtr = hm.Handle
         ClickItem(hm.bbtnUpdateAllRSS)
         WaitForRefresh(hm)
+        Application.DoEvents()
         Assert.Equal({"Story 3", "Story 4"}, Query("SELECT Title FROM RSSItems ORDER BY ItemID").ToArray())
-        Assert.Equal("Updating " & Url("news.xml"), hm.notIcon.BalloonTipText)
+        ' The balloon is a window: it is drawn only when made on the main window's thread (this one).
+        Dim balloon As Form = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = "BalloonWindow" AndAlso Not f.InvokeRequired)
+        balloon.Close()
+        Assert.Equal("Updating " & Url("news.xml"), balloon.Text)
     End Sub
 
     ' J32: catch up marks every item of the selected feed read; the channel properties save refresh
