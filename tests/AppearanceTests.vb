@@ -3,11 +3,10 @@ Imports System.Drawing
 Public Class AppearanceTests
     ' The quick-access layout, the colour style and simple mode chosen in one session are saved
     ' when the window closes (the layout in the registry, the rest in Settings.xml) and come back
-    ' at the next start. The registry values closing writes are put back afterwards.
+    ' at the next start.
     <Fact>
     Public Sub QatLayoutStyleAndSimpleMode_ComeBackAtTheNextStart()
         Dim folder As String = MainWindowStart.NewProfile()
-        Dim earlier = SaveRegistry()
         Try
             Dim main As Hydra.HydraMain = StartMain()
             Assert.Equal("0,btnAddSiteToFavorites,btnFavorites,btnGoHome,btnHydraHome,btnSettings,btnTranslationGoogle", main.ribbonControl1.QatLayout)
@@ -33,7 +32,6 @@ Public Class AppearanceTests
                 main.Dispose()
             End Try
         Finally
-            RestoreRegistry(earlier)
             Directory.Delete(folder, True)
         End Try
     End Sub

@@ -14,7 +14,6 @@ Public Class HelpAndTrayTests
     Private ReadOnly versionFile As String = Path.Combine(Application.StartupPath, "version.txt")
     Private ReadOnly oldVersionFile As String = Path.Combine(Application.StartupPath, "version_old.txt")
     Private ReadOnly shippedVersion As String
-    Private ReadOnly lastCheck As Object
     Private ReadOnly settings As Hydra.My.MySettings = Hydra.My.MySettings.Default
     Private ReadOnly updateServer As String = Hydra.My.MySettings.Default.UpdateServer
     Private ReadOnly mailServer As String = Hydra.My.MySettings.Default.FeedbackMailServer
@@ -29,9 +28,6 @@ Public Class HelpAndTrayTests
     Public Sub New()
         Dim window As IntPtr = main.Handle
         shippedVersion = If(File.Exists(versionFile), File.ReadAllText(versionFile), Nothing)
-        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\Update")
-            lastCheck = key.GetValue("LastUpdateCheck")
-        End Using
         httpBase = "http://127.0.0.1:" & DownloadTests.FreePort() & "/"
         http.Prefixes.Add(httpBase)
         http.Start()
@@ -44,9 +40,6 @@ Public Class HelpAndTrayTests
         ' The program's folder (the test host's) is left as it was.
         If shippedVersion Is Nothing Then File.Delete(versionFile) Else File.WriteAllText(versionFile, shippedVersion)
         File.Delete(oldVersionFile)
-        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\Update")
-            If lastCheck Is Nothing Then key.DeleteValue("LastUpdateCheck", False) Else key.SetValue("LastUpdateCheck", lastCheck)
-        End Using
         settings.UpdateServer = updateServer
         settings.FeedbackMailServer = mailServer
         settings.FeedbackMailPort = mailPort
@@ -331,7 +324,6 @@ Public Class HelpAndTrayTests
     Public Sub TrayMenu_HidesRestoresAndClosesTheMainWindow()
         Dim folder As String = MainWindowStart.NewProfile()
         Dim user As String = Hydra.ModDeclarations.CurUserName
-        Dim saved = MainWindowStart.SaveRegistry()
         Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\Update")
             key.SetValue("LastUpdateCheck", Date.Today.ToString)
         End Using
@@ -374,7 +366,6 @@ Public Class HelpAndTrayTests
             Assert.True(main.IsDisposed)
         Finally
             If Not main.IsDisposed Then main.Dispose()
-            MainWindowStart.RestoreRegistry(saved)
             Directory.Delete(folder, True)
         End Try
     End Sub

@@ -265,16 +265,9 @@ Public Class PageTests
         Assert.Equal("Beta", Hydra.ModDeclarations.sFindText)
 
         Dim stored = Function() Global.Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\Hydra\Settings", "Highlight", Nothing)
-        Dim before As Object = stored()
-        Try
-            m.cpHighlight.SelectedColor = Color.Yellow
-            Assert.Equal("-256", stored())
-            m.cpHighlight.SelectedColor = Color.FromArgb(255, 0, 128, 255)
-            Assert.Equal(Color.FromArgb(255, 0, 128, 255).ToArgb().ToString(), stored())
-        Finally
-            Using key = Global.Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Hydra\Settings")
-                If before Is Nothing Then key.DeleteValue("Highlight", False) Else key.SetValue("Highlight", before)
-            End Using
-        End Try
+        m.cpHighlight.SelectedColor = Color.Yellow
+        Assert.Equal("-256", stored())
+        m.cpHighlight.SelectedColor = Color.FromArgb(255, 0, 128, 255)
+        Assert.Equal(Color.FromArgb(255, 0, 128, 255).ToArgb().ToString(), stored())
     End Sub
 End Class

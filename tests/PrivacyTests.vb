@@ -48,21 +48,17 @@ Public Class PrivacyTests
             run.SetValue("a", "notepad")
             docs.SetValue("b", "x")
         End Using
-        Try
-            Using cleaner As New Hydra.frmCleaner, answer As New Timer With {.Interval = 200}
-                cleaner.Show()
-                cleaner.CheckBox6.Checked = True
-                cleaner.CheckBox7.Checked = True
-                AddHandler answer.Tick, Sub() ClickButton("Yes")
-                answer.Start()
-                CallHandler(cleaner, "btnStartCleaning_Click", cleaner.btnStartCleaning, EventArgs.Empty)
-            End Using
-            Assert.Null(Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\TypedURLs"))
-            Assert.Null(Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\RunMRU"))
-            Assert.NotNull(Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\RecentDocs"))
-        Finally
-            Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Windows\CurrentVersion\Explorer\RecentDocs", False)
-        End Try
+        Using cleaner As New Hydra.frmCleaner, answer As New Timer With {.Interval = 200}
+            cleaner.Show()
+            cleaner.CheckBox6.Checked = True
+            cleaner.CheckBox7.Checked = True
+            AddHandler answer.Tick, Sub() ClickButton("Yes")
+            answer.Start()
+            CallHandler(cleaner, "btnStartCleaning_Click", cleaner.btnStartCleaning, EventArgs.Empty)
+        End Using
+        Assert.Null(Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\TypedURLs"))
+        Assert.Null(Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\RunMRU"))
+        Assert.NotNull(Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\RecentDocs"))
     End Sub
 
     ' J42 rules: "Clear Hydra history" empties the profile's own history.xml (no question asked);

@@ -3,7 +3,7 @@ Imports Microsoft.Win32
 
 ' Starting the main window as the program does after the login: its Shown handler reads the
 ' profile's Settings.xml and the saved ribbon layout. The update check it makes when the last one
-' is over a week old is kept out by marking it done today; the earlier mark is put back afterwards.
+' is over a week old is kept out by marking it done today (TestRun puts the user's registry back).
 Friend Module MainWindowStart
     Friend Function StartMain() As Hydra.HydraMain
         Dim main As Hydra.HydraMain = Hydra.My.MyProject.Forms.HydraMain
@@ -14,14 +14,9 @@ Friend Module MainWindowStart
         GetType(Hydra.HydraMain).GetField("loading", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(main, True)
         Dim shown = GetType(Hydra.HydraMain).GetMethod("hydramain_Shown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         Using update As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\Update")
-            Dim earlier As Object = update.GetValue("LastUpdateCheck")
             update.SetValue("LastUpdateCheck", Date.Today.ToString)
-            Try
-                shown.Invoke(main, New Object() {main, EventArgs.Empty})
-            Finally
-                If earlier Is Nothing Then update.DeleteValue("LastUpdateCheck", False) Else update.SetValue("LastUpdateCheck", earlier)
-            End Try
         End Using
+        shown.Invoke(main, New Object() {main, EventArgs.Empty})
         Return main
     End Function
 
@@ -37,35 +32,6 @@ Friend Module MainWindowStart
         Hydra.ModDeclarations.CurUserName = user
         Return folder
     End Function
-
-    ' The values of the keys under HKCU\Software\Hydra that closing the main window writes.
-    Private ReadOnly ClosingKeys As String() = {"Ribbon", "State", "Security"}
-
-    Friend Function SaveRegistry() As Dictionary(Of String, Dictionary(Of String, Object))
-        Dim copy As New Dictionary(Of String, Dictionary(Of String, Object))
-        For Each name As String In ClosingKeys
-            copy(name) = New Dictionary(Of String, Object)
-            Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\" & name)
-                For Each value As String In key.GetValueNames()
-                    copy(name)(value) = key.GetValue(value)
-                Next
-            End Using
-        Next
-        Return copy
-    End Function
-
-    Friend Sub RestoreRegistry(ByVal copy As Dictionary(Of String, Dictionary(Of String, Object)))
-        For Each name As String In ClosingKeys
-            Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\" & name)
-                For Each value As String In key.GetValueNames()
-                    If Not copy(name).ContainsKey(value) Then key.DeleteValue(value, False)
-                Next
-                For Each value As KeyValuePair(Of String, Object) In copy(name)
-                    key.SetValue(value.Key, value.Value)
-                Next
-            End Using
-        Next
-    End Sub
 
     Friend Function Saved(ByVal folder As String, ByVal key As String) As String
         Dim xml As New System.Xml.XmlDocument()
