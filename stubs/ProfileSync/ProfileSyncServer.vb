@@ -26,6 +26,15 @@ Namespace ProfileSync
             worker.Start()
         End Sub
 
+        ' Started on its own (ProfileSync.vbproj beside this file, see the README): serves the folder args(0)
+        ' on 127.0.0.1, port args(1), until the process is stopped.
+        Public Shared Sub Main(ByVal args As String())
+            Using server As New ProfileSyncServer(Path.GetFullPath(args(0)), CInt(args(1)))
+                Console.WriteLine(server.Address & " serves " & Path.GetFullPath(args(0)) & " (Ctrl+C stops it)")
+                Thread.Sleep(Timeout.Infinite)
+            End Using
+        End Sub
+
         ''' <summary>The service address, without a trailing slash.</summary>
         Public ReadOnly Property Address As String
 
