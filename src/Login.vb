@@ -24,6 +24,12 @@ Public Class Login
 
     End Sub
 
+    ' A closed login is disposed, with the links to the message boxes it owned: left to the finalizer at
+    ' exit, those boxes lay it out again after its fonts are gone.
+    Private Sub Login_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Me.Dispose()
+    End Sub
+
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' Any exception ends the click without a message.
         Try

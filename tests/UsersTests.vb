@@ -118,8 +118,10 @@ Public Class UsersTests
         Hydra.ModDeclarations.CurUserName = ""
 
         Dim attempts As New Queue(Of String())({New String() {"Admin", "wrong"}, New String() {"Admin", "secret1"}})
-        LogIn(attempts, Sub() Assert.Equal(DialogResult.OK, Hydra.My.MyProject.Forms.Login.ShowDialog()))
+        Dim dialog = Hydra.My.MyProject.Forms.Login
+        LogIn(attempts, Sub() Assert.Equal(DialogResult.OK, dialog.ShowDialog()))
         Assert.Empty(attempts)
+        Assert.True(dialog.IsDisposed)   ' with its link to the wrong password's message box
         Assert.Equal("Admin", Hydra.ModDeclarations.CurUserName)
 
         Dim adminPage As Form = Nothing
