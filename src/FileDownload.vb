@@ -235,6 +235,9 @@ Public Class FileDownload
                 End If
             Loop
             ReturnValue = True
+        Catch ex As ThreadAbortException
+            ' Mono aborts background threads at exit and waits for them: a message box here would
+            ' keep the process alive. The abort goes on after this block.
         Catch ex As Exception
             MsgBox(ex.ToString)
             _Error = True
@@ -377,6 +380,7 @@ Public Class FileDownload
             'This is need to have a pretty ProgressBar
             'More friendly Would be to Call a Sub in a Form
             Windows.Forms.Application.DoEvents()
+        Catch ex As ThreadAbortException
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try

@@ -128,6 +128,10 @@ Partial Public Class HydraMain
             timRSS.Stop()
             Dim cleaner As New frmCleaner
             notIcon.Dispose()
+            ' Mono's NotifyIcon does not join the container it is given, so the video downloader's
+            ' icon is not disposed with its form; left to the finalizer after the message loop has
+            ' ended, its removal from the tray hangs or ends in a fatal error.
+            If DownloaderRunning Then RapidVideo.NotifyIcon1.Dispose()
             If My.Settings.DeleteCache = True Then
                 cleaner.DelIECache()
             End If

@@ -317,6 +317,8 @@ Public Class RapidVideo
                 End If
             Next
             HydraMain.DownloaderRunning = False
+            ' Mono's NotifyIcon does not join components, so it is not disposed with the form.
+            NotifyIcon1.Dispose()
         Else
             Me.Hide()
             NotifyIcon1.ShowBalloonTip(100)

@@ -380,11 +380,55 @@ Public Class DownloadTests
             Assert.Equal(data, File.ReadAllBytes(Path.Combine(dir, "My Downloads", "f.bin")))
             Assert.Empty(window.ListView1.Items)
             Assert.Equal({"e.bin", "f.bin"}, window.ListView2.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(t) t))
+            ' Its Exit takes its tray icon away (left to the finalizer, the program hangs or dies at exit).
+            Dim iconGone As Boolean = False
+            AddHandler window.NotifyIcon1.Disposed, Sub() iconGone = True
+            TabsTests.ClickItem(window.btnExit1)
+            Assert.True(iconGone)
         Finally
             window.Dispose()
             AppDomain.CurrentDomain.SetData("DataDirectory", Nothing)
         End Try
     End Sub
+    ' File > Exit Hydra with the Hydra Download window open takes that window's tray icon away too (left
+    ' to the finalizer after the message loop has ended, the program hangs or dies at exit).
+    <Fact>
+    Public Sub MainWindowClosing_TakesTheDownloadWindowsTrayIcon()
+        AppDomain.CurrentDomain.SetData("DataDirectory", dir)
+        Hydra.Globales.sTemp = Path.Combine(dir, "Temp") & "\"
+        Hydra.Globales.sMyDown = Path.Combine(dir, "My Downloads")
+        Dim main As Hydra.HydraMain = TabsTests.Main
+        Clipboard.Clear()
+        Dim window As Hydra.RapidVideo = Hydra.My.MyProject.Forms.RapidVideo
+        Try
+            window.Show()
+            Dim iconGone As Boolean = False
+            AddHandler window.NotifyIcon1.Disposed, Sub() iconGone = True
+            ProfileFolder.Handle(main, "HydraMain_FormClosing", New FormClosingEventArgs(CloseReason.UserClosing, False))
+            Assert.True(iconGone)
+        Finally
+            main.ClosingHydra = False
+            window.Dispose()
+            AppDomain.CurrentDomain.SetData("DataDirectory", Nothing)
+        End Try
+    End Sub
+
+    ' Mono aborts a running download's background thread at exit and waits for it: the download ends
+    ' as not done instead of stopping in a message box that keeps the program alive.
+    <Fact>
+    Public Sub HttpDownload_ThreadAbortedAtExit_EndsWithoutAMessage()
+        Dim d As New Hydra.FileDownload(httpBase & "slow.bin")
+        d.DestinationFile = Path.Combine(dir, "abort.bin")
+        Dim done As Boolean? = Nothing
+        AddHandler d.DownloadCompleted, Sub(ok) done = ok
+        d.Start()
+        Threading.Thread.Sleep(500)
+        Dim worker As Threading.Thread = GetType(Hydra.FileDownload).GetField("thrDownload", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d)
+        worker.Abort()
+        Assert.True(worker.Join(5000))
+        Assert.False(done)
+    End Sub
+
     ' J36, RapidShare: a pasted link, renamed from its menu (an empty name is refused), fetched through
     ' a proxy on 127.0.0.1 (the item's proxy, as the Downloads table stores it) that serves the old wait
     ' page: size, counter, captcha (typed into ImageCode) and the form's address, whose POST brings the
