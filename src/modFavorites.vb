@@ -383,7 +383,7 @@ Module modFavorites
         If iconFile <> "" AndAlso File.Exists(iconPath) Then
             Try
                 favItem.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(iconPath)))
-                HydraMain.imgFavorites.Images.Add(iconFile, favItem.Image)
+                If Not HydraMain.imgFavorites.Images.ContainsKey(iconFile) Then HydraMain.imgFavorites.Images.Add(iconFile, favItem.Image)
             Catch ex As Exception
             End Try
         End If
