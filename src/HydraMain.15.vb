@@ -25,7 +25,7 @@ Partial Public Class HydraMain
     ''' <summary>
     ''' Page steps used by the fast forward and fast backward buttons.
     ''' </summary>
-    Dim IncreaseStep, DecreaseStep As Integer
+    Dim IncreaseStep As Integer = 1, DecreaseStep As Integer = 1
 #End Region
 
 

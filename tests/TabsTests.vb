@@ -216,12 +216,16 @@ Public Class TabsTests
         Click("btnStop_Click")
     End Sub
 
-    ' J07: Next/Previous number step the digits of the address's last part by the chosen step; a
-    ' step below 1 is skipped.
+    ' J07: Next/Previous number step the digits of the address's last part by the chosen step (1 until
+    ' one is chosen); a step below 1 is skipped.
     <Fact>
     Public Sub NumberedPages_StepForwardAndBack()
         Profile()
         Main.CreateNewTab("http://127.0.0.1:5/list/page5.html")
+        Click("btnFastForward_Click")
+        Assert.Equal("http://127.0.0.1:5/list/page6.html", ActiveUrl())
+        Click("btnFastBackward_Click")
+        Assert.Equal("http://127.0.0.1:5/list/page5.html", ActiveUrl())
         ClickItem(Main.btnIncreaseby5)
         Click("btnFastForward_Click")
         Assert.Equal("http://127.0.0.1:5/list/page10.html", ActiveUrl())
