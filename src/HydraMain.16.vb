@@ -79,6 +79,7 @@ Partial Public Class HydraMain
             newLogin.EndURL = activeDoc.wb.Url.ToString
             newLogin.EnteredData = Me.loginItems
             newLogin.SaveToDatabase()
+            readLoginPages()
         End If
         btnStopRecording1.Enabled = False
     End Sub

@@ -33,8 +33,8 @@ Public Class AutoLoginsTests
 End Class
 
 ' J41: the auto-login manager lists logins.xml by start address, shows one and removes it (the main
-' window's list of login pages is read again); a second login for the same start address is saved only
-' when the user confirms.
+' window's list of login pages is read again); a login recorded on a tab joins that list at once; a
+' second login for the same start address is saved only when the user confirms.
 Public Class LoginsManagerTests
     <Fact>
     Public Sub LoginsManager_ListsShowsAndRemoves_AndReloadsTheLoginPages()
@@ -56,6 +56,14 @@ Public Class LoginsManagerTests
             saved.Load(file)
             Assert.Equal("http://127.0.0.1/b", saved.SelectSingleNode("/logins/login/starturl").InnerText)
             Assert.Equal(New Object() {"http://127.0.0.1/b"}, Hydra.My.MyProject.Forms.HydraMain.loginPages.Cast(Of Object)().ToArray())
+            Dim main = TabsTests.Main
+            main.CreateNewTab("http://127.0.0.1:1/c")
+            Using tab = main.ActiveMdiChild
+                ProfileFolder.Handle(main, "btnStartRecording_Click", EventArgs.Empty)
+                ProfileFolder.Handle(main, "btnStopRecording1_Click", EventArgs.Empty)
+                tab.Close()
+            End Using
+            Assert.Equal(New Object() {"http://127.0.0.1/b", "http://127.0.0.1:1/c"}, main.loginPages.Cast(Of Object)().ToArray())
         End Using
     End Sub
 
