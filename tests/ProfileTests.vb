@@ -170,8 +170,8 @@ Public Class ProfileTests
 
     ' J62: the synchronization wizard, against the profile service's stand-in on 127.0.0.1: without a
     ' password it only asks for the data; export uploads the profile as a password zip for a registered
-    ' user (again for a second user); import downloads it back over the changed profile (after asking to
-    ' overwrite the local copy).
+    ' user (again for a second user), and says so for a user the service does not know; import downloads
+    ' it back over the changed profile (after asking to overwrite the local copy).
     <Fact>
     Public Sub SyncWizard_ExportsAndImportsTheProfile()
         Dim serverRoot = Path.Combine(Path.GetTempPath(), "sync-" & user)
@@ -198,6 +198,8 @@ Public Class ProfileTests
                 Assert.Contains("webuser", File.ReadAllText(Path.Combine(folder, "Settings.xml")))
                 RunWizard(True, "otheruser", "zip-pw2", "OK")                ' a second export in the same run
                 Assert.True(File.Exists(Path.Combine(serverRoot, "profiles", "otheruser_backup.zip")))
+                Assert.Contains("There is no such user on server!", RunWizard(True, "nosuchuser", "zip-pw3", "OK"))
+                Assert.False(File.Exists(Path.Combine(serverRoot, "profiles", "nosuchuser_backup.zip")))
 
                 File.WriteAllText(Path.Combine(folder, "Presets.xml"), "<changed />")
                 RunWizard(False, "webuser", "zip-pw", "Yes")
@@ -210,7 +212,9 @@ Public Class ProfileTests
         End Try
     End Sub
 
-    Private Sub RunWizard(ByVal exporting As Boolean, ByVal name As String, ByVal password As String, ByVal answer As String)
+    ' Returns the texts of the message boxes it answered.
+    Private Function RunWizard(ByVal exporting As Boolean, ByVal name As String, ByVal password As String, ByVal answer As String) As String
+        Dim said As String = ""
         Using wizard As New Hydra.FTPProgressForm
             wizard.Show()
             ClickNext(wizard)
@@ -219,9 +223,15 @@ Public Class ProfileTests
             ClickNext(wizard)
             wizard.txUserName.Text = name
             wizard.txPassword.Text = password
-            WithAnswer(Sub() Click(answer), Sub() ClickNext(wizard))
+            WithAnswer(Sub()
+                           For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                               said &= TabsTests.Texts(box)
+                           Next
+                           Click(answer)
+                       End Sub, Sub() ClickNext(wizard))
         End Using
-    End Sub
+        Return said
+    End Function
 
     Private Shared Sub ClickNext(ByVal parent As Control)
         For Each c As Control In parent.Controls

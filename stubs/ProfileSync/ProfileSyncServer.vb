@@ -1,7 +1,8 @@
 ' Stand-in for the online profile service that the profile synchronization wizard talks to over HTTP:
 ' a small server over a local folder. GET serves the folder's files (profiles/<user>/reg.html marks a
-' registered user; profiles/<user>_backup.zip is a stored backup); POST /receiver.php takes a
-' multipart/form-data upload and keeps the file as profiles/<file name>. Listens on 127.0.0.1 only.
+' registered user, and is an empty page for any other user; profiles/<user>_backup.zip is a stored
+' backup); POST /receiver.php takes a multipart/form-data upload and keeps the file as
+' profiles/<file name>. Listens on 127.0.0.1 only.
 Imports System.IO
 Imports System.Net
 Imports System.Text
@@ -78,6 +79,9 @@ Namespace ProfileSync
             Dim target = Path.GetFullPath(Path.Combine(root, relative))
             If request.HttpMethod = "GET" AndAlso target.StartsWith(Path.GetFullPath(root)) AndAlso IO.File.Exists(target) Then
                 Reply(context, IO.File.ReadAllBytes(target))
+            ElseIf request.HttpMethod = "GET" AndAlso relative.StartsWith("profiles/") AndAlso relative.EndsWith("/reg.html") Then
+                ' A user the service does not know: an empty page, which the wizard reads as "no such user".
+                Reply(context, New Byte() {})
             Else
                 context.Response.StatusCode = 404
             End If
