@@ -21,13 +21,18 @@ Public Class TabsTests
             Dim m = Hydra.My.MyProject.Forms.HydraMain
             If Not m.Visible Then
                 ' Shown once, as at start (its Load joins the tab strip to the MDI children, Shown
-                ' watches them come and go); the start's dialogs (login, restore prompt) are closed.
+                ' watches them come and go); the start's dialogs (login, restore prompt) are closed, and
+                ' so is its tab (Load opens the first command-line argument: here the test host's).
                 WithDialogs(Sub(f) f.Close(), Sub()
                                                   m.Show()
                                                   For i As Integer = 1 To 20
                                                       Application.DoEvents()
                                                   Next
                                               End Sub)
+                For Each f As Form In m.MdiChildren
+                    f.Close()
+                    f.Dispose()
+                Next
             End If
             Return m
         End Get
