@@ -43,12 +43,7 @@ Public Class HelpAndTrayTests
         settings.UpdateServer = updateServer
         settings.FeedbackMailServer = mailServer
         settings.FeedbackMailPort = mailPort
-        If Not main.IsDisposed Then
-            For Each f As Form In main.MdiChildren
-                f.Close()
-                f.Dispose()
-            Next
-        End If
+        If Not main.IsDisposed Then TabsTests.CloseTabs(main)
     End Sub
 
     Private Sub Serve(ByVal ar As IAsyncResult)

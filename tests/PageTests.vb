@@ -23,10 +23,7 @@ Public Class PageTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f As Form In Hydra.My.MyProject.Forms.HydraMain.MdiChildren
-            f.Close()
-            f.Dispose()
-        Next
+        TabsTests.CloseTabs(Hydra.My.MyProject.Forms.HydraMain)
         Application.DoEvents()
         http.Close()
         Directory.Delete(dir, True)

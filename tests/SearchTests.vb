@@ -190,10 +190,7 @@ Public Class SearchTests
             Assert.Equal("http://babelfish.altavista.com/babelfish/trurl_pagecontent?lp=de_en&url=http://127.0.0.1/seite.html",
                          CType(tab, Hydra.frmBrowser).wb.Url.OriginalString)
         Finally
-            For Each f As Form In main.MdiChildren ' the start's tab too: other tests count the window's tabs
-                f.Close()
-                f.Dispose()
-            Next
+            TabsTests.CloseTabs(main) ' the start's tab too: other tests count the window's tabs
         End Try
     End Sub
 

@@ -9,11 +9,16 @@ Public Class TabsTests
 
     ' Each test leaves no tab behind (other tests count the main window's children).
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f As Form In Hydra.My.MyProject.Forms.HydraMain.MdiChildren
+        CloseTabs(Hydra.My.MyProject.Forms.HydraMain)
+        Application.DoEvents()
+    End Sub
+
+    ' Closes every tab of the window.
+    Friend Shared Sub CloseTabs(ByVal window As Form)
+        For Each f As Form In window.MdiChildren
             f.Close()
             f.Dispose()
         Next
-        Application.DoEvents()
     End Sub
 
     Friend Shared ReadOnly Property Main As Hydra.HydraMain
@@ -29,10 +34,7 @@ Public Class TabsTests
                                                       Application.DoEvents()
                                                   Next
                                               End Sub)
-                For Each f As Form In m.MdiChildren
-                    f.Close()
-                    f.Dispose()
-                Next
+                CloseTabs(m)
             End If
             Return m
         End Get
@@ -47,10 +49,7 @@ Public Class TabsTests
             System.IO.File.WriteAllText(Path.Combine(folder, files(i)), files(i + 1))
         Next
         Hydra.ModDeclarations.CurUserName = user
-        For Each f As Form In Main.MdiChildren
-            f.Close()
-            f.Dispose()
-        Next
+        CloseTabs(Main)
         Main.LastActiveTab.Clear()
         Application.DoEvents()
         Return folder

@@ -143,10 +143,7 @@ Public Class UsersTests
             Assert.Contains("http://127.0.0.1:1/bob1", urls)
             Assert.Contains("http://127.0.0.1:1/bob2", urls)
         Finally
-            For Each f As Form In main.MdiChildren
-                f.Close()
-                f.Dispose()
-            Next
+            TabsTests.CloseTabs(main)
         End Try
     End Sub
 
