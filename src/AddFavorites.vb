@@ -55,10 +55,12 @@ Public Class AddFavorites
                 ' Try to get the site's favicon
                 favicon = frmBrowser.getfavicon(sUrl, siteName)
                 Dim ficoname As String = siteName & ".ico"
-                Dim bm As Bitmap = favicon.ToBitmap
-                Dim sFile As String
-                sFile = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & ficoname
-                bm.Save(sFile)
+                Using bm As Bitmap = favicon.ToBitmap
+                    Dim sFile As String
+                    sFile = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & ficoname
+                    bm.Save(sFile)
+                End Using
+                favicon.Dispose()
 
                 ' The current time is passed twice. Only the icon's file name, not its full path,
                 ' is stored with the entry.
@@ -66,7 +68,8 @@ Public Class AddFavorites
             Else
                 DevComponents.DotNetBar.MessageBoxEx.Show(msgAddFavsDataMissing.Text, "Hydra Browser", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
-        Catch
+        Catch ex As Exception
+            DevComponents.DotNetBar.MessageBoxEx.Show(ex.Message, "Hydra Browser", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -104,8 +107,8 @@ Public Class AddFavorites
                 If Not catNode Is Nothing Then
                     Dim xmlChild As Chilkat.Xml
                     xmlChild = catNode.FirstChild
-                    Dim G_name As String
-                    G_name = xmlChild.GetAttrValue("GroupName")
+                    Dim G_name As String = ""
+                    If Not xmlChild Is Nothing Then G_name = xmlChild.GetAttrValue("GroupName")
                     ' The first group is shown as the default choice before the list is filled.
                     cbGroup.Text = G_name
 

@@ -211,6 +211,8 @@ Public Class FavoritesManager
                     Dim icobmp As Bitmap = ficon.ToBitmap
                     Dim icopath As String = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & fname
                     icobmp.Save(icopath.Replace("\"c, "/"c))
+                    icobmp.Dispose()
+                    ficon.Dispose()
                     AddToFavorites(txUrl.Text, cbCategories.Text, Date.Now.ToString, Date.Now.ToString, cbGroups.Text, txTitle.Text, txAlias.Text, fname)
                 End If
             End If
@@ -247,7 +249,9 @@ Public Class FavoritesManager
             Dim domain As String = New Uri(txUrl.Text).Host
             Dim fname As String = domain & ".ico"
             Try
-                getfavicon(txUrl.Text, domain).ToBitmap.Save((Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & fname).Replace("\"c, "/"c))
+                Using ficon As Icon = getfavicon(txUrl.Text, domain), icobmp As Bitmap = ficon.ToBitmap
+                    icobmp.Save((Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & fname).Replace("\"c, "/"c))
+                End Using
             Catch ex As Exception
             End Try
             DeleteFavorite(txTitle.Text)
