@@ -93,11 +93,11 @@ Public Class AddLink
                     GFile = g.GetVideo(txt_link.Text)
                     ' For video links txt_dest holds a folder, so the looked-up file name is
                     ' appended here, e.g. "C:\Down" becomes "C:\Down\clip.flv".
-                    txt_dest.Text &= "\" & GFile.SuggestedFilename
+                    Dim sVideoDest As String = txt_dest.Text & "\" & GFile.SuggestedFilename
                     f = New FileDownloadItem(GFile.Url)
-                    f.FileName = txt_dest.Text
+                    f.FileName = sVideoDest
                     f.IsVideo = True
-                    AddNewDownload(GFile.Url, txt_dest.Text, FileDownload.GetFileSize(GFile.Url), f.Status, Now, "", 0, "", "", "FD", False, True)
+                    AddNewDownload(GFile.Url, sVideoDest, FileDownload.GetFileSize(GFile.Url), f.Status, Now, "", 0, "", "", "FD", False, True)
                 Else
                     f = New FileDownloadItem(txt_link.Text)
                     f.FileName = txt_dest.Text
@@ -109,10 +109,12 @@ Public Class AddLink
                 f.Bound()
                 AddHandler f.DownloadCompleted, AddressOf RapidVideo.Item_DownloadCompleted
             End If
-            ' Only reached when every step succeeded; any exception is swallowed and the dialog
+            ' Only reached when every step succeeded; any exception is reported and the dialog
             ' stays open.
             Me.Close()
-        Catch
+        Catch ex As Exception
+            MessageBoxEx.Show(ex.Message, "Hydra Download", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ButtonX1.Enabled = True
         End Try
     End Sub
 
