@@ -78,13 +78,15 @@ Public Class Bookmarklets
                 xmlBookmarklets.SaveXml(Application.StartupPath & "\profiles\" & username & "\bookmarklets.xml")
 
             Else
-                ' Reached only when the profile file does not exist. Then only the top-level tree
+                ' Reached only when the profile file does not exist. Then only the bookmarklet tree
                 ' nodes and the main window's menu are changed.
                 For Each parent As TreeNode In treeItems.Nodes
-                    If parent.Text = title Then
-                        parent.Remove()
-                        Exit For
-                    End If
+                    For Each child As TreeNode In parent.Nodes
+                        If child.Text = title Then
+                            child.Remove()
+                            Exit For
+                        End If
+                    Next
                 Next
                 For Each operation As DevComponents.DotNetBar.ButtonItem In HydraMain.btnBookmarklets.SubItems
                     For Each bookmarklet As DevComponents.DotNetBar.ButtonItem In operation.SubItems
@@ -122,7 +124,7 @@ Public Class Bookmarklets
                 xmlBookmarklets.AddChildTree(mainnode)
                 xmlBookmarklets.SaveXml(Application.StartupPath & "\profiles\" & username & "\bookmarklets.xml")
                 Dim mn As New TreeNode
-                mn.Text = cbGroup.Text
+                mn.Text = categoryname
                 mn.Tag = "group"
                 treeItems.Nodes.Add(mn)
                 Dim bn As New DevComponents.DotNetBar.ButtonItem
@@ -236,9 +238,15 @@ Public Class Bookmarklets
             ' category matches, no node is added.
             For Each parent As TreeNode In treeItems.Nodes
                 If parent.Text = cbGroup.Text Then
-                    Dim child As New TreeNode
-                    child.Text = txName.Text
-                    parent.Nodes.Add(child)
+                    Dim exists As Boolean = False
+                    For Each existing As TreeNode In parent.Nodes
+                        If existing.Text = txName.Text Then exists = True
+                    Next
+                    If Not exists Then
+                        Dim child As New TreeNode
+                        child.Text = txName.Text
+                        parent.Nodes.Add(child)
+                    End If
                     Exit For
                 End If
             Next
@@ -270,7 +278,8 @@ Public Class Bookmarklets
     End Sub
 
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
-        ' Requires a selected node, since SelectedNode is Nothing otherwise.
+        ' Does nothing when no node is selected, since SelectedNode is Nothing then.
+        If treeItems.SelectedNode Is Nothing Then Exit Sub
         DeleteBookmarklet(treeItems.SelectedNode.Text, CurUserName)
     End Sub
 
