@@ -42,7 +42,9 @@ Public Class CapBrowser
             ' Each handle must be released before its Graphics is used again.
             g.ReleaseHdc(DestDC)
             .ReleaseHdc(SrcDC)
+            .Dispose()
         End With
+        g.Dispose()
 
 
         Return img
