@@ -13,7 +13,7 @@ Public Class ChangeProxy
             ErrorP.SetError(txt_proxy, msgWritwProxyURL.Text)
             Exit Sub
         Else
-            ErrorP.SetError(txt_proxy, msgDefaultProxyPort.Text)
+            ErrorP.SetError(txt_proxy, String.Empty)
         End If
         If txt_port.Text = String.Empty Then
             MsgBox(msgDefaultProxyPort.Text, MsgBoxStyle.Information)
@@ -23,7 +23,13 @@ Public Class ChangeProxy
 
             ' The ping only shows that the host answers; the port is never tested. A failure keeps
             ' the dialog open and saves nothing.
-            If My.Computer.Network.Ping(txt_proxy.Text) = False Then
+            Dim pingOk As Boolean
+            Try
+                pingOk = My.Computer.Network.Ping(txt_proxy.Text)
+            Catch ex As Exception
+                pingOk = False
+            End Try
+            If pingOk = False Then
                 MsgBox(msgProxyDoesntWork.Text, MsgBoxStyle.Critical)
                 txt_proxy.Focus()
                 txt_proxy.SelectAll()
