@@ -44,15 +44,7 @@ Public Class ClipItem
             Return scrapped
         End Get
         Set(ByVal nValue As Scrap)
-            Dim mstr As String
-            mstr = GetClipboardTip()
-            If mstr = "Text" Then
-                scrapped.Tip = "Text"
-                scrapped.Content = My.Computer.Clipboard.GetText
-            ElseIf mstr = "Image" Then
-                scrapped.Tip = "Image"
-                scrapped.Content = My.Computer.Clipboard.GetImage
-            End If
+            scrapped = nValue
         End Set
     End Property
     ''' <summary>
