@@ -110,12 +110,15 @@ Public Class Collector
 
     Private Sub btnDeleteItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteItem.Click
         Try
-            ' Removes by position, then shows the first clip; if none remain, the page and curItem
-            ' are left as they were.
+            ' Removes by position, then shows the first clip; if none remain, the page is blanked
+            ' and curItem goes back to 0.
             HydraMain.Clips.Remove(curItem)
             If HydraMain.Clips.Count > 0 Then
                 wb1.DocumentText = HydraMain.Clips.Item(1)
                 curItem = 1
+            Else
+                wb1.Navigate2("about:blank")
+                curItem = 0
             End If
         Catch
         End Try
@@ -124,6 +127,7 @@ Public Class Collector
 
     Private Sub btnClearAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearAll.Click
         HydraMain.Clips.Clear()
+        curItem = 0
         wb1.Navigate2("about:blank")
     End Sub
 
