@@ -50,7 +50,9 @@ Public Class FTPProgressForm
             req.Timeout = 1000
             Dim resp As HttpWebResponse
             resp = req.GetResponse
-            If resp.ContentLength > 0 Then
+            Dim userExists As Boolean = resp.ContentLength > 0
+            resp.Close()
+            If userExists Then
               resp.Close() ' frees the connection for the upload (two per server)
               Dim backuppath As String = Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip"
               Dim filesfolder As String = Application.StartupPath & "\profiles\" & CurUserName & "\"
@@ -76,7 +78,7 @@ Public Class FTPProgressForm
               Exit Sub
             End If
           Catch ex As Exception
-
+            DevComponents.DotNetBar.MessageBoxEx.Show("The profile could not be backed up: " & ex.Message, "Export failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
           End Try
         Else
           'import...download username.zip from server...unzip/overwrite all profile files
@@ -103,6 +105,7 @@ Public Class FTPProgressForm
         End If
       End If
     Catch ex As Exception
+      DevComponents.DotNetBar.MessageBoxEx.Show("The operation could not be completed: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Try
   End Sub
 
