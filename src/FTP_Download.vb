@@ -69,7 +69,7 @@ Public Class FTP_Download
             m_request.Proxy = m_Proxy
 
             If IO.File.Exists(Loc_Target) Then
-                If File.GetAttributes(Loc_Target) = FileAttributes.ReadOnly Then
+                If (File.GetAttributes(Loc_Target) And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then
                     Write_Log("Access Denied on " & Loc_Target, False)
                     GoTo Jump1
                 End If
@@ -102,6 +102,7 @@ Public Class FTP_Download
             Loc_Timer = New Timer
             AddHandler Loc_Timer.Tick, AddressOf Timer1_Tick
             Loc_Timer.Interval = 1000
+            loc_time_before = Now
             Loc_Timer.Enabled = True
 
             While (True)
