@@ -38,9 +38,9 @@ Public Class FTP_FileDownload
         Try
             _Time_After = Now
             Dim puretime As TimeSpan = _Time_After.Subtract(_time_before)
-            RaiseEvent Speed(Format(((_SizeAcc / 1024) / (puretime.TotalSeconds)), "#######0") + " kb")
+            RaiseEvent Speed(CInt((_SizeAcc / 1024) / (puretime.TotalSeconds)))
         Catch ex As Exception
-            RaiseEvent Speed("0 kb")
+            RaiseEvent Speed(0)
         End Try
         _time_before = Now
         _SizeAcc = 0
@@ -55,6 +55,8 @@ Public Class FTP_FileDownload
         Dim fs As FileStream = Nothing
         Dim ResStream As Stream = Nothing
         Dim timer As Windows.Forms.Timer = Nothing
+        ReturnValue = False
+        _TargetSize = 0
         Try
             'basic checking
             If _Source.Length = 0 Or _Target.Length = 0 Then
@@ -68,7 +70,7 @@ Public Class FTP_FileDownload
 
             'Checking for existing target
             If File.Exists(_Target) Then
-                If File.GetAttributes(_Target) = FileAttributes.ReadOnly Then
+                If (File.GetAttributes(_Target) And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then
                     GoTo Close_all
                 End If
             End If
@@ -96,6 +98,7 @@ Public Class FTP_FileDownload
             timer = New Windows.Forms.Timer
             AddHandler timer.Tick, AddressOf Timer1_Tick
             timer.Interval = 1000
+            _time_before = Now
             timer.Enabled = True
             Do While True
 
@@ -134,7 +137,6 @@ Close_all:
         End If
 
         If Not fs Is Nothing Then
-            fs.Unlock(0, fs.Length)
             fs.Close()
             fs = Nothing
         End If
@@ -163,7 +165,7 @@ Close_all:
 
         Try
 
-            RaiseEvent Received(Format(((_TargetSize) / (1024 * 1000)), "#,##0.00") + " MB")
+            RaiseEvent Received(_TargetSize)
             'This is need to have a pretty ProgressBar
             'More friendly Would be to Call a Sub in a Form
         Catch ex As Exception
