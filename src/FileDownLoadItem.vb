@@ -151,12 +151,12 @@ Public Class FileDownloadItem
             Me.SubItems(4).Text = _Speed
         End Set
     End Property
-    Public Property Received() As Integer
+    Public Property Received() As Long
 
         Get
             Return _Received
         End Get
-        Set(ByVal Value As Integer)
+        Set(ByVal Value As Long)
             _Received = Value
             Me.SubItems(3).Text = SetBytes(Value)
         End Set

@@ -145,9 +145,8 @@ Public Class FileDownload
 
             'Checking for existing target
             If Exists(_DestFile) Then
-                ' Only a file whose attributes are exactly ReadOnly stops the download; ReadOnly
-                ' combined with other flags does not match.
-                If GetAttributes(_DestFile) = FileAttributes.ReadOnly Then
+                ' A read-only file stops the download, whatever other flags it has.
+                If (GetAttributes(_DestFile) And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then
                     Exit Sub
                 End If
                 'Checking for existing target size
@@ -156,7 +155,7 @@ Public Class FileDownload
                     _TargetSize = fi.Length
                     ' Asks the server for the bytes from the existing length onward, so a partial
                     ' file is continued rather than fetched again.
-                    Request.AddRange(CInt(fi.Length))
+                    Request.AddRange(fi.Length)
                 End If
 
             End If
@@ -175,8 +174,8 @@ Public Class FileDownload
             Response = DirectCast(Request.GetResponse, HttpWebResponse)
             'Checking Resume Capability
             If Not Response.Headers.ToString.Contains("Content-Range") And (_TargetSize <> 0) Then
-                ReturnValue = True
-                Exit Sub
+                _TargetSize = 0
+                Delete(_DestFile)
             End If
             ' Preparing SourceSize
             Dim result As [String]() = Response.Headers.GetValues("Content-Length")
@@ -200,6 +199,7 @@ Public Class FileDownload
             timer = New Windows.Forms.Timer
             AddHandler timer.Tick, AddressOf Timer1_Tick
             timer.Interval = 1000
+            _time_before = Now
             timer.Enabled = True
             Do While True
 
@@ -214,6 +214,7 @@ Public Class FileDownload
                     Buffer = _Buffer
                     _RetryCNT = 0 'reset retry count
                 Else
+                    Buffer = _Buffer
                     If _TargetSize >= _SourceSize Then
                         Exit Do
                     Else
@@ -350,7 +351,7 @@ Public Class FileDownload
                 Return CStr(sUrl).Substring(StartIndex, sUrl.Length - StartIndex).Replace("?", "")
             Else
                 'This is the usual behaviour for static url specifing file in the returned header
-                Filename = Regex.Match(ContentDisposition, "(?<=\bfilename=)\b.*").ToString
+                Filename = Regex.Match(ContentDisposition, "(?<=\bfilename=""?)[^""]+").ToString
                 Return Filename
             End If
 #End Region

@@ -429,6 +429,24 @@ Public Class DownloadTests
         Assert.False(done)
     End Sub
 
+    ' J36: a part file whose server ignores Range is fetched again whole, not reported done as it is.
+    <Fact>
+    Public Sub HydraDownload_PartFileNotResumed_IsFetchedWhole()
+        Dim partFile As String = Path.Combine(dir, "norange.bin")
+        File.WriteAllBytes(partFile, data.Take(1000).ToArray())
+        Dim d As New Hydra.FileDownload(httpBase & "norange.bin", partFile)
+        Dim done As Boolean? = Nothing
+        AddHandler d.DownloadCompleted, Sub(ok) done = ok
+        d.Start()
+        Dim until As Date = Now.AddSeconds(20)
+        Do While done Is Nothing AndAlso Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Assert.True(done)
+        Assert.Equal(data, File.ReadAllBytes(partFile))
+    End Sub
+
     ' J36, RapidShare: a pasted link, renamed from its menu (an empty name is refused), fetched through
     ' a proxy on 127.0.0.1 (the item's proxy, as the Downloads table stores it) that serves the old wait
     ' page: size, counter, captcha (typed into ImageCode) and the form's address, whose POST brings the
