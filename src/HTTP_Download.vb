@@ -23,6 +23,7 @@ Public Class HTTP_Download
     Dim Loc_Password As String = ""
     Dim loc_Time_After As Date
     Dim loc_time_before As Date
+    Dim Loc_Listed As Boolean = False
 
     Public Event CB_DownloadFinish(ByVal arg_Success As Boolean, ByVal target As String)
 
@@ -65,7 +66,7 @@ Public Class HTTP_Download
             m_request.Proxy = m_Proxy
 
             If IO.File.Exists(Loc_Target) Then
-                If File.GetAttributes(Loc_Target) = FileAttributes.ReadOnly Then
+                If (File.GetAttributes(Loc_Target) And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then
                     Write_Log("Access Denied on " & Loc_Target, False)
                     GoTo Jump1
                 End If
@@ -75,7 +76,7 @@ Public Class HTTP_Download
                 ' opened for append.
                 If m_TargetInfo.Length > 0 Then
                     Loc_TargetSize = m_TargetInfo.Length
-                    m_request.AddRange(CInt(m_TargetInfo.Length))
+                    m_request.AddRange(m_TargetInfo.Length)
                     Write_Log("Resume at " & m_TargetInfo.ToString, False)
                 End If
             End If
@@ -125,6 +126,7 @@ Public Class HTTP_Download
             Loc_Timer = New Timer
             AddHandler Loc_Timer.Tick, AddressOf Timer1_Tick
             Loc_Timer.Interval = 1000
+            loc_time_before = Now
             Loc_Timer.Enabled = True
 
             While (True)
@@ -211,7 +213,10 @@ Jump1:
             ' For example, 3,000,000 of 10,000,000 bytes shows "30 %". Formatting failures are
             ' swallowed so the download continues.
             Loc_Row.Cells(3).Value = Format(CDbl(Loc_TargetSize * 100) / Loc_SourceSize, "##0") & " %"
-            frmDownloadSide.ListView1.Items.Add(Loc_Row.Cells(0).Value)
+            If Not Loc_Listed Then
+                frmDownloadSide.ListView1.Items.Add(Loc_Row.Cells(0).Value)
+                Loc_Listed = True
+            End If
         Catch ex As Exception
         End Try
         ' DoEvents keeps the grid responsive and lets the speed timer tick while this loop runs.
