@@ -58,7 +58,7 @@ Partial Public Class HydraMain
                     End If
                     StoredItem = StoredItem.NextSibling
                 Loop
-                StoredItem.Dispose()
+                If StoredItem IsNot Nothing Then StoredItem.Dispose()
             End If
             xmlTemp.Dispose()
 
@@ -273,7 +273,7 @@ Partial Public Class HydraMain
 
                     StoredItem = StoredItem.NextSibling
                 Loop
-                StoredItem.Dispose()
+                If StoredItem IsNot Nothing Then StoredItem.Dispose()
             End If
             x1.Dispose()
 
@@ -301,7 +301,7 @@ Partial Public Class HydraMain
                     End If
                     StoredItem = StoredItem.NextSibling
                 Loop
-                StoredItem.Dispose()
+                If StoredItem IsNot Nothing Then StoredItem.Dispose()
             End If
             x1.Dispose()
 
@@ -339,10 +339,10 @@ Partial Public Class HydraMain
     End Sub
     Private Sub tabStrip1_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles tabStrip1.DragOver
 
-        If e.Data.GetDataPresent("text") Then
+        If e.Data.GetDataPresent("UniformResourceLocator") Then
             Try
                 ' The URL is read from the "UniformResourceLocator" drag format as a stream of
-                ' ASCII bytes, even though the check above only asks for "text". The result waits
+                ' ASCII bytes. The result waits
                 ' in draggedLink until DragDrop.
                 draggedLink = Encoding.ASCII.GetString(DirectCast(e.Data.GetData("UniformResourceLocator"), System.IO.MemoryStream).ToArray())
             Catch ex As Exception
@@ -351,6 +351,8 @@ Partial Public Class HydraMain
 
             dragging = True
 
+        Else
+            e.Effect = DragDropEffects.None
         End If
     End Sub
     Private Sub tabStrip1_MouseClick( _
@@ -369,7 +371,7 @@ Partial Public Class HydraMain
     Private Sub tabStrip1_MouseWheel( _
     ByVal sender As System.Object, _
     ByVal e As System.Windows.Forms.MouseEventArgs _
-    ) Handles tabStrip1.MouseWheel
+    ) Handles tabStrip1.MouseClick
         On Error Resume Next
         ' The middle button over the tab strip opens a new tab on Homepage.
         If e.Button = Windows.Forms.MouseButtons.Middle Then
@@ -470,14 +472,14 @@ Partial Public Class HydraMain
                         CreateNewBrowser(newDoc)
                         Items = Items.NextSibling
                     Loop
-                    Exit Sub
+                    Exit Do
                 End If
                 StoredItem = StoredItem.NextSibling
             Loop
             StoredItem.Dispose()
             x1.Dispose()
         End If
-        For I As Integer = 0 To Me.MdiChildren.Length - 2
+        For I As Integer = 0 To Me.MdiChildren.Length - 1
             Me.MdiChildren(I).Update()
         Next
 
@@ -516,7 +518,7 @@ Partial Public Class HydraMain
         On Error Resume Next
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
-            If activeDoc IsNot Nothing Then activeDoc.wb.Navigate2("javascript:void(s=document.body.style);void(z=s.getAttribute('zoom'));if(z){s.setAttribute('zoom',(parseInt(z)+10)+'%');}else s.setAttribute('zoom','500%');")
+            If activeDoc IsNot Nothing Then activeDoc.wb.Navigate2("javascript:void(s=document.body.style);void(z=s.getAttribute('zoom'));if(z){s.setAttribute('zoom','500%');}else s.setAttribute('zoom','500%');")
         End If
     End Sub
     Private Sub btnZoom200_Click( _
@@ -526,7 +528,7 @@ Partial Public Class HydraMain
         On Error Resume Next
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
-            If activeDoc IsNot Nothing Then activeDoc.wb.Navigate2("javascript:void(s=document.body.style);void(z=s.getAttribute('zoom'));if(z){s.setAttribute('zoom',(parseInt(z)+10)+'%');}else s.setAttribute('zoom','200%');")
+            If activeDoc IsNot Nothing Then activeDoc.wb.Navigate2("javascript:void(s=document.body.style);void(z=s.getAttribute('zoom'));if(z){s.setAttribute('zoom','200%');}else s.setAttribute('zoom','200%');")
         End If
     End Sub
     Private Sub btnZoom150_Click( _
@@ -536,7 +538,7 @@ Partial Public Class HydraMain
         On Error Resume Next
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
-            If activeDoc IsNot Nothing Then activeDoc.wb.Navigate2("javascript:void(s=document.body.style);void(z=s.getAttribute('zoom'));if(z){s.setAttribute('zoom',(parseInt(z)+10)+'%');}else s.setAttribute('zoom','150%');")
+            If activeDoc IsNot Nothing Then activeDoc.wb.Navigate2("javascript:void(s=document.body.style);void(z=s.getAttribute('zoom'));if(z){s.setAttribute('zoom','150%');}else s.setAttribute('zoom','150%');")
         End If
     End Sub
     Private Sub btnZoom100_Click( _
@@ -559,7 +561,7 @@ Partial Public Class HydraMain
         On Error Resume Next
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
-            If activeDoc IsNot Nothing Then activeDoc.wb.Navigate2("javascript:void(s=document.body.style);void(z=s.getAttribute('zoom'));if(z){s.setAttribute('zoom',(parseInt(z)+10)+'%');}else s.setAttribute('zoom','75%');")
+            If activeDoc IsNot Nothing Then activeDoc.wb.Navigate2("javascript:void(s=document.body.style);void(z=s.getAttribute('zoom'));if(z){s.setAttribute('zoom','75%');}else s.setAttribute('zoom','75%');")
         End If
     End Sub
     Private Sub btnZoom50_Click( _
@@ -569,7 +571,7 @@ Partial Public Class HydraMain
         On Error Resume Next
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
-            If activeDoc IsNot Nothing Then activeDoc.wb.Navigate2("javascript:void(s=document.body.style);void(z=s.getAttribute('zoom'));if(z){s.setAttribute('zoom',(parseInt(z)+10)+'%');}else s.setAttribute('zoom','50%');")
+            If activeDoc IsNot Nothing Then activeDoc.wb.Navigate2("javascript:void(s=document.body.style);void(z=s.getAttribute('zoom'));if(z){s.setAttribute('zoom','50%');}else s.setAttribute('zoom','50%');")
         End If
     End Sub
     Private Sub btnLarge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLarge.Click

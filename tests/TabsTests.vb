@@ -134,7 +134,8 @@ Public Class TabsTests
     End Sub
 
     ' J04: duplicate, close (remembered), reopen, a link dropped on the strip, the tab list menu, the
-    ' active-tabs window (its thumbnail selects the tab), close all (one tab on the home page).
+    ' active-tabs window (its thumbnail selects the tab), close all (one tab on the home page), a middle
+    ' click on the strip (another tab on the home page).
     <Fact>
     Public Sub ManageTabs_DuplicateCloseReopenDropListThumbnailsCloseAll()
         Profile()
@@ -174,6 +175,8 @@ Public Class TabsTests
         Main.Homepage = "http://127.0.0.1:1/home"
         Click("btnRemoveAllTabs_Click")
         Assert.Equal(New String() {"http://127.0.0.1:1/home"}, Urls())
+        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main.tabStrip1, New Object() {New MouseEventArgs(MouseButtons.Middle, 1, 5, 5, 0)})
+        Assert.Equal(New String() {"http://127.0.0.1:1/home", "http://127.0.0.1:1/home"}, Urls())
     End Sub
 
     ' J05: the Back button's list holds the tab's earlier pages (latest first) and opens one in the tab;
