@@ -40,11 +40,15 @@ Partial Public Class HydraMain
         e.Effect = DragDropEffects.Link
     End Sub
 
+    Private Sub treeRSS_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles treeRSS.DragLeave, tabStrip1.DragLeave
+        dragging = False
+    End Sub
+
     'handles return dragging on rss objects
     Private Sub treeRSS_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles treeRSS.DragOver
         Dim RSSPoint As Drawing.Point
         Dim dropnode As TreeNode
-        Dim ret As Boolean = e.Data.GetDataPresent("text")
+        Dim ret As Boolean = e.Data.GetDataPresent("text") AndAlso e.Data.GetDataPresent("UniformResourceLocator")
         If ret = True Then
             Try
 
@@ -64,6 +68,8 @@ Partial Public Class HydraMain
                 MessageBox.Show(ex.ToString())
             End Try
 
+        Else
+            e.Effect = DragDropEffects.None
         End If
     End Sub
 
@@ -75,7 +81,8 @@ Partial Public Class HydraMain
         Try
             ' Case-sensitive: only a lower-case "atom" in the link triggers conversion.
             If link.Contains("atom") Then
-                feed = Atom2RSS(link)
+                Dim converted As String = Atom2RSS(link)
+                If converted IsNot Nothing Then feed = converted
             End If
             ' Top-level nodes are feed types; dropping on a feed node files the new feed under its
             ' parent type.
@@ -107,7 +114,7 @@ Partial Public Class HydraMain
                 ' Only feed nodes open; type nodes have no parent.
                 If IsNothing(e.Node.Parent) Then Exit Sub
                 ' The tooltip holds the feed link set by LoadRSS. A link converted by Atom2RSS
-                ' ends in RSSFromAtom.xml, so it also matches here and opens in Atom mode.
+                ' has RSSFromAtom in its file name, so it also matches here and opens in Atom mode.
                 If e.Node.ToolTipText.ToUpper.Contains("ATOM") Then
                     Dim Feednew As New frmRSS(e.Node.ToolTipText, "Atom")
                     Feednew.Tag = "RSS"
@@ -155,6 +162,11 @@ Partial Public Class HydraMain
 
         HydraDBConnection.ConnectionString = My.MySettings.Default.HydraDBConnectionString
         HydraDBConnection.Open()
+        If HydraDBConnection.State <> System.Data.ConnectionState.Open Then
+            LoadingRSS = False
+            HydraDBConnection.Dispose()
+            Exit Sub
+        End If
         FeedTypeData.Connection = HydraDBConnection
         rssDetails.Connection = HydraDBConnection
         FeedTypeData.CommandText = "SELECT * FROM FeedTypes"
@@ -207,7 +219,8 @@ Partial Public Class HydraMain
 
 
                     If link.Contains("atom") Then
-                        link = Atom2RSS(link)
+                        Dim converted As String = Atom2RSS(link)
+                        If converted IsNot Nothing Then link = converted
                     End If
 
                     ' Keyed by feed ID. Collection raises an error for a key already present, and
@@ -272,8 +285,8 @@ Partial Public Class HydraMain
     ''' function's default value.
     ''' </summary>
     Private Function readVirtual(ByVal FlagID As Int32) As Integer
+        Dim VirtualConnection As New OleDbConnection, VirtCommand As New OleDbCommand
         Try
-            Dim VirtualConnection As New OleDbConnection, VirtCommand As New OleDbCommand
             VirtualConnection.ConnectionString = My.Settings.HydraDBConnectionString
             VirtualConnection.Open()
             ' FlagID is an Int32, so only digits reach the query text.
@@ -286,6 +299,8 @@ Partial Public Class HydraMain
             VirtualConnection.Dispose()
             readVirtual = VirtualCounted
         Catch ex As Exception
+        Finally
+            VirtualConnection.Dispose()
         End Try
     End Function
     ''' <summary>
@@ -298,12 +313,12 @@ Partial Public Class HydraMain
             Dim TempFileName As String
             Dim transform As New Mvp.Xml.Exslt.ExsltTransform
             xslpath = Application.StartupPath + "\RSS\xslt\atomtorss2.xslt"
-            TempFileName = "RSSFromAtom.xml"
+            TempFileName = "RSSFromAtom" & AtomPath.GetHashCode().ToString("X8") & ".xml"
             transform.SupportedFunctions = Mvp.Xml.Exslt.ExsltFunctionNamespace.All
             transform.MultiOutput = False
             transform.Load(xslpath)
-            ' AtomPath may be a URL or a file path. Every call writes the same temp file and
-            ' returns the same path, so a later conversion replaces an earlier one.
+            ' AtomPath may be a URL or a file path. Each source gets its own temp file, so a
+            ' later conversion of the same source replaces its earlier one.
             transform.Transform(AtomPath, Application.StartupPath + "\Temp\" & TempFileName)
             transform = Nothing
             Return Application.StartupPath + "\Temp\" & TempFileName
@@ -348,7 +363,7 @@ Partial Public Class HydraMain
                     If HasFiles(entry) = True Then
                         ' Only folders with content get a Tag, and treeFavorites_BeforeExpand
                         ' loads contents only for tagged nodes.
-                        folder.Tag = strArr(endIndex)
+                        folder.Tag = entry
                     End If
                 Catch
                 End Try
@@ -440,6 +455,8 @@ Partial Public Class HydraMain
                         ' favorites on the same host share one file and the last save wins.
                         favpics = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & host
                         favic.Save(favpics)
+                        favic.Dispose()
+                        icon.Dispose()
                         ' The current time is passed for both date arguments, and the icon file
                         ' name is passed last.
                         AddToFavorites(URLLink, "IE Favorites", Date.Now.ToString, Date.Now.ToString, IEcategory, IEPath(0), "", host)
@@ -460,6 +477,8 @@ Partial Public Class HydraMain
                 favpics = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & host
 
                 favic.Save(favpics)
+                favic.Dispose()
+                icon.Dispose()
                 AddToFavorites(URLLink, "IE Favorites", Date.Now.ToString, Date.Now.ToString, IEcategory, IEPath(0), "", host)
                 Application.DoEvents()
             Next
@@ -477,6 +496,8 @@ Partial Public Class HydraMain
             favic = icon.ToBitmap
             favpics = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & host
             favic.Save(favpics)
+            favic.Dispose()
+            icon.Dispose()
             AddToFavorites(URLLink, "IE Favorites", Date.Now.ToString, Date.Now.ToString, "Uncategorized", IEPath(0), "", host)
             Application.DoEvents()
         Next
@@ -486,8 +507,8 @@ Partial Public Class HydraMain
         Try
             If e.Button = MouseButtons.Left Then
                 If TypeOf (sender) Is TreeView Then
-                    If sender.selecteditem.Tag <> "" Then
-                        DisplayFavorite(sender.selecteditem.Tag)
+                    If sender.SelectedNode.Tag <> "" Then
+                        DisplayFavorite(sender.SelectedNode.Tag)
                     End If
                 Else
                     DisplayFavorite(sender.Tag)
@@ -583,6 +604,8 @@ Partial Public Class HydraMain
             Return Linky(1)
         Catch ex As Exception
         Finally
+            If rdr IsNot Nothing Then rdr.Close()
+            If fileStrm IsNot Nothing Then fileStrm.Close()
             fileStrm = Nothing
             rdr = Nothing
             lb = Nothing
@@ -639,7 +662,7 @@ Partial Public Class HydraMain
                 .Template = ""
                 .Url = ""
             End With
-            activeDoc = CType(Me.ActiveMdiChild, frmBrowser)
+            activeDoc = TryCast(Me.ActiveMdiChild, frmBrowser)
             If Not activeDoc Is Nothing Then
                 SearchProviderDef.Description = activeDoc.wb.DocumentTitle
                 SearchProviderDef.ShortName = activeDoc.wb.Document.Title

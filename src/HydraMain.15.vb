@@ -714,7 +714,7 @@ Partial Public Class HydraMain
             Me.btnStartRecording.Enabled = False
             Dim activeDoc As frmBrowser
             Dim HtmlEl As System.Windows.Forms.HtmlElement
-            activeDoc = Me.ActiveMdiChild
+            activeDoc = TryCast(Me.ActiveMdiChild, frmBrowser)
             If activeDoc IsNot Nothing Then
                 ' The same newLogin object is reused, so data from any earlier recording is
                 ' cleared first.

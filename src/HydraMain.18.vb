@@ -212,6 +212,7 @@ Partial Public Class HydraMain
         sCommand = New OleDbCommand
         ORConnection.ConnectionString = My.Settings.HydraDBConnectionString
         ORConnection.Open()
+        If ORConnection.State <> System.Data.ConnectionState.Open Then Exit Sub
         sCommand.Connection = ORConnection
         sCommand.CommandText = "SELECT * FROM RSSFeeds"
 

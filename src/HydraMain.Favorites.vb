@@ -47,6 +47,7 @@ Partial Public Class HydraMain
 
     ' The dragged link is kept in draggedLink, read from the URL drag format as the RSS tree does.
     Private Sub treefavorites_DragOver(ByVal sender As Object, ByVal e As DragEventArgs) Handles treefavorites.DragOver
+        e.Effect = DragDropEffects.None
         If e.Data.GetDataPresent("text") Then
             Try
                 draggedLink = System.Text.Encoding.ASCII.GetString(CType(e.Data.GetData("UniformResourceLocator"), System.IO.MemoryStream).ToArray()).TrimEnd(Chr(0))

@@ -341,6 +341,7 @@ Public Class RapidVideo
         On Error Resume Next
         Using dbcon As New OleDbConnection(sConn), cmd As New OleDbCommand
             dbcon.Open()
+            If dbcon.State <> System.Data.ConnectionState.Open Then Exit Sub
             cmd.Connection = dbcon
             cmd.CommandText = "Select * From Downloads"
             Dim reader As OleDbDataReader = cmd.ExecuteReader

@@ -262,6 +262,7 @@ Module modRSS
         On Error Resume Next
         cnn.ConnectionString = My.Settings.HydraDBConnectionString
         cnn.Open()
+        If cnn.State <> System.Data.ConnectionState.Open Then Return Nothing
         cmd.Connection = cnn
         cmd.CommandText = "SELECT * FROM RSSFeeds WHERE Address = ?"
         cmd.Parameters.AddWithValue("@Address", If(url, ""))
@@ -343,6 +344,7 @@ Module modRSS
         Dim nodeParts() As String = selectednode.Split("/")
         cnn.ConnectionString = My.Settings.HydraDBConnectionString
         cnn.Open()
+        If cnn.State <> System.Data.ConnectionState.Open Then Return Nothing
         cmd.Connection = cnn
         cmd.CommandText = "SELECT * FROM RSSVirtual WHERE FlagName = ?"
         cmd.Parameters.AddWithValue("@FlagName", If(nodeParts(0), ""))
