@@ -107,8 +107,10 @@ Partial Public Class HydraMain
                         HrefBeforeReplacement = SearchString1
                         SearchStringTemp = CurrentUrl.ToLower.Replace(HrefBeforeReplacement.ToLower, "{SearchString}")
                     Else
-                        ' The key and load handlers are not detached on this path, so keys typed
-                        ' afterwards keep appending to both strings.
+                        ' The key and load handlers are detached on this path too, so recording
+                        ' ends here as well.
+                        RemoveHandler activeDoc.wb.PreviewKeyDown, AddressOf wbr_key
+                        RemoveHandler activeDoc.wb.DocumentCompleted, AddressOf wbr_complete
                         MessageBoxEx.Show(msgSearchStringProblem.Text, "Hydra", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                         btnCurrentPageAdd.Enabled = True
                         Exit Sub
@@ -139,6 +141,7 @@ Partial Public Class HydraMain
             btnCurrentPageAdd.Enabled = True
 
         Catch
+            btnStopRecordingProvider.Enabled = True
             Exit Sub
 
         End Try
@@ -355,8 +358,8 @@ Partial Public Class HydraMain
                     Return "NoLanguage"
             End Select
 
-            ' The page URL is appended as is, without encoding.
-            Url = "http://www.tranexp.com:2000/InterTran?from=" & fromLang & "&to=" & toLang & "&type=url&url=" & urlToTranslate & "&text=Type+word+or+text+here...&Submit=Translate"
+            ' The page URL is appended with %, &, # and + escaped.
+            Url = "http://www.tranexp.com:2000/InterTran?from=" & fromLang & "&to=" & toLang & "&type=url&url=" & urlToTranslate.Replace("%", "%25").Replace("&", "%26").Replace("#", "%23").Replace("+", "%2B") & "&text=Type+word+or+text+here...&Submit=Translate"
             FinalUrl = Url
             Return FinalUrl
 
@@ -377,10 +380,10 @@ Partial Public Class HydraMain
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
                 ' The javascript: URL runs inside the current page. With text selected, that text
-                ' goes to translate_t unescaped; otherwise the page address, escaped, goes to
-                ' translate. Only the langpair value, source|target, differs among these handlers,
-                ' and ie passes the page's own character set.
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=ar|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=ar|en&tbb=1&ie='+e;};")
+                ' goes to translate_t with %, &, # and + escaped; otherwise the page address,
+                ' escaped, goes to translate. Only the langpair value, source|target, differs among
+                ' these handlers, and ie passes the page's own character set.
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=ar|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=ar|en&tbb=1&ie='+e;};")
             End If
         End If
 
@@ -391,7 +394,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=zh|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=zh|en&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=zh|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=zh|en&tbb=1&ie='+e;};")
             End If
         End If
     End Sub
@@ -400,7 +403,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=zh-CN|zh-TW&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=zh-CN|zh-TW&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=zh-CN|zh-TW&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=zh-CN|zh-TW&tbb=1&ie='+e;};")
             End If
         End If
     End Sub
@@ -409,7 +412,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=zh-TW|zh-CN&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=zh-TW|zh-CN&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=zh-TW|zh-CN&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=zh-TW|zh-CN&tbb=1&ie='+e;};")
             End If
         End If
     End Sub
@@ -418,7 +421,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=en|ar&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|ar&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=en|ar&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|ar&tbb=1&ie='+e;};")
             End If
         End If
     End Sub
@@ -427,7 +430,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=en|fr&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|fr&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=en|fr&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|fr&tbb=1&ie='+e;};")
             End If
 
         End If
@@ -437,7 +440,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=en|zh-CN&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|zh-CN&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=en|zh-CN&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|zh-CN&tbb=1&ie='+e;};")
             End If
 
 
@@ -448,7 +451,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=en|zh-TW&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|zh-TW&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=en|zh-TW&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|zh-TW&tbb=1&ie='+e;};")
             End If
 
         End If
@@ -458,7 +461,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=en|de&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|de&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=en|de&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|de&tbb=1&ie='+e;};")
             End If
 
         End If
@@ -468,7 +471,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=en|it&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|it&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=en|it&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|it&tbb=1&ie='+e;};")
             End If
 
         End If
@@ -478,7 +481,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=en|ja&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|ja&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=en|ja&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|ja&tbb=1&ie='+e;};")
             End If
 
         End If
@@ -488,7 +491,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=en|ko&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|ko&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=en|ko&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|ko&tbb=1&ie='+e;};")
             End If
 
         End If
@@ -498,7 +501,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=en|pt&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|pt&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=en|pt&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|pt&tbb=1&ie='+e;};")
             End If
 
 
@@ -509,7 +512,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=en|ru&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|ru&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=en|ru&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|ru&tbb=1&ie='+e;};")
             End If
 
 
@@ -520,7 +523,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=en|es&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|es&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=en|es&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=en|es&tbb=1&ie='+e;};")
             End If
 
         End If
@@ -530,7 +533,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=fr|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=fr|en&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=fr|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=fr|en&tbb=1&ie='+e;};")
             End If
 
 
@@ -543,7 +546,7 @@ Partial Public Class HydraMain
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
                 ' This handler sends the pair fr|de.
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=fr|de&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=fr|de&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=fr|de&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=fr|de&tbb=1&ie='+e;};")
             End If
 
 
@@ -554,7 +557,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=de|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=de|en&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=de|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=de|en&tbb=1&ie='+e;};")
             End If
 
 
@@ -565,7 +568,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=de|fr&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=de|fr&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=de|fr&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=de|fr&tbb=1&ie='+e;};")
             End If
 
 
@@ -576,7 +579,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=it|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=it|en&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=it|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=it|en&tbb=1&ie='+e;};")
             End If
         End If
     End Sub
@@ -585,7 +588,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=ja|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=ja|en&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=ja|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=ja|en&tbb=1&ie='+e;};")
             End If
 
 
@@ -596,7 +599,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=ko|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=ko|en&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=ko|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=ko|en&tbb=1&ie='+e;};")
             End If
 
 
@@ -607,7 +610,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=pt|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=pt|en&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=pt|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=pt|en&tbb=1&ie='+e;};")
             End If
 
 
@@ -618,7 +621,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=ru|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=ru|en&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=ru|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=ru|en&tbb=1&ie='+e;};")
             End If
 
         End If
@@ -628,7 +631,7 @@ Partial Public Class HydraMain
         If TypeOf Me.ActiveMdiChild Is frmBrowser Then
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+t+'&hl=en&langpair=es|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=es|en&tbb=1&ie='+e;};")
+                activeDoc.wb.Navigate2("javascript:var t=((window.getSelection&&window.getSelection())||(document.getSelection&&document.getSelection())||(document.selection &&document.selection.createRange&&document.selection.createRange().text));var e=(document.charset||document.characterSet);if(t!=''){location.href='http://translate.google.com/translate_t?text='+String(t).replace(/[%&#+]/g,function(c){return '%'+c.charCodeAt(0).toString(16).toUpperCase();})+'&hl=en&langpair=es|en&tbb=1&ie='+e;}else{location.href='http://translate.google.com/translate?u='+escape(location.href)+'&hl=en&langpair=es|en&tbb=1&ie='+e;};")
             End If
 
         End If
@@ -636,7 +639,7 @@ Partial Public Class HydraMain
 
 
     ''' <summary>
-    ''' Sends the current page address, unencoded, to the babelfish page translator with Language as
+    ''' Sends the current page address, escaped, to the babelfish page translator with Language as
     ''' the lp pair, such as "en_zh". Any exception is swallowed, so a failure leaves the page
     ''' unchanged.
     ''' </summary>
@@ -646,7 +649,7 @@ Partial Public Class HydraMain
         Try
             activeDoc = Me.ActiveMdiChild
             If (Not (activeDoc Is Nothing)) Then
-                Url = "http://babelfish.altavista.com/babelfish/trurl_pagecontent?lp=" & Language & "&url=" & activeDoc.wb.Url.ToString
+                Url = "http://babelfish.altavista.com/babelfish/trurl_pagecontent?lp=" & Language & "&url=" & activeDoc.wb.Url.ToString.Replace("%", "%25").Replace("&", "%26").Replace("#", "%23").Replace("+", "%2B")
 
                 activeDoc.wb.Navigate2(Url)
             End If
