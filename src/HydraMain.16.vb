@@ -104,7 +104,7 @@ Partial Public Class HydraMain
     ''' browser tab that is already showing a saved provider.
     ''' </summary>
     Public Sub PerformSearch(ByVal query As String)
-        ' Any exception ends the whole loop, so tabs after the one that failed are not searched
+        ' An exception in one tab skips only that tab; the tabs after it are still searched
         ' again.
         Try
             CreateNewTab(GetDefaultSearchProvider(query, CurUserName))
@@ -112,6 +112,7 @@ Partial Public Class HydraMain
             For i As Integer = 0 To Me.MdiChildren.Length - 1
                 If TypeOf (Me.MdiChildren(i)) Is frmBrowser Then
                     For Each ctl As Object In Me.MdiChildren(i).Controls
+                        Try
                         If TypeOf (ctl) Is exBrowser Then
                             Dim ToCheck As String = ctl.Document.Domain
                             Dim tst As String = ctl.document.url.ToString
@@ -149,6 +150,8 @@ Partial Public Class HydraMain
                                 SearchProviders.Dispose()
                             End If
                         End If
+                        Catch tabErr As Exception
+                        End Try
                     Next
                 End If
             Next
@@ -158,12 +161,12 @@ Partial Public Class HydraMain
     End Sub
 
     ''' <summary>
-    ''' Adds a query to the search history unless searchItems already contains it. The XML file is
+    ''' Adds a query to the search history unless the search box already lists it. The XML file is
     ''' appended to only when it exists, but the combo box and searchItems are updated either way.
     ''' </summary>
     Private Sub AddSearchItem(ByVal item As String)
         Try
-            If searchItems.Contains(item) = False Then
+            If item <> "" AndAlso Me.txSearchBox.Items.Contains(item) = False Then
                 If IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Search Items.xml") Then
                     Dim doc As New Chilkat.Xml
                     doc.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Search Items.xml")
@@ -175,8 +178,7 @@ Partial Public Class HydraMain
                     doc.Dispose()
                 End If
                 Me.txSearchBox.Items.Add(item)
-                ' Queries are joined with no separator, and the Contains check above tests against
-                ' this joined text.
+                ' Queries are joined with no separator.
                 searchItems += item
             Else
             End If
@@ -306,8 +308,8 @@ Partial Public Class HydraMain
                     ' The feed address comes from the node's ToolTipText, which is also the
                     ' Address key in RssFeeds.
                     channelToRemove = Me.treeRSS.SelectedNode.ToolTipText
-                    Me.treeRSS.SelectedNode.Remove()
                     Dim Conn As New System.Data.OleDb.OleDbConnection
+                    Try
                     With Conn
                         .ConnectionString = My.MySettings.Default.HydraDBConnectionString
 
@@ -337,8 +339,11 @@ Partial Public Class HydraMain
                         .Parameters.AddWithValue("Address", channelToRemove)
                         .ExecuteNonQuery()
                     End With
+                    Me.treeRSS.SelectedNode.Remove()
+                    Finally
                     Conn.Close()
                     Conn.Dispose()
+                    End Try
                 End If
             Else
             End If

@@ -590,12 +590,10 @@ Partial Public Class HydraMain
                 If MessageBoxEx.Show(msgDeleteRSSChannel.Text, "Delete RSS channel?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
 
                     Dim delFeedAddress As String = treeRSS.SelectedNode.ToolTipText
-                    ' The node leaves the tree before the database is touched. A failure below
-                    ' therefore still removes it from view.
-                    treeRSS.SelectedNode.Remove()
 
                     Dim ORConnection As OleDbConnection
                     ORConnection = New OleDbConnection
+                    Try
                     ORConnection.ConnectionString = My.Settings.HydraDBConnectionString
                     If Not ORConnection.State = ConnectionState.Closed Then
                         ORConnection.Close()
@@ -628,8 +626,12 @@ Partial Public Class HydraMain
                     ComRSS.Parameters.Add("@Address", OleDbType.VarChar).Value = delFeedAddress
                     ComRSS.ExecuteNonQuery()
 
+                    ' The node leaves the tree only once the feed is gone from the database.
+                    treeRSS.SelectedNode.Remove()
+                    Finally
                     ORConnection.Close()
                     ORConnection.Dispose()
+                    End Try
                 End If
             Else
             End If

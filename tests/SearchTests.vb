@@ -85,6 +85,10 @@ Public Class SearchTests
             Handler(main, "btnSuperSearch_Click")
             Assert.Equal({"cats"}, StoredItems(history))
             Assert.Equal(3, TabUrls(main).Count)
+            main.chkDontStoreSearchItems.Checked = False
+            main.txSearchBox.ComboBoxEx.Text = "cat" ' a part of an earlier query is another query
+            Handler(main, "btnSuperSearch_Click")
+            Assert.Equal({"cats", "cat"}, StoredItems(history))
 
             main.DefaultSearchProvider = "Nobody"
             Assert.StartsWith("http://www.google.com/custom?q=dogs&", main.GetDefaultSearchProvider("dogs", user))
