@@ -225,7 +225,7 @@ Partial Public Class HydraMain
 		On Error Resume Next
 		Dim url As String
 		url = Application.StartupPath & "\Helpers\SideBars\YahooMostPopular\yahoomostpopular.htm"
-		CreateSidebar(url, "Yahoo! Videos")
+		CreateSidebar(url, "Yahoo! Popular Searches")
 	End Sub
 
 	#End Region
@@ -298,7 +298,7 @@ Partial Public Class HydraMain
 	End Sub
 
 	Private Sub BtnDeleteCache_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDeleteCache.Click
-		' Any failure jumps to the end of the handler with no message. Files deleted before the
+		' Any failure jumps to the end of the handler and shows the error. Files deleted before the
 		' failure stay deleted.
 		On Error GoTo Error_Renamed
 		Dim Answer As DialogResult = MessageBoxEx.Show(msgDeleteCache.Text, "Hydra", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -330,7 +330,9 @@ Partial Public Class HydraMain
 			' delete.
 			dirI.Delete(True)
 		End If
+		Exit Sub
 Error_Renamed:
+		MessageBoxEx.Show(Err.Description, "Hydra", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
 	End Sub
 
@@ -360,7 +362,9 @@ Error_Renamed:
 
 			dirI.Delete(True)
 		End If
+		Exit Sub
 Error_Renamed:
+		MessageBoxEx.Show(Err.Description, "Hydra", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
 	End Sub
 
@@ -388,7 +392,9 @@ Error_Renamed:
 
 			dirI.Delete(True)
 		End If
+		Exit Sub
 Error_Renamed:
+		MessageBoxEx.Show(Err.Description, "Hydra", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
 	End Sub
 
@@ -526,7 +532,7 @@ Error_Renamed:
 	End Sub
 
 	Private Sub btnBloglinesSidebar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBloglinesSidebar.Click
-		CreateNewTab("http://www.bloglines.com/mobile")
+		CreateSidebar("http://www.bloglines.com/mobile", "Bloglines")
 	End Sub
 
 	Private Sub btnBloglinesFeeds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBloglinesFeeds.Click
