@@ -402,9 +402,12 @@ Partial Public Class HydraMain
                     dlg.ShowNewFolderButton = True
                     dlg.ShowDialog()
                     Dim savepath As String = dlg.SelectedPath
-                    ' Cancelling the dialog gives an empty path, and then nothing is saved.
-                    If savepath = "" Then Exit Sub
                     dlg.Dispose()
+                    ' Cancelling the dialog gives an empty path, and then nothing is saved.
+                    If savepath = "" Then
+                        bmp.Dispose()
+                        Exit Sub
+                    End If
                     ' The file is named after the document's domain, so a second capture of the
                     ' same domain into the same folder overwrites the first.
                     bmp.Save(savepath & "\" & activeDoc.wb.Document.Domain & ".bmp")
