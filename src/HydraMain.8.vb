@@ -120,12 +120,13 @@ Partial Public Class HydraMain
     End Sub
 
     Private Sub HydraMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Any exception jumps to the empty Catch and skips every later step. An early failure,
-        ' such as a cleaner call, leaves the window state and security options unsaved.
+        ' Cleaner and session steps have their own Catch, so a failure there still lets the
+        ' window state and security options be saved.
         Try
             ClosingHydra = True
             ' Stopped before teardown so no RSS tick runs while the window closes.
             timRSS.Stop()
+            Try
             Dim cleaner As New frmCleaner
             notIcon.Dispose()
             ' Mono's NotifyIcon does not join the container it is given, so the video downloader's
@@ -192,6 +193,8 @@ Partial Public Class HydraMain
                 End If
                 tabSession.Dispose()
             End If
+            Catch
+            End Try
             Dim regKey As RegistryKey
             Dim regKey12 As RegistryKey
             Dim regKey13 As RegistryKey
@@ -342,6 +345,7 @@ Partial Public Class HydraMain
                 SaveDocument(activeDocument)
                 Exit Sub
             End If
+            saveFileDialog1.FileName = ""
             saveFileDialog1.ShowDialog()
             If saveFileDialog1.FileName = "" Then
                 Exit Sub
