@@ -31,7 +31,7 @@ Public Class Login
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        ' Any exception ends the click without a message.
+        ' Any exception ends the click with an error message.
         Try
 
             'SELECT USER
@@ -139,7 +139,7 @@ Public Class Login
 
 
         Catch ex As Exception
-
+            MessageBoxEx.Show(ex.Message, "Hydra Browser", MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -156,7 +156,7 @@ Public Class Login
         Dim curTheme As String
 
         ' Item 0 is a fixed entry and is not removed.
-        For i = 1 To HydraMain.btnBookmarklets.SubItems.Count - 1
+        For i = HydraMain.btnBookmarklets.SubItems.Count - 1 To 1 Step -1
             HydraMain.btnBookmarklets.SubItems.Remove(i)
         Next
         HydraMain.LoadBookmarklets()
@@ -165,7 +165,7 @@ Public Class Login
         HydraMain.InitializeSettings()
 
         'LOAD PRESETS
-        For i = 2 To HydraMain.btnPresets.SubItems.Count - 1
+        For i = HydraMain.btnPresets.SubItems.Count - 1 To 2 Step -1
             HydraMain.btnPresets.SubItems(i).Dispose()
         Next
 
@@ -213,7 +213,7 @@ Public Class Login
             Dim xdom As New Chilkat.Xml
             xdom.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
 
-            For i = 4 To HydraMain.btnPresets.SubItems.Count - 1
+            For i = HydraMain.btnPresets.SubItems.Count - 1 To 4 Step -1
                 HydraMain.btnPresets.SubItems.RemoveAt(i)
             Next
 
@@ -237,7 +237,7 @@ Public Class Login
         End If
 
         ' Only the four built-in sidebar tabs survive; the rest belong to the previous user.
-        For i = 0 To HydraMain.TabControl1.Tabs.Count - 1
+        For i = HydraMain.TabControl1.Tabs.Count - 1 To 0 Step -1
             If HydraMain.TabControl1.Tabs(i).Text = "RSS" OrElse HydraMain.TabControl1.Tabs(i).Text = "Favorites" OrElse HydraMain.TabControl1.Tabs(i).Text = "Radio" OrElse HydraMain.TabControl1.Tabs(i).Text = "History" Then
             Else
                 HydraMain.TabControl1.Tabs(i).Dispose()

@@ -133,11 +133,13 @@ Public Class UsersTests
         Try
             main.CreateNewTab("http://127.0.0.1:1/admin")
             adminPage = main.ActiveMdiChild
+            main.btnPresets.SubItems.AddRange({New DevComponents.DotNetBar.ButtonItem With {.Text = "AdminA"}, New DevComponents.DotNetBar.ButtonItem With {.Text = "AdminB"}})
             attempts.Enqueue({"Bob", "b1"})
             LogIn(attempts, Sub() GetType(Hydra.HydraMain).GetMethod("btnLogin_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main, {main.btnLogin, EventArgs.Empty}))
             Assert.Equal("Bob", Hydra.ModDeclarations.CurUserName)
             Assert.False(main.btnUsers.Enabled)
             Assert.Contains("BobNews", main.btnPresets.SubItems.Cast(Of DevComponents.DotNetBar.BaseItem)().Select(Function(i) i.Text))
+            Assert.Empty(main.btnPresets.SubItems.Cast(Of DevComponents.DotNetBar.BaseItem)().Where(Function(i) i.Text.StartsWith("Admin")))
             Assert.DoesNotContain(adminPage, main.MdiChildren)
             Dim urls = main.MdiChildren.OfType(Of Hydra.frmBrowser)().Select(Function(f) f.wb.Url.ToString).ToList()
             Assert.Contains("http://127.0.0.1:1/bob1", urls)
