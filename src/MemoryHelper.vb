@@ -34,8 +34,8 @@ Public Class MemoryHelper
     Public Sub SaveSearchProvider(ByVal startUrl As String, ByVal searchString As String)
         Try
 
-            Dim ProviderCon As OleDbConnection = New OleDbConnection
-            Dim ProviderCmd As OleDbCommand = New OleDbCommand
+            Using ProviderCon As OleDbConnection = New OleDbConnection
+            Using ProviderCmd As OleDbCommand = New OleDbCommand
             ProviderCon.ConnectionString = My.Settings.HydraDBConnectionString
 
             If Not ProviderCon.State = ConnectionState.Closed Then
@@ -52,6 +52,8 @@ Public Class MemoryHelper
             ProviderCmd.Parameters.AddWithValue("startUrl", If(startUrl, String.Empty))
             ProviderCmd.ExecuteNonQuery()
             ProviderCon.Close()
+            End Using
+            End Using
         Catch ex As Exception
 
         End Try
