@@ -10,7 +10,7 @@ Public Class CurvedLine
 
     Private m_curveType As CurvedLineTypes = CurvedLineTypes.UpperLeftQuarterCirle
 
-    <System.ComponentModel.DefaultValue(GetType(CurvedLineTypes), "CurvedLineTypes.LowerLeftQuarterCirle")> _
+    <System.ComponentModel.DefaultValue(GetType(CurvedLineTypes), "UpperLeftQuarterCirle")> _
     <System.ComponentModel.Category("Line Properties")> _
     Public Property CurveType() As CurvedLineTypes
         Get
