@@ -150,12 +150,16 @@ Public Class PanelDegradado
         ' and is clipped.
         If Style = eStyles.Vs2005WithTitleBar Then
             pevent.Graphics.FillRectangle(Brushes.Black, 0, 0, Me.Width, 60)
-            pevent.Graphics.FillRectangle((New Drawing2D.LinearGradientBrush(rec, Color1, Color2, Mode)), 0, 60, Me.Width, Me.Height)
+            Using br As New Drawing2D.LinearGradientBrush(rec, Color1, Color2, Mode)
+                pevent.Graphics.FillRectangle(br, 0, 60, Me.Width, Me.Height)
+            End Using
 
 
         Else
 
-            pevent.Graphics.FillRectangle((New Drawing2D.LinearGradientBrush(rec, Color1, Color2, Mode)), rec)
+            Using br As New Drawing2D.LinearGradientBrush(rec, Color1, Color2, Mode)
+                pevent.Graphics.FillRectangle(br, rec)
+            End Using
         End If
         MyBase.OnPaint(pevent)
 
