@@ -26,10 +26,12 @@ Public Class RSSAddFeed
 
     Private Sub RSSAddFeed_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        Dim cn As New OleDb.OleDbConnection
+        Dim rs As OleDbDataReader = Nothing
+
         Try
 
             Dim CMD As OleDb.OleDbCommand
-            Dim cn As New OleDb.OleDbConnection
 
             CMD = New OleDbCommand
             cn.ConnectionString = My.Settings.HydraDBConnectionString
@@ -37,7 +39,6 @@ Public Class RSSAddFeed
             CMD.Connection = cn
             CMD.CommandText = "SELECT * FROM FeedTypes"
 
-            Dim rs As OleDbDataReader
             rs = CMD.ExecuteReader
             Do While rs.Read
                 Me.lkpType.Items.Add(rs("Description"))
@@ -51,6 +52,11 @@ Public Class RSSAddFeed
         Catch ex As Exception
 
             MsgBox(ex.Message)
+
+        Finally
+
+            If rs IsNot Nothing Then rs.Close()
+            cn.Close()
 
         End Try
 
@@ -144,8 +150,8 @@ Public Class RSSAddFeed
             ' test matches the one in the Shown handler, so the previewed title and the saved
             ' channel come from the same source.
             If Not Me.txRSSUrl.Text.ToUpper().Contains("ATOM") Then
-                ' CInt throws on empty or non-numeric refresh or keep-items text. The empty Catch
-                ' then leaves the dialog open, but a category created above stays.
+                ' CInt throws on empty or non-numeric refresh or keep-items text. The Catch
+                ' then shows the message and leaves the dialog open, but a category created above stays.
                 myChannel = FillChannel(Me.txRSSUrl.Text, NewRssCategoryNodeID, Me.txUsername.Text, Me.txPassword.Text, CInt(Me.txRefresh.Text))
             Else
                 myChannel = FillChannel(Atom2RSS(Me.txRSSUrl.Text), NewRssCategoryNodeID, Me.txUsername.Text, Me.txPassword.Text, CInt(Me.txRefresh.Text))
@@ -187,7 +193,8 @@ Public Class RSSAddFeed
             HydraMain.rssFeeds.Add(myChannel.Address)
             Me.Close()
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub

@@ -114,7 +114,7 @@ Public Class RssTests
         Return Hydra.My.MyProject.Forms.HydraMain
     End Function
 
-    ' J29: the add dialog reads the feed's title, keeps itself open on a non-numeric refresh, and on
+    ' J29: the add dialog reads the feed's title, keeps itself open and says why on a non-numeric refresh, and on
     ' Save stores the feed and its items under a new category and adds it to the feed tree.
     <Fact>
     Public Sub J29_SubscribeUnderANewCategory()
@@ -124,6 +124,7 @@ Public Class RssTests
             Assert.Equal("Local News", dlg.txRssFeedDescription.Text)
             dlg.txRefresh.Text = "soon"
             dlg.txKeepItems.Text = "2"
+            AnswerNextBox("OK")
             dlg.btnSave.PerformClick()
             Assert.True(dlg.Visible)
             Assert.Empty(Query("SELECT Title FROM RSSFeeds"))
