@@ -4,10 +4,10 @@ Imports DevComponents.DotNetBar
 Public Class RSSAddFlags
 
     Private Sub RSSAddFlags_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim dbConnection As New OleDbConnection
+        Dim dbreader As OleDbDataReader = Nothing
         Try
-            Dim dbConnection As New OleDbConnection
             Dim dbCommand As New OleDbCommand
-            Dim dbreader As OleDbDataReader
             dbConnection.ConnectionString = My.Settings.HydraDBConnectionString
 
             ' Clearing first keeps a reload from duplicating entries.
@@ -26,6 +26,9 @@ Public Class RSSAddFlags
             dbConnection.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If dbreader IsNot Nothing Then dbreader.Close()
+            dbConnection.Close()
         End Try
     End Sub
 
@@ -54,6 +57,8 @@ Public Class RSSAddFlags
             If MessageBoxEx.Show("Unexpected error just occured in the application!" & vbCrLf & "Would you like to send the error info to the developer?" & vbCrLf & "Error Description: " & ex.Message, "Unexpected error!", MessageBoxButtons.YesNo, MessageBoxIcon.Error) = Windows.Forms.DialogResult.Yes Then
                 AppManager.SendErrorInfo(ex.StackTrace, ex.Message, ex.TargetSite.Name)
             End If
+        Finally
+            dbConnection.Close()
         End Try
     End Sub
 
@@ -77,8 +82,8 @@ Public Class RSSAddFlags
                 dbConnection.Close()
                 ' The template folder is named after the flag. It is removed after the row is
                 ' gone, so if folder deletion throws, the flag is already deleted.
-                If My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "RSS\Reader Templates\" & flagName) = True Then
-                    My.Computer.FileSystem.DeleteDirectory(Application.StartupPath & "RSS\Reader Templates\" & flagName, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                If My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "\RSS\Reader Templates\" & flagName) = True Then
+                    My.Computer.FileSystem.DeleteDirectory(Application.StartupPath & "\RSS\Reader Templates\" & flagName, FileIO.DeleteDirectoryOption.DeleteAllContents)
                 End If
             End If
         Catch ex As Exception
