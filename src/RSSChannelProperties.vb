@@ -20,7 +20,7 @@ Public Class RSSChannelProperties
 
         Try
 
-            Dim conn As New System.Data.OleDb.OleDbConnection()
+            Using conn As New System.Data.OleDb.OleDbConnection()
             Dim comm As New System.Data.OleDb.OleDbCommand
 
             conn.ConnectionString = My.Settings.HydraDBConnectionString
@@ -33,7 +33,7 @@ Public Class RSSChannelProperties
             comm.Parameters.AddWithValue("@Address", titl)
 
             ' Create the DataReader object
-            Dim dr As System.Data.OleDb.OleDbDataReader = comm.ExecuteReader()
+            Using dr As System.Data.OleDb.OleDbDataReader = comm.ExecuteReader()
 
             ' Only the first matching row is read.
             If dr.HasRows Then
@@ -73,6 +73,8 @@ Public Class RSSChannelProperties
                 txRefreshInterval.Text = TimeToLive
 
             End If
+            End Using
+            End Using
 
         Catch
         End Try
@@ -89,16 +91,16 @@ Public Class RSSChannelProperties
 
         Try
 
-            Dim conn As New System.Data.OleDb.OleDbConnection()
+            Using conn As New System.Data.OleDb.OleDbConnection()
             Dim comm As New System.Data.OleDb.OleDbCommand
 
             conn.ConnectionString = My.Settings.HydraDBConnectionString
             conn.Open()
 
             comm.Connection = conn
-            ' The row to update is matched on the Title text, not on Address.
+            ' The row to update is matched on the Address the form was loaded with.
             comm.CommandText = "UPDATE RSSFeeds SET Username = ?, [Password] = ?,TimeToLive = ?" & _
-            ",KeepItems = ?,DownloadEnclosures = ?,ScheduleEnclosures = ? WHERE Title = ?;"
+            ",KeepItems = ?,DownloadEnclosures = ?,ScheduleEnclosures = ? WHERE Address = ?;"
             ' These must be added in the same order as the ? placeholders above.
             comm.Parameters.AddWithValue("@Username", txUsername.Text)
             comm.Parameters.AddWithValue("@Password", txPassword.Text)
@@ -108,13 +110,15 @@ Public Class RSSChannelProperties
             comm.Parameters.AddWithValue("@KeepItems", CInt(txKeepLast.Text))
             comm.Parameters.AddWithValue("@DownloadEnclosures", chkDownloadEnclosures.Checked)
             comm.Parameters.AddWithValue("@ScheduleEnclosures", txScheduledTime.Text)
-            comm.Parameters.AddWithValue("@Title", txTitle.Text)
+            comm.Parameters.AddWithValue("@Address", titl)
             comm.ExecuteNonQuery()
 
             conn.Close()
+            End Using
 
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
