@@ -25,12 +25,13 @@ Public Class RadioAddStation
             Do While rd.Read
                 cbCategory.Items.Add(rd.Item(0))
             Loop
+            rd.Close()
+            conn.Close()
 
 
             ' When Station has no rows, Items(0) throws and the Catch below leaves the combo box
             ' empty.
             cbCategory.Text = cbCategory.Items.Item(0).ToString
-            conn.Close()
 
         Catch ex As Exception
         End Try
@@ -94,11 +95,14 @@ Public Class RadioAddStation
             cmd.Parameters.AddWithValue("?", strWebsite)
             cmd.Parameters.AddWithValue("?", strUri)
             cmd.Connection = conn
-            cmd.ExecuteNonQuery()
-
-            conn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                conn.Close()
+            End Try
 
         Catch ex As Exception
+            MessageBoxEx.Show("The station could not be saved: " & ex.Message, "Save Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
