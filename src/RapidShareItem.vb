@@ -227,9 +227,14 @@ Public Class RapidShareItem
 
     Private Sub RSD_eSize(ByVal sSize As String) Handles RSD.eSize
 
-        ' The sSize argument is ignored and the size is read from RSD. CInt throws
-        ' OverflowException above 2,147,483,647 bytes.
-        Me.Size = CInt(RSD.Size)
+        ' The sSize argument is ignored and the size is read from RSD. Sizes above
+        ' 2,147,483,647 bytes do not fit Size, so only their text is shown.
+        Dim lSize As Long = CLng(RSD.Size)
+        If lSize > Integer.MaxValue Then
+            Me.SubItems(2).Text = SetBytes(lSize)
+        Else
+            Me.Size = CInt(lSize)
+        End If
 
     End Sub
 
