@@ -115,6 +115,7 @@ Public Class RapidVideo
                         context1_proxy.Enabled = True
                         context1_pause.Enabled = False
                     ElseIf rt.Status = RsDownloader._Status.Waiting Then
+                        context1_del.Enabled = False
                         context1_resume.Enabled = False
                         context1_resume.Font = New System.Drawing.Font(context1_resume.Font, System.Drawing.FontStyle.Regular)
                         context1_proxy.Enabled = False
