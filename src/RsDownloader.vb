@@ -219,6 +219,7 @@ Public Class RsDownloader
 
         Dim sUrls() As String
         sUrls = Split(Url, "/")
+        If Not Url.Contains("://") Then sUrls = Split("http://" & Url, "/")
         Dim sURI As String
 
 
@@ -265,7 +266,7 @@ Public Class RsDownloader
         Dim ImageIco As String = Trim(ImageURL)
         Try
 
-            If Not ImageIco.ToLower.StartsWith("https://") Then
+            If Not (ImageIco.ToLower.StartsWith("https://") OrElse ImageIco.ToLower.StartsWith("http://")) Then
                 ImageIco = "https://" + ImageIco
             End If
             wClient = New WebClient()
@@ -435,7 +436,7 @@ Public Class RsDownloader
     ' Occurs when an asynchronous file download operation completes.
     Public Sub DownloadCompleted(ByVal sender As Object, ByVal e As System.Net.UploadStringCompletedEventArgs)
         Dim str As String
-        Dim iPos As Short
+        Dim iPos As Integer
         Try
 
             'everything is ok so resume operations
@@ -606,7 +607,7 @@ Public Class RsDownloader
     Public Sub DownloadProgress(ByVal sender As Object, ByVal e As System.Net.UploadProgressChangedEventArgs)
         ' The /1024 on both sides cancels; e.g. 524288 of 2097152 bytes gives 25. The values come
         ' from the response body of the upload.
-        RaiseEvent ProgressChanged(Convert.ToInt32(Math.Round(CInt(Math.Round((e.BytesReceived / 1024 * 100) / (e.TotalBytesToReceive / 1024))))))
+        If e.TotalBytesToReceive > 0 Then RaiseEvent ProgressChanged(Convert.ToInt32(Math.Round(CInt(Math.Round((e.BytesReceived / 1024 * 100) / (e.TotalBytesToReceive / 1024))))))
         _lBytes = e.BytesReceived
         RaiseEvent eReceived(e.BytesReceived)
     End Sub
@@ -622,7 +623,6 @@ Public Class RsDownloader
         ' Bytes received since the previous one-second tick, e.g. 300000 then 420000 gives 120000.
         RaiseEvent Speed(CInt(_lBytes - i))
         i = _lBytes
-        _lBytes = 0
     End Sub
 
 End Class
