@@ -16,7 +16,7 @@ Public Class RssTemplateAdd
             lstTemplates.ResetHeaderHandler()
 
             Dim Cmd As OleDb.OleDbCommand
-            Dim Con As New OleDb.OleDbConnection()
+            Using Con As New OleDb.OleDbConnection()
             Cmd = New OleDb.OleDbCommand
             Dim Per As OleDb.OleDbDataReader
 
@@ -31,7 +31,9 @@ Public Class RssTemplateAdd
             End While
 
             Con.Close()
-        Catch
+            End Using
+        Catch ex As Exception
+            MessageBoxEx.Show(ex.Message, "Hydra RSS", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -51,7 +53,7 @@ Public Class RssTemplateAdd
 
             ' Both fields must be non-empty; whitespace-only text still passes.
             If txName.Text <> "" And txFile.Text <> "" Then
-                Dim Con As New OleDb.OleDbConnection()
+                Using Con As New OleDb.OleDbConnection()
                 Dim Cmd As New OleDb.OleDbCommand
 
                 Con.ConnectionString = My.Settings.HydraDBConnectionString
@@ -64,12 +66,14 @@ Public Class RssTemplateAdd
                 Cmd.Parameters.AddWithValue("@templatePath", txFile.Text)
                 Cmd.ExecuteNonQuery()
                 Con.Close()
+                End Using
             Else
                 MessageBoxEx.Show(msgRSSTemplateDataMissing.Text, "Hydra RSS", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
             End If
 
         Catch ex As Exception
+            MessageBoxEx.Show(ex.Message, "Hydra RSS", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
 
@@ -80,14 +84,14 @@ Public Class RssTemplateAdd
     End Sub
 
     Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
-        On Error Resume Next
+        Try
         If MessageBoxEx.Show(msgRSSTemplateDelete.Text, "Hydra RSS", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
 
             ' Deletion keys on the displayed name alone.
             If lstTemplates.SelectedItems(0).Text <> "" Then
 
                 Dim Cmd As OleDb.OleDbCommand
-                Dim Con As New OleDb.OleDbConnection()
+                Using Con As New OleDb.OleDbConnection()
                 Cmd = New OleDb.OleDbCommand
 
                 Con.ConnectionString = My.Settings.HydraDBConnectionString
@@ -100,9 +104,14 @@ Public Class RssTemplateAdd
                 Cmd.Parameters.AddWithValue("@TemplateName", lstTemplates.SelectedItems(0).Text)
                 Cmd.ExecuteNonQuery()
                 Con.Close()
+                End Using
 
+                RssTemplateAdd_Load(Me, EventArgs.Empty)
             End If
         End If
+        Catch ex As Exception
+            MessageBoxEx.Show(ex.Message, "Hydra RSS", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label3.Click
