@@ -97,7 +97,7 @@ Public Class clAutoLogins
             Dim myNewChild2 As Xml
             ' Only an existing logins.xml is updated; when the file is absent nothing is written.
             If IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\" & "logins.xml") = True Then
-                mXml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\" & "logins.xml")
+                If mXml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\" & "logins.xml") = False Then Throw New IO.IOException("logins.xml could not be read")
                 ' A login already stored with the same starturl triggers the confirmation below.
                 Chld = mXml.SearchForContent(Nothing, "starturl", StartURL)
                 If Not Chld Is Nothing Then
@@ -123,9 +123,10 @@ Public Class clAutoLogins
                     mXml.AddChildTree(myNewChild2)
                 End If
                 ' Reached from both branches once the new login node has been added.
-                mXml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\" & "logins.xml")
+                If mXml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\" & "logins.xml") = False Then Throw New IO.IOException("logins.xml could not be written")
             End If
         Catch ex As Exception
+            MsgBox("The login could not be saved: " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 End Class

@@ -67,6 +67,25 @@ Public Class LoginsManagerTests
         End Using
     End Sub
 
+    ' Remove takes the login by its start address, though an earlier login ends at that address.
+    <Fact>
+    Public Sub LoginsManager_RemovesTheLoginWithTheSelectedStartAddress()
+        Using p As New ProfileFolder
+            Dim file As String = p.FilePath("logins.xml")
+            Dim data As String = "user|" & Hydra.Encrypt("alice", p.User) & "$"
+            System.IO.File.WriteAllText(file, "<logins><login><entereddata>" & data & "</entereddata><starturl>http://127.0.0.1/a</starturl><endurl>http://127.0.0.1/b</endurl><clickon>go</clickon></login>" &
+                "<login><entereddata>" & data & "</entereddata><starturl>http://127.0.0.1/b</starturl><endurl>http://127.0.0.1/b/home</endurl><clickon>go</clickon></login></logins>")
+            Using dialog As New Hydra.frmLogins
+                dialog.Show()
+                dialog.lstForms.Items(1).Selected = True
+                dialog.btnRemove.PerformClick()
+            End Using
+            Dim saved As New System.Xml.XmlDocument()
+            saved.Load(file)
+            Assert.Equal("http://127.0.0.1/a", saved.SelectSingleNode("/logins/login/starturl").InnerText)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub SaveToDatabase_SameStartAddress_SavedOnlyWhenConfirmed()
         Using p As New ProfileFolder
@@ -81,6 +100,9 @@ Public Class LoginsManagerTests
             ProfileFolder.Answer("Yes", Sub() login.SaveToDatabase())
             saved.Load(file)
             Assert.Equal(2, saved.SelectNodes("/logins/login").Count)
+            System.IO.File.WriteAllText(file, "<logins><login>") ' unreadable: left as it is, and the user is told
+            ProfileFolder.Answer("OK", Sub() login.SaveToDatabase())
+            Assert.Equal("<logins><login>", System.IO.File.ReadAllText(file))
         End Using
     End Sub
 End Class
