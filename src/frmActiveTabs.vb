@@ -14,15 +14,16 @@ Public Class frmActiveTabs
 
                 ' Captures twice with DoEvents between, so the second capture includes painting
                 ' done by the queued messages.
-                HydraMain.MdiChildren(x).DrawToBitmap(bmp, HydraMain.MdiChildren(x).RestoreBounds())
+                HydraMain.MdiChildren(x).DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
                 Application.DoEvents()
-                HydraMain.MdiChildren(x).DrawToBitmap(bmp, HydraMain.MdiChildren(x).RestoreBounds())
+                HydraMain.MdiChildren(x).DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
                 Threading.Thread.Sleep(200)
                 Application.DoEvents()
                 ' The title is drawn on the full-size capture before shrinking, so it scales down
                 ' with the image.
                 RenderImage(HydraMain.MdiChildren(x).Text, bmp)
                 Dim out As Image = bmp.GetThumbnailImage(221, 178, New Image.GetThumbnailImageAbort(AddressOf ThumbNailAbort), IntPtr.Zero)
+                bmp.Dispose()
 
                 Dim pic As New PictureBox
                 Dim gp1 As New DevComponents.DotNetBar.Controls.GroupPanel
@@ -77,7 +78,7 @@ Public Class frmActiveTabs
     Private Sub ClickOnImage(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             Dim x As Integer
-            For x = 0 To CType(HydraMain.tabStrip1.Tabs.Count, Integer)
+            For x = 0 To CType(HydraMain.tabStrip1.Tabs.Count, Integer) - 1
                 If HydraMain.tabStrip1.Tabs(x).Text = sender.tag Then
                     HydraMain.tabStrip1.SelectedTab = HydraMain.tabStrip1.Tabs(x)
                     Me.Close()
