@@ -491,8 +491,8 @@ Partial Public Class HydraMain
                         Dim sTest As String = CStr(el.getAttribute("src", 0))
                         If Not (sTest Is Nothing OrElse sTest.Length = 0) Then
                             Dim elName As String = CStr(el.getAttribute("name", 0))
-                            If Not sTest.Contains("http:") Then
-                                sTest = exb.Url.ToString & sTest
+                            If Not Uri.IsWellFormedUriString(sTest, UriKind.Absolute) Then
+                                sTest = New Uri(exb.Url, sTest).ToString
                             End If
                             Dim URLparts() As String = sTest.Split("/"c)
                             ' One WebClient is used per image and each download runs

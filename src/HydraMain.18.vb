@@ -646,6 +646,7 @@ Partial Public Class HydraMain
         Try
             Dim curString As String = txSearchBox.ComboBoxEx.Text
             If curString <> "" Then
+                curString = Uri.EscapeDataString(curString)
 
                 ' One tab opens per engine, in this order. An empty search box opens nothing.
                 CreateNewTab("http://www.google.com/search?hl=en&q=" & curString & "&btnG=Google+Search")
@@ -665,6 +666,7 @@ Partial Public Class HydraMain
         Try
             Dim curString As String = txSearchBox.ComboBoxEx.Text
             If curString <> "" Then
+                curString = Uri.EscapeDataString(curString)
                 ' The same pattern for image search, across four engines.
                 CreateNewTab("http://images.google.com/images?hl=en&q=" & curString & "&um=1&ie=UTF-8&sa=N&tab=wi")
                 CreateNewTab("http://images.search.yahoo.com/search/images;_ylt=A9iby4SZVxNH5SIAqU.LuLkF?ei=UTF-8&fr=&fr2=sfp&p=" & curString)
@@ -682,6 +684,7 @@ Partial Public Class HydraMain
         Try
             Dim curString As String = txSearchBox.ComboBoxEx.Text
             If curString <> "" Then
+                curString = Uri.EscapeDataString(curString)
                 ' The same pattern for video search, across four engines.
                 CreateNewTab("http://video.google.com/videosearch?hl=en&q=" & curString & "&um=1&ie=UTF-8&sa=N&tab=iv")
                 CreateNewTab("http://video.search.yahoo.com/video;_ylt=A0geu_LgQxNHWsQAbh2l87UF?ei=UTF-8&fr2=tab-web&fr=&p=" & curString)

@@ -15,8 +15,9 @@ Partial Public Class HydraMain
             Dim searchtext As String
             searchtext = txSearchBox.ComboBoxEx.Text
             ' An empty search box opens no tabs. Otherwise three reference sites open in this
-            ' fixed order, with the raw text appended to each URL.
+            ' fixed order, with the escaped text appended to each URL.
             If searchtext <> "" Then
+                searchtext = Uri.EscapeDataString(searchtext)
                 CreateNewTab("http://en.wikipedia.org/wiki/" & searchtext)
                 CreateNewTab("http://www.answers.com/" & searchtext)
                 CreateNewTab("http://encarta.msn.com/encnet/refpages/search.aspx?q=" & searchtext)

@@ -208,7 +208,7 @@ Partial Public Class frmBrowser
                     sName = v.GetChildContent("name")
                     sValue = v.GetChildContent("contents")
                     If Not (sValue) Is Nothing Then
-                        wb.Document.All(sName).InnerText = sValue
+                        wb.Document.All(sName).SetAttribute("value", sValue)
                     End If
                     v = v.NextSibling
                 End While
@@ -262,7 +262,7 @@ Partial Public Class frmBrowser
                     End If
                     grp = grp.NextSibling
                 Loop
-                grp.Dispose()
+                If Not grp Is Nothing Then grp.Dispose()
                 bml.Dispose()
             End If
         Catch

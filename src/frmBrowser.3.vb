@@ -28,7 +28,7 @@ Partial Public Class frmBrowser
         If sURL = "" Then
             mnuLink1.Enabled = False
         Else
-            If oElement.InnerHtml.StartsWith("javascript:") Then
+            If sURL.StartsWith("javascript:", StringComparison.OrdinalIgnoreCase) Then
                 mnuLink1.Enabled = False
             Else
                 mnuLink1.Enabled = True
@@ -86,7 +86,7 @@ Partial Public Class frmBrowser
                     Loop
                     Sect = Sect.NextSibling
                 Loop
-                Sect.Dispose()
+                If Sect IsNot Nothing Then Sect.Dispose()
                 XML.Dispose()
             End If
         Catch
@@ -115,8 +115,8 @@ Partial Public Class frmBrowser
             ImageDir = My.Computer.FileSystem.SpecialDirectories.MyPictures & "\Downloaded Images\"
 
             Dim FileDialog As New FolderBrowserDialog
-            FileDialog.ShowDialog()
-            ImageDir = FileDialog.SelectedPath
+            FileDialog.SelectedPath = ImageDir
+            If FileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then ImageDir = FileDialog.SelectedPath
 
 
             For Each x As IHTMLElement In imgs
@@ -125,8 +125,8 @@ Partial Public Class frmBrowser
                 If Not (src Is Nothing OrElse src.Length = 0) Then
                     Dim name As String = x.getAttribute("name", 0)
 
-                    If Not src.Contains("http:") Then
-                        src = wb.Url.ToString + src
+                    If Not Uri.IsWellFormedUriString(src, UriKind.Absolute) Then
+                        src = New Uri(wb.Url, src).ToString
                     End If
 
                     Dim imgName As String() = src.Split("/")
@@ -162,9 +162,8 @@ Partial Public Class frmBrowser
 
                 If Not CurBrowser Is Nothing Then
                     Dim docRect As Rectangle
-                    Dim bmp As New Bitmap(CurBrowser.wb.Width, CurBrowser.wb.Height)
-                    CurBrowser.wb.DrawToBitmap(bmp, CurBrowser.RestoreBounds)
-                    CurBrowser.wb.DrawToBitmap(bmp, CurBrowser.RestoreBounds)
+                    Using bmp As New Bitmap(CurBrowser.wb.Width, CurBrowser.wb.Height)
+                    CurBrowser.wb.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
                     Dim Res As DialogResult = saveFileDialog1.ShowDialog()
 
                     If saveFileDialog1.FileName = "" Then
@@ -174,9 +173,13 @@ Partial Public Class frmBrowser
                     If Res = System.Windows.Forms.DialogResult.OK Then
                         bmp.Save(saveFileDialog1.FileName)
                     End If
+                    End Using
                 End If
             End If
-        Catch
+        Catch ex As Exception
+            Dim frmError As New frmError
+            frmError.err = ex
+            frmError.ShowDialog()
         End Try
     End Sub
 #End Region
@@ -242,7 +245,7 @@ Partial Public Class frmBrowser
         Try
             Dim sURL As String
             sURL = Me.oElement.GetAttribute("href")
-            Process.Start("mailto:?subject='WebLink'&body=" & sURL)
+            Process.Start("mailto:?subject='WebLink'&body=" & Uri.EscapeDataString(sURL))
         Catch
         End Try
     End Sub
@@ -274,7 +277,7 @@ Partial Public Class frmBrowser
             If ImgSave.ShowDialog = Windows.Forms.DialogResult.OK Then
                 If ImgSave.FileName = String.Empty Then Exit Sub
                 LoadWebImageToPictureBox(pic, mnuImage1.Tag.ToString)
-                pic.Image.Save(ImgSave.FileName, System.Drawing.Imaging.ImageFormat.Gif)
+                pic.Image.Save(ImgSave.FileName, ImageFormatForFile(ImgSave.FileName))
             End If
         Catch ex As Exception
             Dim frmError As New frmError
@@ -285,6 +288,21 @@ Partial Public Class frmBrowser
             ImgSave.Dispose()
         End Try
     End Sub
+
+    Private Function ImageFormatForFile(ByVal FileName As String) As System.Drawing.Imaging.ImageFormat
+        Select Case System.IO.Path.GetExtension(FileName).ToLowerInvariant()
+            Case ".jpg", ".jpeg", ".jpe"
+                Return System.Drawing.Imaging.ImageFormat.Jpeg
+            Case ".png"
+                Return System.Drawing.Imaging.ImageFormat.Png
+            Case ".bmp"
+                Return System.Drawing.Imaging.ImageFormat.Bmp
+            Case ".tif", ".tiff"
+                Return System.Drawing.Imaging.ImageFormat.Tiff
+            Case Else
+                Return System.Drawing.Imaging.ImageFormat.Gif
+        End Select
+    End Function
 
     Private Sub btnImagePropertiesShortcut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnImagePropertiesShortcut.Click
         Try
@@ -479,8 +497,8 @@ Partial Public Class frmBrowser
     Private Sub btnFillForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnusername.Click, btnPassword.Click, btnIdentName.Click, btnIdentlastName.Click, btnMiddleName.Click, btnAddress.Click, btnIdentPOBox.Click, btnIdentCity.Click, btnIdentState.Click, btnIdentCountry.Click, btnPhone.Click, btnIdentEmail.Click, btnIdentWeb.Click, btnIdentFax.Click, btnIdentMobile.Click
         On Error Resume Next
 
-        oElement.InnerText = ""
-        oElement.InnerText = sender.tag.ToString
+        oElement.SetAttribute("value", "")
+        oElement.SetAttribute("value", sender.tag.ToString)
     End Sub
 
     Private Sub btnAddToBookmarklets_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddToBookmarklets.Click
@@ -609,7 +627,9 @@ Partial Public Class frmBrowser
             If QueryTerm = "" Then
                 QueryTerm = InputBox("Please enter your search term...", "Hydra Browser")
             End If
+            If QueryTerm = "" Then Exit Sub
 
+            QueryTerm = Uri.EscapeDataString(QueryTerm)
             HydraMain.CreateNewTab("http://www.google.com/search?hl=en&q=" & QueryTerm & "&btnG=Google+Search")
             HydraMain.CreateNewTab("http://search.yahoo.com/search;_ylt=A0geu_LgQxNHWsQAdx2l87UF?p=" & QueryTerm & "&ei=utf-8&iscqry=&fr=sfp")
             HydraMain.CreateNewTab("http://www.ask.com/web?q=" & QueryTerm & "&search=&qsrc=0&o=0&l=dir")
