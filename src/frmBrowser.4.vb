@@ -13,9 +13,11 @@ Partial Public Class frmBrowser
     Private Sub btnImageSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImageSearch.Click
         Try
             Dim SearchTerm As String = HydraMain.GetSelectedText(wb)
-            ' InputBox returns an empty string when cancelled, so the tabs below still open, with
-            ' no term.
+            ' InputBox returns an empty string when cancelled, so the handler returns without
+            ' opening any tabs.
             If SearchTerm = "" Then SearchTerm = InputBox(msgPleaseEnterSearchTerm.Text, "Hydra Browser")
+            If SearchTerm = "" Then Exit Sub
+            SearchTerm = Uri.EscapeDataString(SearchTerm)
             HydraMain.CreateNewTab("http://images.google.com/images?hl=en&q=" & SearchTerm & "&um=1&ie=UTF-8&sa=N&tab=wi")
             HydraMain.CreateNewTab("http://images.search.yahoo.com/search/images;_ylt=A9iby4SZVxNH5SIAqU.LuLkF?ei=UTF-8&fr=&fr2=sfp&p=" & SearchTerm)
             HydraMain.CreateNewTab("http://www.ask.com/pictures?q=" & SearchTerm & "&qsrc=2072&o=0&l=dir")
@@ -31,6 +33,8 @@ Partial Public Class frmBrowser
         Try
             Dim SearchTerm As String = HydraMain.GetSelectedText(wb)
             If SearchTerm = "" Then SearchTerm = InputBox(msgPleaseEnterSearchTerm.Text, "Hydra Browser")
+            If SearchTerm = "" Then Exit Sub
+            SearchTerm = Uri.EscapeDataString(SearchTerm)
             HydraMain.CreateNewTab("http://video.google.com/videosearch?hl=en&q=" & SearchTerm & "&um=1&ie=UTF-8&sa=N&tab=iv")
             HydraMain.CreateNewTab("http://video.search.yahoo.com/video;_ylt=A0geu_LgQxNHWsQAbh2l87UF?ei=UTF-8&fr2=tab-web&fr=&p=" & SearchTerm)
             HydraMain.CreateNewTab("http://www.ask.com/video?q=" & SearchTerm & "&qsrc=179&o=0&l=dir")
@@ -44,6 +48,8 @@ Partial Public Class frmBrowser
         Try
             Dim SearchTerm As String = HydraMain.GetSelectedText(wb)
             If SearchTerm = "" Then SearchTerm = InputBox(msgPleaseEnterSearchTerm.Text, "Hydra Browser")
+            If SearchTerm = "" Then Exit Sub
+            SearchTerm = Uri.EscapeDataString(SearchTerm)
             ' The term is appended as a page path here and on the next line, but as a query value
             ' on the line after.
             HydraMain.CreateNewTab("http://en.wikipedia.org/wiki/" & SearchTerm)
