@@ -5,8 +5,8 @@ Public Class frmCleaner
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Dim AllUsersKey As RegistryKey = _
-          Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", True)
+            Using AllUsersKey As RegistryKey = _
+          Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", False)
             ' GetValue falls back to "", which Directory.Exists treats as missing, so the label
             ' keeps its current text. If the Shell Folders key can't be opened, AllUsersKey is
             ' Nothing and the Catch leaves every label, including Label8, unchanged.
@@ -22,6 +22,7 @@ Public Class frmCleaner
             If Directory.Exists(AllUsersKey.GetValue("Cache", "")) Then
                 Label5.Text = AllUsersKey.GetValue("Cache", "")
             End If
+            End Using
             ' This fixed path must match the one Deltemp cleans.
             If Directory.Exists("C:\Documents and Settings\" & Environment.UserName & "\Local Settings\Temp") Then
                 Label8.Text = "C:\Documents and Settings\" & Environment.UserName & "\Local Settings\Temp"
@@ -142,12 +143,13 @@ Public Class frmCleaner
     Public Sub Deltypedurls()
         'This sub will delete the typed URLs key elements by deleting the key itself and creating it again
         Try
-            Dim AllUsersKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer", True)
+            Using AllUsersKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer", True)
             ' CreateSubKey makes sure the key exists before DeleteSubKeyTree, which throws when
             ' the key is missing. The key is left absent afterwards, and the empty Catch also
             ' covers the case where the parent key can't be opened.
             AllUsersKey.CreateSubKey("TypedURLs")
             AllUsersKey.DeleteSubKeyTree("TypedURLs")
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -159,9 +161,10 @@ Public Class frmCleaner
         'This sub will delete the recently view documents by deleting the key that contains the elements and creating it again
 
         Try
-            Dim AllUsersKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer", True)
+            Using AllUsersKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer", True)
             AllUsersKey.CreateSubKey("RunMRU")
             AllUsersKey.DeleteSubKeyTree("RunMRU")
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -172,9 +175,10 @@ Public Class frmCleaner
     Public Sub DelRecdocs()
         'This sub will delete the recend folders opended etc.
         Try
-            Dim AllUsersKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer", True)
+            Using AllUsersKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer", True)
             AllUsersKey.CreateSubKey("RecentDocs")
             AllUsersKey.DeleteSubKeyTree("RecentDocs")
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -185,9 +189,10 @@ Public Class frmCleaner
     Public Sub DelComD()
         'This will delete the files you use in programs open/save dialog box
         Try
-            Dim AllUsersKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer", True)
+            Using AllUsersKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer", True)
             AllUsersKey.CreateSubKey("ComDlg32")
             AllUsersKey.DeleteSubKeyTree("ComDlg32")
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -198,9 +203,10 @@ Public Class frmCleaner
     Public Sub DelStMru()
         'This sub will delete the open/save dialog boxes
         Try
-            Dim AllUsersKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer", True)
+            Using AllUsersKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer", True)
             AllUsersKey.CreateSubKey("StreamMRU")
             AllUsersKey.DeleteSubKeyTree("StreamMRU")
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -382,6 +388,8 @@ Public Class frmCleaner
         If CheckBox16.CheckState = CheckState.Unchecked Then
             key2.SetValue("Use Search Asst", "no")
         End If
+        key.Close()
+        key2.Close()
     End Sub
 
     Private Sub btnFullClean_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFullClean.Click
@@ -412,6 +420,9 @@ Public Class frmCleaner
             key3.CreateSubKey("StreamMRU")
             key3.DeleteSubKeyTree("StreamMRU")
         End If
+        AllUsersKey.Close()
+        key2.Close()
+        key3.Close()
 
     End Sub
 
