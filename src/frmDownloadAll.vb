@@ -187,6 +187,8 @@ Private Function MakeSafeFilename(ByVal strAny As String) As String
             Cursor.Current = Cursors.Default
             Me.btnViewMht.Enabled = True
         Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            MessageBox.Show(Me, ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 
@@ -201,6 +203,8 @@ Private Function MakeSafeFilename(ByVal strAny As String) As String
             frm.ShowDialog(Me)
             Cursor.Current = Cursors.Default
         Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            MessageBox.Show(Me, ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -212,6 +216,8 @@ Private Function MakeSafeFilename(ByVal strAny As String) As String
             Cursor.Current = Cursors.Default
             Me.btnViewHTML.Enabled = True
         Catch ex As System.Exception
+            Cursor.Current = Cursors.Default
+            MessageBox.Show(Me, ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -226,6 +232,8 @@ Private Function MakeSafeFilename(ByVal strAny As String) As String
             Cursor.Current = Cursors.Default
             Me.btnViewComplete.Enabled = True
         Catch ex As System.Exception
+            Cursor.Current = Cursors.Default
+            MessageBox.Show(Me, ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -243,6 +251,8 @@ Private Function MakeSafeFilename(ByVal strAny As String) As String
             Cursor.Current = Cursors.Default
             Me.btnViewText.Enabled = True
         Catch ex As System.Exception
+            Cursor.Current = Cursors.Default
+            MessageBox.Show(Me, ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

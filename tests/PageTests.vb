@@ -141,7 +141,7 @@ Public Class PageTests
     End Sub
 
     ' J13's checks: a page that cannot be fetched or a target that cannot be written saves nothing,
-    ' leaves the target box as it was and Open disabled, and shows no error.
+    ' leaves the target box as it was and Open disabled, and says why.
     <Fact>
     Public Sub ArchiveDialog_BadAddressOrUnwritableTarget_SavesNothing()
         Dim blocker As String = Path.Combine(dir, "file")
@@ -150,7 +150,7 @@ Public Class PageTests
             dlg.Show()
             Application.DoEvents()
             dlg.MhtFileTextBox.Text = dir
-            ProfileFolder.Handle(dlg, "btnSaveOnDisk_Click", EventArgs.Empty)
+            ProfileFolder.Answer("OK", Sub() ProfileFolder.Handle(dlg, "btnSaveOnDisk_Click", EventArgs.Empty))
             Assert.Equal(dir, dlg.MhtFileTextBox.Text)
             Assert.False(dlg.btnViewMht.Enabled)
 
@@ -158,8 +158,8 @@ Public Class PageTests
             Dim target As String = Path.Combine(blocker, "a.htm")
             dlg.HtmlFileTextBox.Text = target
             dlg.TextFileTextBox.Text = target
-            ProfileFolder.Handle(dlg, "btnSaveHTML_Click", EventArgs.Empty)
-            ProfileFolder.Handle(dlg, "btnSaveText_Click", EventArgs.Empty)
+            ProfileFolder.Answer("OK", Sub() ProfileFolder.Handle(dlg, "btnSaveHTML_Click", EventArgs.Empty))
+            ProfileFolder.Answer("OK", Sub() ProfileFolder.Handle(dlg, "btnSaveText_Click", EventArgs.Empty))
             Assert.Equal(target, dlg.HtmlFileTextBox.Text)
             Assert.False(dlg.btnViewHTML.Enabled)
             Assert.False(dlg.btnViewText.Enabled)
