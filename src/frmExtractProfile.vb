@@ -20,6 +20,7 @@ Public Class frmExtractProfile
             ' exists.
             If cbCategories.Items.Count > 0 Then cbCategories.SelectedIndex = 0
         Catch ex As Exception
+            MessageBoxEx.Show(ex.Message, "Hydra", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -45,7 +46,7 @@ Public Class frmExtractProfile
         Try
             If IO.Directory.Exists(Application.StartupPath & "\Extras\" & cbCategories.Text) And IO.File.Exists(txArchive.Text) Then
                 ' The "*.*" filter extracts every entry; the dialog closes only if Unzip returns
-                ' without throwing, and errors are ignored.
+                ' without throwing, and errors are reported.
                 Xceed.Zip.QuickZip.Unzip(txArchive.Text, Application.StartupPath & "\Extras\" & cbCategories.Text, New String() {"*.*"})
                 Me.Close()
 
@@ -54,6 +55,7 @@ Public Class frmExtractProfile
                 Exit Sub
             End If
         Catch ex As Exception
+            MessageBoxEx.Show(ex.Message, "Hydra", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 
