@@ -453,7 +453,7 @@ Partial Public Class HydraMain
                 Dim files As IO.FileInfo() = galleryinfo.GetFiles()
                 For i As Integer = 0 To files.Length - 1
                     Dim fl As String = files(i).Name
-                    If fl.Contains(".png") Then
+                    If fl.EndsWith(".png") Then
                         Dim iname As String = fl.Substring(0, fl.Length - 4)
                         Dim img As Bitmap
                         img = New System.Drawing.Bitmap(files(i).FullName)

@@ -16,7 +16,7 @@ Public Class frmGallery
                 Dim row As DataGridViewRow
                 For a = 0 To gallfiles.Length - 1
                     fileName = gallfiles(a).Name
-                    If fileName.Contains(".png") Then
+                    If fileName.EndsWith(".png") Then
                         ' Drops the last four characters, e.g. "sunset.png" gives "sunset", the
                         ' name matched against menu tags.
                         str = fileName.Substring(0, fileName.Length - 4)
@@ -30,7 +30,7 @@ Public Class frmGallery
                 Next
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
