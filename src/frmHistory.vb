@@ -9,6 +9,8 @@ Imports Hydra.IEHistoryView
 Public Class frmHistory
     Public LoadMode As LoadModes = LoadModes.History
 
+    Private Declare Function FindCloseUrlCache Lib "wininet.dll" (ByVal hEnumHandle As IntPtr) As Boolean
+
     ''' <summary>
     ''' History equals NORMAL_CACHE_ENTRY below: &amp;H1 Or &amp;H200000 = &amp;H200001 = 2097153.
     ''' Cache is 0, which GetURLCache treats as "any other entry type".
@@ -100,6 +102,7 @@ COOKIE_CACHE_ENTRY Or URLHISTORY_CACHE_ENTRY
                     bResult = FindNextUrlCacheEntry(hCacheDir, lpCacheEntry, dwEntrySize)
                 End If
             Loop
+            FindCloseUrlCache(hCacheDir)
             Marshal.FreeHGlobal(lpCacheEntry)
         Catch ex As Exception
             Dim ii As New frmError
@@ -276,10 +279,12 @@ err:
             hCacheDir = FindFirstUrlCacheGroup(0, 0, Nothing, 0, dwSize, Nothing)
             If Not hCacheDir.Equals(IntPtr.Zero) And _
     259 = System.Runtime.InteropServices.Marshal.GetLastWin32Error Then
+                FindCloseUrlCache(hCacheDir)
                 GoTo nomorecachedir
             End If
+            If Not hCacheDir.Equals(IntPtr.Zero) Then FindCloseUrlCache(hCacheDir)
             hCacheDir = FindFirstUrlCacheEntry(1, IntPtr.Zero, dwEntrySize)
-            If Not hCacheDir.Equals(IntPtr.Zero) And _
+            If hCacheDir.Equals(IntPtr.Zero) And _
                 259 = System.Runtime.InteropServices.Marshal.GetLastWin32Error Then
                 GoTo nomorecachedir
             End If
@@ -330,10 +335,13 @@ err:
                     Dim p As IntPtr = New IntPtr(dwLastError)
                     lpCacheEntry = Marshal.ReAllocHGlobal(lpCacheEntry, p)
                     bResult = FindNextUrlCacheEntry(hCacheDir, lpCacheEntry, dwEntrySize)
+                ElseIf Not bResult Then
+                    Exit Do
                 End If
 
 
             Loop
+            FindCloseUrlCache(hCacheDir)
             Marshal.FreeHGlobal(lpCacheEntry)
         Catch ex As Exception
             Dim ii As New frmError
