@@ -28,7 +28,9 @@ Public Class frmHomeDialog
                 If System.IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml") = True Then
 
                     Dim ChilkatXml As New Chilkat.Xml
-                    ChilkatXml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml")
+                    If ChilkatXml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml") = False Then
+                        Throw New System.IO.IOException(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml")
+                    End If
                     ' Writes the address into the "home" element and saves to the same profile
                     ' file.
                     ChilkatXml.UpdateChildContent("home", HydraMain.Homepage)
@@ -38,7 +40,9 @@ Public Class frmHomeDialog
                     End With
 
                     'Save the XML.
-                    ChilkatXml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml")
+                    If ChilkatXml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml") = False Then
+                        Throw New System.IO.IOException(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml")
+                    End If
                 End If
             Else
                 DevComponents.DotNetBar.MessageBoxEx.Show("Please enter a valid URL and then try again! Thank you!", "URL Not Valid", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -46,7 +50,7 @@ Public Class frmHomeDialog
             End If
             Me.Close()
         Catch ex As Exception
-
+            DevComponents.DotNetBar.MessageBoxEx.Show("The home page could not be saved to your settings: " & ex.Message, "Home Page Not Saved", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 
