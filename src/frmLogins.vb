@@ -85,9 +85,9 @@ Public Class frmLogins
                     xfile.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\logins.xml")
 
                     Dim refXml As Chilkat.Xml
-                    ' Unlike the lookup on selection, this matches the text in any element, so the
-                    ' parent of the first element with that content is removed.
-                    refXml = xfile.SearchAllForContent(Nothing, lstForms.SelectedItems(0).Text)
+                    ' Like the lookup on selection, this matches the starturl element, so the
+                    ' first login with that start URL is removed.
+                    refXml = xfile.SearchForContent(Nothing, "starturl", lstForms.SelectedItems(0).Text)
 
                     If Not refXml Is Nothing Then
                         'content found, delete this form
@@ -134,8 +134,7 @@ Public Class frmLogins
                 For Each s As String In sPic
                     Dim sDat() As String = s.Split("|"c)
                     Dim FieldName As String = sDat(0)
-                    ' A piece without "|" throws here, and the empty Catch then shows no message
-                    ' at all.
+                    ' A piece without "|" throws here, and the Catch then shows the error.
                     Dim FieldValue As String = Decrypt(sDat(1), CurUserName)
                     ' Pairs with an empty name or an empty decrypted value are left out of the
                     ' list.
@@ -147,7 +146,9 @@ Public Class frmLogins
 
             End If
         Catch ex As Exception
-
+            Dim myError As New frmError
+            myError.err = ex
+            myError.ShowDialog()
         End Try
 
     End Sub
