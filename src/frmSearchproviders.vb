@@ -122,9 +122,9 @@ Public Class frmSearchproviders
                 newXmlNode.UpdateChildContent("Domain", Domain)
                 newXmlNode.UpdateChildContent("Template", Template)
 
-                ' The list view is not refreshed here; it keeps the old short name and description
-                ' until InitializeProviders runs again.
+                ' The list view is reloaded afterwards so it shows the new short name and description.
                 xmlDoc.SaveXml(Application.StartupPath & "\profiles\" & CurUsername & "\Providers.xml")
+                InitializeProviders(username)
             End If
         Catch
         End Try
@@ -221,6 +221,21 @@ Public Class frmSearchproviders
         End Try
     End Function
 
+    Private Function ProviderSaved() As Boolean
+        Try
+            If Not File.Exists(Application.StartupPath & "\profiles\" & CurUsername & "\Providers.xml") Then Return False
+            Dim xmlDoc As New Xml()
+            If Not xmlDoc.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUsername & "\Providers.xml") Then Return False
+            Dim Node As Xml = xmlDoc.SearchForContent(Nothing, "URL", txBaseUrl.Text)
+            If Node Is Nothing Then Return False
+            Dim rec As Xml = Node.GetParent
+            Return rec.GetChildContent("ShortName") = txShortName.Text AndAlso rec.GetChildContent("Description") = txDescription.Text _
+                AndAlso rec.GetChildContent("Domain") = txDomain.Text AndAlso rec.GetChildContent("Template") = txTemplate.Text
+        Catch
+            Return False
+        End Try
+    End Function
+
     Private Sub txShortName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txDescription.TextChanged, txDomain.TextChanged, txTemplate.TextChanged, txBaseUrl.TextChanged, txShortName.TextChanged
         isDirty = True
     End Sub
@@ -257,12 +272,12 @@ Public Class frmSearchproviders
             If CheckIntegrity() Then
                 If ProviderExists(txBaseUrl.Text, CurUsername) Then
                     UpdateProvider(txShortName.Text, txDescription.Text, txBaseUrl.Text, txDomain.Text, txTemplate.Text, CurUsername)
-                    ' isDirty is cleared only after a save was attempted; failing CheckIntegrity
-                    ' leaves it set.
-                    isDirty = False
+                    ' isDirty is cleared only when the saved record is found in the file; failing
+                    ' CheckIntegrity leaves it set.
+                    isDirty = Not ProviderSaved()
                 Else
                     AddToProviders(txShortName.Text, txDescription.Text, txBaseUrl.Text, txDomain.Text, txTemplate.Text, CurUsername)
-                    isDirty = False
+                    isDirty = Not ProviderSaved()
                 End If
             Else
                 MessageBoxEx.Show("Please fill in the data and then click Save again!", "Data Missing!", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -275,10 +290,14 @@ Public Class frmSearchproviders
     Private Sub btnRemoveSearchprovider_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemoveSearchprovider.Click
         Try
             If MessageBoxEx.Show("Are you sure you want to remove selected Providers?", "Remove Provider?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                For counter As Integer = 0 To (Me.lstSearchProviders1.SelectedIndices.Count - 1)
+                Dim selected(Me.lstSearchProviders1.SelectedItems.Count - 1) As ListViewItem
+                Me.lstSearchProviders1.SelectedItems.CopyTo(selected, 0)
+                For Each item As ListViewItem In selected
+                    Me.lstSearchProviders1.SelectedItems.Clear()
+                    item.Selected = True
                     ' The first column holds the short name, which is the key DeleteProvider
                     ' matches against the name attribute.
-                    DeleteProvider(Me.lstSearchProviders1.SelectedItems(counter).SubItems(0).Text, CurUsername)
+                    DeleteProvider(item.SubItems(0).Text, CurUsername)
                 Next
             End If
         Catch
@@ -302,13 +321,13 @@ Public Class frmSearchproviders
                     If newXmlNode Is Nothing Then
 
                     Else
-                        ' These assignments raise TextChanged, so merely selecting a provider
-                        ' leaves isDirty True.
+                        ' These assignments raise TextChanged, so isDirty is cleared after them.
                         txBaseUrl.Text = newXmlNode.GetChildContent("URL")
                         txDescription.Text = newXmlNode.GetChildContent("Description")
                         txShortName.Text = newXmlNode.GetChildContent("ShortName")
                         txTemplate.Text = newXmlNode.GetChildContent("Template")
                         txDomain.Text = newXmlNode.GetChildContent("Domain")
+                        isDirty = False
                     End If
                 End If
             End If
