@@ -11,6 +11,7 @@ Public Class frmExtractProfile
             Dim di As System.IO.DirectoryInfo
             ' Every subfolder of Extras becomes a category; only its name is listed, so the full
             ' path is rebuilt on OK.
+            cbCategories.Items.Clear()
             For a = 0 To My.Computer.FileSystem.GetDirectories((Application.StartupPath & "\Extras")).Count - 1
                 d = My.Computer.FileSystem.GetDirectories((Application.StartupPath & "\Extras"))(a)
                 di = New System.IO.DirectoryInfo(d)

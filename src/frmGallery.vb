@@ -14,6 +14,7 @@ Public Class frmGallery
                 Dim str As String
                 Dim rowI As Integer
                 Dim row As DataGridViewRow
+                dgItems.Rows.Clear()
                 For a = 0 To gallfiles.Length - 1
                     fileName = gallfiles(a).Name
                     If fileName.EndsWith(".png") Then

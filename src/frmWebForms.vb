@@ -11,7 +11,7 @@ Public Class frmWebForms
       Me.lstFormContents.ResetHeaderHandler()
       ' The file is reread every time, so the list reflects what is on disk.
       If System.IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\WebForms.xml") Then
-        Me.lstForms.ResetText()
+        Me.lstForms.Items.Clear()
         Dim formsXML As New Chilkat.Xml
         formsXML.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\WebForms.xml")
         Dim node As Chilkat.Xml = formsXML.FirstChild
