@@ -189,7 +189,7 @@ Module modFavorites
             If File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\MyFavorites.xml") Then
                 Dim objxml As Chilkat.Xml = New Chilkat.Xml()
                 objxml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\MyFavorites.xml")
-                exists = objxml.HasChildWithTagAndContent("URL", url)
+                exists = objxml.SearchForContent(Nothing, "URL", url) IsNot Nothing
                 Return exists
             End If
         Catch ex As Exception
