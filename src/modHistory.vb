@@ -1,6 +1,8 @@
 Imports System.Runtime.InteropServices
 Imports System
 Module modHistory
+    Private Declare Function FindCloseUrlCache Lib "wininet.dll" (ByVal hEnumHandle As IntPtr) As Boolean
+
     ''' <summary>
     ''' Collects the source URL of every WinINet cache entry. An empty collection means enumeration
     ''' ended or could not start.
@@ -25,13 +27,17 @@ Module modHistory
         FindHandle = IEHistoryView.FindFirstUrlCacheGroup(0, 0, IntPtr.Zero, 0, llReserved, IntPtr.Zero)
         ' 259 is ERROR_NO_MORE_ITEMS, meaning there is nothing to enumerate.
         If (Not FindHandle.Equals(IntPtr.Zero) And 259 = System.Runtime.InteropServices.Marshal.GetLastWin32Error()) Then
+            FindCloseUrlCache(FindHandle)
             Return write_out
+        End If
+        If (Not FindHandle.Equals(IntPtr.Zero)) Then
+            FindCloseUrlCache(FindHandle)
         End If
 
         ' A null buffer with size zero only reports the size needed for the first entry, through
         ' dwBufferSize.
         FindHandle = IEHistoryView.FindFirstUrlCacheEntry(1, IntPtr.Zero, dwBufferSize)
-        If (Not FindHandle.Equals(IntPtr.Zero) And 259 = System.Runtime.InteropServices.Marshal.GetLastWin32Error()) Then
+        If (FindHandle.Equals(IntPtr.Zero) And 259 = System.Runtime.InteropServices.Marshal.GetLastWin32Error()) Then
             Return write_out
         End If
 
@@ -73,7 +79,12 @@ Module modHistory
                 lpCacheEntry = Marshal.ReAllocHGlobal(lpCacheEntry, New IntPtr(dwBufferSize2))
                 bNext = IEHistoryView.FindNextUrlCacheEntry(FindHandle, lpCacheEntry, dwBufferSize)
             End If
+            If (Not bNext) Then Exit Do
         Loop While (True)
+
+        If (Not FindHandle.Equals(IntPtr.Zero)) Then
+            FindCloseUrlCache(FindHandle)
+        End If
 
         ' Deallocate the memory block.
         Marshal.FreeHGlobal(lpCacheEntry)
@@ -109,9 +120,9 @@ Module modHistory
         ' and -1800 s.
         nHours = CLng(nTot / 3600)
         nTot = nTot - nHours * 3600
-        FileTimeToDate = DateAdd("h", nHours - 4, "1/1/1601 0:00:00 AM")
+        FileTimeToDate = DateAdd("h", nHours, "1/1/1601 0:00:00 AM")
 
-        FileTimeToDate = DateAdd("s", nTot, FileTimeToDate)
+        FileTimeToDate = DateAdd("s", nTot, FileTimeToDate).ToLocalTime()
     End Function
 
     ''' <summary>
