@@ -25,7 +25,7 @@ Public Class winAdd_HttpDownload
             ' Without resume the old file is removed before queuing. If that fails, resume is
             ' turned back on and the dialog stays open.
             If txtResume.Checked = False Then
-                Try : IO.File.Delete(txtTarget.Text)
+                Try : IO.File.Delete(FixFileName(txtTarget.Text))
                 Catch ex As Exception
                     MsgBox("Error Deleting File (" & txtTarget.Text & ")" & vbCrLf & ex.Message)
                     txtTarget.Focus()
@@ -126,7 +126,7 @@ Public Class winAdd_HttpDownload
             End If
 
             If Not txtTarget.TextLength = 0 Then
-                chk_LocalFile_Exist(txtTarget.Text)
+                chk_LocalFile_Exist(FixFileName(txtTarget.Text))
             End If
 
         Catch ex As Exception
@@ -155,7 +155,7 @@ Public Class winAdd_HttpDownload
 
                 txtSource.Text = arg_Source
                 If multiinput.Contains("HTTP") Then txtHttp.Checked = True
-                If multiinput.Contains("FTP") Then
+                If multiinput.Contains("FTP") AndAlso Not multiinput.TrimStart().StartsWith("HTTP") Then
                     txtFTP.Checked = True
                     txtResume.Visible = False
                 End If
