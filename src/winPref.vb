@@ -6,7 +6,7 @@ Public Class winPref
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave1.Click
         ' Any exception, such as CInt overflowing on a very large count or the folder failing to
-        ' be created, ends the handler quietly with the dialog left open.
+        ' be created, ends the handler with an error message and the dialog left open.
         Try
             ' save the path and number of clients
             ' save these items in a file
@@ -57,6 +57,7 @@ Public Class winPref
                 DevComponents.DotNetBar.MessageBoxEx.Show(msgDnlPrefsFillInTheData.Text, "Hydra", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
         Catch ex As Exception ' Catch any other exception
+            DevComponents.DotNetBar.MessageBoxEx.Show(ex.Message, "Hydra", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End Try
     End Sub
