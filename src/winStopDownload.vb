@@ -31,9 +31,10 @@ Public Class winStopDownload
         If Loc_List.SelectedRows.Count > 0 Then
             iCntChecks = Loc_List.Rows.Count
             For i = 0 To Loc_List.Rows.Count - 1
-                Loc_List.Rows.Item(i).Cells(8).Value = "Pause"
-                If Loc_List.Rows.Item(i).Cells(8).Value = "Done" Then
+                If Loc_List.Rows.Item(i).Cells(5).Value = "Done" Then
                     iCntChecks = iCntChecks - 1
+                Else
+                    Loc_List.Rows.Item(i).Cells(8).Value = "Pause"
                 End If
             Next
             If iCntChecks > 0 Then

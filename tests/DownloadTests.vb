@@ -173,7 +173,7 @@ Public Class DownloadTests
         End Using
     End Sub
 
-    ' J34, Stop all: with a row selected, winStopDownload sets every row's command to "Pause"; the
+    ' J34, Stop all: with a row selected, winStopDownload sets every unfinished row's command to "Pause"; the
     ' transfers stop short and wait ("Download"), and Start on the selected rows resumes them where
     ' they stopped (Range) to the whole file.
     <Fact>
@@ -214,6 +214,8 @@ Public Class DownloadTests
                 Assert.Equal({"Done", "Done"}, rows.Select(Function(r) CStr(r.Cells(5).Value)))
                 Assert.All(rows, Sub(r) Assert.Contains("Resume at", CStr(r.Cells(9).Value)))
                 Assert.All(targets, Sub(t) Assert.Equal(data, File.ReadAllBytes(t)))
+                manager.btnStop.PerformClick() ' finished rows are not paused
+                Assert.Equal({"Start", "Start"}, rows.Select(Function(r) CStr(r.Cells(8).Value)))
             Finally
                 Hydra.Module1.GLO_TIME_WAIT_STOP = waitStop
             End Try
