@@ -212,6 +212,7 @@ Partial Public Class HydraMain
         sCommand = New OleDbCommand
         ORConnection.ConnectionString = My.Settings.HydraDBConnectionString
         ORConnection.Open()
+        If ORConnection.State <> System.Data.ConnectionState.Open Then Exit Sub
         sCommand.Connection = ORConnection
         sCommand.CommandText = "SELECT * FROM RSSFeeds"
 
@@ -589,12 +590,10 @@ Partial Public Class HydraMain
                 If MessageBoxEx.Show(msgDeleteRSSChannel.Text, "Delete RSS channel?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
 
                     Dim delFeedAddress As String = treeRSS.SelectedNode.ToolTipText
-                    ' The node leaves the tree before the database is touched. A failure below
-                    ' therefore still removes it from view.
-                    treeRSS.SelectedNode.Remove()
 
                     Dim ORConnection As OleDbConnection
                     ORConnection = New OleDbConnection
+                    Try
                     ORConnection.ConnectionString = My.Settings.HydraDBConnectionString
                     If Not ORConnection.State = ConnectionState.Closed Then
                         ORConnection.Close()
@@ -627,8 +626,12 @@ Partial Public Class HydraMain
                     ComRSS.Parameters.Add("@Address", OleDbType.VarChar).Value = delFeedAddress
                     ComRSS.ExecuteNonQuery()
 
+                    ' The node leaves the tree only once the feed is gone from the database.
+                    treeRSS.SelectedNode.Remove()
+                    Finally
                     ORConnection.Close()
                     ORConnection.Dispose()
+                    End Try
                 End If
             Else
             End If
@@ -643,6 +646,7 @@ Partial Public Class HydraMain
         Try
             Dim curString As String = txSearchBox.ComboBoxEx.Text
             If curString <> "" Then
+                curString = Uri.EscapeDataString(curString)
 
                 ' One tab opens per engine, in this order. An empty search box opens nothing.
                 CreateNewTab("http://www.google.com/search?hl=en&q=" & curString & "&btnG=Google+Search")
@@ -662,6 +666,7 @@ Partial Public Class HydraMain
         Try
             Dim curString As String = txSearchBox.ComboBoxEx.Text
             If curString <> "" Then
+                curString = Uri.EscapeDataString(curString)
                 ' The same pattern for image search, across four engines.
                 CreateNewTab("http://images.google.com/images?hl=en&q=" & curString & "&um=1&ie=UTF-8&sa=N&tab=wi")
                 CreateNewTab("http://images.search.yahoo.com/search/images;_ylt=A9iby4SZVxNH5SIAqU.LuLkF?ei=UTF-8&fr=&fr2=sfp&p=" & curString)
@@ -679,6 +684,7 @@ Partial Public Class HydraMain
         Try
             Dim curString As String = txSearchBox.ComboBoxEx.Text
             If curString <> "" Then
+                curString = Uri.EscapeDataString(curString)
                 ' The same pattern for video search, across four engines.
                 CreateNewTab("http://video.google.com/videosearch?hl=en&q=" & curString & "&um=1&ie=UTF-8&sa=N&tab=iv")
                 CreateNewTab("http://video.search.yahoo.com/video;_ylt=A0geu_LgQxNHWsQAbh2l87UF?ei=UTF-8&fr2=tab-web&fr=&p=" & curString)

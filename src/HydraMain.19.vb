@@ -15,8 +15,9 @@ Partial Public Class HydraMain
             Dim searchtext As String
             searchtext = txSearchBox.ComboBoxEx.Text
             ' An empty search box opens no tabs. Otherwise three reference sites open in this
-            ' fixed order, with the raw text appended to each URL.
+            ' fixed order, with the escaped text appended to each URL.
             If searchtext <> "" Then
+                searchtext = Uri.EscapeDataString(searchtext)
                 CreateNewTab("http://en.wikipedia.org/wiki/" & searchtext)
                 CreateNewTab("http://www.answers.com/" & searchtext)
                 CreateNewTab("http://encarta.msn.com/encnet/refpages/search.aspx?q=" & searchtext)
@@ -402,9 +403,12 @@ Partial Public Class HydraMain
                     dlg.ShowNewFolderButton = True
                     dlg.ShowDialog()
                     Dim savepath As String = dlg.SelectedPath
-                    ' Cancelling the dialog gives an empty path, and then nothing is saved.
-                    If savepath = "" Then Exit Sub
                     dlg.Dispose()
+                    ' Cancelling the dialog gives an empty path, and then nothing is saved.
+                    If savepath = "" Then
+                        bmp.Dispose()
+                        Exit Sub
+                    End If
                     ' The file is named after the document's domain, so a second capture of the
                     ' same domain into the same folder overwrites the first.
                     bmp.Save(savepath & "\" & activeDoc.wb.Document.Domain & ".bmp")

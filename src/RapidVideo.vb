@@ -115,6 +115,7 @@ Public Class RapidVideo
                         context1_proxy.Enabled = True
                         context1_pause.Enabled = False
                     ElseIf rt.Status = RsDownloader._Status.Waiting Then
+                        context1_del.Enabled = False
                         context1_resume.Enabled = False
                         context1_resume.Font = New System.Drawing.Font(context1_resume.Font, System.Drawing.FontStyle.Regular)
                         context1_proxy.Enabled = False
@@ -341,6 +342,7 @@ Public Class RapidVideo
         On Error Resume Next
         Using dbcon As New OleDbConnection(sConn), cmd As New OleDbCommand
             dbcon.Open()
+            If dbcon.State <> System.Data.ConnectionState.Open Then Exit Sub
             cmd.Connection = dbcon
             cmd.CommandText = "Select * From Downloads"
             Dim reader As OleDbDataReader = cmd.ExecuteReader

@@ -11,6 +11,7 @@ Public Class frmExtractProfile
             Dim di As System.IO.DirectoryInfo
             ' Every subfolder of Extras becomes a category; only its name is listed, so the full
             ' path is rebuilt on OK.
+            cbCategories.Items.Clear()
             For a = 0 To My.Computer.FileSystem.GetDirectories((Application.StartupPath & "\Extras")).Count - 1
                 d = My.Computer.FileSystem.GetDirectories((Application.StartupPath & "\Extras"))(a)
                 di = New System.IO.DirectoryInfo(d)
@@ -20,6 +21,7 @@ Public Class frmExtractProfile
             ' exists.
             If cbCategories.Items.Count > 0 Then cbCategories.SelectedIndex = 0
         Catch ex As Exception
+            MessageBoxEx.Show(ex.Message, "Hydra", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -45,7 +47,7 @@ Public Class frmExtractProfile
         Try
             If IO.Directory.Exists(Application.StartupPath & "\Extras\" & cbCategories.Text) And IO.File.Exists(txArchive.Text) Then
                 ' The "*.*" filter extracts every entry; the dialog closes only if Unzip returns
-                ' without throwing, and errors are ignored.
+                ' without throwing, and errors are reported.
                 Xceed.Zip.QuickZip.Unzip(txArchive.Text, Application.StartupPath & "\Extras\" & cbCategories.Text, New String() {"*.*"})
                 Me.Close()
 
@@ -54,6 +56,7 @@ Public Class frmExtractProfile
                 Exit Sub
             End If
         Catch ex As Exception
+            MessageBoxEx.Show(ex.Message, "Hydra", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 

@@ -173,7 +173,7 @@ Public Class DownloadTests
         End Using
     End Sub
 
-    ' J34, Stop all: with a row selected, winStopDownload sets every row's command to "Pause"; the
+    ' J34, Stop all: with a row selected, winStopDownload sets every unfinished row's command to "Pause"; the
     ' transfers stop short and wait ("Download"), and Start on the selected rows resumes them where
     ' they stopped (Range) to the whole file.
     <Fact>
@@ -214,6 +214,8 @@ Public Class DownloadTests
                 Assert.Equal({"Done", "Done"}, rows.Select(Function(r) CStr(r.Cells(5).Value)))
                 Assert.All(rows, Sub(r) Assert.Contains("Resume at", CStr(r.Cells(9).Value)))
                 Assert.All(targets, Sub(t) Assert.Equal(data, File.ReadAllBytes(t)))
+                manager.btnStop.PerformClick() ' finished rows are not paused
+                Assert.Equal({"Start", "Start"}, rows.Select(Function(r) CStr(r.Cells(8).Value)))
             Finally
                 Hydra.Module1.GLO_TIME_WAIT_STOP = waitStop
             End Try
@@ -427,6 +429,24 @@ Public Class DownloadTests
         worker.Abort()
         Assert.True(worker.Join(5000))
         Assert.False(done)
+    End Sub
+
+    ' J36: a part file whose server ignores Range is fetched again whole, not reported done as it is.
+    <Fact>
+    Public Sub HydraDownload_PartFileNotResumed_IsFetchedWhole()
+        Dim partFile As String = Path.Combine(dir, "norange.bin")
+        File.WriteAllBytes(partFile, data.Take(1000).ToArray())
+        Dim d As New Hydra.FileDownload(httpBase & "norange.bin", partFile)
+        Dim done As Boolean? = Nothing
+        AddHandler d.DownloadCompleted, Sub(ok) done = ok
+        d.Start()
+        Dim until As Date = Now.AddSeconds(20)
+        Do While done Is Nothing AndAlso Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Assert.True(done)
+        Assert.Equal(data, File.ReadAllBytes(partFile))
     End Sub
 
     ' J36, RapidShare: a pasted link, renamed from its menu (an empty name is refused), fetched through
