@@ -32,7 +32,7 @@ Public Class AutoLoginsTests
     End Sub
 End Class
 
-' J41: the auto-login manager lists logins.xml by start address, shows one and removes it (the main
+' The auto-login manager lists logins.xml by start address, shows one and removes it (the main
 ' window's list of login pages is read again); a login recorded on a tab joins that list at once; a
 ' second login for the same start address is saved only when the user confirms.
 Public Class LoginsManagerTests

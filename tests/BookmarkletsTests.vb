@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 
 <Collection("Favs profile")>
 Public Class BookmarkletsTests
-    ' J24: the quick-add dialog saves a javascript: link as a bookmarklet in its category, and the main
+    ' The quick-add dialog saves a javascript: link as a bookmarklet in its category, and the main
     ' window's bookmarklets menu then offers it with its script.
     <Fact>
     Public Sub QuickAdd_SavesTheBookmarklet_AndTheMenuOffersIt()
@@ -23,7 +23,7 @@ Public Class BookmarkletsTests
         Assert.Equal("javascript:alert(1)", tools.SubItems(0).Tag)
     End Sub
 
-    ' J24 at start: hydramain_Shown loads the bookmarklets on a worker thread; the ribbon's category menu then
+    ' At start: hydramain_Shown loads the bookmarklets on a worker thread; the ribbon's category menu then
     ' opens on its bookmarklets (at full size: a menu made off the UI thread stayed a few pixels high at 0,0).
     <Fact>
     Public Sub BookmarkletsLoadedOnAWorkerThread_CategoryMenuOpens()

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 
 <Collection("Favs profile")>
 Public Class CollectorTests
-    ' J19: the collector steps through the collected clips and deletes the one shown; the Collector menu's
+    ' The collector steps through the collected clips and deletes the one shown; the Collector menu's
     ' Clear empties them after the confirm (answered No first, then Yes).
     <Fact>
     Public Sub Collector_DeletesTheShownClip_AndClearEmptiesTheClips()

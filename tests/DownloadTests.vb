@@ -121,7 +121,7 @@ Public Class DownloadTests
         Loop
     End Function
 
-    ' J34's checks: a blank target is refused (the row stays "Download"), a missing file ends as
+    ' The download manager's checks: a blank target is refused (the row stays "Download"), a missing file ends as
     ' "Error", and a partial file whose server ignores Range counts as done, left as it was.
     <Fact>
     Public Sub HttpDownloads_BlankTargetMissingFileAndNoResume()
@@ -145,7 +145,7 @@ Public Class DownloadTests
         End Using
     End Sub
 
-    ' J34 from browsing: the tab's navigation to a .zip (the handler the page engine calls) is cancelled
+    ' From browsing: the tab's navigation to a .zip (the handler the page engine calls) is cancelled
     ' and opens the manager with the address; OK in its add dialog (pressed by a timer) starts the transfer
     ' into the download folder.
     <Fact>
@@ -173,7 +173,7 @@ Public Class DownloadTests
         End Using
     End Sub
 
-    ' J34, Stop all: with a row selected, winStopDownload sets every unfinished row's command to "Pause"; the
+    ' Stop all: with a row selected, winStopDownload sets every unfinished row's command to "Pause"; the
     ' transfers stop short and wait ("Download"), and Start on the selected rows resumes them where
     ' they stopped (Range) to the whole file.
     <Fact>
@@ -222,7 +222,7 @@ Public Class DownloadTests
         End Using
     End Sub
 
-    ' J34, Details: the window shows the current row's name, source, target and log, and each tick
+    ' Details: the window shows the current row's name, source, target and log, and each tick
     ' of its timer follows the row (log, received / size, %).
     <Fact>
     Public Sub Details_ShowTheCurrentRow_AndFollowIt()
@@ -250,7 +250,7 @@ Public Class DownloadTests
         End Using
     End Sub
 
-    ' J34, Preferences: a missing folder is refused with the message (the dialog stays); a new folder
+    ' Preferences: a missing folder is refused with the message (the dialog stays); a new folder
     ' and a count are saved (folder made, GLO_*, My.Settings, the main window, the profile's
     ' Settings.xml) and come back in the next dialog and as the next add dialog's target.
     <Fact>
@@ -297,7 +297,7 @@ Public Class DownloadTests
         End Using
     End Sub
 
-    ' J35: FTP transfers through the same list (anonymous, as winLogin proposes); a file the server
+    ' FTP transfers through the same list (anonymous, as winLogin proposes); a file the server
     ' lacks ends as "Error" with the exception in the row's log.
     <Fact>
     Public Sub FtpDownloads_RunToDone_AndAMissingFileEndsAsError()
@@ -323,7 +323,7 @@ Public Class DownloadTests
         End Using
     End Sub
 
-    ' J34: two HTTP transfers through the manager's list; the second resumes a partFile file with a Range request.
+    ' Two HTTP transfers through the manager's list; the second resumes a partFile file with a Range request.
     <Fact>
     Public Sub HttpDownloads_AddedToTheList_RunToDone_AndResume()
         Dim partFile As String = Path.Combine(dir, "b.bin")
@@ -350,7 +350,7 @@ Public Class DownloadTests
         window.Context1.Close()
     End Sub
 
-    ' J36: two plain links added through AddLink to the Hydra Download window show "Ready.." (and no
+    ' Two plain links added through AddLink to the Hydra Download window show "Ready.." (and no
     ' Rename, which is for RapidShare rows), are started with Start all, end in My Downloads and move
     ' from the Downloads list and table to the Downloaded ones.
     <Fact>
@@ -431,7 +431,7 @@ Public Class DownloadTests
         Assert.False(done)
     End Sub
 
-    ' J36: a part file whose server ignores Range is fetched again whole, not reported done as it is.
+    ' A part file whose server ignores Range is fetched again whole, not reported done as it is.
     <Fact>
     Public Sub HydraDownload_PartFileNotResumed_IsFetchedWhole()
         Dim partFile As String = Path.Combine(dir, "norange.bin")
@@ -449,7 +449,7 @@ Public Class DownloadTests
         Assert.Equal(data, File.ReadAllBytes(partFile))
     End Sub
 
-    ' J36, RapidShare: a pasted link, renamed from its menu (an empty name is refused), fetched through
+    ' RapidShare: a pasted link, renamed from its menu (an empty name is refused), fetched through
     ' a proxy on 127.0.0.1 (the item's proxy, as the Downloads table stores it) that serves the old wait
     ' page: size, counter, captcha (typed into ImageCode) and the form's address, whose POST brings the
     ' file; the finished row moves to the Downloaded list.
@@ -530,7 +530,7 @@ Public Class DownloadTests
             AppDomain.CurrentDomain.SetData("DataDirectory", Nothing)
         End Try
     End Sub
-    ' J36, video links: the watch page (served here; its address names the site, as IsVideo asks)
+    ' Video links: the watch page (served here; its address names the site, as IsVideo asks)
     ' gives the FLV address, the title and a valid file name.
     <Fact>
     Public Sub VideoLink_WatchPageGivesAddressTitleAndFileName()

@@ -53,9 +53,9 @@ Public Class FavoritesTests
         "<favorite title=""Site B""><URL>http://127.0.0.1:1/b</URL><alias/></favorite></group>" &
         "<group GroupName=""Weekly""/></category></favorites>"
 
-    ' J20: the manager's Save writes the favorite and puts the site's icon in the profile's favicons folder;
+    ' The manager's Save writes the favorite and puts the site's icon in the profile's favicons folder;
     ' InitializeFavorites (as at start and login) shows it with its icon in the favorites menu and the
-    ' side-panel tree, and its alias becomes a URL alias (J22).
+    ' side-panel tree, and its alias becomes a URL alias.
     <Fact>
     Public Sub ManagerSave_ThenInitializeFavorites_ShowsTheFavoriteInMenuTreeAndAliases()
         Dim folder = FavsHelpers.NewProfile("MyFavorites.xml", "<favorites/>")
@@ -119,7 +119,7 @@ Public Class FavoritesTests
         End Using
     End Sub
 
-    ' J21: with no Favorites folder (Mono) the import still makes its category and "Uncategorized" group; the
+    ' With no Favorites folder (Mono) the import still makes its category and "Uncategorized" group; the
     ' folder reader lists a folder of .url files with the address from each file's URL= line.
     <Fact>
     Public Sub ImportIEFavorites_AndTheFolderReaderOnUrlFiles()
@@ -143,7 +143,7 @@ Public Class FavoritesTests
         Assert.Equal("http://127.0.0.1:1/two", nodes("Two"))
     End Sub
 
-    ' J22: the alias list shows favorites' URL aliases and presets' aliases, skipping entries without one.
+    ' The alias list shows favorites' URL aliases and presets' aliases, skipping entries without one.
     <Fact>
     Public Sub UrlAliases_ListsFavoriteAndPresetAliases()
         FavsHelpers.NewProfile("MyFavorites.xml", TwoFavorites,
@@ -159,7 +159,7 @@ Public Class FavoritesTests
         End Using
     End Sub
 
-    ' J20: the Favorites ribbon's Categories opens the form that organises favorites by category and group.
+    ' The Favorites ribbon's Categories opens the form that organises favorites by category and group.
     <Fact>
     Public Sub Categories_OpensTheFavoritesManager()
         FavsHelpers.NewProfile("MyFavorites.xml", TwoFavorites)
@@ -171,7 +171,7 @@ Public Class FavoritesTests
         Assert.Equal({"News"}, categories)
     End Sub
 
-    ' J20: a link dragged from a page onto a group of the side panel's tree becomes a favorite in that group.
+    ' A link dragged from a page onto a group of the side panel's tree becomes a favorite in that group.
     <Fact>
     Public Sub LinkDroppedOnAGroup_BecomesAFavoriteThere()
         Dim folder = FavsHelpers.NewProfile("MyFavorites.xml", TwoFavorites)

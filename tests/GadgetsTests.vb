@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Reflection
 Imports System.Windows.Forms
 
-' Sidebar gadgets, web services, page utilities, Windows integration and the bundled tools (J50-J59),
+' Sidebar gadgets, web services, page utilities, Windows integration and the bundled tools,
 ' clicked on the main window's ribbon items as the user does. Mono's WebBrowser has no page engine:
 ' a tab or side-panel browser only keeps the address it was given (exBrowser.Url); none is fetched.
 Public Class GadgetsTests
@@ -38,7 +38,7 @@ Public Class GadgetsTests
         Return main.MdiChildren.OfType(Of Hydra.frmBrowser)().Select(Function(f) f.wb.Url.ToString).ToArray()
     End Function
 
-    ' J50-J52: each gadget button opens its page under Helpers\SideBars (or its web address) in a new
+    ' Each gadget button opens its page under Helpers\SideBars (or its web address) in a new
     ' side-panel tab, which is selected, and the side panel is expanded.
     <Fact>
     Public Sub SidebarGadgets_OpenTheirPagesInSidePanelTabs()
@@ -95,7 +95,7 @@ Public Class GadgetsTests
         End Try
     End Sub
 
-    ' J53-J55: Google, Yahoo, messenger, web mail and social bookmarking buttons open their service
+    ' Google, Yahoo, messenger, web mail and social bookmarking buttons open their service
     ' pages in new tabs; the web messengers open theirs in the side panel.
     <Fact>
     Public Sub WebServices_OpenTheirPagesInNewTabs()
@@ -112,7 +112,7 @@ Public Class GadgetsTests
                                    "Yahoo! Messenger|http://webmessenger.yahoo.com/|http://webmessenger.yahoo.com/"}, SideTabs(before))
     End Sub
 
-    ' J56: the eBay watcher first asks what to watch (kept in parameters.xml beside its page and shown
+    ' The eBay watcher first asks what to watch (kept in parameters.xml beside its page and shown
     ' again next time), then opens its sidebar; a cancelled dialog still opens it and keeps the file.
     <Fact>
     Public Sub EbayWatcher_AsksItsParametersThenOpensTheSidebar()
@@ -144,7 +144,7 @@ Public Class GadgetsTests
         End Try
     End Sub
 
-    ' J57: GeoIP lookup warns on an empty address and stays open, then opens the lookup page for the
+    ' GeoIP lookup warns on an empty address and stays open, then opens the lookup page for the
     ' address in a new tab; a page's "send to new tab" opens the same address in another tab.
     <Fact>
     Public Sub GeoIPAndSendToNewTab_OpenTheirAddressesInNewTabs()
@@ -173,7 +173,7 @@ Public Class GadgetsTests
         Assert.Equal(New String() {"http://www.geoiptool.com/en/?IP=127.0.0.1", "http://www.geoiptool.com/en/?IP=127.0.0.1"}, Urls())
     End Sub
 
-    ' J53/J55/J57 without a page engine: the utilities that run script in the shown page (page to PDF,
+    ' Without a page engine: the utilities that run script in the shown page (page to PDF,
     ' Digg/del.icio.us/Technorati this page) and those whose helper file is missing leave the tab as it
     ' is; mailing the page's link reports that no mail program could be started.
     <Fact>
@@ -203,7 +203,7 @@ Public Class GadgetsTests
         Assert.StartsWith("|Could not start the default mail program." & vbNewLine, Assert.Single(said))
     End Sub
 
-    ' J58: a page sent to the desktop becomes an Internet shortcut named after its site; Internet
+    ' A page sent to the desktop becomes an Internet shortcut named after its site; Internet
     ' options (a Windows control panel) that cannot start shows why.
     <Fact>
     Public Sub Desktop_ShortcutIsWrittenAndMissingControlPanelIsReported()
@@ -229,7 +229,7 @@ Public Class GadgetsTests
         Assert.NotEqual("", Assert.Single(said).Split("|"c)(1))
     End Sub
 
-    ' J59: a bundled tool that is present is started; a missing one gives the program's message.
+    ' A bundled tool that is present is started; a missing one gives the program's message.
     <Fact>
     Public Sub BundledTools_StartOrReportTheMissingProgram()
         Dim folder As String = IO.Path.Combine(Application.StartupPath, "Helpers", "Buttons", "FTP", "putty")

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' J38: the gallery manager lists the profile's Gallery\*.png by host and queues the ones deleted for
+' The gallery manager lists the profile's Gallery\*.png by host and queues the ones deleted for
 ' removal at the next start.
 Public Class GalleryTests
     <Fact>

@@ -2,7 +2,7 @@ Imports System.Net
 Imports System.Windows.Forms
 Imports Microsoft.Win32
 
-' J63-J67: updates, feedback, mail accounts, the about and help pages and the tray icon's menu, through
+' Updates, feedback, mail accounts, the about and help pages and the tray icon's menu, through
 ' the main window's default instance (the program's main form). The update server and the feedback mail
 ' server run here on 127.0.0.1; the settings UpdateServer and FeedbackMailServer/FeedbackMailPort point
 ' the code at them.
@@ -112,7 +112,7 @@ Public Class HelpAndTrayTests
         Return seen
     End Function
 
-    ' J63: "Check for updates" finds a greater number on the server, asks, downloads Update.zip and puts
+    ' "Check for updates" finds a greater number on the server, asks, downloads Update.zip and puts
     ' its Hydra.exe in place of the program (kept as Hydra1.exe) and its folders beside it. The program's
     ' folder here is the test host's, so a stand-in Hydra.exe is put there for the test when it has none.
     <Fact>
@@ -162,7 +162,7 @@ Public Class HelpAndTrayTests
         End Try
     End Sub
 
-    ' J63 rules: only a number greater than the local one asks (equal or older: no question, the server's
+    ' Update check rules: only a number greater than the local one asks (equal or older: no question, the server's
     ' file is kept as version.txt); with no local file the old number is taken as 0 and 1050 written; "No"
     ' puts the local file back; a server that does not answer ends the check with no message.
     <Fact>
@@ -193,7 +193,7 @@ Public Class HelpAndTrayTests
         Assert.Equal("1050", File.ReadAllText(oldVersionFile))
     End Sub
 
-    ' J64: "Send feedback" opens the Feedback form; Send mails it to the feedback server (the version in the
+    ' "Send feedback" opens the Feedback form; Send mails it to the feedback server (the version in the
     ' recipient's name) and thanks the user; the form closes.
     <Fact>
     Public Sub SendFeedback_MailsTheFormToTheFeedbackServer()
@@ -228,7 +228,7 @@ Public Class HelpAndTrayTests
         End Using
     End Sub
 
-    ' J64 rules: the fields are checked in order (name, e-mail present and well-formed, subject, message)
+    ' Feedback rules: the fields are checked in order (name, e-mail present and well-formed, subject, message)
     ' and the first one missing gets the error mark.
     <Fact>
     Public Sub Feedback_ChecksTheFieldsInOrder()
@@ -254,7 +254,7 @@ Public Class HelpAndTrayTests
         End Using
     End Sub
 
-    ' J64 error path: with the mail server down, Send shows the error and the form stays open with its
+    ' Feedback error path: with the mail server down, Send shows the error and the form stays open with its
     ' text; Cancel closes it.
     <Fact>
     Public Sub SendFeedback_WithTheServerDown_ShowsTheErrorAndKeepsTheForm()
@@ -282,7 +282,7 @@ Public Class HelpAndTrayTests
         Assert.True(form.IsDisposed)
     End Sub
 
-    ' J65 rules: an empty account name, e-mail, user name or mailbox type is refused.
+    ' Mail account rules: an empty account name, e-mail, user name or mailbox type is refused.
     <Fact>
     Public Sub MailAccount_RefusesEmptyValues()
         Dim make = Function(name As String, mail As String, user As String) New Hydra.clsMailAccounts(name, "IMAP", "", mail, user, "", False, True, False, False, 0, False)
@@ -294,7 +294,7 @@ Public Class HelpAndTrayTests
         Assert.Equal("IMAP", account.MailType)
     End Sub
 
-    ' J66: "About Hydra" shows the program's name and version; "Help" and "Hydra on the web" open the
+    ' "About Hydra" shows the program's name and version; "Help" and "Hydra on the web" open the
     ' product site's pages in new tabs.
     <Fact>
     Public Sub AboutAndHelp_ShowTheVersionAndOpenTheProductPages()
@@ -312,7 +312,7 @@ Public Class HelpAndTrayTests
                      main.MdiChildren.OfType(Of Hydra.frmBrowser)().Select(Function(t) t.wb.Url.OriginalString).ToArray())
     End Sub
 
-    ' J67: the tray icon's menu: Minimize hides the window to the tray, Hydra mini brings it back with the
+    ' The tray icon's menu: Minimize hides the window to the tray, Hydra mini brings it back with the
     ' ribbon collapsed, Restore Hydra with the ribbon, Settings opens the options, Close closes the main
     ' window. (Without a window manager, as under Xvfb, the window state asked for is not applied.)
     <Fact>

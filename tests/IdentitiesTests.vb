@@ -1,4 +1,4 @@
-' J40: identities are kept in Identities.xml by the identity manager; the tab's edit menu fills its
+' Identities are kept in Identities.xml by the identity manager; the tab's edit menu fills its
 ' "Fill from identity" items from the default identity.
 Public Class IdentitiesTests
     <Fact>

@@ -3,8 +3,8 @@ Imports System.Net
 Imports System.Reflection
 Imports System.Windows.Forms
 
-' Page commands (J11-J18, J37) through the main window's ribbon and the tab's context menu, and the
-' page archive dialog (J13) against pages served on 127.0.0.1. Mono's WebBrowser has no page engine:
+' Page commands through the main window's ribbon and the tab's context menu, and the
+' page archive dialog against pages served on 127.0.0.1. Mono's WebBrowser has no page engine:
 ' a tab's Document stays Nothing, so the commands that act on it must end without an error.
 Public Class PageTests
     Implements IDisposable
@@ -89,7 +89,7 @@ Public Class PageTests
         Return f.GetType().Name & "|" & f.Text & "|" & If(message Is Nothing, "", CStr(message.GetValue(f)))
     End Function
 
-    ' J13: the archive dialog saves the page as MHT (its parts in a folder beside it), HTML only, complete
+    ' The archive dialog saves the page as MHT (its parts in a folder beside it), HTML only, complete
     ' (HTML + parts folder) and text, and builds the MHT in memory for Form2; Open is enabled only by a
     ' save; a new address sets the targets back to the folder, so the second page gets its own files.
     <Fact>
@@ -140,7 +140,7 @@ Public Class PageTests
         End Using
     End Sub
 
-    ' J13's checks: a page that cannot be fetched or a target that cannot be written saves nothing,
+    ' The archive dialog's checks: a page that cannot be fetched or a target that cannot be written saves nothing,
     ' leaves the target box as it was and Open disabled, and says why.
     <Fact>
     Public Sub ArchiveDialog_BadAddressOrUnwritableTarget_SavesNothing()
@@ -167,7 +167,7 @@ Public Class PageTests
         Assert.Equal(New String() {blocker}, Directory.GetFileSystemEntries(dir))
     End Sub
 
-    ' J14: the page's "save as picture" draws the page control and saves it under the name chosen in
+    ' The page's "save as picture" draws the page control and saves it under the name chosen in
     ' the save dialog; Cancel saves nothing.
     <Fact>
     Public Sub SaveAsPicture_SavesTheDrawnPage_CancelSavesNothing()
@@ -185,7 +185,7 @@ Public Class PageTests
         Assert.False(System.IO.File.Exists(other))
     End Sub
 
-    ' J11, J12, J14-J18, J37 with no page document (Mono): every ribbon and context-menu command ends
+    ' With no page document (Mono): every ribbon and context-menu command ends
     ' without an error. View source and the document explorer open their windows on the tab's address,
     ' the element properties window opens empty, "Left to right" switches the direction checks, and the
     ' image savers report the missing document through their own messages.
@@ -245,7 +245,7 @@ Public Class PageTests
         Assert.StartsWith("frmError|", shown(2))
     End Sub
 
-    ' J15's rules: an empty find box searches the last term again; the highlight colour picked is kept
+    ' Find rules: an empty find box searches the last term again; the highlight colour picked is kept
     ' in the registry (HKCU\Software\Hydra\Settings\Highlight) as its ARGB number.
     <Fact>
     Public Sub Find_EmptyBoxKeepsLastTerm_HighlightColourStored()

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 
 <Collection("Favs profile")>
 Public Class PresetsTests
-    ' J23: a new preset is saved and put once in the presets menu; the quick-add dialog puts a site in it,
+    ' A new preset is saved and put once in the presets menu; the quick-add dialog puts a site in it,
     ' and refuses the same site twice.
     <Fact>
     Public Sub NewPreset_ThenQuickSiteAdd_SavesThePresetAndItsSiteOnce()
@@ -45,7 +45,7 @@ Public Class PresetsTests
         Assert.DoesNotContain("Evening", System.IO.File.ReadAllText(Path.Combine(folder, "Presets.xml")))
     End Sub
 
-    ' J23: the Configurator edits a preset among others: it lists the preset's sites and Remove site (Yes)
+    ' The Configurator edits a preset among others: it lists the preset's sites and Remove site (Yes)
     ' takes one out of the file; Save (Yes to its overwrite question) keeps the preset's name and its other
     ' site with the new alias, description and default flag, and saving it again does the same.
     <Fact>

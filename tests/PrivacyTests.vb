@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 Imports Microsoft.Win32
 
-' Privacy and security jobs (J42-J45): the cleaner, the history viewer, the ad/pop-up/site/phishing
+' Privacy and security jobs: the cleaner, the history viewer, the ad/pop-up/site/phishing
 ' blocking of a tab, and the lighter page loading flags. Each test works in a profile of its own.
 Public Class PrivacyTests
     Implements IDisposable
@@ -36,7 +36,7 @@ Public Class PrivacyTests
         Next
     End Sub
 
-    ' J42: the cleaner's ticked registry steps remove the typed addresses and Explorer's recent
+    ' The cleaner's ticked registry steps remove the typed addresses and Explorer's recent
     ' lists once the user answers Yes; a list that is not ticked stays.
     <Fact>
     Public Sub Cleaner_TickedRegistryStepsRemoveTheirLists()
@@ -61,7 +61,7 @@ Public Class PrivacyTests
         Assert.NotNull(Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\RecentDocs"))
     End Sub
 
-    ' J42 rules: "Clear Hydra history" empties the profile's own history.xml (no question asked);
+    ' Cleaner rules: "Clear Hydra history" empties the profile's own history.xml (no question asked);
     ' a profile without the file is left as it is.
     <Fact>
     Public Sub ClearHydraHistory_EmptiesTheProfilesHistoryFile()
@@ -76,7 +76,7 @@ Public Class PrivacyTests
         End Using
     End Sub
 
-    ' J43: a double-clicked history row opens the address after "@" in a new tab; a cache row is
+    ' A double-clicked history row opens the address after "@" in a new tab; a cache row is
     ' the address itself. (The rows come from WinINet on Windows; here they are added as it would.)
     <Fact>
     Public Sub HistoryViewer_DoubleClickedRowsOpenTheirAddressInATab()
@@ -101,7 +101,7 @@ Public Class PrivacyTests
         End Try
     End Sub
 
-    ' J44: a tab with ad and pop-up blocking on, its lists read from the profile's blockedads.xml and
+    ' A tab with ad and pop-up blocking on, its lists read from the profile's blockedads.xml and
     ' blockedpopups.xml: an address containing an ad entry is not opened; a pop-up matching a pop-up
     ' entry is held on the info bar until the site is allowed for now; a blocked site is not opened.
     <Fact>
@@ -153,7 +153,7 @@ Public Class PrivacyTests
         End Try
     End Sub
 
-    ' J44 rules: with the phishing filter on, an address the checking service (reached through a
+    ' Blocking rules: with the phishing filter on, an address the checking service (reached through a
     ' proxy on 127.0.0.1 that answers for it) reports as phishing brings up the warning, and "Go
     ' back" cancels the navigation; an address it does not list opens without asking.
     <Fact>
@@ -208,7 +208,7 @@ Public Class PrivacyTests
         End Try
     End Sub
 
-    ' J45: with "Block images" and "Block sounds" on, a new tab leaves out images and background
+    ' With "Block images" and "Block sounds" on, a new tab leaves out images and background
     ' sounds but keeps videos; security settings add their "no" flags on top.
     <Fact>
     Public Sub NewTab_TakesTheBlockingChoicesAsItsDownloadFlags()

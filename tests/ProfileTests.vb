@@ -50,7 +50,7 @@ Public Class ProfileTests
         Next
     End Sub
 
-    ' J61: "Back up my data" zips the profile files; "Restore backup" puts them back and opens Login;
+    ' "Back up my data" zips the profile files; "Restore backup" puts them back and opens Login;
     ' "Restore original settings" puts Restore.zip's files back and says so (without Restore.zip it only
     ' shows the program's message). The restores run with a system tray present (trayer) and hide the
     ' tray icon; a restore that hangs ends the run.
@@ -60,7 +60,7 @@ Public Class ProfileTests
         Dim tray = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("trayer") With {.UseShellExecute = False})
         Dim watchdog As New Threading.Timer(Sub()
                                                 tray.Kill()
-                                                Environment.FailFast("J61: a restore hung with a tray present")
+                                                Environment.FailFast("Restore backup hung with a tray present")
                                             End Sub, Nothing, 60000, Threading.Timeout.Infinite)
         Try
             Threading.Thread.Sleep(1000)
@@ -107,7 +107,7 @@ Public Class ProfileTests
         End Try
     End Sub
 
-    ' J60: a new Extras category from frmInputBox (a repeated name is refused), a pack archive extracted
+    ' A new Extras category from frmInputBox (a repeated name is refused), a pack archive extracted
     ' into it by frmExtractProfile, and the pack loaded over the user's presets and favorites.
     <Fact>
     Public Sub ExtrasPacks_AddCategoryExtractAndLoad()
@@ -147,7 +147,7 @@ Public Class ProfileTests
         Assert.Contains("pack", File.ReadAllText(Path.Combine(folder, "MyFavorites.xml")))
     End Sub
 
-    ' J48: the language buttons keep the choice for the next start and switch the UI culture; with no
+    ' The language buttons keep the choice for the next start and switch the UI culture; with no
     ' hr-HR or it-IT resources the forms keep their neutral texts.
     <Fact>
     Public Sub LanguageChoice_IsSavedAndFallsBackToNeutralTexts()
@@ -168,7 +168,7 @@ Public Class ProfileTests
         Assert.Equal("en-US", Hydra.My.MySettings.Default.LanguageSel)
     End Sub
 
-    ' J62: the synchronization wizard, against the profile service's stand-in on 127.0.0.1: without a
+    ' The synchronization wizard, against the profile service's stand-in on 127.0.0.1: without a
     ' password it only asks for the data; export uploads the profile as a password zip for a registered
     ' user (again for a second user), and says so for a user the service does not know; import downloads
     ' it back over the changed profile (after asking to overwrite the local copy).

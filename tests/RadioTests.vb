@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' J33 internet radio through the side panel's Radio tab and its dialogs, on a fresh Radio database
+' Internet radio through the side panel's Radio tab and its dialogs, on a fresh Radio database
 ' (the OleDb stand-in makes it from Radio.sql) in a temporary folder. The Media Player stand-in keeps
 ' the URL, play, mute and volume state.
 Public Class RadioTests
@@ -53,7 +53,7 @@ Public Class RadioTests
     End Sub
 
     <Fact>
-    Public Sub J33_AddListPlayMuteAndRemoveStations()
+    Public Sub AddListPlayMuteAndRemoveStations()
         ' A station without a website is refused with a message (answered OK) and not stored.
         Using Answer("OK")
             AddStation("Loop Jazz", "Jazz", "", "http://127.0.0.1:8000/jazz")

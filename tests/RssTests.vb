@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Threading
 Imports System.Windows.Forms
 
-' The RSS jobs (J29 to J32) through the program's own forms and handlers, on a fresh HydraDB in a
+' The RSS jobs through the program's own forms and handlers, on a fresh HydraDB in a
 ' temporary folder and feeds served by an HttpListener on 127.0.0.1.
 Public Class RssTests
     Implements IDisposable
@@ -114,10 +114,10 @@ Public Class RssTests
         Return Hydra.My.MyProject.Forms.HydraMain
     End Function
 
-    ' J29: the add dialog reads the feed's title, keeps itself open and says why on a non-numeric refresh, and on
+    ' The add dialog reads the feed's title, keeps itself open and says why on a non-numeric refresh, and on
     ' Save stores the feed and its items under a new category and adds it to the feed tree.
     <Fact>
-    Public Sub J29_SubscribeUnderANewCategory()
+    Public Sub SubscribeUnderANewCategory()
         Using dlg As New Hydra.RSSAddFeed("Tech", Url("news.xml"))
             dlg.Show()
             Application.DoEvents()
@@ -139,12 +139,12 @@ Public Class RssTests
         Assert.Equal(Url("news.xml"), tech.Nodes(0).ToolTipText)
     End Sub
 
-    ' J30: the reader lists the items with the unread count; selecting one marks it read and renders
+    ' The reader lists the items with the unread count; selecting one marks it read and renders
     ' it with the template into <template folder>\<title>.htm; next/last move on and mark the item they
     ' show read (not the one shown before); a read item is marked unread again; closing deletes the
     ' rendered files.
     <Fact>
-    Public Sub J30_ReadAFeedInTheReaderTab()
+    Public Sub ReadAFeedInTheReaderTab()
         Subscribe("news.xml", 10)
         Dim folder As String = Path.Combine(dataDir, "Classic") & "/"
         Directory.CreateDirectory(folder)
@@ -184,10 +184,10 @@ Public Class RssTests
         Assert.False(File.Exists(folder & "Story1.htm"))
     End Sub
 
-    ' J31: "Update all" downloads every subscribed feed in the background, adds the new items and
+    ' "Update all" downloads every subscribed feed in the background, adds the new items and
     ' trims each feed to its newest KeepItems; the tray balloon tells of each feed updated.
     <Fact>
-    Public Sub J31_UpdateAllAddsNewItemsAndKeepsTheNewest()
+    Public Sub UpdateAllAddsNewItemsAndKeepsTheNewest()
         Subscribe("news.xml", 2)
         Assert.Equal(3, Query("SELECT ItemID FROM RSSItems").Count)
         feeds("news.xml") = NewsFeed(4)
@@ -207,11 +207,11 @@ Public Class RssTests
         Assert.Equal("Updating " & Url("news.xml"), balloon.Text)
     End Sub
 
-    ' J32: catch up marks every item of the selected feed read; the channel properties save refresh
+    ' Catch up marks every item of the selected feed read; the channel properties save refresh
     ' and keep; a flag made in the flags editor shows its flagged item in the virtual folder;
     ' unsubscribing (answered Yes) removes the feed and its items.
     <Fact>
-    Public Sub J32_OrganiseFeeds()
+    Public Sub OrganiseFeeds()
         Subscribe("news.xml", 10)
         Dim hm As Hydra.HydraMain = Main()
         hm.treeRSS.Nodes.Clear()
@@ -255,10 +255,10 @@ Public Class RssTests
         Assert.Empty(Query("SELECT * FROM RSSItems"))
     End Sub
 
-    ' J32: the flags reader (opened from the Flags tree) renders a flagged item into the folder of the
+    ' The flags reader (opened from the Flags tree) renders a flagged item into the folder of the
     ' chosen template and deletes it on close; a chosen template that is no longer listed gives the first.
     <Fact>
-    Public Sub J32_FlagsReaderRendersIntoTheChosenTemplatesFolder()
+    Public Sub FlagsReaderRendersIntoTheChosenTemplatesFolder()
         Subscribe("news.xml", 10)
         ' Two templates of its own beside the program (the folder it makes is removed at the end).
         Dim name As String = "t" & Guid.NewGuid().ToString("N")

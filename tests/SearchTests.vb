@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' Search and translate (J25-J28) through the main window and the provider dialog, with a profile of
+' Search and translate through the main window and the provider dialog, with a profile of
 ' their own under the program's profiles folder (Providers.xml, Search Items.xml as Restore.zip seeds them).
 Public Class SearchTests
     Implements IDisposable
@@ -49,7 +49,7 @@ Public Class SearchTests
         Return t
     End Function
 
-    ' J25: the search box's query opens the default provider's result page in a new tab and goes,
+    ' The search box's query opens the default provider's result page in a new tab and goes,
     ' encrypted, into Search Items.xml; a new window reads the history back into the search box.
     <Fact>
     Public Sub SearchBox_OpensTheDefaultProvidersPage_AndKeepsTheHistoryEncrypted()
@@ -70,7 +70,7 @@ Public Class SearchTests
         End Using
     End Sub
 
-    ' J25 rules: a repeated query and any query while "don't store" is checked stay out of the history;
+    ' Search history rules: a repeated query and any query while "don't store" is checked stay out of the history;
     ' with no provider of the default's name the built-in Google address is used; Delete empties the file.
     <Fact>
     Public Sub SearchHistory_SkipsRepeatsAndDontStore_FallsBackToGoogle_AndIsDeleted()
@@ -97,7 +97,7 @@ Public Class SearchTests
         End Using
     End Sub
 
-    ' J26: the web search opens one tab per engine, in order, each with the query; an empty box opens none.
+    ' The web search opens one tab per engine, in order, each with the query; an empty box opens none.
     <Fact>
     Public Sub WebSearch_OpensOneTabPerEngine()
         Using main As New Hydra.HydraMain()
@@ -113,7 +113,7 @@ Public Class SearchTests
         End Using
     End Sub
 
-    ' J27: a recorded definition is saved into Providers.xml, edited (kept by its URL), made the default
+    ' A recorded definition is saved into Providers.xml, edited (kept by its URL), made the default
     ' (which the search then uses) and removed.
     <Fact>
     Public Sub ProviderDialog_SavesUpdatesSetsDefaultAndRemoves()
@@ -143,7 +143,7 @@ Public Class SearchTests
         End Using
     End Sub
 
-    ' J27 check: a definition with a field missing is refused with a message and not written.
+    ' Provider check: a definition with a field missing is refused with a message and not written.
     <Fact>
     Public Sub ProviderDialog_RefusesIncompleteData()
         Using dialog As New Hydra.frmSearchproviders(New Hydra.SearchProviderDefinition With {.ShortName = "NoTemplate", .Url = "http://127.0.0.1:9/", .Description = "d", .Domain = "127.0.0.1", .Template = ""})
@@ -155,7 +155,7 @@ Public Class SearchTests
         End Using
     End Sub
 
-    ' J28: InterTran's address for the tab's page, from the two language lists (German to English), as
+    ' InterTran's address for the tab's page, from the two language lists (German to English), as
     ' the Translate button hands it to the tab (the active tab needs the shown window, whose Load logs in).
     <Fact>
     Public Sub InterTran_BuildsTheTranslatorAddressForThePage()
@@ -167,7 +167,7 @@ Public Class SearchTests
         End Using
     End Sub
 
-    ' J28: a Babel Fish item (German to English) sends the active tab's page to babelfish, in that tab
+    ' A Babel Fish item (German to English) sends the active tab's page to babelfish, in that tab
     ' (the active tab needs the shown window: its default instance, shown once, the start's dialogs closed).
     <Fact>
     Public Sub Babelfish_TranslatesTheActiveTabsPageInPlace()
@@ -198,7 +198,7 @@ Public Class SearchTests
         End Try
     End Sub
 
-    ' J28 check: with no language chosen InterTran says so and gives the "NoLanguage" sentinel.
+    ' Translation check: with no language chosen InterTran says so and gives the "NoLanguage" sentinel.
     <Fact>
     Public Sub InterTran_WithoutLanguages_AsksForThem()
         Using main As New Hydra.HydraMain()

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports System.Windows.Forms
 
-' Tabs and navigation (J03-J10) through the main window's own handlers, on its default instance (as
+' Tabs and navigation through the main window's own handlers, on its default instance (as
 ' frmBrowser and the dialogs reach it). Mono's WebBrowser has no page engine: a tab's address is the
 ' one asked for (exBrowser.Url). All tests are in one class, so they run one after another.
 Public Class TabsTests
@@ -108,7 +108,7 @@ Public Class TabsTests
         Return f.Text & "|" & If(message Is Nothing, "", CStr(message.GetValue(f)))
     End Function
 
-    ' J03: Enter in the address bar opens the address (a new tab with none open, else the active tab);
+    ' Enter in the address bar opens the address (a new tab with none open, else the active tab);
     ' a URL alias opens its URL; a preset alias opens each of the preset's pages in its own tab.
     <Fact>
     Public Sub AddressBar_EnterOpensAddressUrlAliasAndPresetAlias()
@@ -133,7 +133,7 @@ Public Class TabsTests
         Assert.Equal("http://127.0.0.1:1/p2", ActiveUrl())
     End Sub
 
-    ' J04: duplicate, close (remembered), reopen, a link dropped on the strip, the tab list menu, the
+    ' Duplicate, close (remembered), reopen, a link dropped on the strip, the tab list menu, the
     ' active-tabs window (its thumbnail selects the tab), close all (one tab on the home page), a middle
     ' click on the strip (another tab on the home page).
     <Fact>
@@ -179,7 +179,7 @@ Public Class TabsTests
         Assert.Equal(New String() {"http://127.0.0.1:1/home", "http://127.0.0.1:1/home"}, Urls())
     End Sub
 
-    ' J05: the Back button's list holds the tab's earlier pages (latest first) and opens one in the tab;
+    ' The Back button's list holds the tab's earlier pages (latest first) and opens one in the tab;
     ' Stop ends the timed refreshes.
     <Fact>
     Public Sub BackList_FromTheTabsHistory_OpensTheChosenPage()
@@ -198,7 +198,7 @@ Public Class TabsTests
         Assert.True(CBool(GetType(Hydra.HydraMain).GetField("bFlag", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Main)))
     End Sub
 
-    ' J06: a number of seconds starts the tab's refresh timer (clearing Stop's flag); text that is no
+    ' A number of seconds starts the tab's refresh timer (clearing Stop's flag); text that is no
     ' number shows the program's message.
     <Fact>
     Public Sub AutoRefresh_NumberStartsTimer_TextShowsMessage()
@@ -223,7 +223,7 @@ Public Class TabsTests
         Click("btnStop_Click")
     End Sub
 
-    ' J07: Next/Previous number step the digits of the address's last part by the chosen step (1 until
+    ' Next/Previous number step the digits of the address's last part by the chosen step (1 until
     ' one is chosen); a step below 1 is skipped.
     <Fact>
     Public Sub NumberedPages_StepForwardAndBack()
@@ -244,7 +244,7 @@ Public Class TabsTests
         Assert.Equal("http://127.0.0.1:5/list/page5.html", ActiveUrl())
     End Sub
 
-    ' J08: "set as home page" on the current tab offers its address; OK keeps it as the home page
+    ' "set as home page" on the current tab offers its address; OK keeps it as the home page
     ' (Settings.xml too) and Home opens it; an address that is no URL is refused with the message.
     <Fact>
     Public Sub HomePage_SetFromCurrentTab_ThenGoHome()
@@ -279,7 +279,7 @@ Public Class TabsTests
         Assert.Equal("http://127.0.0.1:1/mine", ActiveUrl())
     End Sub
 
-    ' J09: the session (the tabs' addresses) is written to Session.xml; closing with session restore on
+    ' The session (the tabs' addresses) is written to Session.xml; closing with session restore on
     ' writes Tabs.xml with one entry per side-panel tab (its location, and its title as the start reads it).
     <Fact>
     Public Sub Session_SavedToSessionXml_SidebarTabsToTabsXml()
@@ -307,7 +307,7 @@ Public Class TabsTests
         Assert.Equal("http://127.0.0.1:1/notes.htm|Notes", written.Last())
     End Sub
 
-    ' J09: a tab's page that has finished loading rebuilds the session from the open tabs and saves it
+    ' A tab's page that has finished loading rebuilds the session from the open tabs and saves it
     ' (with no page engine no tab has a document, so none is kept); a frame's completion does not.
     <Fact>
     Public Sub Session_RebuiltWhenATabsPageIsDone_NotWhenAFrameIs()
@@ -322,7 +322,7 @@ Public Class TabsTests
         Assert.Empty(XDocument.Load(Path.Combine(folder, "Session.xml")).Root.Elements("url"))
     End Sub
 
-    ' J10: File > Open puts the chosen local file in a new tab; Cancel then opens nothing.
+    ' File > Open puts the chosen local file in a new tab; Cancel then opens nothing.
     <Fact>
     Public Sub OpenFile_OpensTheLocalFileInATab()
         Dim folder = Profile()
@@ -335,7 +335,7 @@ Public Class TabsTests
         Assert.Single(Urls())
     End Sub
 
-    ' J10 (issue 8): File > Open puts a rich-text file in a document window; Find on it selects the text
+    ' File > Open puts a rich-text file in a document window; Find on it selects the text
     ' and leaves the find balloon open, whose Find goes on to the next match.
     <Fact>
     Public Sub OpenFile_RichTextInADocumentWindow_FindByTheBalloon()

@@ -42,7 +42,7 @@ Public Class UsersTests
                                                        Function(u) Hydra.mEncryption.Decrypt(u.Element("pwd").Value, "Hydra"))
     End Function
 
-    ' J01, first run: Login only lets "Admin" in with a password; then it writes Admin to users.xml,
+    ' First run: Login only lets "Admin" in with a password; then it writes Admin to users.xml,
     ' seeds profiles\Admin from Restore.zip and logs Admin in.
     <Fact>
     Public Sub FirstRunLogin_CreatesTheAdminUserAndProfile()
@@ -71,7 +71,7 @@ Public Class UsersTests
         Assert.True(Hydra.My.MyProject.Forms.HydraMain.btnUsers.Enabled)
     End Sub
 
-    ' J02: the Admin adds users (each gets a profile from Restore.zip), changes a password, deletes a user.
+    ' The Admin adds users (each gets a profile from Restore.zip), changes a password, deletes a user.
     <Fact>
     Public Sub UserManager_AddsChangesAndDeletesUsers()
         Hydra.ModDeclarations.CurUserName = "Admin"
@@ -105,7 +105,7 @@ Public Class UsersTests
         End Using
     End Sub
 
-    ' J01 at a later start and when switching user: Login finds the stored password again and refuses a
+    ' Login at a later start and when switching user: Login finds the stored password again and refuses a
     ' wrong one; "Log in" while a user is logged in (after "Yes") loads the other user's profile in place
     ' of the previous user's pages (his presets, his default preset's tabs), all as modal dialogs.
     <Fact>

@@ -1,4 +1,4 @@
-' J39: the saved web forms manager lists WebForms.xml by url, shows a form's fields and removes a form.
+' The saved web forms manager lists WebForms.xml by url, shows a form's fields and removes a form.
 Public Class WebFormsTests
     <Fact>
     Public Sub WebFormsManager_ListsShowsAndRemovesSavedForms()
