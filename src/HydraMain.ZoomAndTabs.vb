@@ -368,7 +368,7 @@ Partial Public Class HydraMain
         End If
 
     End Sub
-    Private Sub tabStrip1_MouseWheel( _
+    Private Sub tabStrip1_MiddleClick( _
     ByVal sender As System.Object, _
     ByVal e As System.Windows.Forms.MouseEventArgs _
     ) Handles tabStrip1.MouseClick
