@@ -51,9 +51,9 @@ Partial Public Class HydraMain
 
 
     Private Sub btnSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSettings.Click
-        Dim frmEditRadioStation As New HydraOptions
+        Dim optionsForm As New HydraOptions
 
-        frmEditRadioStation.Show()
+        optionsForm.Show()
     End Sub
 
 
@@ -196,12 +196,12 @@ Partial Public Class HydraMain
 
     Private Sub timRSS_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles timRSS.Tick
         On Error Resume Next
-        b = b + 60
-        curTime = b
+        rssElapsedSeconds = rssElapsedSeconds + 60
+        curTime = rssElapsedSeconds
         bkgDownloadRSS.WorkerSupportsCancellation = True
         ' RunWorkerAsync raises InvalidOperationException while the previous pass is still busy.
-        ' On Error Resume Next swallows it, so that tick's check does not run, but b has already
-        ' advanced.
+        ' On Error Resume Next swallows it, so that tick's check does not run, but rssElapsedSeconds
+        ' has already advanced.
         bkgDownloadRSS.RunWorkerAsync()
     End Sub
     Private Sub bkgDownloadRSS_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bkgDownloadRSS.DoWork
@@ -220,9 +220,9 @@ Partial Public Class HydraMain
 
         odrReader = sCommand.ExecuteReader
         While odrReader.Read
-            ' b grows by 60 on every tick, so a feed is due whenever the running total is a
-            ' multiple of TimeToLive*60. For example, TimeToLive 15 gives a divisor of 900, so the
-            ' feed fires on ticks 15, 30, 45 and so on.
+            ' rssElapsedSeconds grows by 60 on every tick, so a feed is due whenever the running
+            ' total is a multiple of TimeToLive*60. For example, TimeToLive 15 gives a divisor of
+            ' 900, so the feed fires on ticks 15, 30, 45 and so on.
             If (curTime Mod (odrReader.Item("TimeToLive") * 60)) = 0 Then
                 ' curRSSAddress is a shared field that backgroundRSSDownload reads. It must be set
                 ' before the thread starts.
@@ -284,8 +284,7 @@ Partial Public Class HydraMain
                             ' matching .ico file keep their current icon.
                             If My.Computer.FileSystem.FileExists(Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & activeDoc.wb.Document.Domain & ".ico") Then
                                 Dim formIcon As New Bitmap(Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & activeDoc.wb.Document.Domain & ".ico")
-                                Dim formIcon2 As System.IntPtr = formIcon.GetHicon()
-                                Dim tabIcon As System.Drawing.Icon = System.Drawing.Icon.FromHandle(formIcon2)
+                                Dim tabIcon As System.Drawing.Icon = System.Drawing.Icon.FromHandle(formIcon.GetHicon())
                                 activeDoc.Icon = tabIcon
                                 ' The tab at index intX is taken to belong to the MDI child at the
                                 ' same index.
@@ -360,10 +359,10 @@ Partial Public Class HydraMain
             Invoke(Sub() notIcon.Text = msgRestoreOriginal.Text)
             Dim zipFile As String = Application.StartupPath & "\Restore.zip"
             Dim files As Object = Nothing
-            Dim ff() As String = {"blockedpopups.xml", "blockedads.xml", "Settings.xml", "bookmarklets.xml", "history.xml", "Identities.xml", "logins.xml", "MyFavorites.xml", "Presets.xml", "Providers.xml", "Search Items.xml", "Session.xml", "Tabs.xml", "WebForms.xml"}
-            ' Only the entries named in ff are extracted into the current user's profile folder.
-            ' Anything else in Restore.zip is left out.
-            Xceed.Zip.QuickZip.Unzip(zipFile, Application.StartupPath & "\profiles\" & CurUserName & "\", True, True, False, ff)
+            Dim restoreFiles() As String = {"blockedpopups.xml", "blockedads.xml", "Settings.xml", "bookmarklets.xml", "history.xml", "Identities.xml", "logins.xml", "MyFavorites.xml", "Presets.xml", "Providers.xml", "Search Items.xml", "Session.xml", "Tabs.xml", "WebForms.xml"}
+            ' Only the entries named in restoreFiles are extracted into the current user's profile
+            ' folder. Anything else in Restore.zip is left out.
+            Xceed.Zip.QuickZip.Unzip(zipFile, Application.StartupPath & "\profiles\" & CurUserName & "\", True, True, False, restoreFiles)
             Invoke(Sub() notIcon.Text = msgRestoredSuccesfully.Text)
             ' The tray icon is hidden after a successful extraction.
             Invoke(Sub() notIcon.Visible = False)

@@ -48,8 +48,8 @@ Partial Public Class HydraMain
     Private Sub treeRSS_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles treeRSS.DragOver
         Dim RSSPoint As Drawing.Point
         Dim dropnode As TreeNode
-        Dim ret As Boolean = e.Data.GetDataPresent("text") AndAlso e.Data.GetDataPresent("UniformResourceLocator")
-        If ret = True Then
+        Dim hasLink As Boolean = e.Data.GetDataPresent("text") AndAlso e.Data.GetDataPresent("UniformResourceLocator")
+        If hasLink = True Then
             Try
 
 
@@ -240,12 +240,12 @@ Partial Public Class HydraMain
 
                     ' A TreeNode can belong to only one TreeView, so the same feed entry is built
                     ' a second time for the flat list.
-                    Dim ListTeenager As New TreeNode
-                    ListTeenager.Tag = detailsReader.Item(0)
-                    ListTeenager.ImageIndex = 24
-                    ListTeenager.Text = detailsReader.Item("Title") & " - " & downloadedCount.ToString & "/" & readCount.ToString
-                    ListTeenager.ToolTipText = link
-                    TreeRSSList.Nodes.Add(ListTeenager)
+                    Dim ListNode As New TreeNode
+                    ListNode.Tag = detailsReader.Item(0)
+                    ListNode.ImageIndex = 24
+                    ListNode.Text = detailsReader.Item("Title") & " - " & downloadedCount.ToString & "/" & readCount.ToString
+                    ListNode.ToolTipText = link
+                    TreeRSSList.Nodes.Add(ListNode)
 
                 End While
             End If
@@ -359,7 +359,7 @@ Partial Public Class HydraMain
                     ' News.
                     strArr = Split(entry, IO.Path.DirectorySeparatorChar, -1, CompareMethod.Text)
                     endIndex = UBound(strArr)
-                    folder = treefavorites.Nodes.Add(CStr(strArr(endIndex)))
+                    folder = treefavorites.Nodes.Add(strArr(endIndex))
                     If HasFiles(entry) = True Then
                         ' Only folders with content get a Tag, and treeFavorites_BeforeExpand
                         ' loads contents only for tagged nodes.
@@ -391,8 +391,8 @@ Partial Public Class HydraMain
                     FileNav = New System.IO.FileInfo(entry)
                     ' The part before ".url" is the title, e.g. "News.url" gives "News".
                     strArr = Split(FileNav.Name, ".url", -1, CompareMethod.Text)
-                    MyNode = treefavorites.Nodes.Add(CStr(strArr(0)))
-                    MyNode.Tag = GetUrl(CStr(entry))
+                    MyNode = treefavorites.Nodes.Add(strArr(0))
+                    MyNode.Tag = GetUrl(entry)
                 End If
             Next
         Catch
@@ -425,8 +425,8 @@ Partial Public Class HydraMain
         Dim IESubfile As String
 
         Dim favic As Bitmap
-        Dim urlink As String
-        Dim host As String
+        Dim hostName As String
+        Dim iconFile As String
         Dim icon As Icon
         Dim favpics As String
 
@@ -435,9 +435,9 @@ Partial Public Class HydraMain
         For Each IEdir In IEfiles
             'Give me path and I show you files
             IEPath = Split(IEdir, IO.Path.DirectorySeparatorChar, -1, CompareMethod.Text)
-            Dim count As Int16 = CShort(UBound(IEPath))
-            AddGroup("IE Favorites", IEPath(count))
-            IEcategory = IEPath(count)
+            Dim lastIndex As Int16 = CShort(UBound(IEPath))
+            AddGroup("IE Favorites", IEPath(lastIndex))
+            IEcategory = IEPath(lastIndex)
             IESubpaths = System.IO.Directory.GetDirectories(IEdir)
             If Not IESubpaths Is Nothing Then
                 For Each IESubdir In IESubpaths
@@ -447,19 +447,19 @@ Partial Public Class HydraMain
                         IEPath = Split(fini.Name, ".url", -1, CompareMethod.Text)
                         URLLink = GetUrl(IESubfile)
                         Dim uri As New System.Uri(URLLink)
-                        urlink = uri.Host.ToString
-                        icon = frmBrowser.getfavicon(uri.OriginalString, urlink)
-                        host = urlink & ".ico"
+                        hostName = uri.Host.ToString
+                        icon = frmBrowser.getfavicon(uri.OriginalString, hostName)
+                        iconFile = hostName & ".ico"
                         favic = icon.ToBitmap
                         ' Icons are stored per host as host.ico under the user's profile, so
                         ' favorites on the same host share one file and the last save wins.
-                        favpics = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & host
+                        favpics = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & iconFile
                         favic.Save(favpics)
                         favic.Dispose()
                         icon.Dispose()
                         ' The current time is passed for both date arguments, and the icon file
                         ' name is passed last.
-                        AddToFavorites(URLLink, "IE Favorites", Date.Now.ToString, Date.Now.ToString, IEcategory, IEPath(0), "", host)
+                        AddToFavorites(URLLink, "IE Favorites", Date.Now.ToString, Date.Now.ToString, IEcategory, IEPath(0), "", iconFile)
                         Application.DoEvents()
                     Next
                 Next
@@ -470,16 +470,16 @@ Partial Public Class HydraMain
                 IEPath = Split(fini.Name, ".url", -1, CompareMethod.Text)
                 URLLink = GetUrl(IESubfile)
                 Dim uri As New System.Uri(URLLink)
-                urlink = uri.Host.ToString
-                icon = frmBrowser.getfavicon(uri.OriginalString, urlink)
-                host = urlink & ".ico"
+                hostName = uri.Host.ToString
+                icon = frmBrowser.getfavicon(uri.OriginalString, hostName)
+                iconFile = hostName & ".ico"
                 favic = icon.ToBitmap
-                favpics = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & host
+                favpics = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & iconFile
 
                 favic.Save(favpics)
                 favic.Dispose()
                 icon.Dispose()
-                AddToFavorites(URLLink, "IE Favorites", Date.Now.ToString, Date.Now.ToString, IEcategory, IEPath(0), "", host)
+                AddToFavorites(URLLink, "IE Favorites", Date.Now.ToString, Date.Now.ToString, IEcategory, IEPath(0), "", iconFile)
                 Application.DoEvents()
             Next
         Next
@@ -490,15 +490,15 @@ Partial Public Class HydraMain
             IEPath = Split(fini.Name, ".url", -1, CompareMethod.Text)
             URLLink = GetUrl(IEfile)
             Dim uri As New System.Uri(URLLink)
-            urlink = uri.Host.ToString
-            icon = frmBrowser.getfavicon(uri.OriginalString, urlink)
-            host = urlink & ".ico"
+            hostName = uri.Host.ToString
+            icon = frmBrowser.getfavicon(uri.OriginalString, hostName)
+            iconFile = hostName & ".ico"
             favic = icon.ToBitmap
-            favpics = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & host
+            favpics = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & iconFile
             favic.Save(favpics)
             favic.Dispose()
             icon.Dispose()
-            AddToFavorites(URLLink, "IE Favorites", Date.Now.ToString, Date.Now.ToString, "Uncategorized", IEPath(0), "", host)
+            AddToFavorites(URLLink, "IE Favorites", Date.Now.ToString, Date.Now.ToString, "Uncategorized", IEPath(0), "", iconFile)
             Application.DoEvents()
         Next
 
@@ -545,10 +545,8 @@ Partial Public Class HydraMain
     End Sub
 
     Private Sub treeFavorites_NodeMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles treefavorites.NodeMouseClick
-        Dim Favs As String
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            Favs = CStr(e.Node.Tag)
-            DisplayFavorite(Favs)
+            DisplayFavorite(CStr(e.Node.Tag))
         ElseIf e.Button = Windows.Forms.MouseButtons.Right Then
             ' Right click only selects the node, so Delete and menus act on it.
             treefavorites.SelectedNode = e.Node
@@ -585,8 +583,8 @@ Partial Public Class HydraMain
         Dim fileStrm As IO.FileStream
         Dim rdr As IO.StreamReader
         Dim lb As ListBox
-        Dim favs As String
-        Dim Linky() As String
+        Dim line As String
+        Dim urlParts() As String
         Try
 
             fileStrm = New IO.FileStream(mPath, IO.FileMode.Open)
@@ -594,14 +592,14 @@ Partial Public Class HydraMain
             lb = New ListBox()
             lb.Items.Clear()
             Do
-                favs = rdr.ReadLine
-                If Not favs Is Nothing Then lb.Items.Add(favs)
-            Loop While Not favs Is Nothing
+                line = rdr.ReadLine
+                If Not line Is Nothing Then lb.Items.Add(line)
+            Loop While Not line Is Nothing
             ' The link is taken from the second line of the .url file. The split ignores case, so
             ' "URL=" and "url=" both work. Nothing is returned when there is no second line or no
             ' URL= on it.
-            Linky = Split(CStr(lb.Items(1)), "URL=", -1, CompareMethod.Text)
-            Return Linky(1)
+            urlParts = Split(CStr(lb.Items(1)), "URL=", -1, CompareMethod.Text)
+            Return urlParts(1)
         Catch ex As Exception
         Finally
             If rdr IsNot Nothing Then rdr.Close()

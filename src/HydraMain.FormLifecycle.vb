@@ -115,8 +115,8 @@ Partial Public Class HydraMain
     Private Sub HydraMain_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
         ' Errors are ignored so memory trimming never blocks deactivation.
         On Error Resume Next
-        Dim kill As New MemoryHelper
-        kill.ReduceMemory()
+        Dim memory As New MemoryHelper
+        memory.ReduceMemory()
     End Sub
 
     Private Sub HydraMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -195,18 +195,18 @@ Partial Public Class HydraMain
             End If
             Catch
             End Try
-            Dim regKey As RegistryKey
-            Dim regKey12 As RegistryKey
-            Dim regKey13 As RegistryKey
+            Dim stateKey As RegistryKey
+            Dim ribbonKey As RegistryKey
+            Dim securityKey As RegistryKey
 
             ' The ribbon layout is written only when the user changed it.
             If ribbonControl1.QatLayoutChanged = True Then
 
-                regKey12 = Registry.CurrentUser.CreateSubKey("Software\Hydra\Ribbon")
+                ribbonKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\Ribbon")
                 Try
-                    regKey12.SetValue("RibbonLayout", ribbonControl1.QatLayout)
+                    ribbonKey.SetValue("RibbonLayout", ribbonControl1.QatLayout)
                 Finally
-                    regKey12.Close()
+                    ribbonKey.Close()
                 End Try
 
             End If
@@ -214,39 +214,39 @@ Partial Public Class HydraMain
             If My.Application.GalleryfilesToDelete <> "" Then
                 File.WriteAllText(Application.StartupPath & "\profiles\" & CurUserName & "\Gallery\FilesToDelete.txt", My.Application.GalleryfilesToDelete)
             End If
-            regKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\State")
+            stateKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\State")
             Try
                 ' A maximized window saves zeros for its position. Load reads Top, Left, Height
                 ' and Width only when WindowState is not "Maximized", so the zeros are never
                 ' applied.
                 If Me.WindowState = FormWindowState.Maximized Then
-                    regKey.SetValue("WindowState", "Maximized")
-                    regKey.SetValue("Top", 0)
-                    regKey.SetValue("Left", 0)
-                    regKey.SetValue("Height", 0)
-                    regKey.SetValue("Width", 0)
+                    stateKey.SetValue("WindowState", "Maximized")
+                    stateKey.SetValue("Top", 0)
+                    stateKey.SetValue("Left", 0)
+                    stateKey.SetValue("Height", 0)
+                    stateKey.SetValue("Width", 0)
                 Else
-                    regKey.SetValue("WindowState", "Restored")
-                    regKey.SetValue("Top", Me.Top)
-                    regKey.SetValue("Left", Me.Left)
-                    regKey.SetValue("Height", Me.Height)
-                    regKey.SetValue("Width", Me.Width)
+                    stateKey.SetValue("WindowState", "Restored")
+                    stateKey.SetValue("Top", Me.Top)
+                    stateKey.SetValue("Left", Me.Left)
+                    stateKey.SetValue("Height", Me.Height)
+                    stateKey.SetValue("Width", Me.Width)
                 End If
             Finally
-                regKey.Close()
+                stateKey.Close()
             End Try
-            regKey13 = Registry.CurrentUser.CreateSubKey("Software\Hydra\Security")
+            securityKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\Security")
             Try
-                regKey13.SetValue("DisableActiveX", DisableActiveX)
-                regKey13.SetValue("DisableFrames", DisableFrames)
-                regKey13.SetValue("DisableBehaviors", DisableBehaviors)
-                regKey13.SetValue("DisableScripts", DisableScripts)
-                regKey13.SetValue("DisableJava", DisableJava)
-                regKey13.SetValue("DisableClientPull", DisableClientPull)
+                securityKey.SetValue("DisableActiveX", DisableActiveX)
+                securityKey.SetValue("DisableFrames", DisableFrames)
+                securityKey.SetValue("DisableBehaviors", DisableBehaviors)
+                securityKey.SetValue("DisableScripts", DisableScripts)
+                securityKey.SetValue("DisableJava", DisableJava)
+                securityKey.SetValue("DisableClientPull", DisableClientPull)
                 ' A Boolean is stored as the text "True" or "False".
-                regKey13.SetValue("NotStoreSearchItems", chkDontStoreSearchItems.Checked)
+                securityKey.SetValue("NotStoreSearchItems", chkDontStoreSearchItems.Checked)
             Finally
-                regKey13.Close()
+                securityKey.Close()
             End Try
         Catch
 
@@ -359,23 +359,23 @@ Partial Public Class HydraMain
     End Sub
     Private Sub hydramain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Dim regKey12, regKey13 As RegistryKey
+            Dim settingsKey, stateKey As RegistryKey
             Dim windowstate As String
             Dim intTop, intLeft, intHeight, intWidth As Integer
             Try
-                regKey13 = Registry.CurrentUser.OpenSubKey("Software\Hydra\State")
-                If Not regKey13 Is Nothing Then
-                    windowstate = regKey13.GetValue("WindowState", "").ToString
+                stateKey = Registry.CurrentUser.OpenSubKey("Software\Hydra\State")
+                If Not stateKey Is Nothing Then
+                    windowstate = stateKey.GetValue("WindowState", "").ToString
                     If windowstate = "Maximized" Then
                         Me.WindowState = FormWindowState.Maximized
                     Else
                         ' Registry values come back as strings and convert implicitly to Integer.
                         ' A missing value gives "", which fails to convert, and the Catch leaves
                         ' the default position.
-                        intTop = regKey13.GetValue("Top", "").ToString
-                        intLeft = regKey13.GetValue("Left", "").ToString
-                        intHeight = regKey13.GetValue("Height", "").ToString
-                        intWidth = regKey13.GetValue("Width", "").ToString
+                        intTop = stateKey.GetValue("Top", "").ToString
+                        intLeft = stateKey.GetValue("Left", "").ToString
+                        intHeight = stateKey.GetValue("Height", "").ToString
+                        intWidth = stateKey.GetValue("Width", "").ToString
                         Me.Left = intLeft
                         Me.Top = intTop
                         Me.Width = intWidth
@@ -384,7 +384,7 @@ Partial Public Class HydraMain
                 Else
                     Me.WindowState = FormWindowState.Maximized
                 End If
-                regKey13.Close()
+                stateKey.Close()
             Catch ex As Exception
 
             End Try
@@ -408,20 +408,20 @@ Partial Public Class HydraMain
             Catch ex As Exception
 
             End Try
-            regKey12 = Registry.CurrentUser.CreateSubKey("Software\Hydra\Settings")
+            settingsKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\Settings")
             Try
                 ' The value is stored as the string "1" and converted to Integer here. A missing
                 ' value defaults to "0", so only the first launch sets FirstRun and writes the
                 ' marker.
-                Dim ranonce As Integer = regKey12.GetValue("FirstRun", "0")
+                Dim ranonce As Integer = settingsKey.GetValue("FirstRun", "0")
                 If ranonce <> 1 Then
                     FirstRun = True
-                    regKey12.SetValue("FirstRun", "1")
+                    settingsKey.SetValue("FirstRun", "1")
                 Else
                     FirstRun = False
                 End If
             Finally
-                regKey12.Close()
+                settingsKey.Close()
             End Try
             Try
 
@@ -510,13 +510,13 @@ Partial Public Class HydraMain
                     Do Until Bookmark Is Nothing
                         Dim Title, Url, Script As String
                         Title = Bookmark.GetAttrValue("title")
-                        Dim Bookmarklet2 As New ButtonItem
-                        Bookmarklet2.Text = Title
+                        Dim BookmarkletItem As New ButtonItem
+                        BookmarkletItem.Text = Title
                         Title = Nothing
                         Script = Bookmark.GetChildContent("script")
-                        Bookmarklet2.Tag = Script
-                        AddHandler Bookmarklet2.Click, AddressOf BookmarkletClick
-                        Category.SubItems.Add(Bookmarklet2)
+                        BookmarkletItem.Tag = Script
+                        AddHandler BookmarkletItem.Click, AddressOf BookmarkletClick
+                        Category.SubItems.Add(BookmarkletItem)
                         Dim myUrls As New Chilkat.Xml
                         myUrls = Bookmark.GetChildWithTag("urls")
                         If Not myUrls Is Nothing Then

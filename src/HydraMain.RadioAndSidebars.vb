@@ -45,7 +45,7 @@ Partial Public Class HydraMain
         Try
             If e.KeyCode = Keys.Enter Then
 
-                Dim t As String = CType(txSearchBox.ComboBoxEx, ComboBox).Text
+                Dim t As String = txSearchBox.ComboBoxEx.Text
                 PerformSearch(t)
                 AddSearchItem(t)
 
@@ -93,14 +93,14 @@ Partial Public Class HydraMain
 
                                 If TypeOf ctl Is exBrowser Then
 
-                                    Dim ex As exBrowser
-                                    ex = CType(ctl, exBrowser)
+                                    Dim browser As exBrowser
+                                    browser = CType(ctl, exBrowser)
 
-                                    If Not ex.Document Is Nothing Then
+                                    If Not browser.Document Is Nothing Then
 
 
-                                        SessionTabs.Add(ex.Document.Url.ToString)
-                                        ActiveSession.Add(ex.Document.Url.ToString)
+                                        SessionTabs.Add(browser.Document.Url.ToString)
+                                        ActiveSession.Add(browser.Document.Url.ToString)
 
 
 
@@ -523,23 +523,23 @@ Partial Public Class HydraMain
 
     Friend Sub FilterStations(ByVal category As String)
 
-        Dim StationList As New OleDbConnection
+        Dim StationConn As New OleDbConnection
         Dim StationCommand As New OleDbCommand
 
 
-        StationList.ConnectionString = My.Settings.RadioConnectionString
+        StationConn.ConnectionString = My.Settings.RadioConnectionString
 
-        If StationList.State <> ConnectionState.Closed Then StationList.Close()
+        If StationConn.State <> ConnectionState.Closed Then StationConn.Close()
 
         cbStation.Items.Clear()
 
-        StationList.Open()
+        StationConn.Open()
 
         Dim readStationNames As OleDbDataReader
 
         StationCommand.CommandText = "SELECT name FROM Station WHERE format = ?"
         StationCommand.Parameters.AddWithValue("format", category)
-        StationCommand.Connection = StationList
+        StationCommand.Connection = StationConn
 
         readStationNames = StationCommand.ExecuteReader
 
@@ -548,7 +548,7 @@ Partial Public Class HydraMain
         Loop
         ' A category no station has (typed in the box) leaves the station list empty.
         If cbStation.Items.Count > 0 Then cbStation.Text = cbStation.Items.Item(0).ToString
-        StationList.Close()
+        StationConn.Close()
 
     End Sub
 
@@ -597,8 +597,8 @@ Partial Public Class HydraMain
     End Sub
 
     Private Sub btnAddStation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddStation.Click
-        Dim Add As New RadioAddStation
-        Add.ShowDialog()
+        Dim addStationForm As New RadioAddStation
+        addStationForm.ShowDialog()
 
     End Sub
 
@@ -612,12 +612,12 @@ Partial Public Class HydraMain
 
                     activeDoc = CType(Me.ActiveMdiChild, frmBrowser)
 
-                    activeDoc.wb.Navigate2("www." & CType(txAddress.ComboBoxEx, ComboBox).Text & ".com")
+                    activeDoc.wb.Navigate2("www." & txAddress.ComboBoxEx.Text & ".com")
 
                     Exit Sub
                 Else
 
-                    CreateNewTab("www." & CType(txAddress.ComboBoxEx, ComboBox).Text & ".com")
+                    CreateNewTab("www." & txAddress.ComboBoxEx.Text & ".com")
 
                 End If
                 Exit Sub
@@ -626,10 +626,10 @@ Partial Public Class HydraMain
             End If
 
 
-            If PresetAliases.Contains(CType(txAddress.ComboBoxEx, ComboBox).Text) Then
+            If PresetAliases.Contains(txAddress.ComboBoxEx.Text) Then
 
 
-                Dim preset As String = PresetAliases(CType(txAddress.ComboBoxEx, ComboBox).Text)
+                Dim preset As String = PresetAliases(txAddress.ComboBoxEx.Text)
 
                 If File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml") Then
 
@@ -646,9 +646,7 @@ Partial Public Class HydraMain
                         XP_Node = FoundNode.FirstChild
 
                         Do While Not XP_Node Is Nothing
-                            Dim tab As String
-                            tab = XP_Node.GetChildContent("url")
-                            CreateNewTab(tab)
+                            CreateNewTab(XP_Node.GetChildContent("url"))
                             XP_Node = XP_Node.NextSibling
                             Application.DoEvents()
 
@@ -672,14 +670,14 @@ Partial Public Class HydraMain
                 If Not activeDoc Is Nothing Then
 
                     completeurl = ""
-                    If urlAliases.Contains(CType(txAddress.ComboBoxEx, ComboBox).Text) Then
+                    If urlAliases.Contains(txAddress.ComboBoxEx.Text) Then
 
-                        completeurl = urlAliases(CType(txAddress.ComboBoxEx, ComboBox).Text)
+                        completeurl = urlAliases(txAddress.ComboBoxEx.Text)
                     End If
 
                     If completeurl = "" Then
 
-                        If IsURL(txAddress.Text) Then activeDoc.wb.Navigate2(CType(txAddress.ComboBoxEx, ComboBox).Text)
+                        If IsURL(txAddress.Text) Then activeDoc.wb.Navigate2(txAddress.ComboBoxEx.Text)
                     Else
                         activeDoc.wb.Navigate2(completeurl)
                     End If
@@ -706,7 +704,7 @@ Partial Public Class HydraMain
 
                 activeC.wb.Document.ExecCommand("Copy", False, DBNull.Value)
 
-                Dim berry As New ClipItem
+                Dim clip As New ClipItem
 
             End If
         Catch ex As Exception
@@ -773,14 +771,13 @@ Partial Public Class HydraMain
 
         expSplit.Expanded = True
 
-        Dim extBMP As String = ""
+        Dim folderPath As String = ""
 
-        Dim str As String = location
         Dim arrRet() As String
-        arrRet = str.Split("\")
+        arrRet = location.Split("\")
         Dim total As Integer = arrRet.Length
         For I As Integer = 0 To arrRet.Length - 2 ' -1 to not get file name
-            extBMP = extBMP & arrRet(I) & "\"
+            folderPath = folderPath & arrRet(I) & "\"
         Next
 
         If arrRet(0).StartsWith("http") Then
@@ -789,7 +786,7 @@ Partial Public Class HydraMain
             Exit Sub
 
         End If
-        Dim di As New IO.DirectoryInfo(extBMP)
+        Dim di As New IO.DirectoryInfo(folderPath)
         Dim aryFi As IO.FileInfo() = di.GetFiles("*.ico")
 
         If aryFi.Length > 0 Then

@@ -18,7 +18,7 @@ Partial Public Class HydraMain
     ''' Set by the Stop button; read by every timed-refresh timer, which stops when it finds the
     ''' flag set.
     ''' </summary>
-    Dim bFlag As Boolean
+    Dim stopRefreshTimers As Boolean
     Public StartURL As String
     'Used in autologins recording
     Public LastActiveTab As New Collection
@@ -199,8 +199,8 @@ Partial Public Class HydraMain
     End Sub
 
     Private Sub cbRefresh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbRefresh.Click
-        Dim actWebURL As String = ""
-        Dim actWebURLRefresh As Integer
+        Dim tabCaption As String = ""
+        Dim refreshSeconds As Integer
         Dim timerRefresh As New Timer
 
         Try
@@ -209,22 +209,22 @@ Partial Public Class HydraMain
             ' "2.5" passes IsNumeric and is rounded when it is stored in the Integer.
             If cbRefresh.ComboBoxEx.Text <> "" Then
                 If IsNumeric(cbRefresh.ComboBoxEx.Text) Then
-                    actWebURLRefresh = cbRefresh.ComboBoxEx.Text
+                    refreshSeconds = cbRefresh.ComboBoxEx.Text
                     If TypeOf Me.ActiveMdiChild Is frmBrowser Then
-                        actWebURL = Me.ActiveMdiChild.Text
+                        tabCaption = Me.ActiveMdiChild.Text
                         ' Seconds entered by the user become milliseconds, so 30 gives 30000. A
                         ' value of 0 or below makes Interval throw, and values above 2147483
                         ' overflow the multiplication. The empty Catch then drops the error and no
                         ' timer starts.
-                        timerRefresh.Interval = actWebURLRefresh * 1000    ' to milliseconds
+                        timerRefresh.Interval = refreshSeconds * 1000    ' to milliseconds
                         ' The tab is found again on each tick by its caption, not by reference. If
                         ' the caption changes, that tab stops refreshing, and every tab sharing
                         ' the caption is refreshed.
-                        timerRefresh.Tag = actWebURL
+                        timerRefresh.Tag = tabCaption
                         AddHandler timerRefresh.Tick, AddressOf RefreshTimerTick
                         ' Clearing the stop flag lets the new timer run. One press of Stop sets it
                         ' again and halts every running refresh timer on its next tick.
-                        bFlag = False
+                        stopRefreshTimers = False
                         timerRefresh.Start()
                     Else
                         Exit Sub
@@ -244,9 +244,9 @@ Partial Public Class HydraMain
     ''' </summary>
     Private Sub RefreshTimerTick(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            ' bFlag is set by the Stop button. Stopping here is the only way a refresh timer ends
-            ' apart from an error.
-            If bFlag Then
+            ' stopRefreshTimers is set by the Stop button. Stopping here is the only way a refresh
+            ' timer ends apart from an error.
+            If stopRefreshTimers Then
                 sender.Stop()
                 Exit Sub
             End If
@@ -334,8 +334,8 @@ Partial Public Class HydraMain
                     Dim NewURL As String
                     Dim NumberFromEnd As String = ""
                     Dim ActiveUrl As String = activeDoc.wb.Url.ToString
-                    Dim ActiveUrllparts() As String = activeDoc.wb.Url.ToString.Split("/"c)
-                    Dim LastPart As String = ActiveUrllparts(ActiveUrllparts.GetUpperBound(0))
+                    Dim ActiveUrlParts() As String = activeDoc.wb.Url.ToString.Split("/"c)
+                    Dim LastPart As String = ActiveUrlParts(ActiveUrlParts.GetUpperBound(0))
 
                     For Numchar As Integer = 0 To LastPart.Length - 1
                         Dim ActiveChar As Char = LastPart.Chars(Numchar)
@@ -385,7 +385,7 @@ Partial Public Class HydraMain
             If activeDoc IsNot Nothing Then
                 activeDoc.wb.Stop()
                 ' Besides stopping the page, this ends all timed refreshes at their next tick.
-                bFlag = True
+                stopRefreshTimers = True
             End If
         End If
     End Sub
@@ -488,19 +488,19 @@ Partial Public Class HydraMain
 
                     For Each el As mshtml.IHTMLElement In ElmColl
                         cnt += 1
-                        Dim sTest As String = CStr(el.getAttribute("src", 0))
-                        If Not (sTest Is Nothing OrElse sTest.Length = 0) Then
+                        Dim imageUrl As String = CStr(el.getAttribute("src", 0))
+                        If Not (imageUrl Is Nothing OrElse imageUrl.Length = 0) Then
                             Dim elName As String = CStr(el.getAttribute("name", 0))
-                            If Not Uri.IsWellFormedUriString(sTest, UriKind.Absolute) Then
-                                sTest = New Uri(exb.Url, sTest).ToString
+                            If Not Uri.IsWellFormedUriString(imageUrl, UriKind.Absolute) Then
+                                imageUrl = New Uri(exb.Url, imageUrl).ToString
                             End If
-                            Dim URLparts() As String = sTest.Split("/"c)
+                            Dim URLparts() As String = imageUrl.Split("/"c)
                             ' One WebClient is used per image and each download runs
                             ' asynchronously, so the loop returns before the files are written.
                             Dim client As New System.Net.WebClient
                             ' The file name is the last path segment of the image URL.
-                            Dim FileNameCommentname As String = URLparts(URLparts.GetUpperBound(0))
-                            client.DownloadFileAsync(New System.Uri(sTest), LocalFolder & "\" & FileNameCommentname)
+                            Dim fileName As String = URLparts(URLparts.GetUpperBound(0))
+                            client.DownloadFileAsync(New System.Uri(imageUrl), LocalFolder & "\" & fileName)
                             AddHandler client.DownloadDataCompleted, AddressOf ImageDownloadCompleted
                         End If
                     Next
@@ -601,7 +601,7 @@ Partial Public Class HydraMain
 
     Private Sub chkBlockAds_CheckedChanged(ByVal sender As Object, ByVal e As DevComponents.DotNetBar.CheckBoxChangeEventArgs) Handles chkBlockAds.CheckedChanged
         Try
-            Dim loginsFile As Chilkat.Xml
+            Dim settingsFile As Chilkat.Xml
             ' While loading is set, the checkbox is being filled from saved settings, so nothing
             ' is written back to the file.
             If Not loading Then
@@ -609,12 +609,12 @@ Partial Public Class HydraMain
                 adblocker = chkBlockAds.Checked
 
                 If File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml") Then
-                    loginsFile = New Chilkat.Xml
-                    loginsFile.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml")
-                    loginsFile.UpdateChildContent("adblocker", CStr(adblocker))
-                    loginsFile.GetRoot2()
-                    loginsFile.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml")
-                    loginsFile.Dispose()
+                    settingsFile = New Chilkat.Xml
+                    settingsFile.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml")
+                    settingsFile.UpdateChildContent("adblocker", CStr(adblocker))
+                    settingsFile.GetRoot2()
+                    settingsFile.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml")
+                    settingsFile.Dispose()
                 End If
                 Application.DoEvents()
 
@@ -639,18 +639,18 @@ Partial Public Class HydraMain
 
     Private Sub chkBlockPopups_CheckedChanged(ByVal sender As Object, ByVal e As DevComponents.DotNetBar.CheckBoxChangeEventArgs) Handles chkBlockPopups.CheckedChanged
         Try
-            Dim loginsFile As Chilkat.Xml
+            Dim settingsFile As Chilkat.Xml
             If Not loading Then
 
                 popupblocker = chkBlockPopups.Checked
 
                 If File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml") Then
-                    loginsFile = New Chilkat.Xml
-                    loginsFile.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml")
-                    loginsFile.UpdateChildContent("popupblocker", CStr(popupblocker))
-                    loginsFile.GetRoot2()
-                    loginsFile.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml")
-                    loginsFile.Dispose()
+                    settingsFile = New Chilkat.Xml
+                    settingsFile.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml")
+                    settingsFile.UpdateChildContent("popupblocker", CStr(popupblocker))
+                    settingsFile.GetRoot2()
+                    settingsFile.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml")
+                    settingsFile.Dispose()
                 End If
                 Application.DoEvents()
 
@@ -673,19 +673,19 @@ Partial Public Class HydraMain
 
     Private Sub chkPhish_CheckedChanged(ByVal sender As Object, ByVal e As DevComponents.DotNetBar.CheckBoxChangeEventArgs) Handles chkPhish.CheckedChanged
         Try
-            Dim loginsFile As Chilkat.Xml
+            Dim settingsFile As Chilkat.Xml
             If Not loading Then
                 ' The phishing setting is only stored; unlike the other two filters, no list is
                 ' loaded here.
                 phishingfilter = chkPhish.Checked
 
                 If File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml") Then
-                    loginsFile = New Chilkat.Xml
-                    loginsFile.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml")
-                    loginsFile.UpdateChildContent("phishingfilter", CStr(phishingfilter))
-                    loginsFile.GetRoot2()
-                    loginsFile.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml")
-                    loginsFile.Dispose()
+                    settingsFile = New Chilkat.Xml
+                    settingsFile.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml")
+                    settingsFile.UpdateChildContent("phishingfilter", CStr(phishingfilter))
+                    settingsFile.GetRoot2()
+                    settingsFile.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Settings.xml")
+                    settingsFile.Dispose()
 
                 End If
 

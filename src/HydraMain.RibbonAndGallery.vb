@@ -8,7 +8,7 @@ Imports System.Security.Cryptography
 Partial Public Class HydraMain
     Inherits DevComponents.DotNetBar.Office2007RibbonForm
 
-    Private b As Integer
+    Private rssElapsedSeconds As Integer
 
     Private Sub btnSpecialSearchTop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpecialSearchTop.Click
         Try
@@ -429,13 +429,13 @@ Partial Public Class HydraMain
         Try
             ' The ARGB Integer is stored as its decimal text. For example, Color.Yellow
             ' (0xFFFFFF00) becomes "-256".
-            Dim strProfileName As String = cpHighlight.SelectedColor.ToArgb
+            Dim highlightArgb As String = cpHighlight.SelectedColor.ToArgb
             Dim registry As Global.Microsoft.Win32.RegistryKey
             ' Unlike the sidebar state, this goes into the registry under the current Windows
             ' user, so every profile shares it. CreateSubKey opens the key if it already exists.
             registry = Global.Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Hydra\Settings")
             Try
-                registry.SetValue("Highlight", strProfileName)
+                registry.SetValue("Highlight", highlightArgb)
             Finally
                 registry.Close()
             End Try

@@ -195,7 +195,7 @@ Public Class TabsTests
         Click("btnBack_Click") ' no page engine: nothing to go back to, and no error
         Click("btnRefreshCurrent_Click")
         Click("btnStop_Click")
-        Assert.True(CBool(GetType(Hydra.HydraMain).GetField("bFlag", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Main)))
+        Assert.True(CBool(GetType(Hydra.HydraMain).GetField("stopRefreshTimers", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Main)))
     End Sub
 
     ' A number of seconds starts the tab's refresh timer (clearing Stop's flag); text that is no
@@ -204,7 +204,7 @@ Public Class TabsTests
     Public Sub AutoRefresh_NumberStartsTimer_TextShowsMessage()
         Profile()
         Main.CreateNewTab("http://127.0.0.1:1/news")
-        Dim flag = GetType(Hydra.HydraMain).GetField("bFlag", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim flag = GetType(Hydra.HydraMain).GetField("stopRefreshTimers", BindingFlags.NonPublic Or BindingFlags.Instance)
         flag.SetValue(Main, True)
         Dim shown As New List(Of String)
         WithDialogs(Sub(f)
