@@ -114,9 +114,9 @@ Partial Public Class HydraMain
                     For Each ctl As Object In Me.MdiChildren(i).Controls
                         Try
                         If TypeOf (ctl) Is exBrowser Then
-                            Dim ToCheck As String = ctl.Document.Domain
-                            Dim tst As String = ctl.document.url.ToString
-                            Dim whichtest As String = ""
+                            Dim tabDomain As String = ctl.Document.Domain
+                            Dim tabUrl As String = ctl.document.url.ToString
+                            Dim providerDomain As String = ""
                             Dim mainURL As String = ""
                             ' Providers.xml is reloaded for each browser control. Without the
                             ' file, the other tabs are left as they are.
@@ -125,24 +125,24 @@ Partial Public Class HydraMain
                                 SearchProviders.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Providers.xml")
                                 Dim Provider As Chilkat.Xml = SearchProviders.FirstChild
                                 While Not Provider Is Nothing
-                                    whichtest = Provider.GetChildContent("Domain")
+                                    providerDomain = Provider.GetChildContent("Domain")
                                     mainURL = Provider.GetChildContent("URL")
                                     ' A tab matches when its full URL equals the provider's URL
                                     ' entry, or when its domain alone equals that entry. The first
                                     ' matching provider wins. For example, a Template of
                                     ' "find?q={SearchString}" with the query "cats" gives
                                     ' "find?q=cats".
-                                    If tst = mainURL Then
-                                        Dim nDocs_1 As String
-                                        Dim test As String = Provider.GetChildContent("Template")
-                                        nDocs_1 = test.Replace("{SearchString}", query)
-                                        ctl.Navigate2(nDocs_1)
+                                    If tabUrl = mainURL Then
+                                        Dim searchUrl As String
+                                        Dim template As String = Provider.GetChildContent("Template")
+                                        searchUrl = template.Replace("{SearchString}", query)
+                                        ctl.Navigate2(searchUrl)
                                         Exit While
-                                    ElseIf ToCheck = mainURL Then
-                                        Dim Maindocs_2 As String
-                                        Dim test_2 As String = Provider.GetChildContent("Template")
-                                        Maindocs_2 = test_2.Replace("{SearchString}", query)
-                                        ctl.Navigate2(Maindocs_2)
+                                    ElseIf tabDomain = mainURL Then
+                                        Dim searchUrl As String
+                                        Dim template As String = Provider.GetChildContent("Template")
+                                        searchUrl = template.Replace("{SearchString}", query)
+                                        ctl.Navigate2(searchUrl)
                                         Exit While
                                     End If
                                     Provider = Provider.NextSibling
@@ -229,36 +229,36 @@ Partial Public Class HydraMain
 
         ' Both readers share one connection. The outer one walks every feed row while the inner
         ' one lists that feed's items.
-        Dim nItems As OleDbDataReader = sqlCommand2.ExecuteReader
-        Dim nNumber As Integer
+        Dim feedReader As OleDbDataReader = sqlCommand2.ExecuteReader
+        Dim keepItems As Integer
         Dim nCounter As Integer
-        While nItems.Read
-            nNumber = nItems.Item("KeepItems")
+        While feedReader.Read
+            keepItems = feedReader.Item("KeepItems")
             ' OleDb placeholders are positional, so the parameter name is ignored and only the
             ' order of adding counts. Clear is needed because this one command is reused for every
             ' feed.
             sqlCommand.CommandText = "SELECT * From RSSItems WHERE RssFeedID = ? ORDER BY ItemID DESC"
             sqlCommand.Parameters.Clear()
-            sqlCommand.Parameters.AddWithValue("RssFeedID", nItems.Item("RssID"))
-            Dim nRead As OleDbDataReader = sqlCommand.ExecuteReader
+            sqlCommand.Parameters.AddWithValue("RssFeedID", feedReader.Item("RssID"))
+            Dim itemReader As OleDbDataReader = sqlCommand.ExecuteReader
             nCounter = 0
-            If nRead.HasRows = True Then
-                While nRead.Read
+            If itemReader.HasRows = True Then
+                While itemReader.Read
                     nCounter = nCounter + 1
-                    If nCounter > nNumber Then
+                    If nCounter > keepItems Then
                         ' A separate command does the delete because sqlCommand is still bound to
-                        ' the nRead reader, which stays open until the loop ends.
+                        ' itemReader, which stays open until the loop ends.
                         Dim nCmd As New OleDbCommand : nCmd.Connection = SQLconn
-                        Dim nitemID As Integer = nRead.Item("ItemID")
+                        Dim nitemID As Integer = itemReader.Item("ItemID")
                         nCmd.CommandText = "DELETE FROM RSSItems WHERE RSSItems.ItemID=?;"
                         nCmd.Parameters.AddWithValue("ItemID", nitemID)
                         nCmd.ExecuteNonQuery() : nCmd.Dispose()
                     End If
                 End While
             End If
-            nRead.Close()
+            itemReader.Close()
         End While
-        nItems.Close()
+        feedReader.Close()
         SQLconn.Close()
     End Sub
 
@@ -319,8 +319,8 @@ Partial Public Class HydraMain
                         .Open()
                     End With
 
-                    Dim SqlString As New System.Data.OleDb.OleDbCommand
-                    With SqlString
+                    Dim sqlCmd As New System.Data.OleDb.OleDbCommand
+                    With sqlCmd
                         .Connection = Conn
                         .CommandText = "SELECT RssID FROM RssFeeds WHERE Address = ?"
                         .Parameters.AddWithValue("Address", channelToRemove)
@@ -695,12 +695,12 @@ Partial Public Class HydraMain
             If TypeOf (Me.ActiveMdiChild) Is frmBrowser Then
                 activeDoc = Me.ActiveMdiChild
                 If Not activeDoc Is Nothing Then
-                    Dim thumbPath As String
+                    Dim thumbnailsUrl As String
                     ' The file's content, not its path, is what Navigate2 opens. If the file is
                     ' missing, the exception is swallowed and the tab stays as it was.
-                    thumbPath = File.ReadAllText(Application.StartupPath + "\Helpers\Buttons\Utilities\ShowThumbnails.txt")
-                    activeDoc.wb.Navigate2(thumbPath)
-                    thumbPath = Nothing
+                    thumbnailsUrl = File.ReadAllText(Application.StartupPath + "\Helpers\Buttons\Utilities\ShowThumbnails.txt")
+                    activeDoc.wb.Navigate2(thumbnailsUrl)
+                    thumbnailsUrl = Nothing
                 End If
             End If
         Catch p As Exception
@@ -719,12 +719,12 @@ Partial Public Class HydraMain
             If TypeOf (Me.ActiveMdiChild) Is frmBrowser Then
                 activeDoc = Me.ActiveMdiChild
                 If Not activeDoc Is Nothing Then
-                    Dim path As String
+                    Dim rss2PdfUrl As String
                     ' The text read from RSS2PDFImages.txt is the target passed to Navigate2, just
                     ' as in the thumbnail handler.
-                    path = File.ReadAllText(Application.StartupPath + "\Helpers\Buttons\Utilities\RSS2PDFImages.txt")
-                    activeDoc.wb.Navigate2(path)
-                    path = Nothing
+                    rss2PdfUrl = File.ReadAllText(Application.StartupPath + "\Helpers\Buttons\Utilities\RSS2PDFImages.txt")
+                    activeDoc.wb.Navigate2(rss2PdfUrl)
+                    rss2PdfUrl = Nothing
                 End If
             End If
         Catch es As Exception

@@ -313,17 +313,17 @@ Partial Public Class HydraMain
             Dim regKey As Global.Microsoft.Win32.RegistryKey
             ' CreateSubKey opens the key and creates it if it does not exist yet.
             regKey = Registry.CurrentUser.CreateSubKey("Software\Hydra\Settings")
-            Dim thecol As Color
+            Dim storedColor As Color
             Try
                 ' Highlight holds a packed ARGB integer, and only R, G and B are used. For
                 ' example, 16776960 (&H00FFFF00) gives "RGB(255,255,0)". A value that CInt cannot
                 ' convert throws to the outer Catch, and then nothing is highlighted.
-                thecol = Color.FromArgb(CInt(regKey.GetValue("Highlight", Color.Yellow.ToArgb)))
+                storedColor = Color.FromArgb(CInt(regKey.GetValue("Highlight", Color.Yellow.ToArgb)))
             Finally
                 ' Closes the key even when the conversion fails.
                 regKey.Close()
             End Try
-            myhighlightColor = "RGB(" & thecol.R & "," & thecol.G & "," & thecol.B & ")"
+            myhighlightColor = "RGB(" & storedColor.R & "," & storedColor.G & "," & storedColor.B & ")"
 
             wb.Select()
             Dim ieDoc As mshtml.IHTMLDocument2 = CType(wb.Document.DomDocument, Object)
@@ -500,8 +500,8 @@ Partial Public Class HydraMain
                 ' Each child of the preset is one tab, opened in file order from its url child. A
                 ' child with no url passes an empty address.
                 While (Not xmlPresetTab Is Nothing)
-                    Dim tabcont As String = xmlPresetTab.GetChildContent("url")
-                    CreateNewTab(tabcont)
+                    Dim tabUrl As String = xmlPresetTab.GetChildContent("url")
+                    CreateNewTab(tabUrl)
                     xmlPresetTab = xmlPresetTab.NextSibling
                 End While
                 xmlPresetTab.Dispose()

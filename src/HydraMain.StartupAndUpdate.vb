@@ -172,10 +172,10 @@ Partial Public Class HydraMain
             tabLoadXml.LoadXmlFile(Application.StartupPath + "\profiles\" + CurUserName + "\Tabs.xml")
             Dim tabsxml As Chilkat.Xml = tabLoadXml.FirstChild
             While Not tabsxml Is Nothing
-                Dim sTabIcon As String = tabsxml.Content
-                If sTabIcon <> "RSS" And sTabIcon <> "Favorites" And sTabIcon <> "History" And sTabIcon <> "Radio" Then
+                Dim sTabLocation As String = tabsxml.Content
+                If sTabLocation <> "RSS" And sTabLocation <> "Favorites" And sTabLocation <> "History" And sTabLocation <> "Radio" Then
                     Dim sTabTitle As String = tabsxml.GetAttrValue("title")
-                    CreateSidebar(sTabIcon, sTabTitle)
+                    CreateSidebar(sTabLocation, sTabTitle)
                 End If
                 tabsxml = tabsxml.NextSibling
             End While
@@ -297,11 +297,11 @@ Partial Public Class HydraMain
             btnsubprofile.Text = profileinfo.Name
             btnLoadProfiles.SubItems.Add(btnsubprofile)
             For Each s As String In My.Computer.FileSystem.GetDirectories(i)
-                Dim ii As New System.IO.DirectoryInfo(s)
+                Dim gadgetInfo As New System.IO.DirectoryInfo(s)
                 Dim btnSubGadget As New DevComponents.DotNetBar.ButtonItem
-                btnSubGadget.Text = ii.Name
-                If My.Computer.FileSystem.FileExists(s + "\" + ii.Name + ".png") Then
-                    btnSubGadget.Image = Drawing.Image.FromFile(s + "\" + ii.Name + ".png")
+                btnSubGadget.Text = gadgetInfo.Name
+                If My.Computer.FileSystem.FileExists(s + "\" + gadgetInfo.Name + ".png") Then
+                    btnSubGadget.Image = Drawing.Image.FromFile(s + "\" + gadgetInfo.Name + ".png")
                 End If
                 btnsubprofile.SubItems.Add(btnSubGadget)
                 btnSubGadget.Tag = s
@@ -311,11 +311,11 @@ Partial Public Class HydraMain
         Next
         'Delete images which were marked for deleting
         If My.Computer.FileSystem.FileExists(Application.StartupPath + "\profiles\" + CurUserName + "\Gallery\FilesToDelete.txt") = True Then
-            Dim name As String = My.Computer.FileSystem.ReadAllText(Application.StartupPath + "\profiles\" + CurUserName + "\Gallery\FilesToDelete.txt")
-            Dim lines As String() = name.Split("|"c)
+            Dim fileList As String = My.Computer.FileSystem.ReadAllText(Application.StartupPath + "\profiles\" + CurUserName + "\Gallery\FilesToDelete.txt")
+            Dim lines As String() = fileList.Split("|"c)
             For i As Integer = 0 To lines.Length - 1
-                If My.Computer.FileSystem.FileExists(lines(i).ToString) Then
-                    My.Computer.FileSystem.DeleteFile(lines(i).ToString)
+                If My.Computer.FileSystem.FileExists(lines(i)) Then
+                    My.Computer.FileSystem.DeleteFile(lines(i))
                 End If
             Next
 
@@ -430,7 +430,7 @@ Partial Public Class HydraMain
             'Get all directories in Temp and replace them in the Application folder
             Dim extractList As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetDirectories(Application.StartupPath + "\Temp")
             For i As Integer = 0 To extractList.Count - 1
-                My.Computer.FileSystem.CopyDirectory(extractList.Item(i).ToString, Application.StartupPath + "\" + IO.Path.GetFileName(extractList.Item(i).ToString), True)
+                My.Computer.FileSystem.CopyDirectory(extractList.Item(i), Application.StartupPath + "\" + IO.Path.GetFileName(extractList.Item(i)), True)
             Next
             MessageBoxEx.Show(msgUpdateComplete.Text, "Hydra browser", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
@@ -463,11 +463,11 @@ Partial Public Class HydraMain
                 Next
 
                 RibbonBar4.Images = imgGallery
-                For size As Integer = 0 To imgGallery.Images.Count - 1
+                For index As Integer = 0 To imgGallery.Images.Count - 1
                     Dim bt As New DevComponents.DotNetBar.ButtonItem
-                    bt.Tag = imgGallery.Images.Keys(size)
+                    bt.Tag = imgGallery.Images.Keys(index)
                     bt.Tooltip = bt.Tag
-                    bt.Image = imgGallery.Images(size)
+                    bt.Image = imgGallery.Images(index)
                     AddHandler bt.Click, AddressOf ClickGalleryItem
                     gallery.SubItems.Add(bt)
                 Next

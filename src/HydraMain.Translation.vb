@@ -32,7 +32,7 @@ Partial Public Class HydraMain
     ''' </summary>
     Private Sub wbr_key(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs)
         On Error Resume Next
-        Dim asd As String
+        Dim keyName As String
 
         ' The count rises before the filter below, so Enter and keys held with a modifier also
         ' move the parity of every later key, though they are never recorded.
@@ -40,7 +40,7 @@ Partial Public Class HydraMain
 
         ' These are Keys enum names, not typed characters: digits come out as "D1" and the space
         ' bar as "Space". Only plain letters match a query in a URL directly.
-        asd = CType(e.KeyCode, System.Windows.Forms.Keys).ToString
+        keyName = e.KeyCode.ToString
 
         ' A key held with Shift, Ctrl or Alt is dropped, so capitals typed with Shift and shifted
         ' symbols never reach either string.
@@ -50,10 +50,10 @@ Partial Public Class HydraMain
             ' 5th counted key, while SearchString1 takes every recorded key. For counts 1 to 4 on
             ' A, B, C, D, SearchString is "AC" and SearchString1 is "ABCD".
             If numOfChars Mod 2 <> 0 Then
-                SearchString = SearchString + asd
+                SearchString = SearchString + keyName
             End If
 
-            SearchString1 = SearchString1 + asd
+            SearchString1 = SearchString1 + keyName
         End If
 
 
@@ -158,13 +158,13 @@ Partial Public Class HydraMain
     Friend Function GetDefaultSearchProvider(ByVal searchTerm As String, ByVal username As String) As String
         Try
 
-            Dim myFile As Boolean
+            Dim providersFileExists As Boolean
             Dim SearchstringTemplate As String
             SearchstringTemplate = ""
             ' If the profile file is missing, the template stays empty and an empty string is
             ' returned, not the fallback URL below.
-            myFile = File.Exists(Application.StartupPath & "\profiles\" & username & "\Providers.xml")
-            If myFile = True Then
+            providersFileExists = File.Exists(Application.StartupPath & "\profiles\" & username & "\Providers.xml")
+            If providersFileExists = True Then
                 Dim searchProviderXml As Chilkat.Xml
                 Dim search As Chilkat.Xml
                 Dim DomainXml As Chilkat.Xml

@@ -284,8 +284,8 @@ Partial Public Class HydraMain
 				If Not (activeDoc Is Nothing) Then
 					' If the tab has no loaded document, Document is Nothing. This line then
 					' throws, the Catch swallows it, and no dialog is shown.
-					Dim add As New FavoritesManager("Uncategorized", "Default", activeDoc.wb.Document.Title, activeDoc.wb.Document.Url.ToString)
-					add.ShowDialog()
+					Dim favoritesDialog As New FavoritesManager("Uncategorized", "Default", activeDoc.wb.Document.Title, activeDoc.wb.Document.Url.ToString)
+					favoritesDialog.ShowDialog()
 				End If
 			End If
 		Catch
@@ -300,7 +300,7 @@ Partial Public Class HydraMain
 	Private Sub BtnDeleteCache_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDeleteCache.Click
 		' Any failure jumps to the end of the handler and shows the error. Files deleted before the
 		' failure stay deleted.
-		On Error GoTo Error_Renamed
+		On Error GoTo ErrorHandler
 		Dim Answer As DialogResult = MessageBoxEx.Show(msgDeleteCache.Text, "Hydra", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 		If Answer = DialogResult.Yes Then
 			' The folder is created if it is missing. The steps below then work on an existing
@@ -312,7 +312,7 @@ Partial Public Class HydraMain
 
 			' The attributes are set to Normal, which clears ReadOnly and Hidden, so the delete
 			' calls do not fail on them.
-			IO.File.SetAttributes(System.Environment.GetFolderPath(Environment.SpecialFolder.InternetCache).ToString, IO.FileAttributes.Normal)
+			IO.File.SetAttributes(System.Environment.GetFolderPath(Environment.SpecialFolder.InternetCache), IO.FileAttributes.Normal)
 			Dim strfiles() As String
 			strfiles = IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.InternetCache))
 			Dim s As String
@@ -331,13 +331,13 @@ Partial Public Class HydraMain
 			dirI.Delete(True)
 		End If
 		Exit Sub
-Error_Renamed:
+ErrorHandler:
 		MessageBoxEx.Show(Err.Description, "Hydra", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
 	End Sub
 
 	Private Sub btnDeleteCookies_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteCookies.Click
-		On Error GoTo Error_Renamed
+		On Error GoTo ErrorHandler
 		Dim Answer As DialogResult = MessageBoxEx.Show(msgDeleteCookies.Text, "Hydra", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 		If Answer = DialogResult.Yes Then
 			Dim dirI As New IO.DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.Cookies))
@@ -345,7 +345,7 @@ Error_Renamed:
 				dirI.Create()
 			End If
 
-			IO.File.SetAttributes(System.Environment.GetFolderPath(Environment.SpecialFolder.Cookies).ToString, IO.FileAttributes.Normal)
+			IO.File.SetAttributes(System.Environment.GetFolderPath(Environment.SpecialFolder.Cookies), IO.FileAttributes.Normal)
 			Dim strfiles() As String
 			strfiles = IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Cookies))
 			Dim s As String
@@ -363,13 +363,13 @@ Error_Renamed:
 			dirI.Delete(True)
 		End If
 		Exit Sub
-Error_Renamed:
+ErrorHandler:
 		MessageBoxEx.Show(Err.Description, "Hydra", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
 	End Sub
 
 	Private Sub btnDeleteIeHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteIeHistory.Click
-		On Error GoTo Error_Renamed
+		On Error GoTo ErrorHandler
 		Dim Answer As DialogResult = MessageBoxEx.Show(msgDeleteHistory.Text, "Hydra", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 		If Answer = DialogResult.Yes Then
 			Dim dirI As New IO.DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.History))
@@ -377,7 +377,7 @@ Error_Renamed:
 				dirI.Create()
 			End If
 
-			IO.File.SetAttributes(System.Environment.GetFolderPath(Environment.SpecialFolder.History).ToString, IO.FileAttributes.Normal)
+			IO.File.SetAttributes(System.Environment.GetFolderPath(Environment.SpecialFolder.History), IO.FileAttributes.Normal)
 
 			Dim s As String
 			Dim strfiles() As String
@@ -393,7 +393,7 @@ Error_Renamed:
 			dirI.Delete(True)
 		End If
 		Exit Sub
-Error_Renamed:
+ErrorHandler:
 		MessageBoxEx.Show(Err.Description, "Hydra", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
 	End Sub

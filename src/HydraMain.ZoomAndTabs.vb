@@ -202,11 +202,11 @@ Partial Public Class HydraMain
                     msgResult = MessageBoxEx.Show(msgExitApplication.Text, CStr(msgExitApplication.Tag), _
                     MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
-                    ' 6 and 7 are the numeric values of DialogResult.Yes and DialogResult.No. The
-                    ' result is held as a String, so this comparison is numeric.
-                    If msgResult = 6 Then
+                    ' The result is held as a String ("6" for Yes, "7" for No), so comparing it with
+                    ' DialogResult.Yes and DialogResult.No is numeric.
+                    If msgResult = DialogResult.Yes Then
                         Application.Exit()
-                    ElseIf msgResult = 7 Then
+                    ElseIf msgResult = DialogResult.No Then
                         MessageBoxEx.Show(msgGestureExitInfo.Text, "Gestures", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
 
@@ -258,11 +258,11 @@ Partial Public Class HydraMain
         ' file leaves the filter empty.
         adsFilter.Clear()
         Try
-            Dim x1 As New Chilkat.Xml
+            Dim adsXml As New Chilkat.Xml
             Dim StoredItem As Chilkat.Xml
             If IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\blockedads.xml") = True Then
-                x1.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\blockedads.xml")
-                StoredItem = x1.FirstChild
+                adsXml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\blockedads.xml")
+                StoredItem = adsXml.FirstChild
                 Dim Items As String
                 Do Until StoredItem Is Nothing
                     Items = StoredItem.Content
@@ -275,7 +275,7 @@ Partial Public Class HydraMain
                 Loop
                 If StoredItem IsNot Nothing Then StoredItem.Dispose()
             End If
-            x1.Dispose()
+            adsXml.Dispose()
 
         Catch
 
@@ -288,11 +288,11 @@ Partial Public Class HydraMain
         PopupsFilter.Clear()
 
         Try
-            Dim x1 As New Chilkat.Xml
+            Dim popupsXml As New Chilkat.Xml
             Dim StoredItem As Chilkat.Xml
             If IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\blockedpopups.xml") = True Then
-                x1.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\blockedpopups.xml")
-                StoredItem = x1.FirstChild
+                popupsXml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\blockedpopups.xml")
+                StoredItem = popupsXml.FirstChild
                 Dim Items As String
                 Do Until StoredItem Is Nothing
                     Items = StoredItem.Content
@@ -303,7 +303,7 @@ Partial Public Class HydraMain
                 Loop
                 If StoredItem IsNot Nothing Then StoredItem.Dispose()
             End If
-            x1.Dispose()
+            popupsXml.Dispose()
 
         Catch
 
@@ -421,8 +421,8 @@ Partial Public Class HydraMain
 
         ' w.Tag must not be Nothing, and this method has no error handling of its own. Tag holds
         ' addresses separated by spaces; repeated spaces give empty words, which are skipped.
-        Dim tZing As String = w.Tag.ToString
-        Dim MyWords() As String = tZing.Split(New Char() {" "c})
+        Dim historyText As String = w.Tag.ToString
+        Dim MyWords() As String = historyText.Split(New Char() {" "c})
         Dim AWord As String
         For Each AWord In MyWords
             If AWord <> "" Then
@@ -442,9 +442,9 @@ Partial Public Class HydraMain
         LoadingTabs = True
         'Load Presets
         If IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml") = True Then
-            Dim x1 As New Chilkat.Xml()
-            x1.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
-            Dim StoredItem As Chilkat.Xml = x1.FirstChild
+            Dim presetsXml As New Chilkat.Xml()
+            presetsXml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
+            Dim StoredItem As Chilkat.Xml = presetsXml.FirstChild
             Do Until StoredItem Is Nothing
                 ' Presets are matched by their name attribute against the clicked item's text.
                 ' Only the first match is loaded.
@@ -462,13 +462,13 @@ Partial Public Class HydraMain
 
                     Dim Items As New Chilkat.Xml
                     Items = StoredItem.FirstChild
-                    Dim Tround As String
+                    Dim tabUrl As String
                     Do Until Items Is Nothing
                         ' Each child of the preset node is one tab, with its address in a "url"
                         ' child element.
-                        Tround = Items.GetChildContent("url")
+                        tabUrl = Items.GetChildContent("url")
                         Dim newDoc As New frmBrowser()
-                        newDoc.wb.Navigate2(Tround)
+                        newDoc.wb.Navigate2(tabUrl)
                         CreateNewBrowser(newDoc)
                         Items = Items.NextSibling
                     Loop
@@ -477,7 +477,7 @@ Partial Public Class HydraMain
                 StoredItem = StoredItem.NextSibling
             Loop
             StoredItem.Dispose()
-            x1.Dispose()
+            presetsXml.Dispose()
         End If
         For I As Integer = 0 To Me.MdiChildren.Length - 1
             Me.MdiChildren(I).Update()

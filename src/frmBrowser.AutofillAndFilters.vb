@@ -154,8 +154,8 @@ Partial Public Class frmBrowser
 #End Region
 
     Public Sub AddFavorite(ByVal strURL As String, ByVal strTitle As String)
-        Dim x As New FavoritesManager("Uncategorized", "Default", wb.Document.Title, wb.Document.Url.ToString)
-        x.ShowDialog()
+        Dim favoritesDialog As New FavoritesManager("Uncategorized", "Default", wb.Document.Title, wb.Document.Url.ToString)
+        favoritesDialog.ShowDialog()
 
     End Sub
 
@@ -179,10 +179,10 @@ Partial Public Class frmBrowser
     End Sub
 
     Public Sub setIcon(ByVal url As String)
-        Dim sh1 As String = wb.Document.Domain
+        Dim domain As String = wb.Document.Domain
 
-        If My.Computer.FileSystem.FileExists(Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & sh1 & ".ico") = True Then
-            Me.Icon = New System.Drawing.Icon(Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & sh1 & ".ico")
+        If My.Computer.FileSystem.FileExists(Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & domain & ".ico") = True Then
+            Me.Icon = New System.Drawing.Icon(Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & domain & ".ico")
         Else
             Me.Icon = getfavicon(wb.Url.ToString(), wb.Document.Domain)
         End If
@@ -246,14 +246,14 @@ Partial Public Class frmBrowser
                     v = grp.FirstChild
                     Do Until v Is Nothing
                         If v.GetChildContent("autorun") <> "0" Then
-                            Dim u As New Xml
-                            u = v.GetChildWithTag("urls")
-                            If u.HasChildWithContent(wb.Document.Domain) Or u.HasChildWithContent("*") Then
-                                Dim qs As String
-                                qs = v.GetChildContent("script")
-                                wb.Navigate2(qs)
+                            Dim urls As New Xml
+                            urls = v.GetChildWithTag("urls")
+                            If urls.HasChildWithContent(wb.Document.Domain) Or urls.HasChildWithContent("*") Then
+                                Dim script As String
+                                script = v.GetChildContent("script")
+                                wb.Navigate2(script)
                             End If
-                            u.Dispose()
+                            urls.Dispose()
                         End If
                         v = v.NextSibling
                     Loop
@@ -273,24 +273,24 @@ Partial Public Class frmBrowser
     Private Sub frmElemLosingFocus(ByVal sender As Object, ByVal e As HtmlElementEventArgs)
         Try
             Dim el As HtmlElement = DirectCast(sender, HtmlElement)
-            Dim ty As String = ""
+            Dim fieldType As String = ""
 
-            ty = el.GetAttribute("type")
+            fieldType = el.GetAttribute("type")
 
-            If ty = "text" Then
+            If fieldType = "text" Then
                 countInputs = countInputs + 1
             End If
-            Dim va As String = ""
-            va = el.GetAttribute("value")
-            Dim nm As String = ""
-            nm = el.GetAttribute("name")
-            If va <> "" Then
-                formElements.Add(ty & "|" & nm & "|" & va)
+            Dim fieldValue As String = ""
+            fieldValue = el.GetAttribute("value")
+            Dim fieldName As String = ""
+            fieldName = el.GetAttribute("name")
+            If fieldValue <> "" Then
+                formElements.Add(fieldType & "|" & fieldName & "|" & fieldValue)
             End If
             el = Nothing
-            ty = Nothing
-            va = Nothing
-            nm = Nothing
+            fieldType = Nothing
+            fieldValue = Nothing
+            fieldName = Nothing
         Catch
         End Try
     End Sub
@@ -361,11 +361,11 @@ Partial Public Class frmBrowser
             URL = e.Url.ToString
 
             Dim ss As New System.Uri(URL)
-            Dim sc As String = ss.Host
+            Dim host As String = ss.Host
             If URL.StartsWith("javascript") = True Then
                 If oElement.OuterHtml.Contains("this.setHomePage") Then
-                    Dim za As New frmHomeDialog(wb.Document.Domain.ToString)
-                    Call za.ShowDialog()
+                    Dim homeDialog As New frmHomeDialog(wb.Document.Domain.ToString)
+                    Call homeDialog.ShowDialog()
                     OriginatingURL = ""
                     Exit Sub
                 End If
@@ -412,9 +412,9 @@ Partial Public Class frmBrowser
 
                         Else
                             e.Cancel = True
-                            Dim curb As frmBrowser = DirectCast(HydraMain.ActiveMdiChild, frmBrowser)
-                            If Not curb Is Nothing Then
-                                Call curb.wb.Navigate2("http://www.phishtank.com/what_is_phishing.php")
+                            Dim activeBrowser As frmBrowser = DirectCast(HydraMain.ActiveMdiChild, frmBrowser)
+                            If Not activeBrowser Is Nothing Then
+                                Call activeBrowser.wb.Navigate2("http://www.phishtank.com/what_is_phishing.php")
                             End If
                             Exit Sub
                         End If
@@ -437,8 +437,8 @@ Partial Public Class frmBrowser
             End If
             countInputs = 0
 
-            Dim sh1 As String = sc & ".ico"
-            Dim ico As String = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & sh1
+            Dim iconFileName As String = host & ".ico"
+            Dim ico As String = Application.StartupPath & "\profiles\" & CurUserName & "\favicons\" & iconFileName
             If My.Computer.FileSystem.FileExists(ico) = True Then
                 Dim Myimage As Bitmap = New Bitmap(ico)
                 Dim IconHandle As IntPtr = Myimage.GetHicon
@@ -451,7 +451,7 @@ Partial Public Class frmBrowser
 
             URL = Nothing
             ss = Nothing
-            sh1 = Nothing
+            iconFileName = Nothing
             ico = Nothing
         Catch ex As Exception
             If ex.Message = "Unable to cast object of type 'System.Net.FtpWebRequest' to type 'System.Net.HttpWebRequest'." Then

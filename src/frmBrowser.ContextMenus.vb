@@ -119,11 +119,11 @@ Partial Public Class frmBrowser
             If FileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then ImageDir = FileDialog.SelectedPath
 
 
-            For Each x As IHTMLElement In imgs
+            For Each img As IHTMLElement In imgs
                 ctr += 1
-                Dim src As String = x.getAttribute("src", 0)
+                Dim src As String = img.getAttribute("src", 0)
                 If Not (src Is Nothing OrElse src.Length = 0) Then
-                    Dim name As String = x.getAttribute("name", 0)
+                    Dim name As String = img.getAttribute("name", 0)
 
                     If Not Uri.IsWellFormedUriString(src, UriKind.Absolute) Then
                         src = New Uri(wb.Url, src).ToString
@@ -145,7 +145,7 @@ Partial Public Class frmBrowser
                 End If
             Next
         Catch ex As Exception
-            DevComponents.DotNetBar.MessageBoxEx.Show("System exception occured. Description: " + ex.Message.ToString(), "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            DevComponents.DotNetBar.MessageBoxEx.Show("System exception occured. Description: " + ex.Message, "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -226,7 +226,7 @@ Partial Public Class frmBrowser
         Try
             Dim sURL As String
             sURL = Me.oElement.GetAttribute("href")
-            Clipboard.SetText(sURL.ToString)
+            Clipboard.SetText(sURL)
         Catch ex As Exception
         End Try
     End Sub
@@ -268,11 +268,11 @@ Partial Public Class frmBrowser
 
         Try
             Dim sText As String = System.Environment.GetFolderPath(Environment.SpecialFolder.MyPictures)
-            ImgSave.InitialDirectory = sText.ToString
+            ImgSave.InitialDirectory = sText
             Dim arrString() As String = Split(mnuImage1.Tag.ToString, "/")
 
             ImgSave.Title = "Save image"
-            ImgSave.FileName = arrString(UBound(arrString)).ToString
+            ImgSave.FileName = arrString(UBound(arrString))
 
             If ImgSave.ShowDialog = Windows.Forms.DialogResult.OK Then
                 If ImgSave.FileName = String.Empty Then Exit Sub
@@ -515,8 +515,8 @@ Partial Public Class frmBrowser
 
     End Sub
     Private Sub btnAddPageToPresets_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddPageToPresets.Click
-        Dim Bookmarklets As New WebQuickSiteAdd(Me.wb.Url.ToString)
-        Bookmarklets.ShowDialog()
+        Dim quickSiteAdd As New WebQuickSiteAdd(Me.wb.Url.ToString)
+        quickSiteAdd.ShowDialog()
     End Sub
 
 #Region "HTML Element Events"
