@@ -79,8 +79,8 @@ Public Class Collector
 
             ' Clips are read from position 1 to Count, and each is followed by "<BR><P>" to start
             ' the next on a new paragraph.
-            For iTotal As Integer = 1 To HydraMain.Clips.Count
-                sTemp = sTemp + (HydraMain.Clips.Item(iTotal) & "<BR><P>")
+            For i As Integer = 1 To HydraMain.Clips.Count
+                sTemp = sTemp + (HydraMain.Clips.Item(i) & "<BR><P>")
             Next
 
             ' Only these exact upper-case tags are stripped, so the joined page ends up with a

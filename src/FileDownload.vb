@@ -192,10 +192,10 @@ Public Class FileDownload
                 ' started from.
                 fs = Open(_DestFile, FileMode.Append, FileAccess.Write, FileShare.Write)
             End If
-            Dim Buffer As Long = _Buffer
+            Dim count As Long = _Buffer
             ' A VB array bound is the upper index, so this holds _Buffer + 1 bytes. Reads never
             ' ask for more than _Buffer.
-            Dim temporary As Byte() = New Byte(CInt(_Buffer)) {}
+            Dim buffer As Byte() = New Byte(CInt(_Buffer)) {}
             timer = New Windows.Forms.Timer
             AddHandler timer.Tick, AddressOf Timer1_Tick
             timer.Interval = 1000
@@ -206,15 +206,15 @@ Public Class FileDownload
                 ' The DoEvents call inside pumps this thread's messages, which is what lets the
                 ' Forms timer created on this thread raise its Tick.
                 UpdateStats()
-                Buffer = ResStream.Read(temporary, 0, CInt(Buffer))
-                _SizeAcc += Buffer
-                _TargetSize += Buffer
-                If Buffer > 0 Then
-                    fs.Write(temporary, 0, CInt(Buffer))
-                    Buffer = _Buffer
+                count = ResStream.Read(buffer, 0, CInt(count))
+                _SizeAcc += count
+                _TargetSize += count
+                If count > 0 Then
+                    fs.Write(buffer, 0, CInt(count))
+                    count = _Buffer
                     _RetryCNT = 0 'reset retry count
                 Else
-                    Buffer = _Buffer
+                    count = _Buffer
                     If _TargetSize >= _SourceSize Then
                         Exit Do
                     Else
@@ -348,7 +348,7 @@ Public Class FileDownload
             If ContentDisposition = String.Empty Then
                 'This is the usual behaviour for dinamic url specifing file
                 Dim StartIndex As Integer = sUrl.LastIndexOf("/") + 1
-                Return CStr(sUrl).Substring(StartIndex, sUrl.Length - StartIndex).Replace("?", "")
+                Return sUrl.Substring(StartIndex, sUrl.Length - StartIndex).Replace("?", "")
             Else
                 'This is the usual behaviour for static url specifing file in the returned header
                 Filename = Regex.Match(ContentDisposition, "(?<=\bfilename=""?)[^""]+").ToString

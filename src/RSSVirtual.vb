@@ -13,7 +13,7 @@ Public Class RSSVirtual
     Dim FoldPath As String
     Dim curTemplate As String = ""
 
-    Private Sub frmRSS_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub RSSVirtual_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
 
         wb.Dispose()
@@ -31,7 +31,7 @@ Public Class RSSVirtual
         flag = intflag
     End Sub
 
-    Private Sub frmRSS_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub RSSVirtual_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim channel As RSSChannel1 = getVirtualFeed(flag)
         ch = channel
         Try
@@ -141,14 +141,14 @@ Public Class RSSVirtual
         Try
 
             If ListView1.SelectedItems.Item(0).SubItems(0).Text <> "" Then
-                Dim StrJob As String = ListView1.SelectedItems.Item(0).SubItems(0).Text
+                Dim itemTitle As String = ListView1.SelectedItems.Item(0).SubItems(0).Text
                 Dim flagID As Integer = sender.tag
                 Dim Con As New OleDbConnection, cmd As New OleDbCommand, ItemID As Integer
                 Con.ConnectionString = My.Settings.HydraDBConnectionString
                 Con.Open()
                 cmd.Connection = Con
                 cmd.CommandText = "SELECT ItemID FROM RSSItems WHERE Title = ?"
-                cmd.Parameters.AddWithValue("@Title", StrJob)
+                cmd.Parameters.AddWithValue("@Title", itemTitle)
                 ItemID = cmd.ExecuteScalar
                 cmd.Parameters.Clear()
                 cmd.CommandText = "INSERT INTO RSSFlags ([ItemID],[FlagID]) VALUES (" & ItemID & "," & flagID & ")"
@@ -317,8 +317,7 @@ Public Class RSSVirtual
 
     Private Function RenderItem(ByVal item As RssItem1) As String
         Try
-            Dim FileContent As String = System.IO.File.ReadAllText(curTemplate)
-            Dim v As String = FileContent
+            Dim v As String = System.IO.File.ReadAllText(curTemplate)
             v = v.Replace("[ItemUrl]", System.Net.WebUtility.HtmlEncode(item.URL))
             v = v.Replace("[ItemAuthor]", System.Net.WebUtility.HtmlEncode(item.Author))
             v = v.Replace("[ItemDescription]", item.Description)

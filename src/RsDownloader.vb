@@ -208,12 +208,12 @@ Public Class RsDownloader
             MsgBox("Is Not a Rapidshare link!", MsgBoxStyle.Critical)
             Exit Sub
         End If
-        Dim strURL As String = String.Empty
+        Dim topLevelDomain As String = String.Empty
 
         If Url.ToLower.Contains("rapidshare.com") Then
-            strURL = "com"
+            topLevelDomain = "com"
         Else
-            strURL = "de"
+            topLevelDomain = "de"
         End If
 
 
@@ -231,7 +231,7 @@ Public Class RsDownloader
         End If
 
         RaiseEvent Status(_Status.Fetching)
-        Post("http://rapidshare." & strURL & "/", sURI, "")
+        Post("http://rapidshare." & topLevelDomain & "/", sURI, "")
     End Sub
 
     Private Sub Download()
@@ -262,18 +262,16 @@ Public Class RsDownloader
     Public Function LoadWebImage(ByVal ImageURL As String) As Image
         Dim wClient As WebClient
         Dim imageStream As MemoryStream
-        Dim ImageObject As Drawing.Image
-        Dim ImageIco As String = Trim(ImageURL)
+        Dim address As String = Trim(ImageURL)
         Try
 
-            If Not (ImageIco.ToLower.StartsWith("https://") OrElse ImageIco.ToLower.StartsWith("http://")) Then
-                ImageIco = "https://" + ImageIco
+            If Not (address.ToLower.StartsWith("https://") OrElse address.ToLower.StartsWith("http://")) Then
+                address = "https://" + address
             End If
             wClient = New WebClient()
-            imageStream = New MemoryStream(wClient.DownloadData(ImageIco))
+            imageStream = New MemoryStream(wClient.DownloadData(address))
 
-            ImageObject = Drawing.Image.FromStream(imageStream)
-            Return ImageObject
+            Return Drawing.Image.FromStream(imageStream)
         Catch ex As Exception
             ' Any failure returns the built-in stop image instead of throwing, so eImageCode is
             ' still raised.
@@ -607,12 +605,12 @@ Public Class RsDownloader
     Public Sub DownloadProgress(ByVal sender As Object, ByVal e As System.Net.UploadProgressChangedEventArgs)
         ' The /1024 on both sides cancels; e.g. 524288 of 2097152 bytes gives 25. The values come
         ' from the response body of the upload.
-        If e.TotalBytesToReceive > 0 Then RaiseEvent ProgressChanged(Convert.ToInt32(Math.Round(CInt(Math.Round((e.BytesReceived / 1024 * 100) / (e.TotalBytesToReceive / 1024))))))
+        If e.TotalBytesToReceive > 0 Then RaiseEvent ProgressChanged(CInt(Math.Round((e.BytesReceived / 1024 * 100) / (e.TotalBytesToReceive / 1024))))
         _lBytes = e.BytesReceived
         RaiseEvent eReceived(e.BytesReceived)
     End Sub
 
-    Private i As Long = 0
+    Private _lastReceived As Long = 0
     Public Sub New()
         ' Both timers tick every second, so TimeToWait counts seconds and Speed reports bytes per
         ' second.
@@ -621,8 +619,8 @@ Public Class RsDownloader
     End Sub
     Private Sub SpeedTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeedTimer.Tick
         ' Bytes received since the previous one-second tick, e.g. 300000 then 420000 gives 120000.
-        RaiseEvent Speed(CInt(_lBytes - i))
-        i = _lBytes
+        RaiseEvent Speed(CInt(_lBytes - _lastReceived))
+        _lastReceived = _lBytes
     End Sub
 
 End Class

@@ -112,9 +112,9 @@ Public Class exBrowser
     End Sub
 
     Protected Overrides Sub OnNavigating(ByVal e As WebBrowserNavigatingEventArgs)
-        Dim ex As New WebBrowserNavigatingExtendedEventArgs(e.Url, e.TargetFrameName)
-        RaiseEvent NavigatingExtended(Me, ex)
-        If ex.Cancel Then e.Cancel = True
+        Dim args As New WebBrowserNavigatingExtendedEventArgs(e.Url, e.TargetFrameName)
+        RaiseEvent NavigatingExtended(Me, args)
+        If args.Cancel Then e.Cancel = True
         MyBase.OnNavigating(e)
         If Not e.Cancel AndAlso e.Url IsNot Nothing AndAlso e.TargetFrameName = "" Then requested = e.Url
     End Sub
@@ -122,9 +122,9 @@ Public Class exBrowser
     Protected Overrides Sub OnNewWindow(ByVal e As CancelEventArgs)
         ' The window's address is not part of the notification: the link under the mouse (shown
         ' in the status text) is the one being opened.
-        Dim ex As New WebBrowserNewWindowExtendedEventArgs(StatusText)
-        RaiseEvent NewWindowExtended(Me, ex)
-        If ex.Cancel Then e.Cancel = True
+        Dim args As New WebBrowserNewWindowExtendedEventArgs(StatusText)
+        RaiseEvent NewWindowExtended(Me, args)
+        If args.Cancel Then e.Cancel = True
         MyBase.OnNewWindow(e)
     End Sub
 

@@ -3,7 +3,7 @@ Imports Microsoft.Win32
 Imports System.Threading
 Public Class frmCleaner
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCleaner_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Using AllUsersKey As RegistryKey = _
           Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", False)
@@ -43,7 +43,7 @@ Public Class frmCleaner
         If MyDir.Exists = False Then MyDir.Create()
         ' The folder's own attributes are reset to Normal because a read-only directory can't be
         ' deleted.
-        File.SetAttributes(Environment.GetFolderPath(Environment.SpecialFolder.Cookies).ToString, FileAttributes.Normal)
+        File.SetAttributes(Environment.GetFolderPath(Environment.SpecialFolder.Cookies), FileAttributes.Normal)
         Dim Files As String() = Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Cookies))
         Dim fs As String
         For Each fs In Files 'For each file fs in files
@@ -71,7 +71,7 @@ Public Class frmCleaner
         On Error Resume Next
         MyDir = New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.Recent))
         If MyDir.Exists = False Then MyDir.Create()
-        File.SetAttributes(Environment.GetFolderPath(Environment.SpecialFolder.Recent).ToString, FileAttributes.Normal)
+        File.SetAttributes(Environment.GetFolderPath(Environment.SpecialFolder.Recent), FileAttributes.Normal)
         Dim Files As String() = Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Recent))
         Dim fs As String
         For Each fs In Files
@@ -89,7 +89,7 @@ Public Class frmCleaner
         On Error Resume Next
         MyDir = New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.History))
         If MyDir.Exists = False Then MyDir.Create()
-        File.SetAttributes(Environment.GetFolderPath(Environment.SpecialFolder.History).ToString, FileAttributes.Normal)
+        File.SetAttributes(Environment.GetFolderPath(Environment.SpecialFolder.History), FileAttributes.Normal)
         Dim Files As String() = Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.History))
         Dim fs As String
         For Each fs In Files
@@ -110,7 +110,7 @@ Public Class frmCleaner
         On Error Resume Next
         MyDir = New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.InternetCache))
         If MyDir.Exists = False Then MyDir.Create()
-        File.SetAttributes(Environment.GetFolderPath(Environment.SpecialFolder.InternetCache).ToString, FileAttributes.Normal)
+        File.SetAttributes(Environment.GetFolderPath(Environment.SpecialFolder.InternetCache), FileAttributes.Normal)
         Dim Files As String() = Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.InternetCache))
         Dim fs As String
         For Each fs In Files

@@ -77,10 +77,10 @@ Public Class frmNewPreset
                 cxml.AddAttribute("alias", txAlias.Text)
                 ' New presets are never marked as default.
                 cxml.AddAttribute("default", "0")
-                Dim ba As New DevComponents.DotNetBar.ButtonItem
-                ba.Text = txName.Text
+                Dim presetButton As New DevComponents.DotNetBar.ButtonItem
+                presetButton.Text = txName.Text
                 HydraMain.colCategories.Add(Me, txName.Text, Nothing, Nothing)
-                HydraMain.btnPresets.SubItems.Add(ba)
+                HydraMain.btnPresets.SubItems.Add(presetButton)
                 xml.AddChildTree(cxml)
                 xml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
 

@@ -72,9 +72,9 @@ Public Class frmProfiles
     Private Sub AddIdentity()
         Try
             If System.IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Identities.xml") Then
-                Dim x As New Chilkat.Xml
-                x.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Identities.xml")
-                Dim b As Chilkat.Xml = x.SearchForAttribute(Nothing, "Identity", "name", txProfileName.Text)
+                Dim xml As New Chilkat.Xml
+                xml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Identities.xml")
+                Dim b As Chilkat.Xml = xml.SearchForAttribute(Nothing, "Identity", "name", txProfileName.Text)
                 If b Is Nothing Then
                     Dim newIdentity As New Chilkat.Xml
                     newIdentity.Tag = "Identity"
@@ -96,8 +96,8 @@ Public Class frmProfiles
                     newIdentity.NewChild("Password", txPassword.Text)
                     newIdentity.NewChild("Fax", txfax.Text)
                     newIdentity.NewChild("Default", chkDefault.Checked)
-                    x.AddChildTree(newIdentity)
-                    x.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Identities.xml")
+                    xml.AddChildTree(newIdentity)
+                    xml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Identities.xml")
                     Dim item As New ListViewItem
                     item.Text = txProfileName.Text
                     lstProfiles.Items.Add(item)
@@ -151,8 +151,7 @@ Public Class frmProfiles
                 Dim xml As New Chilkat.Xml
                 xml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Identities.xml")
                 Dim child As New Chilkat.Xml
-                Dim temp As String = sSelected
-                child = xml.SearchForAttribute(Nothing, "Identity", "name", temp)
+                child = xml.SearchForAttribute(Nothing, "Identity", "name", sSelected)
                 If child Is Nothing Then
                     'No Identities
                 Else
@@ -213,7 +212,7 @@ Public Class frmProfiles
         End If
     End Sub
 
-    Private Sub txAddress_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txUsername.TextChanged, txZipPO.TextChanged, txState.TextChanged, txProfileName.TextChanged, txPhone.TextChanged, txPassword.TextChanged, txName.TextChanged, txMobile.TextChanged, txMiddleName.TextChanged, txMail.TextChanged, txLastName.TextChanged, txfax.TextChanged, txDescription.TextChanged, txCountry.TextChanged, txCity.TextChanged, txAddress.TextChanged, txURL.TextChanged
+    Private Sub Fields_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txUsername.TextChanged, txZipPO.TextChanged, txState.TextChanged, txProfileName.TextChanged, txPhone.TextChanged, txPassword.TextChanged, txName.TextChanged, txMobile.TextChanged, txMiddleName.TextChanged, txMail.TextChanged, txLastName.TextChanged, txfax.TextChanged, txDescription.TextChanged, txCountry.TextChanged, txCity.TextChanged, txAddress.TextChanged, txURL.TextChanged
         Dirty = True
     End Sub
 

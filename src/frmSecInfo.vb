@@ -2,19 +2,19 @@
 Public Class frmSecInfo
 
     Private Sub frmSecInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load, MyBase.VisibleChanged
-        Dim b As exBrowser = ActiveBrowser()
-        If b Is Nothing OrElse b.Url Is Nothing Then
+        Dim browser As exBrowser = ActiveBrowser()
+        If browser Is Nothing OrElse browser.Url Is Nothing Then
             lblAddress.Text = ""
             lblConnection.Text = "No page is open."
             lblEncryption.Text = ""
             Exit Sub
         End If
-        lblAddress.Text = b.Url.ToString
-        If b.Url.Scheme = Uri.UriSchemeHttps Then
-            lblConnection.Text = "Encrypted (" & b.Url.Host & ")"
+        lblAddress.Text = browser.Url.ToString
+        If browser.Url.Scheme = Uri.UriSchemeHttps Then
+            lblConnection.Text = "Encrypted (" & browser.Url.Host & ")"
         Else
             lblConnection.Text = "Not encrypted: what you send to this site can be read by others."
         End If
-        lblEncryption.Text = b.EncryptionLevel.ToString
+        lblEncryption.Text = browser.EncryptionLevel.ToString
     End Sub
 End Class

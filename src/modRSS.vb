@@ -6,7 +6,7 @@ Module modRSS
     ''' already exist, or the call stores nothing.
     ''' </summary>
     Public Sub RSSItems2Database(ByVal rssCh As RSSChannel1)
-        Dim icmd As New OleDbCommand, i As Integer = 0, newfeediD As Integer = 0
+        Dim icmd As New OleDbCommand, i As Integer = 0, feedId As Integer = 0
         Dim fcmd As New OleDbCommand
         Dim iRows As Integer
         Dim newFeed As OleDbCommand = New OleDbCommand
@@ -19,10 +19,10 @@ Module modRSS
             icmd.Connection = icnn
             icmd.CommandText = "SELECT * FROM RSSFeeds WHERE Address = ?"
             icmd.Parameters.AddWithValue("@Address", If(rssCh.Address, ""))
-            newfeediD = icmd.ExecuteScalar()
+            feedId = icmd.ExecuteScalar()
             ' ExecuteScalar gives the first column of the first row. With no feed at this address
             ' it returns Nothing, which converts to 0, so nothing is stored.
-            If newfeediD <= 0 Then Exit Sub
+            If feedId <= 0 Then Exit Sub
             For i = 1 To rssCh.Items.Count
                 Dim ri As RssItem1 = rssCh.Items.Item(i)
                 Dim iCount As Integer
@@ -51,7 +51,7 @@ Module modRSS
                     Checked = ri.Checked
                     ' New items always start unread as "F"; MarkItemAsRead sets "T".
                     read = "F"
-                    fid = newfeediD
+                    fid = feedId
                     feedCMD.Connection = icnn
                     ' OleDb binds ? placeholders by position and ignores parameter names. The
                     ' AddWithValue calls below must stay in the same order as this column list.
@@ -86,7 +86,7 @@ Module modRSS
     ''' exists is left unchanged, and none of its items are stored by this call.
     ''' </summary>
     Public Sub RSSFeed2Database(ByVal rssCh As RSSChannel1, ByVal ItemsToKeep As Integer)
-        Dim icmd As New OleDbCommand, i As Integer = 0, newfeediD As Integer = 0
+        Dim icmd As New OleDbCommand, i As Integer = 0, feedId As Integer = 0
         Dim fcmd As New OleDbCommand
         Dim iRows As Integer
         Dim newFeed As OleDbCommand = New OleDbCommand
@@ -99,10 +99,10 @@ Module modRSS
             icmd.Connection = icnn
             icmd.CommandText = "SELECT * FROM RSSFeeds WHERE Title = ?"
             icmd.Parameters.AddWithValue("@Title", If(rssCh.Title, ""))
-            newfeediD = icmd.ExecuteScalar()
+            feedId = icmd.ExecuteScalar()
             ' A missing title gives Nothing from ExecuteScalar, which becomes 0 and takes this
             ' branch.
-            If newfeediD <= 0 Then
+            If feedId <= 0 Then
                 'Add channel to RSS Feeds
                 Dim address, categories, cloud, copyright, description, docs, downloadEnclosures, imageUrl, language, lastBuildDate, live, password, pubDate, rating, scheduleenclosures, skipDays, skipHours, textInput, timeToLive, title, Type, userName, webMaster, rLink As String
                 Dim downloadEncvalue As Boolean, liveValue As Boolean, TimeToLiveValue, typevalue As Integer
@@ -182,8 +182,7 @@ Module modRSS
     ''' </summary>
     Public Function PrepString(ByVal s As String) As String
         If s Is Nothing Then s = ""
-        Dim ns As String = s.Replace("'", "''")
-        Return ns
+        Return s.Replace("'", "''")
 
     End Function
 
@@ -218,9 +217,8 @@ Module modRSS
                 .Docs = rssc.Docs
 
                 .ImageUrl = rssc.Image.Url.ToString
-                Dim rssinums As RssItems = rssc.Items
                 Dim rssitem As RssItem
-                For Each rssitem In rssinums
+                For Each rssitem In rssc.Items
                     Dim rssitm As New RssItem1
                     rssitm.Author = rssitem.Author
                     rssitm.Comment = rssitem.Comments
@@ -464,9 +462,8 @@ Module modRSS
                     .ImageUrl = PrepString(rssc.Image.Url.ToString)
                 End If
 
-                Dim rssinums As RssItems = rssc.Items
                 Dim rssitem As RssItem
-                For Each rssitem In rssinums
+                For Each rssitem In rssc.Items
                     Dim rssitm As New RssItem1
                     rssitm.Author = PrepString(rssitem.Author.ToString)
                     rssitm.Comment = PrepString(rssitem.Comments.ToString)
@@ -532,7 +529,7 @@ Module modRSS
         Try
             Dim excx As New Mvp.Xml.Exslt.ExsltTransform
             Dim optionFile As String = "RSSFromAtom.xml"
-            excx.SupportedFunctions = 4095
+            excx.SupportedFunctions = Mvp.Xml.Exslt.ExsltFunctionNamespace.All
             ' One output document only; the stylesheet cannot write extra files.
             excx.MultiOutput = False
             excx.Load(Application.StartupPath & "\RSS\xslt\" & "atomtorss2.xslt")
