@@ -173,12 +173,10 @@ Public Class Bookmarklets
 
                 Dim xmlBookmarklets As New Chilkat.Xml
 
-                Dim SearchTitle As String
                 Dim data As New Chilkat.Xml
                 Dim urlNode As Chilkat.Xml
                 xmlBookmarklets.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\bookmarklets.xml")
-                SearchTitle = title
-                data = xmlBookmarklets.SearchForAttribute(Nothing, "bookmarklet", "title", SearchTitle)
+                data = xmlBookmarklets.SearchForAttribute(Nothing, "bookmarklet", "title", title)
                 If data Is Nothing Then
                     Exit Sub
                 Else
@@ -191,7 +189,6 @@ Public Class Bookmarklets
                     chkCanAutorun.Checked = data.GetChildContent("canautorun")
 
                     For counter As Integer = 0 To Me.cbGroup.Items.Count - 1
-                        Dim temp As String = CType(cbGroup.Items(counter), String)
                         ' Selects the combo entry whose text equals the parent category's name
                         ' attribute.
                         If cbGroup.Items(counter) = data.GetParent.GetAttrValue("name") Then cbGroup.SelectedItem = cbGroup.Items(counter) : cbGroup.Text = cbGroup.SelectedItem.ToString : Exit For

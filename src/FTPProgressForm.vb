@@ -62,13 +62,13 @@ Public Class FTPProgressForm
               Dim spanSize As Long
               Dim sfxPrefix As Xceed.Zip.Sfx.XceedSfxPrefix
 
-              spanNamingScheme = CType(0, SplitNameFormat)
+              spanNamingScheme = SplitNameFormat.Default
               spanSize = 0
               sfxPrefix = Nothing
               includeDirectoryNames = False
               recurseDirectories = True
               overwriteExistingFiles = True
-              encryption = CType(2, EncryptionMethod)
+              encryption = EncryptionMethod.WinZipAes256
               Dim sourceFiles As String()
               sourceFiles = New String() {filesfolder & "blockedpopups.xml", filesfolder & "blockedads.xml", filesfolder & "Settings.xml", filesfolder & "bookmarklets.xml", filesfolder & "history.xml", filesfolder & "Identities.xml", filesfolder & "logins.xml", filesfolder & "MyFavorites.xml", filesfolder & "Presets.xml", filesfolder & "Providers.xml", filesfolder & "Search Items.xml", filesfolder & "Session.xml", filesfolder & "Tabs.xml", filesfolder & "WebForms.xml"}
               QuickZip.Zip(backuppath, password, encryption, overwriteExistingFiles, recurseDirectories, includeDirectoryNames, spanSize, spanNamingScheme, sfxPrefix, New QuickZip.DiskRequiredCallback(AddressOf OnDiskRequired), New QuickZip.ByteProgressionCallback(AddressOf OnByteProgression), New QuickZip.ItemProgressionCallback(AddressOf OnItemProgression), Nothing, sourceFiles)
@@ -83,22 +83,22 @@ Public Class FTPProgressForm
         Else
           'import...download username.zip from server...unzip/overwrite all profile files
           If My.Computer.FileSystem.FileExists(Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip") = True Then
-            Dim task As DialogResult
-            task = DevComponents.DotNetBar.MessageBoxEx.Show("It seems that the backup file already exists in your profile folder. Overwrite?", "OverWrite file?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-            If task = Windows.Forms.DialogResult.Yes Then
+            Dim answer As DialogResult
+            answer = DevComponents.DotNetBar.MessageBoxEx.Show("It seems that the backup file already exists in your profile folder. Overwrite?", "OverWrite file?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            If answer = Windows.Forms.DialogResult.Yes Then
               My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip")
               My.Computer.Network.DownloadFile(My.Settings.ProfileSyncServer & "/profiles/" & username & "_backup.zip", Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip", "backup@profilesync.example", "YOUR_DOWNLOAD_PASSWORD")
               Dim zipname As String = Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip"
-              Dim filestoun As String() = New String() {"blockedpopups.xml", "blockedads.xml", "Settings.xml", "bookmarklets.xml", "history.xml", "Identities.xml", "logins.xml", "MyFavorites.xml", "Presets.xml", "Providers.xml", "Search Items.xml", "Session.xml", "Tabs.xml", "WebForms.xml"}
-              QuickZip.Unzip(zipname, Application.StartupPath & "\profiles\" & CurUserName & "\", password, True, True, False, filestoun)
+              Dim filesToUnzip As String() = New String() {"blockedpopups.xml", "blockedads.xml", "Settings.xml", "bookmarklets.xml", "history.xml", "Identities.xml", "logins.xml", "MyFavorites.xml", "Presets.xml", "Providers.xml", "Search Items.xml", "Session.xml", "Tabs.xml", "WebForms.xml"}
+              QuickZip.Unzip(zipname, Application.StartupPath & "\profiles\" & CurUserName & "\", password, True, True, False, filesToUnzip)
               Me.Close()
               Login.Show()
             End If
           Else
             My.Computer.Network.DownloadFile(My.Settings.ProfileSyncServer & "/profiles/" & username & "_backup.zip", Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip", "backup@profilesync.example", "YOUR_DOWNLOAD_PASSWORD")
             Dim zipname As String = Application.StartupPath & "\profiles\" & CurUserName & "\" & username & "_backup.zip"
-            Dim filestoun As String() = New String() {"blockedpopups.xml", "blockedads.xml", "Settings.xml", "bookmarklets.xml", "history.xml", "Identities.xml", "logins.xml", "MyFavorites.xml", "Presets.xml", "Providers.xml", "Search Items.xml", "Session.xml", "Tabs.xml", "WebForms.xml"}
-            QuickZip.Unzip(zipname, Application.StartupPath & "\profiles\" & CurUserName & "\", password, True, True, False, filestoun)
+            Dim filesToUnzip As String() = New String() {"blockedpopups.xml", "blockedads.xml", "Settings.xml", "bookmarklets.xml", "history.xml", "Identities.xml", "logins.xml", "MyFavorites.xml", "Presets.xml", "Providers.xml", "Search Items.xml", "Session.xml", "Tabs.xml", "WebForms.xml"}
+            QuickZip.Unzip(zipname, Application.StartupPath & "\profiles\" & CurUserName & "\", password, True, True, False, filesToUnzip)
             Me.Close()
             Login.Show()
           End If

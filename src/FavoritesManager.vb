@@ -55,10 +55,9 @@ Public Class FavoritesManager
                     Dim groups As Chilkat.Xml
                     groups = category.FirstChild
                     While Not groups Is Nothing
-                        Dim TempItemGroup As String = ""
                         Dim group As String = groups.GetAttrValue("GroupName")
                         cbGroups.Items.Add(group)
-                        cbGroups.Text = TempItemGroup
+                        cbGroups.Text = ""
 
                         Dim info As Chilkat.Xml
                         info = groups.FirstChild
@@ -184,13 +183,13 @@ Public Class FavoritesManager
             Dim info As Chilkat.Xml
             info = favXml.SearchForContent(Nothing, "URL", myURL)
             If Not info Is Nothing Then
-                Dim groups As Chilkat.Xml
+                Dim favorite As Chilkat.Xml
                 ' The match is the URL element, so the title attribute and alias sit on its
                 ' parent.
-                groups = info.GetParent
-                txUrl.Text = groups.GetChildContent("URL")
-                txAlias.Text = groups.GetChildContent("alias")
-                txTitle.Text = groups.GetAttrValue("title")
+                favorite = info.GetParent
+                txUrl.Text = favorite.GetChildContent("URL")
+                txAlias.Text = favorite.GetChildContent("alias")
+                txTitle.Text = favorite.GetAttrValue("title")
             Else
             End If
             dirty = False

@@ -7,14 +7,14 @@ Public Class GeoIPDialog
     Private Sub GeoIPDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             If TypeOf HydraMain.ActiveMdiChild Is frmBrowser Then
-                Dim t As frmBrowser = HydraMain.ActiveMdiChild
-                Dim u As String = t.wb.Url.Host
-                If Not u = "" Then txAddress.Text = u
+                Dim browser As frmBrowser = HydraMain.ActiveMdiChild
+                Dim host As String = browser.wb.Url.Host
+                If Not host = "" Then txAddress.Text = host
             End If
         Catch : End Try
     End Sub
 
-    Private Sub btnShow_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShow.Click
+    Private Sub btnShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShow.Click
         Dim adresa As String = "http://www.geoiptool.com/en/?IP="
         Try
             ' Empty input keeps the dialog open and shows a warning.

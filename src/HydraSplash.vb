@@ -1,6 +1,6 @@
 Public NotInheritable Class HydraSplash
 
-    Private c As Integer
+    Private tickCount As Integer
 
     Private Sub HydraSplash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Timer1.Start()
@@ -11,9 +11,9 @@ Public NotInheritable Class HydraSplash
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        c += 1
+        tickCount += 1
         ' Timer1 ticks every 1000 ms, so the splash closes itself after about 15 seconds.
-        If c >= 15 Then
+        If tickCount >= 15 Then
             Me.Close()
         End If
     End Sub

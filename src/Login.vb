@@ -102,11 +102,11 @@ Public Class Login
                 Dim xNode As Chilkat.Xml = xDom.FirstChild()
 
                 Do While Not xNode Is Nothing
-                    Dim xStr As String = xNode.GetChildContent("name")
+                    Dim xName As String = xNode.GetChildContent("name")
                     Dim xPwd As String = mEncryption.Decrypt(xNode.GetChildContent("pwd"), CurEncText)
 
-                    If Me.txUsername.Text = xStr And Me.txPassword.Text = xPwd Then
-                        CurUserName = xStr
+                    If Me.txUsername.Text = xName And Me.txPassword.Text = xPwd Then
+                        CurUserName = xName
 
 
                         UserFound = True
@@ -368,10 +368,10 @@ Public Class Login
                 Dim xNode As Chilkat.Xml = xdom.FirstChild()
 
                 Do While Not xNode Is Nothing
-                    Dim xStr As String = xNode.GetChildContent("name")
+                    Dim xName As String = xNode.GetChildContent("name")
                     Dim xPwd As String = mEncryption.Decrypt(xNode.GetChildContent("pwd"), CurEncText)
 
-                    If txUsername.Text = xStr And txPassword.Text = xPwd Then
+                    If txUsername.Text = xName And txPassword.Text = xPwd Then
                         CurUserName = txUsername.Text
                         If CurUserName = "Admin" Then
                             HydraMain.btnUsers.Enabled = True
@@ -399,6 +399,6 @@ Public Class Login
 
     Private Sub chkDoNotShowLogin_CheckedChangedEx(ByVal sender As Object, ByVal e As DevComponents.DotNetBar.Controls.CheckBoxXChangeEventArgs) Handles chkDoNotShowLogin.CheckedChangedEx
         ' The checkbox is the inverse of the setting: checked means the login screen is not shown.
-        My.Settings.LoginScreen = Not CBool(chkDoNotShowLogin.Checked)
+        My.Settings.LoginScreen = Not chkDoNotShowLogin.Checked
     End Sub
 End Class

@@ -6,14 +6,14 @@ Imports System.Data.OleDb
 ''' </summary>
 Public Class RSSChannelProperties
 
-    Private titl As String
+    Private feedAddress As String
 
     ''' <summary>
     ''' The argument is matched against the Address column when the form loads.
     ''' </summary>
-    Public Sub New(ByVal Title As String)
+    Public Sub New(ByVal address As String)
         InitializeComponent()
-        titl = Title
+        feedAddress = address
     End Sub
 
     Private Sub RSSChannelProperties_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -30,7 +30,7 @@ Public Class RSSChannelProperties
             ' OLE DB binds parameters by position, so the ? placeholders follow the order they are
             ' added, not their names.
             comm.CommandText = "SELECT * FROM RssFeeds WHERE Address = ?"
-            comm.Parameters.AddWithValue("@Address", titl)
+            comm.Parameters.AddWithValue("@Address", feedAddress)
 
             ' Create the DataReader object
             Using dr As System.Data.OleDb.OleDbDataReader = comm.ExecuteReader()
@@ -81,7 +81,7 @@ Public Class RSSChannelProperties
 
     End Sub
 
-    Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
 
         Me.Close()
 
@@ -110,7 +110,7 @@ Public Class RSSChannelProperties
             comm.Parameters.AddWithValue("@KeepItems", CInt(txKeepLast.Text))
             comm.Parameters.AddWithValue("@DownloadEnclosures", chkDownloadEnclosures.Checked)
             comm.Parameters.AddWithValue("@ScheduleEnclosures", txScheduledTime.Text)
-            comm.Parameters.AddWithValue("@Address", titl)
+            comm.Parameters.AddWithValue("@Address", feedAddress)
             comm.ExecuteNonQuery()
 
             conn.Close()

@@ -18,16 +18,16 @@ Public Class RssTemplateAdd
             Dim Cmd As OleDb.OleDbCommand
             Using Con As New OleDb.OleDbConnection()
             Cmd = New OleDb.OleDbCommand
-            Dim Per As OleDb.OleDbDataReader
+            Dim reader As OleDb.OleDbDataReader
 
             Con.ConnectionString = My.Settings.HydraDBConnectionString
             Con.Open()
             Cmd.Connection = Con
             Cmd.CommandText = "Select * From RSSTemplates;"
-            Per = Cmd.ExecuteReader
+            reader = Cmd.ExecuteReader
 
-            While Per.Read
-                lstTemplates.Items.Add(Per("TemplateName"))
+            While reader.Read
+                lstTemplates.Items.Add(reader("TemplateName"))
             End While
 
             Con.Close()

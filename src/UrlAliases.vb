@@ -15,22 +15,22 @@ Public Class UrlAliases
             If IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\MyFavorites.xml") = True Then
                 Dim objXML As New Chilkat.Xml
                 objXML.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\MyFavorites.xml")
-                Dim objFirstChild2 As Chilkat.Xml
-                objFirstChild2 = objXML.FirstChild()
-                Do While Not (objFirstChild2 Is Nothing)
-                    Dim objSubChild2 As Chilkat.Xml
-                    objSubChild2 = objFirstChild2.FirstChild()
-                    Do While Not (objSubChild2 Is Nothing)
+                Dim category As Chilkat.Xml
+                category = objXML.FirstChild()
+                Do While Not (category Is Nothing)
+                    Dim group As Chilkat.Xml
+                    group = category.FirstChild()
+                    Do While Not (group Is Nothing)
 
-                        Dim objSubChild3 As Chilkat.Xml
-                        objSubChild3 = objSubChild2.FirstChild()
+                        Dim favorite As Chilkat.Xml
+                        favorite = group.FirstChild()
                         ' Only elements three levels below the root are read as bookmarks.
                         ' Anything nested deeper or shallower is not listed, so a change to the
                         ' favorites file's structure must be matched here.
-                        Do While Not (objSubChild3 Is Nothing)
-                            Dim sUrl As String = objSubChild3.GetChildContent("URL")
-                            Dim sTitle As String = objSubChild3.GetAttrValue("title")
-                            Dim sAlias As String = objSubChild3.GetChildContent("alias")
+                        Do While Not (favorite Is Nothing)
+                            Dim sUrl As String = favorite.GetChildContent("URL")
+                            Dim sTitle As String = favorite.GetAttrValue("title")
+                            Dim sAlias As String = favorite.GetChildContent("alias")
                             ' Bookmarks without an alias are skipped. The list shows the URL, not
                             ' the title.
                             If sAlias <> "" Then
@@ -39,34 +39,34 @@ Public Class UrlAliases
                                 lstItem.SubItems.Add(sAlias)
                                 lstUrlAlias.Items.Add(lstItem)
                             End If
-                            objSubChild3 = objSubChild3.NextSibling()
+                            favorite = favorite.NextSibling()
                         Loop
 
-                        objSubChild2 = objSubChild2.NextSibling()
+                        group = group.NextSibling()
                     Loop
-                    objFirstChild2 = objFirstChild2.NextSibling()
+                    category = category.NextSibling()
                 Loop
 
             End If
             lstPresetAlias.Items.Clear()
             lstPresetAlias.ResetHeaderHandler()
             If IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml") = True Then
-                Dim sPresetsXml As New Chilkat.Xml
-                sPresetsXml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
-                Dim objSubChild3 As Chilkat.Xml
-                objSubChild3 = sPresetsXml.FirstChild()
+                Dim presetsXml As New Chilkat.Xml
+                presetsXml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
+                Dim preset As Chilkat.Xml
+                preset = presetsXml.FirstChild()
                 ' Presets sit one level below the root. Their name and alias are attributes,
                 ' unlike bookmarks, whose URL and alias are child elements.
-                Do While Not (objSubChild3 Is Nothing)
-                    Dim sName As String = objSubChild3.GetAttrValue("name")
-                    Dim sAlias As String = objSubChild3.GetAttrValue("alias")
+                Do While Not (preset Is Nothing)
+                    Dim sName As String = preset.GetAttrValue("name")
+                    Dim sAlias As String = preset.GetAttrValue("alias")
                     If sAlias <> "" Then
                         Dim lstItem As New ListViewItem
                         lstItem.Text = sName
                         lstItem.SubItems.Add(sAlias)
                         lstPresetAlias.Items.Add(lstItem)
                     End If
-                    objSubChild3 = objSubChild3.NextSibling()
+                    preset = preset.NextSibling()
                 Loop
 
 

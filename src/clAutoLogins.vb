@@ -79,19 +79,19 @@ Public Class clAutoLogins
     ''' children to profiles\&lt;user&gt;\logins.xml under the startup path.
     ''' </summary>
     Public Sub SaveToDatabase()
-        Dim tmp As String
-        tmp = ""
+        Dim enteredText As String
+        enteredText = ""
         Try
             ' VB Collection indexes start at 1, so the loop runs 1 To Count; an empty collection
-            ' leaves tmp as "".
-            For loopy As Integer = 1 To EnteredData.Count
+            ' leaves enteredText as "".
+            For i As Integer = 1 To EnteredData.Count
                 ' Items are joined with no separator, so "ab" and "c" become "abc" and cannot be
                 ' split apart again.
-                tmp = tmp & EnteredData.Item(loopy).ToString
+                enteredText = enteredText & EnteredData.Item(i).ToString
             Next
             ' logins
             Dim mXml As Xml
-            Dim Chld As Xml
+            Dim existingLogin As Xml
             mXml = New Xml
             Dim myNewChild As Xml
             Dim myNewChild2 As Xml
@@ -99,13 +99,13 @@ Public Class clAutoLogins
             If IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\" & "logins.xml") = True Then
                 If mXml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\" & "logins.xml") = False Then Throw New IO.IOException("logins.xml could not be read")
                 ' A login already stored with the same starturl triggers the confirmation below.
-                Chld = mXml.SearchForContent(Nothing, "starturl", StartURL)
-                If Not Chld Is Nothing Then
+                existingLogin = mXml.SearchForContent(Nothing, "starturl", StartURL)
+                If Not existingLogin Is Nothing Then
                     ' Yes stores a second record for the same URL; No returns before anything is
                     ' saved.
                     If MsgBox("It seems that login with this URL allready exists! Are you sure you want to continue?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         myNewChild = mXml.NewChild("login", "")
-                        myNewChild.NewChild("entereddata", tmp)
+                        myNewChild.NewChild("entereddata", enteredText)
                         myNewChild.NewChild("starturl", StartURL)
                         myNewChild.NewChild("endurl", EndURL)
                         myNewChild.NewChild("clickon", ClickOn)
@@ -116,7 +116,7 @@ Public Class clAutoLogins
                     End If
                 Else
                     myNewChild2 = mXml.NewChild("login", "")
-                    myNewChild2.NewChild("entereddata", tmp)
+                    myNewChild2.NewChild("entereddata", enteredText)
                     myNewChild2.NewChild("starturl", StartURL)
                     myNewChild2.NewChild("endurl", EndURL)
                     myNewChild2.NewChild("clickon", ClickOn)

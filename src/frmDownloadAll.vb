@@ -70,7 +70,7 @@ Private Function MakeSafeFilename(ByVal strAny As String) As String
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDownloadAll_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         AutoGenerateFilename()
 

@@ -130,12 +130,12 @@ Public Class frmLogins
                 ' Drops the last character before splitting, so "a|x$b|y$" becomes "a|x$b|y" and
                 ' yields exactly two name|value pairs.
                 sText = sText.Substring(0, sText.Length - 1)
-                Dim sPic() As String = sText.Split("$"c)
-                For Each s As String In sPic
-                    Dim sDat() As String = s.Split("|"c)
-                    Dim FieldName As String = sDat(0)
+                Dim pairs() As String = sText.Split("$"c)
+                For Each s As String In pairs
+                    Dim nameAndValue() As String = s.Split("|"c)
+                    Dim FieldName As String = nameAndValue(0)
                     ' A piece without "|" throws here, and the Catch then shows the error.
-                    Dim FieldValue As String = Decrypt(sDat(1), CurUserName)
+                    Dim FieldValue As String = Decrypt(nameAndValue(1), CurUserName)
                     ' Pairs with an empty name or an empty decrypted value are left out of the
                     ' list.
                     If FieldName <> "" And FieldValue <> "" Then

@@ -95,11 +95,11 @@ Public Class frmRSS
             myconn.Open()
             mycmd.Connection = myconn
             mycmd.CommandText = "Select * From RSSTemplates"
-            Dim reder1 As OleDbDataReader = mycmd.ExecuteReader
-            Do While reder1.Read
+            Dim templateReader As OleDbDataReader = mycmd.ExecuteReader
+            Do While templateReader.Read
                 Dim btn As DevComponents.DotNetBar.ButtonItem = New DevComponents.DotNetBar.ButtonItem
-                btn.Text = reder1("TemplateName")
-                btn.Tag = Application.StartupPath & "\RSS\Reader Templates\" & reder1("TemplatePath")
+                btn.Text = templateReader("TemplateName")
+                btn.Tag = Application.StartupPath & "\RSS\Reader Templates\" & templateReader("TemplatePath")
                 btnStyle.SubItems.Add(btn)
                 AddHandler btn.Click, AddressOf Changestyle
             Loop
@@ -357,9 +357,7 @@ Public Class frmRSS
     End Sub
     Private Function RenderItem(ByVal item As RssItem1) As String
         Try
-            Dim tempPath As String = curTemplate
-            Dim maintemp As String = IO.File.ReadAllText(tempPath)
-            Dim finished As String = maintemp
+            Dim finished As String = IO.File.ReadAllText(curTemplate)
             finished = finished.Replace("[ItemUrl]", System.Net.WebUtility.HtmlEncode(item.URL))
             finished = finished.Replace("[ItemAuthor]", System.Net.WebUtility.HtmlEncode(item.Author))
             finished = finished.Replace("[ItemDescription]", item.Description)

@@ -13,7 +13,7 @@ Module modHistory
         Dim lpCacheEntry As IntPtr
         Dim dwBufferSize As Integer = 0
         Dim dwBufferSize2 As Integer = 0
-        Dim llReserved As Long = 0
+        Dim groupId As Long = 0
         Dim FindHandle As IntPtr
         Dim GhNextHdl As Integer
         Dim bNext As Boolean = False
@@ -24,7 +24,7 @@ Module modHistory
 
         ' Find out what the buffer size should be for the first cache
         ' entry.
-        FindHandle = IEHistoryView.FindFirstUrlCacheGroup(0, 0, IntPtr.Zero, 0, llReserved, IntPtr.Zero)
+        FindHandle = IEHistoryView.FindFirstUrlCacheGroup(0, 0, IntPtr.Zero, 0, groupId, IntPtr.Zero)
         ' 259 is ERROR_NO_MORE_ITEMS, meaning there is nothing to enumerate.
         If (Not FindHandle.Equals(IntPtr.Zero) And 259 = System.Runtime.InteropServices.Marshal.GetLastWin32Error()) Then
             FindCloseUrlCache(FindHandle)

@@ -35,24 +35,22 @@ Public Class winAdd_HttpDownload
             End If
 
             '--- Fix Name ---
-            Dim c_Target As String = txtTarget.Text
-            c_Target = FixFileName(txtTarget.Text)
-            txtTarget.Text = c_Target
+            txtTarget.Text = FixFileName(txtTarget.Text)
 
             ' Consumers read this array by position: source, target, user name, password, then
             ' "HTTP" or "FTP".
-            Dim k As String() = {txtSource.Text, txtTarget.Text, Loc_UserName, Loc_Password, getDownType()}
+            Dim entry As String() = {txtSource.Text, txtTarget.Text, Loc_UserName, Loc_Password, getDownType()}
 
-            ReturnValue = k
+            ReturnValue = entry
 
             ' When the downloader is running, every open Download window gets the entry at once.
             ' Otherwise only ReturnValue carries it back to the caller.
             If My.Forms.HydraMain.DownloaderRunning Then
-                For Each k2 As Form In My.Application.OpenForms
-                    If TypeOf k2 Is Download Then
+                For Each openForm As Form In My.Application.OpenForms
+                    If TypeOf openForm Is Download Then
                         Dim f As Download
-                        f = k2
-                        f.refreshList(k)
+                        f = openForm
+                        f.refreshList(entry)
                     End If
                 Next
             End If

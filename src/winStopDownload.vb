@@ -50,7 +50,7 @@ Public Class winStopDownload
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_done.Tick
+    Private Sub Timer_done_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_done.Tick
         Timer_done.Enabled = False
         Me.Close()
     End Sub

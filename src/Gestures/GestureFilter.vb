@@ -21,7 +21,7 @@ Public Class GestureFilter : Implements IMessageFilter
     Const WM_RBUTTONUP As Integer = &H205
 
     Const DEFAULT_HYSTERESIS_PIXELS As Integer = 8
-    Protected hysteria As Integer = DEFAULT_HYSTERESIS_PIXELS
+    Protected hysteresis As Integer = DEFAULT_HYSTERESIS_PIXELS
 
     Private gGestureType As GestureType = GestureType.None
     Private checkGesture As Boolean = False
@@ -91,11 +91,9 @@ Public Class GestureFilter : Implements IMessageFilter
         ' end.
         Me.GestureArray.Add(Cursor.Position)
 
-        Dim val_uStart = CType(Me.GestureArray(0), Point)
-        uStart = val_uStart
+        uStart = CType(Me.GestureArray(0), Point)
 
-        Dim val_uEnd = CType(Me.GestureArray((Me.GestureArray.Count - 1)), Point)
-        uEnd = val_uEnd
+        uEnd = CType(Me.GestureArray((Me.GestureArray.Count - 1)), Point)
 
         Const MaxHys As Integer = DEFAULT_HYSTERESIS_PIXELS
         Dim diffX As Integer = uStart.X - uEnd.X
