@@ -19,8 +19,8 @@ Public Class CapBrowser
         Dim g As Graphics
         Dim img As Bitmap
 
-        Dim DestDC As IntPtr
-        Dim SrcDC As IntPtr
+        Dim BrowserDC As IntPtr
+        Dim BitmapDC As IntPtr
 
         g = wb.CreateGraphics
 
@@ -29,19 +29,18 @@ Public Class CapBrowser
 
         With System.Drawing.Graphics.FromImage(img)
 
-            DestDC = g.GetHdc
-            ' Despite the names, the bitmap's handle is the BitBlt target and the browser's handle
-            ' is the source.
-            SrcDC = .GetHdc
+            BrowserDC = g.GetHdc
+            ' The bitmap's handle is the BitBlt target and the browser's handle is the source.
+            BitmapDC = .GetHdc
 
             ' Copy image of web form or frame onto bitmap
-            BitBlt(SrcDC, 0, 0, wb.ClientRectangle.Width, _
+            BitBlt(BitmapDC, 0, 0, wb.ClientRectangle.Width, _
                                  wb.ClientRectangle.Height, _
-                                 DestDC, 0, 0, &HCC0020)
+                                 BrowserDC, 0, 0, &HCC0020)
 
             ' Each handle must be released before its Graphics is used again.
-            g.ReleaseHdc(DestDC)
-            .ReleaseHdc(SrcDC)
+            g.ReleaseHdc(BrowserDC)
+            .ReleaseHdc(BitmapDC)
             .Dispose()
         End With
         g.Dispose()

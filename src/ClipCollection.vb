@@ -7,7 +7,7 @@ Public Class ClipCollection
 End Class
 Public Class ClipItem
     Private mCliptext As String
-    Private mClipImage1 As Image
+    Private mClipImage As Image
     ''' <summary>
     ''' Content holds a String when Tip is "Text" and an Image when Tip is "Image".
     ''' </summary>
@@ -20,11 +20,11 @@ Public Class ClipItem
     Public Property ClipImage() As Image
         Get
 
-            Return mClipImage1
+            Return mClipImage
 
         End Get
         Set(ByVal value As Image)
-            mClipImage1 = value
+            mClipImage = value
         End Set
     End Property
     Public Property Cliptext() As String

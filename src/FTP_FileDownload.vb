@@ -93,8 +93,8 @@ Public Class FTP_FileDownload
             ResStream = Response.GetResponseStream
             'Opening Destination File
             fs = File.Create(_Target)
-            Dim Buffer As Long = _Buffer_Size
-            Dim temporary As Byte() = New Byte(CInt(_Buffer_Size)) {}
+            Dim bytesRead As Long = _Buffer_Size
+            Dim readBuffer As Byte() = New Byte(CInt(_Buffer_Size)) {}
             timer = New Windows.Forms.Timer
             AddHandler timer.Tick, AddressOf Timer1_Tick
             timer.Interval = 1000
@@ -103,12 +103,12 @@ Public Class FTP_FileDownload
             Do While True
 
                 Update_screen()
-                Buffer = ResStream.Read(temporary, 0, CInt(Buffer))
-                _SizeAcc += Buffer
-                _TargetSize += Buffer
-                If Buffer > 0 Then
-                    fs.Write(temporary, 0, CInt(Buffer))
-                    Buffer = _Buffer_Size
+                bytesRead = ResStream.Read(readBuffer, 0, CInt(bytesRead))
+                _SizeAcc += bytesRead
+                _TargetSize += bytesRead
+                If bytesRead > 0 Then
+                    fs.Write(readBuffer, 0, CInt(bytesRead))
+                    bytesRead = _Buffer_Size
                     _RetryCNT = 0 'reset retry count
                 Else
                     'network end 

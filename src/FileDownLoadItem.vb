@@ -12,7 +12,7 @@ Public Class FileDownloadItem
     Private _size As Long
     Private _Speed As String
     Private _Status As eStatus
-    Private _IsGoogleVideo As Boolean
+    Private _IsVideo As Boolean
     Private _Progress As Integer
     Private _Received As Long
     Private _Date As Date
@@ -24,7 +24,7 @@ Public Class FileDownloadItem
         ' Video downloads write straight to FileName. Other downloads write to "<name>.temp" in
         ' sTemp and are moved to FileName on success. Delete builds the same temp path, so the two
         ' must stay in step.
-        If _IsGoogleVideo Then
+        If _IsVideo Then
 
             Fld.DestinationFile = _FileName
         Else
@@ -114,10 +114,10 @@ Public Class FileDownloadItem
 
     Public Property IsVideo() As Boolean
         Get
-            Return _IsGoogleVideo
+            Return _IsVideo
         End Get
         Set(ByVal Value As Boolean)
-            _IsGoogleVideo = Value
+            _IsVideo = Value
         End Set
     End Property
     Public Property Progress() As Integer
@@ -206,7 +206,7 @@ Public Class FileDownloadItem
 
     Public Sub New(ByVal sUrl As String)
         Url = sUrl
-        _IsGoogleVideo = False
+        _IsVideo = False
         ' One millisecond asks for a tick on every message-loop pass the timer can get.
         Me.Timer1.Interval = 1
         Me.xProgress.Dock = DockStyle.Fill

@@ -58,15 +58,15 @@ Public Class GetVideoLink
         Dim reader As StreamReader = Nothing
         Try
             Dim WebC As New WebClient
-            Dim sApostrophe As String = ControlChars.Quote
+            Dim sQuote As String = ControlChars.Quote
             stream = WebC.OpenRead(Url)
             reader = New StreamReader(stream, System.Text.Encoding.UTF8, False)
-            Dim sTemp As String = reader.ReadToEnd
-            sTemp = HttpUtility.HtmlDecode(sTemp)
-            sTemp = Regex.Match(sTemp, "\bonDownloadClick\b.*\b" & sApostrophe & "," & sApostrophe & "/\b").ToString
-            sTemp = Regex.Match(sTemp, "(?<Protocol>\w+):\/\/(?<Domain>[\w.]+\/?)\S*").ToString
-            sTemp = sTemp.Replace(sApostrophe, "").Replace(",/", "")
-            Return sTemp
+            Dim sHtml As String = reader.ReadToEnd
+            sHtml = HttpUtility.HtmlDecode(sHtml)
+            sHtml = Regex.Match(sHtml, "\bonDownloadClick\b.*\b" & sQuote & "," & sQuote & "/\b").ToString
+            sHtml = Regex.Match(sHtml, "(?<Protocol>\w+):\/\/(?<Domain>[\w.]+\/?)\S*").ToString
+            sHtml = sHtml.Replace(sQuote, "").Replace(",/", "")
+            Return sHtml
         Catch ex As Exception
             Return String.Empty
         Finally
@@ -90,13 +90,13 @@ Public Class GetVideoLink
             Dim WebC As New WebClient
             stream = WebC.OpenRead(Url)
             reader = New StreamReader(stream, System.Text.Encoding.UTF8, False)
-            Dim sTemp As String = reader.ReadToEnd
+            Dim sHtml As String = reader.ReadToEnd
             Dim lvMovieClip As New GetVideoLink.VideoFileInfo
             With lvMovieClip
-                .Title = Regex.Match(sTemp, "\b(?<=title:).*").ToString
-                .Url = Regex.Match(sTemp, "(?<=\burl:)\b.*").ToString
-                .Description = Regex.Match(sTemp, "(?<=\bdescription:)\b.*").ToString
-                .Duration = CInt(Regex.Match(sTemp, "\b(?<=duration:).*").ToString)
+                .Title = Regex.Match(sHtml, "\b(?<=title:).*").ToString
+                .Url = Regex.Match(sHtml, "(?<=\burl:)\b.*").ToString
+                .Description = Regex.Match(sHtml, "(?<=\bdescription:)\b.*").ToString
+                .Duration = CInt(Regex.Match(sHtml, "\b(?<=duration:).*").ToString)
                 .Type = GetVideoLink.VideoType.Google
                 .SuggestedFilename = GetVideoLink.MakeFileNameValid(.Title) & ".avi"
             End With
@@ -139,15 +139,15 @@ Public Class GetVideoLink
         Dim lvMovieClip As New GetVideoLink.VideoFileInfo
         Try
             Dim WebC As New WebClient
-            Dim sApostrophe As String = ControlChars.Quote
+            Dim sQuote As String = ControlChars.Quote
             stream = WebC.OpenRead(Url)
             reader = New StreamReader(stream, System.Text.Encoding.UTF8, False)
-            Dim sTemp As String = reader.ReadToEnd
-            Dim ParseString As String = Regex.Match(sTemp, "\b(?<=watch_fullscreen).*\b(?<=title)").ToString
+            Dim sHtml As String = reader.ReadToEnd
+            Dim ParseString As String = Regex.Match(sHtml, "\b(?<=watch_fullscreen).*\b(?<=title)").ToString
             ParseString.Replace("?video_id=", "")
             lvMovieClip.Url = "http://www.youtube.com/get_video?" & ParseString.Replace("?video_id=", "video_id=")
-            lvMovieClip.Title = Regex.Match(sTemp, "(?<=<(title)>).*(?=<\/\1>)").ToString.ToLower.Replace("youtube - ", "")
-            lvMovieClip.Description = (Regex.Match(sTemp, "(?<=span\sid=" & sApostrophe & "vidDescRemain" & sApostrophe & ">).*\b(?<=/span)\b").ToString).Replace("</span", "").Replace("<br/>", ControlChars.CrLf).Replace("<br>", ControlChars.CrLf)
+            lvMovieClip.Title = Regex.Match(sHtml, "(?<=<(title)>).*(?=<\/\1>)").ToString.ToLower.Replace("youtube - ", "")
+            lvMovieClip.Description = (Regex.Match(sHtml, "(?<=span\sid=" & sQuote & "vidDescRemain" & sQuote & ">).*\b(?<=/span)\b").ToString).Replace("</span", "").Replace("<br/>", ControlChars.CrLf).Replace("<br>", ControlChars.CrLf)
             lvMovieClip.SuggestedFilename = GetVideoLink.MakeFileNameValid(lvMovieClip.Title) & ".flv"
             lvMovieClip.Type = GetVideoLink.VideoType.YouTube
             Return lvMovieClip

@@ -1,20 +1,20 @@
 Public Class ImageCode
-    Dim T As Integer
+    Dim secondsLeft As Integer
     Dim CurrentItem As RapidShareItem
 
     Public Sub Mostrar(ByVal Img As Image, ByVal Time As Integer, ByVal lw As RapidShareItem)
         PictureBox1.Image = Img
-        ' Counts down from three seconds less than Time: Time 30 sets T to 27, the first tick
+        ' Counts down from three seconds less than Time: Time 30 sets secondsLeft to 27, the first tick
         ' shows "OK (26)", and time runs out after 27 ticks.
-        Me.T = Time - 3
+        Me.secondsLeft = Time - 3
         Me.CurrentItem = lw
         Show()
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        T -= 1
-        Button1.Text = "OK (" & T & ")"
-        If T <= 0 Then
+        secondsLeft -= 1
+        Button1.Text = "OK (" & secondsLeft & ")"
+        If secondsLeft <= 0 Then
             If txt_code.Text <> String.Empty Then
                 Button1_Click(Button1, New EventArgs)
             Else

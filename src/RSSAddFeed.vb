@@ -105,7 +105,7 @@ Public Class RSSAddFeed
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
-        Dim rSStreeviewID As TreeNode = Nothing
+        Dim categoryNode As TreeNode = Nothing
 
         Try
 
@@ -164,7 +164,7 @@ Public Class RSSAddFeed
             For idx = 0 To HydraMain.treeRSS.Nodes.Count - 1
 
                 If HydraMain.treeRSS.Nodes(idx).Text = Me.lkpType.Text Then
-                    rSStreeviewID = HydraMain.treeRSS.Nodes(idx)
+                    categoryNode = HydraMain.treeRSS.Nodes(idx)
                     Exit For
                 End If
 
@@ -176,10 +176,10 @@ Public Class RSSAddFeed
             treevnode.Text = myChannel.Description & " - " & myChannel.Items.Count & "/0"
             treevnode.ToolTipText = myChannel.Address
 
-            If rSStreeviewID Is Nothing Then
+            If categoryNode Is Nothing Then
                 HydraMain.treeRSS.Nodes.Add(treevnode)
             Else
-                rSStreeviewID.Nodes.Add(treevnode)
+                categoryNode.Nodes.Add(treevnode)
             End If
 
 

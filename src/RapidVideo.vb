@@ -281,7 +281,7 @@ Public Class RapidVideo
     ''' <summary>
     ''' Folders are created before LoadDownloads, which reads partial-file sizes from sTemp.
     ''' </summary>
-    Private Sub hydramain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RapidVideo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
         ' Control.CheckForIllegalCrossThreadCalls is shared, so this turns the cross-thread check
         ' off for every control in the process, not just this form.
@@ -301,7 +301,7 @@ Public Class RapidVideo
     ''' Closing only hides the form to the tray unless btnExit1 has set AllowClose. A real exit
     ''' first stops every transfer that is downloading.
     ''' </summary>
-    Private Sub hydramain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub RapidVideo_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         On Error Resume Next
         If AllowClose Then
             For Each it As ListViewItem In ListView1.Items
@@ -472,7 +472,7 @@ Public Class RapidVideo
                     ' Spaces are removed only after the IsURL check.
                     ct = ct.Replace(" ", "")
                     If RsDownloader.IsRapidshareLink(ct) Then
-                        Dim created As Boolean = Globales.AddNewDownload(ct, sMyDown & "\" & RsDownloader.GetFilename(ct), 0, 13, Now, "", 0, "", "", "RS", True, False)
+                        Dim created As Boolean = Globales.AddNewDownload(ct, sMyDown & "\" & RsDownloader.GetFilename(ct), 0, RsDownloader._Status.Ready, Now, "", 0, "", "", "RS", True, False)
                         ' The item is shown only when AddNewDownload returns True.
                         If created Then
                             Dim rt As New RapidShareItem

@@ -22,7 +22,7 @@ Public Class clsMailAccounts
     ''' makes the constructor throw ArgumentException. Ports default to 0 and SSL flags to False
     ''' when omitted.
     ''' </summary>
-    Public Sub New(ByVal AccountName As String, ByVal Type As String, ByVal Name As String, ByVal Email As String, ByVal UserName As String, ByVal Password As String, ByVal Spa As Boolean, ByVal RememberPWD As Boolean, ByVal ByValServer1 As String, ByVal Server2 As String, ByVal User As Integer, ByVal mDefault As Boolean, Optional ByVal Port1 As Integer = 0, Optional ByVal Port2 As Integer = 0, Optional ByVal SSL1 As Boolean = False, Optional ByVal SSL2 As Boolean = False)
+    Public Sub New(ByVal AccountName As String, ByVal Type As String, ByVal Name As String, ByVal Email As String, ByVal UserName As String, ByVal Password As String, ByVal Spa As Boolean, ByVal RememberPWD As Boolean, ByVal Server1 As String, ByVal Server2 As String, ByVal User As Integer, ByVal mDefault As Boolean, Optional ByVal Port1 As Integer = 0, Optional ByVal Port2 As Integer = 0, Optional ByVal SSL1 As Boolean = False, Optional ByVal SSL2 As Boolean = False)
         Me.AccountName = AccountName
         ' Assigns the private field directly, so the empty check in MailType does not apply here.
         Me.Type = Type
@@ -33,7 +33,7 @@ Public Class clsMailAccounts
         Me.Password = Password
         Me.SPA = Spa
         Me.RememberPWD = RememberPWD
-        Me.Server1 = ByValServer1
+        Me.Server1 = Server1
         Me.Server2 = Server2
         ' Ports are stored without range checks; 0 is kept as given.
         Me.Port1 = Port1

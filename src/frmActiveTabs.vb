@@ -6,7 +6,7 @@ Public Class frmActiveTabs
         ' Any exception ends the loop silently, keeping only thumbnails already added.
         Try
             Dim x As Integer
-            For x = 0 To (CType(HydraMain.MdiChildren.Length, Integer) - 1)
+            For x = 0 To (HydraMain.MdiChildren.Length - 1)
                 If HydraMain.MdiChildren(x).Text = "Active Tabs" Then
                     Continue For
                 End If
@@ -78,7 +78,7 @@ Public Class frmActiveTabs
     Private Sub ClickOnImage(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             Dim x As Integer
-            For x = 0 To CType(HydraMain.tabStrip1.Tabs.Count, Integer) - 1
+            For x = 0 To HydraMain.tabStrip1.Tabs.Count - 1
                 If HydraMain.tabStrip1.Tabs(x).Text = sender.tag Then
                     HydraMain.tabStrip1.SelectedTab = HydraMain.tabStrip1.Tabs(x)
                     Me.Close()

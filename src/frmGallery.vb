@@ -11,7 +11,7 @@ Public Class frmGallery
                 gallfiles = gallery.GetFiles
                 Dim a = 0
                 Dim fileName As String
-                Dim str As String
+                Dim itemName As String
                 Dim rowI As Integer
                 Dim row As DataGridViewRow
                 dgItems.Rows.Clear()
@@ -20,13 +20,13 @@ Public Class frmGallery
                     If fileName.EndsWith(".png") Then
                         ' Drops the last four characters, e.g. "sunset.png" gives "sunset", the
                         ' name matched against menu tags.
-                        str = fileName.Substring(0, fileName.Length - 4)
+                        itemName = fileName.Substring(0, fileName.Length - 4)
                         dgItems.Rows.Add()
                         ' With AllowUserToAddRows off there is no placeholder row, so the last row
                         ' is the one just added.
                         rowI = dgItems.Rows.Count - 1 ' Mono's GetLastRow(None) matches no row
                         row = dgItems.Rows(rowI)
-                        row.Cells(0).Value = str
+                        row.Cells(0).Value = itemName
                     End If
                 Next
             End If

@@ -56,7 +56,7 @@ COOKIE_CACHE_ENTRY Or URLHISTORY_CACHE_ENTRY
             Dim icEntry As INTERNET_CACHE_ENTRY_INFOA
             Dim dwSize As Long = 0
             Dim dwEntrySize As Integer = 0
-            Dim dwLastError As Integer = 0
+            Dim dwBufferSize As Integer = 0
             Dim lpCacheEntry As IntPtr = IntPtr.Zero
             Dim hCacheDir As IntPtr = IntPtr.Zero
             Dim bResult As Boolean = False
@@ -75,9 +75,9 @@ COOKIE_CACHE_ENTRY Or URLHISTORY_CACHE_ENTRY
                 259 = System.Runtime.InteropServices.Marshal.GetLastWin32Error Then
                 GoTo nomorecachedir
             End If
-            ' From here on dwLastError holds the current buffer capacity, not an error code.
-            dwLastError = dwEntrySize
-            lpCacheEntry = Marshal.AllocHGlobal(dwLastError)
+            ' From here on dwBufferSize holds the current buffer capacity.
+            dwBufferSize = dwEntrySize
+            lpCacheEntry = Marshal.AllocHGlobal(dwBufferSize)
             hCacheDir = FindFirstUrlCacheEntry(1, lpCacheEntry, dwEntrySize)
 
             Do While True
@@ -85,9 +85,9 @@ COOKIE_CACHE_ENTRY Or URLHISTORY_CACHE_ENTRY
                     GetType(INTERNET_CACHE_ENTRY_INFOA)), INTERNET_CACHE_ENTRY_INFOA)
                 ' FindNextUrlCacheEntry overwrites dwEntrySize, so it is reset to the buffer
                 ' capacity before each call.
-                dwEntrySize = dwLastError
-                Dim icbach As String = Marshal.PtrToStringAnsi(icEntry.lpszSourceUrlName)
-                If icbach = xurl Then bResult = DeleteUrlCacheEntry(icEntry.lpszSourceUrlName)
+                dwEntrySize = dwBufferSize
+                Dim sourceUrl As String = Marshal.PtrToStringAnsi(icEntry.lpszSourceUrlName)
+                If sourceUrl = xurl Then bResult = DeleteUrlCacheEntry(icEntry.lpszSourceUrlName)
                 bResult = FindNextUrlCacheEntry(hCacheDir, lpCacheEntry, dwEntrySize)
                 If Not bResult And 259 = _
                     System.Runtime.InteropServices.Marshal.GetLastWin32Error Then
@@ -95,9 +95,9 @@ COOKIE_CACHE_ENTRY Or URLHISTORY_CACHE_ENTRY
                 End If
                 ' When a failed call reports a larger size, the buffer grows to that size and the
                 ' same entry is fetched again. The buffer never shrinks.
-                If Not bResult And dwEntrySize > dwLastError Then
-                    dwLastError = dwEntrySize
-                    Dim ppp As IntPtr = New IntPtr(dwLastError)
+                If Not bResult And dwEntrySize > dwBufferSize Then
+                    dwBufferSize = dwEntrySize
+                    Dim ppp As IntPtr = New IntPtr(dwBufferSize)
                     lpCacheEntry = Marshal.ReAllocHGlobal(lpCacheEntry, ppp)
                     bResult = FindNextUrlCacheEntry(hCacheDir, lpCacheEntry, dwEntrySize)
                 End If
@@ -270,7 +270,7 @@ err:
         Dim icEntry As INTERNET_CACHE_ENTRY_INFOA
         Dim dwSize As Long = 0
         Dim dwEntrySize As Integer = 0
-        Dim dwLastError As Integer = 0
+        Dim dwBufferSize As Integer = 0
         Dim lpCacheEntry As IntPtr = IntPtr.Zero
         Dim hCacheDir As IntPtr = IntPtr.Zero
         Dim bResult As Boolean = False
@@ -288,15 +288,15 @@ err:
                 259 = System.Runtime.InteropServices.Marshal.GetLastWin32Error Then
                 GoTo nomorecachedir
             End If
-            dwLastError = dwEntrySize
-            lpCacheEntry = Marshal.AllocHGlobal(dwLastError)
+            dwBufferSize = dwEntrySize
+            lpCacheEntry = Marshal.AllocHGlobal(dwBufferSize)
             hCacheDir = FindFirstUrlCacheEntry(1, lpCacheEntry, dwEntrySize)
 
             Do While True
                 icEntry = CType(Marshal.PtrToStructure(lpCacheEntry, _
                     GetType(INTERNET_CACHE_ENTRY_INFOA)), _
                           INTERNET_CACHE_ENTRY_INFOA)
-                dwEntrySize = dwLastError
+                dwEntrySize = dwBufferSize
                 Dim sourceurl As String = Marshal.PtrToStringAnsi(icEntry.lpszSourceUrlName)
                 Dim lastaccessdate As String = FileTime2SystemTime(icEntry.LastAccessTime)
                 Dim type1 As String = icEntry.CacheEntryType.ToString()
@@ -330,9 +330,9 @@ err:
                     Exit Do
                 End If
 
-                If Not bResult And dwEntrySize > dwLastError Then
-                    dwLastError = dwEntrySize
-                    Dim p As IntPtr = New IntPtr(dwLastError)
+                If Not bResult And dwEntrySize > dwBufferSize Then
+                    dwBufferSize = dwEntrySize
+                    Dim p As IntPtr = New IntPtr(dwBufferSize)
                     lpCacheEntry = Marshal.ReAllocHGlobal(lpCacheEntry, p)
                     bResult = FindNextUrlCacheEntry(hCacheDir, lpCacheEntry, dwEntrySize)
                 ElseIf Not bResult Then

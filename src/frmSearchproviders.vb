@@ -236,7 +236,7 @@ Public Class frmSearchproviders
         End Try
     End Function
 
-    Private Sub txShortName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txDescription.TextChanged, txDomain.TextChanged, txTemplate.TextChanged, txBaseUrl.TextChanged, txShortName.TextChanged
+    Private Sub Fields_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txDescription.TextChanged, txDomain.TextChanged, txTemplate.TextChanged, txBaseUrl.TextChanged, txShortName.TextChanged
         isDirty = True
     End Sub
 

@@ -39,11 +39,11 @@ Module modFavorites
                     objxml1.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\MyFavorites.xml")
                     ' The menu mirrors the file as categories, then groups, then favorites, and
                     ' every sub-item is cast to ButtonItem.
-                    For Each ddd As DevComponents.DotNetBar.ButtonItem In HydraMain.btnFavorites.SubItems
-                        For Each ddf As DevComponents.DotNetBar.ButtonItem In ddd.SubItems
-                            For Each ddg As DevComponents.DotNetBar.ButtonItem In ddf.SubItems
-                                If ddg.Text = title Then
-                                    ddf.SubItems.Remove(ddg)
+                    For Each catItem As DevComponents.DotNetBar.ButtonItem In HydraMain.btnFavorites.SubItems
+                        For Each grpItem As DevComponents.DotNetBar.ButtonItem In catItem.SubItems
+                            For Each favItem As DevComponents.DotNetBar.ButtonItem In grpItem.SubItems
+                                If favItem.Text = title Then
+                                    grpItem.SubItems.Remove(favItem)
                                     ' Leaving the loop right after Remove keeps the modified
                                     ' collection from being enumerated further.
                                     Exit For
@@ -74,10 +74,10 @@ Module modFavorites
                 End If
                 objxml1.GetRoot2()
                 objxml1.SaveXml(Application.StartupPath & "\profiles\" & username & "\MyFavorites.xml")
-                For Each ddd As DevComponents.DotNetBar.ButtonItem In HydraMain.btnFavorites.SubItems
-                    For Each ddf As DevComponents.DotNetBar.ButtonItem In ddd.SubItems
-                        If ddf.Text = groupname Then
-                            ddd.SubItems.Remove(ddf)
+                For Each catItem As DevComponents.DotNetBar.ButtonItem In HydraMain.btnFavorites.SubItems
+                    For Each grpItem As DevComponents.DotNetBar.ButtonItem In catItem.SubItems
+                        If grpItem.Text = groupname Then
+                            catItem.SubItems.Remove(grpItem)
                             ' Stops after removing, because the collection being enumerated has
                             ' just changed.
                             Exit For
@@ -104,11 +104,11 @@ Module modFavorites
                 End If
                 objxml1.GetRoot2()
                 objxml1.SaveXml(Application.StartupPath & "\profiles\" & username & "\MyFavorites.xml")
-                For Each ddd As DevComponents.DotNetBar.ButtonItem In HydraMain.btnFavorites.SubItems
-                    If ddd.Text = categoryname Then
+                For Each catItem As DevComponents.DotNetBar.ButtonItem In HydraMain.btnFavorites.SubItems
+                    If catItem.Text = categoryname Then
                         ' Stops after removing, because the collection being enumerated has just
                         ' changed.
-                        HydraMain.btnFavorites.SubItems.Remove(ddd)
+                        HydraMain.btnFavorites.SubItems.Remove(catItem)
                         Exit For
                     End If
                 Next
@@ -137,13 +137,13 @@ Module modFavorites
                 End If
                 objxml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\MyFavorites.xml")
                 objxml.Dispose()
-                For Each ddd As DevComponents.DotNetBar.ButtonItem In HydraMain.btnFavorites.SubItems
-                    If ddd.Text = categoryname Then
+                For Each catItem As DevComponents.DotNetBar.ButtonItem In HydraMain.btnFavorites.SubItems
+                    If catItem.Text = categoryname Then
                         Dim b1 As New DevComponents.DotNetBar.ButtonItem
                         b1.Text = groupname
                         b1.Image = My.Resources.star
                         b1.Tag = ""
-                        ddd.SubItems.Add(b1)
+                        catItem.SubItems.Add(b1)
                         Exit For
                     End If
                 Next
@@ -226,9 +226,9 @@ Module modFavorites
             If File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\MyFavorites.xml") Then
                 Dim objxml As Chilkat.Xml = New Chilkat.Xml()
                 objxml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\MyFavorites.xml")
-                Dim groupstring As Chilkat.Xml = New Chilkat.Xml()
-                groupstring = objxml.SearchForAttribute(Nothing, "group", "GroupName", group)
-                If groupstring Is Nothing Then
+                Dim groupNode As Chilkat.Xml = New Chilkat.Xml()
+                groupNode = objxml.SearchForAttribute(Nothing, "group", "GroupName", group)
+                If groupNode Is Nothing Then
                     Return False
                 Else
                     Return True

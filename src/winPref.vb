@@ -11,7 +11,6 @@ Public Class winPref
             ' save the path and number of clients
             ' save these items in a file
             ' make the file that holds the settings
-            Dim LOc_BoolDirExist As Boolean
             Dim documentElement As Xml
 
             ' CInt rounds, so "0" and "0.4" both give 0; either is raised to one client before the
@@ -21,8 +20,7 @@ Public Class winPref
             End If
             ' An empty path or a non-numeric count shows the warning and keeps the dialog open.
             If Not txtSavePath.Text = "" And IsNumeric(txMaxClients.Text) Then
-                LOc_BoolDirExist = My.Computer.FileSystem.DirectoryExists(txtSavePath.Text)
-                If LOc_BoolDirExist Then
+                If My.Computer.FileSystem.DirectoryExists(txtSavePath.Text) Then
                     ' directory exist
                     GLO_PATH_SAVE = txtSavePath.Text
                 Else
