@@ -17,6 +17,13 @@ Public Class IEHistoryView
     Public Shared Function FindNextUrlCacheGroup(ByVal hFind As IntPtr, ByRef lpGroupId As Int64, ByVal lpReserved As IntPtr) As Boolean
     End Function
 
+    ''' <summary>
+    ''' Closes a handle from FindFirstUrlCacheGroup or FindFirstUrlCacheEntry.
+    ''' </summary>
+    <DllImport("wininet.dll", SetLastError:=True)> _
+    Public Shared Function FindCloseUrlCache(ByVal hEnumHandle As IntPtr) As Boolean
+    End Function
+
     <DllImport("wininet.dll", SetLastError:=True, CharSet:=CharSet.Auto)> _
     Public Shared Function DeleteUrlCacheGroup(ByVal GroupId As Int64, ByVal dwFlags As Int32, ByVal lpReserved As IntPtr) As Boolean
     End Function

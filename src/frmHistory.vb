@@ -9,8 +9,6 @@ Imports Hydra.IEHistoryView
 Public Class frmHistory
     Public LoadMode As LoadModes = LoadModes.History
 
-    Private Declare Function FindCloseUrlCache Lib "wininet.dll" (ByVal hEnumHandle As IntPtr) As Boolean
-
     ''' <summary>
     ''' History equals NORMAL_CACHE_ENTRY below: &amp;H1 Or &amp;H200000 = &amp;H200001 = 2097153.
     ''' Cache is 0, which GetURLCache treats as "any other entry type".

@@ -1,7 +1,6 @@
 Imports System.Runtime.InteropServices
 Imports System
 Module modHistory
-    Private Declare Function FindCloseUrlCache Lib "wininet.dll" (ByVal hEnumHandle As IntPtr) As Boolean
 
     ''' <summary>
     ''' Collects the source URL of every WinINet cache entry. An empty collection means enumeration
@@ -27,11 +26,11 @@ Module modHistory
         FindHandle = IEHistoryView.FindFirstUrlCacheGroup(0, 0, IntPtr.Zero, 0, groupId, IntPtr.Zero)
         ' 259 is ERROR_NO_MORE_ITEMS, meaning there is nothing to enumerate.
         If (Not FindHandle.Equals(IntPtr.Zero) And 259 = System.Runtime.InteropServices.Marshal.GetLastWin32Error()) Then
-            FindCloseUrlCache(FindHandle)
+            IEHistoryView.FindCloseUrlCache(FindHandle)
             Return write_out
         End If
         If (Not FindHandle.Equals(IntPtr.Zero)) Then
-            FindCloseUrlCache(FindHandle)
+            IEHistoryView.FindCloseUrlCache(FindHandle)
         End If
 
         ' A null buffer with size zero only reports the size needed for the first entry, through
@@ -83,7 +82,7 @@ Module modHistory
         Loop While (True)
 
         If (Not FindHandle.Equals(IntPtr.Zero)) Then
-            FindCloseUrlCache(FindHandle)
+            IEHistoryView.FindCloseUrlCache(FindHandle)
         End If
 
         ' Deallocate the memory block.
