@@ -162,7 +162,7 @@ Partial Public Class HydraMain
 
     ''' <summary>
     ''' Adds a query to the search history unless the search box already lists it. The XML file is
-    ''' appended to only when it exists, but the combo box and searchItems are updated either way.
+    ''' appended to only when it exists, but the combo box is updated either way.
     ''' </summary>
     Private Sub AddSearchItem(ByVal item As String)
         Try
@@ -170,16 +170,14 @@ Partial Public Class HydraMain
                 If IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Search Items.xml") Then
                     Dim doc As New Chilkat.Xml
                     doc.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Search Items.xml")
-                    ' The file stores the query encrypted with CurEncText, while the combo box and
-                    ' searchItems keep it as plain text.
+                    ' The file stores the query encrypted with CurEncText, while the combo box keeps
+                    ' it as plain text.
                     Dim nchild As Chilkat.Xml = doc.NewChild("item", Encrypt(item, CurEncText))
                     doc.AddChildTree(nchild)
                     doc.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Search Items.xml")
                     doc.Dispose()
                 End If
                 Me.txSearchBox.Items.Add(item)
-                ' Queries are joined with no separator.
-                searchItems += item
             Else
             End If
         Catch

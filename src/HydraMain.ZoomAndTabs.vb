@@ -23,7 +23,6 @@ Partial Public Class HydraMain
     Public curCategory As String
     Public SearchString As String
     Public numOfChars As Integer
-    Private searchItems As String
     Public newLogin As New clAutoLogins
     Public typedItems As New Collection
     Public dragging As Boolean
@@ -37,9 +36,8 @@ Partial Public Class HydraMain
         Try
             Dim xmlTemp As New Chilkat.Xml
             Dim StoredItem As Chilkat.Xml
-            ' Both the list and the string are reset first, so a missing or unreadable file leaves
-            ' them empty rather than stale.
-            searchItems = ""
+            ' The list is reset first, so a missing or unreadable file leaves it empty rather than
+            ' stale.
             txSearchBox.Items.Clear()
 
             If IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Search Items.xml") = True Then
@@ -52,13 +50,9 @@ Partial Public Class HydraMain
                         ' Each stored entry is decrypted with CurEncText before it is shown.
                         ' Entries with empty content are skipped.
                         txSearchBox.Items.Add(mEncryption.Decrypt(Items, CurEncText))
-                        ' Entries are joined with no separator, so "ab" then "c" gives the same
-                        ' text as "a" then "bc".
-                        searchItems &= mEncryption.Decrypt(Items, CurEncText)
                     End If
                     StoredItem = StoredItem.NextSibling
                 Loop
-                If StoredItem IsNot Nothing Then StoredItem.Dispose()
             End If
             xmlTemp.Dispose()
 
@@ -273,7 +267,6 @@ Partial Public Class HydraMain
 
                     StoredItem = StoredItem.NextSibling
                 Loop
-                If StoredItem IsNot Nothing Then StoredItem.Dispose()
             End If
             adsXml.Dispose()
 
@@ -301,7 +294,6 @@ Partial Public Class HydraMain
                     End If
                     StoredItem = StoredItem.NextSibling
                 Loop
-                If StoredItem IsNot Nothing Then StoredItem.Dispose()
             End If
             popupsXml.Dispose()
 

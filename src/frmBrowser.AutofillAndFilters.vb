@@ -262,7 +262,6 @@ Partial Public Class frmBrowser
                     End If
                     grp = grp.NextSibling
                 Loop
-                If Not grp Is Nothing Then grp.Dispose()
                 bml.Dispose()
             End If
         Catch

@@ -86,7 +86,6 @@ Partial Public Class frmBrowser
                     Loop
                     Sect = Sect.NextSibling
                 Loop
-                If Sect IsNot Nothing Then Sect.Dispose()
                 XML.Dispose()
             End If
         Catch
