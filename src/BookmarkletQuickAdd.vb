@@ -75,13 +75,17 @@ Public Class BookmarkletQuickAdd
                 Dim i As Integer
                 ' Stops one row early because the last grid row is the placeholder for adding a
                 ' new entry, not a stored address. With 3 entered addresses, Rows.Count is 4 and i
-                ' runs 0 to 2.
+                ' runs 0 to 2. A row left empty holds no address.
                 For i = 0 To dgURLs.Rows.Count - 2
-                    URLs.Add(dgURLs.Rows(i).Cells(0).Value)
+                    If CStr(dgURLs.Rows(i).Cells(0).Value) <> "" Then URLs.Add(dgURLs.Rows(i).Cells(0).Value)
                 Next
                 ' CByte on a Boolean gives 255 for True and 0 for False, so a checked box is
                 ' written to the file as "255", not "1".
-                AddToBookmarklets1(CurUserName, cbCategories.Text, txname.Text, txCode.Text, CByte(chkCanAutorun.Checked), CByte(chkAutorun.Checked), CByte(chkAddToPopup.Checked), URLs)
+                If Not AddToBookmarklets1(CurUserName, cbCategories.Text, txname.Text, txCode.Text, CByte(chkCanAutorun.Checked), CByte(chkAutorun.Checked), CByte(chkAddToPopup.Checked), URLs) Then
+                    ' The dialog stays open with the entry, so it can be saved again.
+                    DevComponents.DotNetBar.MessageBoxEx.Show("The bookmarklet could not be saved.", "Hydra Browser", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
 
             Else
                 DevComponents.DotNetBar.MessageBoxEx.Show(msgBkmAddDataMissing.Text, "Hydra Browser", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -111,9 +115,9 @@ Public Class BookmarkletQuickAdd
 
         End Try
     End Sub
-    Public Shared Sub AddToBookmarklets1(ByVal username As String, ByVal category As String, ByVal title As String, ByVal script As String, ByVal canautorun As Byte, ByVal autorun As Byte, ByVal addtopopup As Byte, ByVal urls As Global.Microsoft.VisualBasic.Collection)
+    Public Shared Function AddToBookmarklets1(ByVal username As String, ByVal category As String, ByVal title As String, ByVal script As String, ByVal canautorun As Byte, ByVal autorun As Byte, ByVal addtopopup As Byte, ByVal urls As Global.Microsoft.VisualBasic.Collection) As Boolean
         Try
-            ' Without an existing profile file nothing is written and no error is shown.
+            ' Without an existing profile file nothing is written and False is returned.
             If System.IO.File.Exists(Application.StartupPath & "\profiles\" & username & "\bookmarklets.xml") Then
                 Dim oXml As New Chilkat.Xml
                 oXml.LoadXmlFile(Application.StartupPath & "\profiles\" & username & "\bookmarklets.xml")
@@ -166,13 +170,13 @@ Public Class BookmarkletQuickAdd
 
                     objcategory.AddChildTree(objnewbookmarklet)
                 End If
-                oXml.SaveXml(Application.StartupPath & "\profiles\" & username & "\bookmarklets.xml")
+                Return oXml.SaveXml(Application.StartupPath & "\profiles\" & username & "\bookmarklets.xml")
             Else
                 'Not found
             End If
         Catch
         End Try
-    End Sub
+    End Function
 
     Public Shared Sub AddBookmarkletCategory1(ByVal categoryname As String, ByVal username As String)
         Try

@@ -58,7 +58,7 @@ Public Class Bookmarklets
 
         End Try
     End Sub
-    Sub DeleteBookmarklet(ByVal title As String, ByVal username As String)
+    Sub DeleteBookmarklet(ByVal title As String, ByVal username As String, Optional ByVal fromLists As Boolean = False)
         Try
 
             If System.IO.File.Exists(Application.StartupPath & "\profiles\" & username & "\bookmarklets.xml") Then
@@ -77,9 +77,11 @@ Public Class Bookmarklets
                 Dim root As Chilkat.Xml = xmlBookmarklets.GetRoot2
                 xmlBookmarklets.SaveXml(Application.StartupPath & "\profiles\" & username & "\bookmarklets.xml")
 
-            Else
-                ' Reached only when the profile file does not exist. Then only the bookmarklet tree
-                ' nodes and the main window's menu are changed.
+            End If
+            If fromLists OrElse Not System.IO.File.Exists(Application.StartupPath & "\profiles\" & username & "\bookmarklets.xml") Then
+                ' Reached when the profile file does not exist, or for a delete (not for the
+                ' delete before a save). Then the bookmarklet tree nodes and the main window's
+                ' menu are changed too.
                 For Each parent As TreeNode In treeItems.Nodes
                     For Each child As TreeNode In parent.Nodes
                         If child.Text = title Then
@@ -155,16 +157,18 @@ Public Class Bookmarklets
             Dim title As String = e.Node.Text
             ' Before loading the clicked node, the editor's current contents are written back. The
             ' old entry is deleted by title first so that the re-add replaces it instead of adding
-            ' a second copy.
-            DeleteBookmarklet(txName.Text, CurUserName)
-            Dim urls As New Collection
-            ' Stops at Count - 2 so the grid's trailing new-row placeholder is left out. For
-            ' example, two filled URLs plus the placeholder give Count = 3, so rows 0 and 1 are
-            ' read.
-            For counter As Integer = 0 To dgURLs.Rows.Count - 2
-                urls.Add(dgURLs.Rows(counter).Cells(0).Value)
-            Next
-            BookmarkletQuickAdd.AddToBookmarklets1(CurUserName, cbGroup.Text, txName.Text, txSource.Text, chkCanAutorun.Checked, chkAutorun.Checked, chkAddToPopup.Checked, urls)
+            ' a second copy. An empty editor holds no entry to write.
+            If txName.Text <> "" Then
+                DeleteBookmarklet(txName.Text, CurUserName)
+                Dim urls As New Collection
+                ' Stops at Count - 2 so the grid's trailing new-row placeholder is left out. For
+                ' example, two filled URLs plus the placeholder give Count = 3, so rows 0 and 1 are
+                ' read.
+                For counter As Integer = 0 To dgURLs.Rows.Count - 2
+                    If CStr(dgURLs.Rows(counter).Cells(0).Value) <> "" Then urls.Add(dgURLs.Rows(counter).Cells(0).Value)
+                Next
+                BookmarkletQuickAdd.AddToBookmarklets1(CurUserName, cbGroup.Text, txName.Text, txSource.Text, chkCanAutorun.Checked, chkAutorun.Checked, chkAddToPopup.Checked, urls)
+            End If
             ' Category nodes carry the Tag "group" and have no bookmarklet to load. Selecting one
             ' only saves the editor.
             If e.Node.Tag = "group" Then Exit Sub
@@ -228,7 +232,7 @@ Public Class Bookmarklets
             DeleteBookmarklet(txName.Text, CurUserName)
             Dim urls As New Collection
             For counter As Integer = 0 To dgURLs.Rows.Count - 2
-                urls.Add(dgURLs.Rows(counter).Cells(0).Value)
+                If CStr(dgURLs.Rows(counter).Cells(0).Value) <> "" Then urls.Add(dgURLs.Rows(counter).Cells(0).Value)
             Next
             BookmarkletQuickAdd.AddToBookmarklets1(CurUserName, cbGroup.Text, txName.Text, txSource.Text, chkCanAutorun.Checked, chkAutorun.Checked, chkAddToPopup.Checked, urls)
             ' The new tree node goes under the category whose text matches the combo. If no
@@ -262,7 +266,7 @@ Public Class Bookmarklets
             DeleteBookmarklet(txName.Text, CurUserName)
             Dim urls As New Collection
             For counter As Integer = 0 To dgURLs.Rows.Count - 2
-                urls.Add(dgURLs.Rows(counter).Cells(0).Value)
+                If CStr(dgURLs.Rows(counter).Cells(0).Value) <> "" Then urls.Add(dgURLs.Rows(counter).Cells(0).Value)
             Next
             BookmarkletQuickAdd.AddToBookmarklets1(CurUserName, cbGroup.Text, txName.Text, txSource.Text, chkCanAutorun.Checked, chkAutorun.Checked, chkAddToPopup.Checked, urls)
         End If
@@ -277,7 +281,9 @@ Public Class Bookmarklets
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
         ' Does nothing when no node is selected, since SelectedNode is Nothing then.
         If treeItems.SelectedNode Is Nothing Then Exit Sub
-        DeleteBookmarklet(treeItems.SelectedNode.Text, CurUserName)
+        ' The editor is emptied first, so the next selection does not write the entry back.
+        ClearAll()
+        DeleteBookmarklet(treeItems.SelectedNode.Text, CurUserName, True)
     End Sub
 
 End Class

@@ -2,8 +2,8 @@ Imports System.Windows.Forms
 
 <Collection("Favs profile")>
 Public Class BookmarkletsTests
-    ' The quick-add dialog saves a javascript: link as a bookmarklet in its category, and the main
-    ' window's bookmarklets menu then offers it with its script.
+    ' The quick-add dialog saves a javascript: link as a bookmarklet in its category (with its
+    ' addresses; a row left empty is none), and the main window's bookmarklets menu then offers it.
     <Fact>
     Public Sub QuickAdd_SavesTheBookmarklet_AndTheMenuOffersIt()
         Dim folder = FavsHelpers.NewProfile("bookmarklets.xml", "<bookmarklets/>")
@@ -11,10 +11,13 @@ Public Class BookmarkletsTests
             add.Show()
             add.cbCategories.Text = "Tools"
             add.txname.Text = "Hello"
+            add.dgURLs.Rows.Add("http://127.0.0.1/a")
+            add.dgURLs.Rows.Add()
             add.btnSave.PerformClick()
         End Using
         Dim saved = XDocument.Load(Path.Combine(folder, "bookmarklets.xml"))
         Assert.Equal("javascript:alert(1)", saved...<bookmarklet>.Single(Function(b) b.@title = "Hello").<script>.Value)
+        Assert.Equal({"http://127.0.0.1/a"}, saved...<url>.Select(Function(u) u.Value))
 
         Main.btnBookmarklets.SubItems.Clear()
         Main.LoadBookmarklets()
@@ -51,16 +54,41 @@ Public Class BookmarkletsTests
         End Try
     End Sub
 
-    ' A bookmarklet needs code, a name and a category: without a name nothing is saved.
+    ' A bookmarklet needs code, a name and a category: without a name nothing is saved. Without the
+    ' profile file the save fails: the dialog says so and stays open.
     <Fact>
-    Public Sub QuickAdd_WithoutName_SavesNothing()
+    Public Sub QuickAdd_WithoutNameOrFile_SavesNothing()
         Dim folder = FavsHelpers.NewProfile("bookmarklets.xml", "<bookmarklets/>")
         Using add As New Hydra.BookmarkletQuickAdd("javascript:alert(2)")
             add.Show()
             add.cbCategories.Text = "Tools"
             add.txname.Text = ""
             ProfileFolder.Answer("OK", Sub() add.btnSave.PerformClick())
+            Assert.DoesNotContain("alert(2)", System.IO.File.ReadAllText(Path.Combine(folder, "bookmarklets.xml")))
+            System.IO.File.Delete(Path.Combine(folder, "bookmarklets.xml"))
+            add.txname.Text = "Hello"
+            Assert.Equal(1, ProfileFolder.Answer("OK", Sub() add.btnSave.PerformClick()))
+            Assert.True(add.Visible)
         End Using
-        Assert.DoesNotContain("alert(2)", System.IO.File.ReadAllText(Path.Combine(folder, "bookmarklets.xml")))
+    End Sub
+
+    ' The editor's Delete takes the selected bookmarklet out of the file, the tree and the main
+    ' window's menu.
+    <Fact>
+    Public Sub Editor_Delete_RemovesTheBookmarkletEverywhere()
+        Dim folder = FavsHelpers.NewProfile("bookmarklets.xml", "<bookmarklets><category name=""Tools"">" &
+            "<bookmarklet title=""A""><script>javascript:1</script></bookmarklet>" &
+            "<bookmarklet title=""B""><script>javascript:2</script></bookmarklet></category></bookmarklets>")
+        Main.btnBookmarklets.SubItems.Clear()
+        Main.LoadBookmarklets()
+        Using editor As New Hydra.Bookmarklets
+            editor.Show()
+            editor.treeItems.SelectedNode = editor.treeItems.Nodes(0).Nodes(0)
+            editor.ButtonX3.PerformClick()
+            Assert.Equal({"B"}, editor.treeItems.Nodes(0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+        End Using
+        Assert.Equal({"B"}, XDocument.Load(Path.Combine(folder, "bookmarklets.xml"))...<bookmarklet>.Select(Function(b) b.@title))
+        Dim tools = Main.btnBookmarklets.SubItems.Cast(Of DevComponents.DotNetBar.BaseItem)().Single(Function(i) i.Text = "Tools")
+        Assert.Equal({"B"}, tools.SubItems.Cast(Of DevComponents.DotNetBar.BaseItem)().Select(Function(i) i.Text))
     End Sub
 End Class

@@ -19,20 +19,24 @@ Friend Class ProfileFolder
         target.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(target, New Object() {target, e})
     End Sub
 
-    ' Answers the message box that the code opens, from a timer, as the user would.
-    Public Shared Sub Answer(ByVal button As String, ByVal action As Action)
+    ' Answers the message box that the code opens, from a timer, as the user would; returns how many
+    ' were answered.
+    Public Shared Function Answer(ByVal button As String, ByVal action As Action) As Integer
+        Dim answered As Integer = 0
         Using t As New System.Windows.Forms.Timer With {.Interval = 200}
             AddHandler t.Tick, Sub()
                                    For Each box As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().ToList()
                                        For Each b In box.Controls.OfType(Of System.Windows.Forms.Button)().Where(Function(x) x.Text = button)
                                            b.PerformClick()
+                                           answered += 1
                                        Next
                                    Next
                                End Sub
             t.Start()
             action()
         End Using
-    End Sub
+        Return answered
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Directory.Delete(Folder, True)
