@@ -576,7 +576,8 @@ Partial Public Class HydraMain
             cbCategory.Items.Add(readCategory(0))
         Loop
 
-        cbCategory.Text = cbCategory.Items.Item(0).ToString
+        ' An empty station table leaves the category list empty.
+        If cbCategory.Items.Count > 0 Then cbCategory.Text = cbCategory.Items.Item(0).ToString
         Dim newCategory As String
 
         newCategory = cbCategory.Text

@@ -55,7 +55,7 @@ Public Class RSSChannelProperties
 
                 Dim keepitems As Integer = 0
                 ' Only KeepItems is checked for DBNull. A null in any other column read here jumps
-                ' to the Catch before any field is filled.
+                ' to the Catch, which shows the error, before any field is filled.
                 If Not dr("KeepItems") Is System.DBNull.Value Then keepitems = dr("KeepItems")
 
                 txCopyRight.Text = Copyright
@@ -76,7 +76,8 @@ Public Class RSSChannelProperties
             End Using
             End Using
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub

@@ -109,7 +109,7 @@ Public Class UserManager
                         xmlParent.NewChild("name", UserName)
                         xmlParent.NewChild("pwd", mEncryption.Encrypt(pwd, CurEncText))
                         xmlDoc2.AddChildTree(xmlParent)
-                        xmlDoc2.SaveXml(Application.StartupPath & "\users.xml")
+                        If Not xmlDoc2.SaveXml(Application.StartupPath & "\users.xml") Then Throw New IO.IOException(Application.StartupPath & "\users.xml")
                         Me.lstUsers.Items.Add(UserName)
                     Else
 
@@ -117,7 +117,7 @@ Public Class UserManager
                         xmlParent.NewChild("name", UserName)
                         xmlParent.NewChild("pwd", mEncryption.Encrypt(pwd, CurEncText))
                         xmlDoc2.AddChildTree(xmlParent)
-                        xmlDoc2.SaveXml(Application.StartupPath & "\users.xml")
+                        If Not xmlDoc2.SaveXml(Application.StartupPath & "\users.xml") Then Throw New IO.IOException(Application.StartupPath & "\users.xml")
                         Me.lstUsers.Items.Add(UserName)
 
                         Dim Files() As String = {"*.*"}
@@ -129,7 +129,7 @@ Public Class UserManager
                 End If
             End If
         Catch ex As Exception
-
+            DevComponents.DotNetBar.MessageBoxEx.Show(ex.Message, "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

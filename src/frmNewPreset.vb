@@ -17,7 +17,7 @@ Public Class frmNewPreset
                 ' When set, the preset also records the address of each open browser window.
                 If HydraMain.NewPreset = True Then
                     'save to presets xml file
-                    AddPreset()
+                    If Not AddPreset() Then Exit Sub
                     Dim name As String = txName.Text
                     'save all the opened siteframe on mainform and their url using the name
                     For Each child As Form In HydraMain.MdiChildren
@@ -48,7 +48,7 @@ Public Class frmNewPreset
                         End If
                     Next
                 Else
-                    AddPreset()
+                    If Not AddPreset() Then Exit Sub
                 End If
 
                 'the menu item was added in hydra main by AddPreset: close this form
@@ -61,10 +61,15 @@ Public Class frmNewPreset
         Catch
         End Try
     End Sub
-    Private Sub AddPreset()
+    ''' <summary>
+    ''' False when the user keeps an existing preset of this name: nothing is added then and the
+    ''' dialog stays open.
+    ''' </summary>
+    Private Function AddPreset() As Boolean
+        AddPreset = True
         Try
             ' Any existing preset with this name is removed first, after the user confirms.
-            DelPreset(txName.Text)
+            If Not DelPreset(txName.Text) Then Return False
             Dim xml As Chilkat.Xml
             Dim cxml As Chilkat.Xml
             ' Without the file nothing is saved and no menu item is added here.
@@ -90,8 +95,9 @@ Public Class frmNewPreset
 
         Catch ex As Exception
         End Try
-    End Sub
-    Private Sub DelPreset(ByVal name As String)
+    End Function
+    Private Function DelPreset(ByVal name As String) As Boolean
+        DelPreset = True
         Try
             If System.IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml") Then
                 'delete 
@@ -104,7 +110,7 @@ Public Class frmNewPreset
                     If DevComponents.DotNetBar.MessageBoxEx.Show("Are you sure you want to delete " & name & " Preset?", "Delete Preset?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                         cxml.RemoveFromTree()
                     Else
-                        Exit Sub
+                        Return False
                     End If
 
                 End If
@@ -114,5 +120,5 @@ Public Class frmNewPreset
             End If
         Catch
         End Try
-    End Sub
+    End Function
 End Class

@@ -41,9 +41,11 @@ Public Class frmProfiles
                     b.RemoveFromTree()
                     xml.GetRoot2()
                     xml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Identities.xml")
-                    If lstProfiles.SelectedItems(0) Is Nothing = False Then
-                        lstProfiles.SelectedItems(0).Remove()
-                    End If
+                    ' The removed identity's own item: on a save after another item was picked,
+                    ' the selected item is that other one.
+                    For Each item As ListViewItem In lstProfiles.Items
+                        If item.Text = txProfileName.Text Then item.Remove() : Exit For
+                    Next
                     If clearFields Then
                         ClearAll()
                     End If

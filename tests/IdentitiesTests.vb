@@ -35,6 +35,15 @@ Public Class IdentitiesTests
                 dialog.lstProfiles.Items(0).Selected = False
                 dialog.lstProfiles.Items(1).Selected = True
                 Assert.Equal("Bob", dialog.txName.Text)
+                ' Changed, then Home picked: Yes saves Work, and the list still holds both once.
+                dialog.txName.Text = "Robert"
+                dialog.lstProfiles.Items(1).Selected = False
+                ProfileFolder.Answer("Yes", Sub() dialog.lstProfiles.Items(0).Selected = True)
+                Assert.Equal(New String() {"Home", "Work"}, dialog.lstProfiles.Items.Cast(Of System.Windows.Forms.ListViewItem)().Select(Function(i) i.Text).ToArray())
+                Assert.Equal("Alice", dialog.txName.Text)
+                dialog.lstProfiles.Items(0).Selected = False
+                dialog.lstProfiles.Items(1).Selected = True
+                Assert.Equal("Robert", dialog.txName.Text)
                 dialog.btnDeleteprofile.PerformClick()
                 Assert.Equal(1, dialog.lstProfiles.Items.Count)
             End Using

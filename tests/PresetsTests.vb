@@ -18,6 +18,15 @@ Public Class PresetsTests
             preset.ButtonX1.PerformClick()
             Assert.False(preset.Visible)
         End Using
+        ' The same name again, No to deleting the old one: nothing is added and the dialog stays open.
+        Using preset As New Hydra.frmNewPreset()
+            preset.Show()
+            preset.txName.Text = "Morning"
+            preset.txDescription.Text = "other"
+            ProfileFolder.Answer("No", Sub() preset.ButtonX1.PerformClick())
+            Assert.True(preset.Visible)
+        End Using
+        Assert.Single(XDocument.Load(file).Root.<preset>)
         Assert.Equal(before + 1, Main.btnPresets.SubItems.Count)
         Assert.Equal("Morning", Main.btnPresets.SubItems(Main.btnPresets.SubItems.Count - 1).Text)
 

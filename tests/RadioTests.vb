@@ -100,5 +100,15 @@ Public Class RadioTests
         Assert.Equal({"Loop Blues"}, hm.cbStation.Items.Cast(Of Object).Select(Function(o) o.ToString()).ToArray())
         hm.FilterStations("Jazz")
         Assert.Equal(1, hm.cbStation.Items.Count)
+
+        ' Every station removed in the stations manager: the panel's lists load empty.
+        Using manager As New Hydra.RadioStationsManager
+            manager.Show()
+            manager.lstStations.Items.Cast(Of ListViewItem)().ToList().ForEach(Sub(i) i.Selected = True)
+            manager.btnRemove.PerformClick()
+        End Using
+        hm.cbCategory.Items.Clear()
+        hm.LoadStations()
+        Assert.Equal(0, hm.cbCategory.Items.Count)
     End Sub
 End Class

@@ -230,6 +230,11 @@ Public Class RssTests
             props.btnUpdate.PerformClick()
         End Using
         Assert.Equal({"15|5"}, Query("SELECT TimeToLive || '|' || KeepItems FROM RSSFeeds").ToArray())
+        ' A stored row with an empty column: the properties say why their fields stay blank.
+        Query("UPDATE RSSFeeds SET Copyright = NULL")
+        Using props As New Hydra.RSSChannelProperties(Url("news.xml"))
+            Assert.Equal(1, ProfileFolder.Answer("OK", Sub() props.Show()))
+        End Using
 
         Using flags As New Hydra.RSSAddFlags
             flags.Show()

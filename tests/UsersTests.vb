@@ -102,6 +102,14 @@ Public Class UsersTests
             manager.lstUsers.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "Carol").Selected = True
             manager.btnDelete.PerformClick()
             Assert.Equal({"Bob"}, Users().Keys.ToArray())
+
+            ' A profile folder that cannot be made (a file has its name): the error is shown.
+            File.WriteAllText(Path.Combine(appDir, "profiles", "Eve"), "")
+            manager.btnAddUser.PerformClick()
+            manager.txUserName.Text = "Eve"
+            manager.txPassword.Text = "Eve-pw"
+            Assert.Equal(1, ProfileFolder.Answer("OK", Sub() manager.btnSave.PerformClick()))
+            File.Delete(Path.Combine(appDir, "profiles", "Eve"))
         End Using
     End Sub
 
