@@ -97,11 +97,11 @@ Public Class HTTP_Download
             Write_Log("Connect to " & Loc_Source, False)
             m_response = DirectCast(m_request.GetResponse(), HttpWebResponse)
             Write_Log("Get Response " & m_response.Headers.ToString, False)
-            ' When resuming, a response without Content-Range counts as already complete, and the
-            ' row is marked "Done" without reading.
+            ' When resuming, a response without Content-Range holds the whole file, so the partial
+            ' file is dropped and the download starts over.
             If m_response.Headers.ToString.Contains("Content-Range") = False And Loc_TargetSize <> 0 Then
-                ReturnValue = True
-                GoTo jump1
+                Loc_TargetSize = 0
+                File.Delete(Loc_Target)
             End If
 
             ' GetValues returns Nothing when Content-Length is missing, and indexing it then

@@ -500,6 +500,9 @@ Partial Public Class HydraMain
                             Dim client As New System.Net.WebClient
                             ' The file name is the last path segment of the image URL.
                             Dim fileName As String = URLparts(URLparts.GetUpperBound(0))
+                            ' Only the part after a backslash or drive colon, so the file stays in the folder.
+                            fileName = fileName.Substring(fileName.LastIndexOfAny(New Char() {"\"c, ":"c}) + 1)
+                            If fileName = "" OrElse fileName.Trim(" "c, "."c) = "" Then Continue For
                             client.DownloadFileAsync(New System.Uri(imageUrl), LocalFolder & "\" & fileName)
                             AddHandler client.DownloadDataCompleted, AddressOf ImageDownloadCompleted
                         End If

@@ -400,6 +400,7 @@ Partial Public Class HydraMain
     Friend Sub NewVersionDownloaded(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         Try
             'If Update.zip is downloaded successfully, the unzip it in Temp folder
+            If e.Error IsNot Nothing OrElse e.Cancelled Then Exit Sub
 
             'Create a Temp folder in Application.Path if it doesn exist
             If Not My.Computer.FileSystem.DirectoryExists(Application.StartupPath + "\Temp") Then
@@ -418,6 +419,8 @@ Partial Public Class HydraMain
             Xceed.Zip.QuickZip.Unzip(filename, Application.StartupPath + "\Temp", "*.*")
 
             'Now, Extract to main folder
+            ' An archive without Hydra.exe leaves the program as it is.
+            If Not My.Computer.FileSystem.FileExists(Application.StartupPath + "\Temp\Hydra.exe") Then Exit Sub
             'First, rename hydra.exe file in main folder
             My.Computer.FileSystem.RenameFile(Application.StartupPath + "\Hydra.exe", "Hydra1.exe")
 

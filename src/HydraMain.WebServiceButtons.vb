@@ -594,7 +594,7 @@ ErrorHandler:
 					' This sends the page address, title and selection. Spaces in the escaped
 					' selection become '+'. If the page offers none of the three selection APIs,
 					' the script fails and nothing is sent.
-					activeDoc.wb.Navigate2("javascript:h=location.href;t=document.title;e = '' + (window.getSelection ? window.getSelection() : document.getSelection ? document.getSelection() : document.selection.createRange().text); location='http://del.icio.us/USERNAME?jump=close&url=' + escape(h) + '&title=' + escape(t) + '&extended=' + escape(e).replace(/ /g, '+'); void 0")
+					activeDoc.wb.Navigate2("javascript:h=location.href;t=document.title;e = '' + (window.getSelection ? window.getSelection() : document.getSelection ? document.getSelection() : document.selection.createRange().text); location='http://del.icio.us/post?jump=close&url=' + escape(h) + '&title=' + escape(t) + '&extended=' + escape(e).replace(/ /g, '+'); void 0")
 				End If
 			End If
 		Catch ex As Exception

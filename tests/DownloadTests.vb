@@ -122,7 +122,7 @@ Public Class DownloadTests
     End Function
 
     ' The download manager's checks: a blank target is refused (the row stays "Download"), a missing file ends as
-    ' "Error", and a partial file whose server ignores Range counts as done, left as it was.
+    ' "Error", and a partial file whose server ignores Range is fetched again whole.
     <Fact>
     Public Sub HttpDownloads_BlankTargetMissingFileAndNoResume()
         Dim partFile As String = Path.Combine(dir, "norange.bin")
@@ -141,7 +141,7 @@ Public Class DownloadTests
             Assert.Equal({"Download", "Error", "Done"}, rows.Select(Function(r) CStr(r.Cells(5).Value)))
             Assert.Contains("Source/Target Cannot be Blank", CStr(rows(0).Cells(9).Value))
             Assert.Contains("Exception on Download", CStr(rows(1).Cells(9).Value))
-            Assert.Equal(1000, New FileInfo(partFile).Length)
+            Assert.Equal(data, File.ReadAllBytes(partFile))
         End Using
     End Sub
 

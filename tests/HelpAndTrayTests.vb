@@ -126,8 +126,25 @@ Public Class HelpAndTrayTests
         Dim hadTemp As Boolean = Directory.Exists(temp)
         File.WriteAllText(versionFile, "1050")
         serverVersion = "1051"
-        package = Zip("Hydra.exe", "the new program", folder & "/note.txt", "new helper")
         Try
+            ' A package without Hydra.exe leaves the program where it is.
+            package = Zip(folder & "/note.txt", "new helper")
+            Answering({"Yes"}, Sub()
+                                   ClickItem("btnUpdateAplication")
+                                   Dim until As Date = Date.Now.AddSeconds(20)
+                                   Do Until File.Exists(Path.Combine(temp, folder, "note.txt")) OrElse Date.Now > until
+                                       Application.DoEvents()
+                                       Threading.Thread.Sleep(20)
+                                   Loop
+                                   For i As Integer = 1 To 20
+                                       Application.DoEvents()
+                                       Threading.Thread.Sleep(20)
+                                   Next
+                               End Sub)
+            Assert.True(File.Exists(exe))
+            Assert.False(File.Exists(kept))
+            File.WriteAllText(versionFile, "1050")
+            package = Zip("Hydra.exe", "the new program", folder & "/note.txt", "new helper")
             Dim seen = Answering({"Yes", "OK"}, Sub()
                                                    ClickItem("btnUpdateAplication")
                                                    ' The package comes in the background; its handler installs it and says so.
