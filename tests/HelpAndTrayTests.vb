@@ -112,6 +112,21 @@ Public Class HelpAndTrayTests
         Return seen
     End Function
 
+    ' Clicks "Check for updates" and waits for unpacked: the package comes in the background, and its
+    ' handler unpacks it, installs it and says so.
+    Private Sub CheckForUpdates(ByVal unpacked As String)
+        ClickItem("btnUpdateAplication")
+        Dim until As Date = Date.Now.AddSeconds(20)
+        Do Until File.Exists(unpacked) OrElse Date.Now > until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        For i As Integer = 1 To 20
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Next
+    End Sub
+
     ' "Check for updates" finds a greater number on the server, asks, downloads Update.zip and puts
     ' its Hydra.exe in place of the program (kept as Hydra1.exe) and its folders beside it. The program's
     ' folder here is the test host's, so a stand-in Hydra.exe is put there for the test when it has none.
@@ -129,35 +144,12 @@ Public Class HelpAndTrayTests
         Try
             ' A package without Hydra.exe leaves the program where it is.
             package = Zip(folder & "/note.txt", "new helper")
-            Answering({"Yes"}, Sub()
-                                   ClickItem("btnUpdateAplication")
-                                   Dim until As Date = Date.Now.AddSeconds(20)
-                                   Do Until File.Exists(Path.Combine(temp, folder, "note.txt")) OrElse Date.Now > until
-                                       Application.DoEvents()
-                                       Threading.Thread.Sleep(20)
-                                   Loop
-                                   For i As Integer = 1 To 20
-                                       Application.DoEvents()
-                                       Threading.Thread.Sleep(20)
-                                   Next
-                               End Sub)
+            Answering({"Yes"}, Sub() CheckForUpdates(Path.Combine(temp, folder, "note.txt")))
             Assert.True(File.Exists(exe))
             Assert.False(File.Exists(kept))
             File.WriteAllText(versionFile, "1050")
             package = Zip("Hydra.exe", "the new program", folder & "/note.txt", "new helper")
-            Dim seen = Answering({"Yes", "OK"}, Sub()
-                                                   ClickItem("btnUpdateAplication")
-                                                   ' The package comes in the background; its handler installs it and says so.
-                                                   Dim until As Date = Date.Now.AddSeconds(20)
-                                                   Do Until File.Exists(Path.Combine(startup, folder, "note.txt")) OrElse Date.Now > until
-                                                       Application.DoEvents()
-                                                       Threading.Thread.Sleep(20)
-                                                   Loop
-                                                   For i As Integer = 1 To 20
-                                                       Application.DoEvents()
-                                                       Threading.Thread.Sleep(20)
-                                                   Next
-                                               End Sub)
+            Dim seen = Answering({"Yes", "OK"}, Sub() CheckForUpdates(Path.Combine(startup, folder, "note.txt")))
             Assert.Equal({"Hydra Update|" & main.msgPerformUpdate.Text, "Hydra browser|" & main.msgUpdateComplete.Text}, seen)
             Assert.Equal("the new program", File.ReadAllText(exe))
             Assert.True(File.Exists(kept))
