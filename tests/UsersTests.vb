@@ -159,18 +159,25 @@ Public Class UsersTests
 
     ' While action runs: answers "Yes"/"OK" on the program's message boxes and fills the open Login
     ' with the next name and password of attempts, then presses its Log in button (none left: closes it).
+    ' Not while that click still runs: loading a profile lets ticks through, and a login closed then
+    ' (its window gone inside the click) leaves its modal loop waiting for good.
     Private Shared Sub LogIn(ByVal attempts As Queue(Of String()), ByVal action As Action)
+        Dim clicking As Boolean
         Using t As New Timer With {.Interval = 200}
             AddHandler t.Tick, Sub()
                                    Dim forms = Application.OpenForms.Cast(Of Form)().ToList()
                                    Dim answers = forms.SelectMany(Function(f) f.Controls.OfType(Of Button)()).Where(Function(b) b.Text = "Yes" OrElse b.Text = "OK").ToList()
                                    answers.ForEach(Sub(b) b.PerformClick())
-                                   Dim login = forms.OfType(Of Hydra.Login)().FirstOrDefault(Function(f) f.Visible)
+                                   Dim login = forms.OfType(Of Hydra.Login)().FirstOrDefault(Function(f) f.Visible AndAlso Not clicking)
                                    If answers.Count = 0 AndAlso login IsNot Nothing AndAlso attempts.Count > 0 Then
                                        Dim a = attempts.Dequeue()
                                        login.txUsername.Text = a(0)
                                        login.txPassword.Text = a(1)
-                                       login.BeginInvoke(New Action(AddressOf login.btnOK.PerformClick))   ' after this tick
+                                       clicking = True
+                                       login.BeginInvoke(New Action(Sub()                   ' after this tick
+                                                                        login.btnOK.PerformClick()
+                                                                        clicking = False
+                                                                    End Sub))
                                    ElseIf answers.Count = 0 AndAlso login IsNot Nothing Then
                                        login.Close()
                                    End If
