@@ -22,7 +22,7 @@ Public Class FileDownloadItem
 
     Public Sub Start()
         ' Video downloads write straight to FileName. Other downloads write to "<name>.temp" in
-        ' sTemp and are moved to FileName on success. Delete builds the same temp path, so the two
+        ' sTemp and are moved to FileName on success. Delete builds the same paths, so the two
         ' must stay in step.
         If _IsVideo Then
 
@@ -229,14 +229,14 @@ Public Class FileDownloadItem
 
     End Sub
     ''' <summary>
-    ''' Unless the download completed, the temp file is removed first. Any error is only shown in a
+    ''' Unless the download completed, the temp file (a video's own file) is removed first. Any error is only shown in a
     ''' message box; the panel, the progress bar and the timer are then released and the row is
     ''' removed anyway.
     ''' </summary>
     Public Sub Delete()
         Try
             If Not Me.Status = eStatus.Completed Then
-                Dim sPath As String = sTemp & IO.Path.GetFileName(Me.FileName) & ".temp"
+                Dim sPath As String = If(IsVideo, Me.FileName, sTemp & IO.Path.GetFileName(Me.FileName) & ".temp")
                 Kill(sPath)
             End If
 

@@ -387,7 +387,7 @@ Partial Public Class HydraMain
             Invoke(Sub() notIcon.Text = msgRestoredSuccesfully.Text)
             Invoke(Sub() notIcon.Visible = False)
         Catch ex As Exception
-
+            Invoke(Sub() MessageBoxEx.Show(ex.Message, "Hydra", MessageBoxButtons.OK, MessageBoxIcon.Error))
         End Try
     End Sub
 

@@ -437,6 +437,7 @@ Partial Public Class HydraMain
             Next
             MessageBoxEx.Show(msgUpdateComplete.Text, "Hydra browser", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
+            MessageBoxEx.Show(ex.Message, "Hydra Update", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
     End Sub

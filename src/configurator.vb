@@ -52,7 +52,9 @@ Public Class Configurator
 
         End If
     End Sub
-    Sub DeletePreset(ByVal name As String)
+    Function DeletePreset(ByVal name As String) As Boolean
+        ' False when the user keeps the preset: nothing is deleted then.
+        DeletePreset = True
         Try
             If System.IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml") Then
                 Dim xml As New Chilkat.Xml
@@ -70,7 +72,7 @@ Public Class Configurator
                             Me.cbPresets.SelectedItem = Me.cbPresets.Items(0)
                         End If
                     Else
-                        Exit Sub
+                        Return False
                     End If
                 End If
                 ' GetRoot2 points xml back at the document root so SaveXml writes the whole tree.
@@ -79,7 +81,7 @@ Public Class Configurator
             End If
         Catch
         End Try
-    End Sub
+    End Function
     Sub DeletePresetItem(ByVal url As String, ByVal url1 As String)
         Try
             If MessageBoxEx.Show(Me.msgPresetDelete1.Text + url + Me.msgDeleteFromPreset3.Text, "Hydra Browser", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
@@ -112,7 +114,7 @@ Public Class Configurator
     Private Sub btnDeletePreset_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeletePreset.Click
         Try
             Dim PresetName As String = Me.cbPresets.Text
-            DeletePreset(PresetName)
+            If Not DeletePreset(PresetName) Then Exit Sub
             For i As Integer = 0 To HydraMain.btnPresets.SubItems.Count - 1
                 If HydraMain.btnPresets.SubItems.Item(i).Text = PresetName Then
                     ' Exit after the first match, because removing an entry shifts the indexes of
@@ -166,7 +168,7 @@ Public Class Configurator
             Dim name As String = Me.cbPresets.Text, description As String = Me.txDescription.Text, presetAlias As String = Me.txAlias.Text, isDefault As Boolean = Me.chkDefault.Checked
             Dim sites(Me.ListViewEx1.Items.Count - 1) As ListViewItem
             Me.ListViewEx1.Items.CopyTo(sites, 0)
-            DeletePreset(name)
+            If Not DeletePreset(name) Then Exit Sub
             ' DeletePreset takes the name out of the list, which clears or reselects the fields and the sites.
             Me.cbPresets.Text = name : Me.txDescription.Text = description : Me.txAlias.Text = presetAlias : Me.chkDefault.Checked = isDefault
             Me.ListViewEx1.Items.Clear() : Me.ListViewEx1.Items.AddRange(sites)
@@ -193,15 +195,19 @@ Public Class Configurator
                 Next
 
                 xml.AddChildTree(Preset)
-                xml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
+                If Not xml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml") Then Throw New IO.IOException(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
                 Dim subItem As New DevComponents.DotNetBar.ButtonItem
                 subItem.Text = Me.cbPresets.Text
-                HydraMain.colCategories.Add(Me, Me.cbPresets.Text, Nothing, Nothing)
-                HydraMain.btnPresets.SubItems.Add(subItem)
+                ' A name saved before in this session has its key and its menu entry already.
+                If Not HydraMain.colCategories.Contains(Me.cbPresets.Text) Then
+                    HydraMain.colCategories.Add(Me, Me.cbPresets.Text, Nothing, Nothing)
+                    HydraMain.btnPresets.SubItems.Add(subItem)
+                End If
             Else
 
             End If
-        Catch
+        Catch ex As Exception
+            MessageBoxEx.Show(ex.Message, "Hydra Browser", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

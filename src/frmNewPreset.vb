@@ -58,7 +58,8 @@ Public Class frmNewPreset
             Else
                 DevComponents.DotNetBar.MessageBoxEx.Show("Please fill in name and description prior to saving new preset. Thank you!", "Fill required data!", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
-        Catch
+        Catch ex As Exception
+            DevComponents.DotNetBar.MessageBoxEx.Show(ex.Message, "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
@@ -84,8 +85,11 @@ Public Class frmNewPreset
                 cxml.AddAttribute("default", "0")
                 Dim presetButton As New DevComponents.DotNetBar.ButtonItem
                 presetButton.Text = txName.Text
-                HydraMain.colCategories.Add(Me, txName.Text, Nothing, Nothing)
-                HydraMain.btnPresets.SubItems.Add(presetButton)
+                ' A name saved before in this session has its key and its menu entry already.
+                If Not HydraMain.colCategories.Contains(txName.Text) Then
+                    HydraMain.colCategories.Add(Me, txName.Text, Nothing, Nothing)
+                    HydraMain.btnPresets.SubItems.Add(presetButton)
+                End If
                 xml.AddChildTree(cxml)
                 xml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Presets.xml")
 

@@ -75,7 +75,7 @@ Public Class frmProfiles
         Try
             If System.IO.File.Exists(Application.StartupPath & "\profiles\" & CurUserName & "\Identities.xml") Then
                 Dim xml As New Chilkat.Xml
-                xml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Identities.xml")
+                If Not xml.LoadXmlFile(Application.StartupPath & "\profiles\" & CurUserName & "\Identities.xml") Then Throw New IO.IOException(Application.StartupPath & "\profiles\" & CurUserName & "\Identities.xml")
                 Dim b As Chilkat.Xml = xml.SearchForAttribute(Nothing, "Identity", "name", txProfileName.Text)
                 If b Is Nothing Then
                     Dim newIdentity As New Chilkat.Xml
@@ -99,7 +99,7 @@ Public Class frmProfiles
                     newIdentity.NewChild("Fax", txfax.Text)
                     newIdentity.NewChild("Default", chkDefault.Checked)
                     xml.AddChildTree(newIdentity)
-                    xml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Identities.xml")
+                    If Not xml.SaveXml(Application.StartupPath & "\profiles\" & CurUserName & "\Identities.xml") Then Throw New IO.IOException(Application.StartupPath & "\profiles\" & CurUserName & "\Identities.xml")
                     Dim item As New ListViewItem
                     item.Text = txProfileName.Text
                     lstProfiles.Items.Add(item)
@@ -107,7 +107,9 @@ Public Class frmProfiles
                 End If
             End If
         Catch ex As Exception
-
+            Dim d As New frmError
+            d.err = ex
+            d.ShowDialog()
         End Try
     End Sub
 

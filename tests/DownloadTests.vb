@@ -449,6 +449,23 @@ Public Class DownloadTests
         Assert.Equal(data, File.ReadAllBytes(partFile))
     End Sub
 
+    ' A video is written straight to its file name: deleting the unfinished row removes that part file,
+    ' with no error box.
+    <Fact>
+    Public Sub VideoRow_DeletedUnfinished_RemovesItsPartFile()
+        Hydra.Globales.sTemp = Path.Combine(dir, "Temp") & "\"
+        Dim partFile As String = Path.Combine(dir, "clip.flv")
+        File.WriteAllBytes(partFile, data.Take(1000).ToArray())
+        Using list As New ListView
+            Dim row As New Hydra.FileDownloadItem(httpBase & "clip.bin") With {.IsVideo = True, .FileName = partFile}
+            list.Items.Add(row)
+            row.Bound()
+            row.Status = Hydra.FileDownloadItem.eStatus.Paused
+            Assert.Equal(0, ProfileFolder.Answer("OK", Sub() row.Delete()))
+        End Using
+        Assert.False(File.Exists(partFile))
+    End Sub
+
     ' RapidShare: a pasted link, renamed from its menu (an empty name is refused), fetched through
     ' a proxy on 127.0.0.1 (the item's proxy, as the Downloads table stores it) that serves the old wait
     ' page: size, counter, captcha (typed into ImageCode) and the form's address, whose POST brings the

@@ -147,6 +147,13 @@ Public Class HelpAndTrayTests
             Answering({"Yes"}, Sub() CheckForUpdates(Path.Combine(temp, folder, "note.txt")))
             Assert.True(File.Exists(exe))
             Assert.False(File.Exists(kept))
+            ' A package that is no archive is not installed, and the user is told.
+            File.WriteAllText(versionFile, "1050")
+            package = Text.Encoding.ASCII.GetBytes("no archive")
+            Dim failed = Answering({"Yes", "OK"}, Sub() CheckForUpdates(Path.Combine(temp, "Update.zip")))
+            Assert.Equal(2, failed.Count)
+            Assert.StartsWith("Hydra Update|", failed(1))
+            Assert.False(File.Exists(kept))
             File.WriteAllText(versionFile, "1050")
             package = Zip("Hydra.exe", "the new program", folder & "/note.txt", "new helper")
             Dim seen = Answering({"Yes", "OK"}, Sub() CheckForUpdates(Path.Combine(startup, folder, "note.txt")))

@@ -46,6 +46,13 @@ Public Class IdentitiesTests
                 Assert.Equal("Robert", dialog.txName.Text)
                 dialog.btnDeleteprofile.PerformClick()
                 Assert.Equal(1, dialog.lstProfiles.Items.Count)
+                ' A save that cannot read the file (held by another program) shows the error, and the list
+                ' does not take the identity.
+                dialog.txProfileName.Text = "Travel"
+                Using held As New FileStream(file, FileMode.Open, FileAccess.Read, FileShare.None)
+                    Assert.Equal(1, ProfileFolder.Answer("Close", Sub() dialog.btnSaveProfile.PerformClick()))
+                End Using
+                Assert.Equal(1, dialog.lstProfiles.Items.Count)
             End Using
             Dim saved As New System.Xml.XmlDocument()
             saved.Load(file)

@@ -26,6 +26,15 @@ Public Class PresetsTests
             ProfileFolder.Answer("No", Sub() preset.ButtonX1.PerformClick())
             Assert.True(preset.Visible)
         End Using
+        ' Yes replaces it: the preset is saved again, and the menu keeps its one entry.
+        Using preset As New Hydra.frmNewPreset()
+            preset.Show()
+            preset.txName.Text = "Morning"
+            preset.txDescription.Text = "news to read"
+            preset.txAlias.Text = "am"
+            ProfileFolder.Answer("Yes", Sub() preset.ButtonX1.PerformClick())
+            Assert.False(preset.Visible)
+        End Using
         Assert.Single(XDocument.Load(file).Root.<preset>)
         Assert.Equal(before + 1, Main.btnPresets.SubItems.Count)
         Assert.Equal("Morning", Main.btnPresets.SubItems(Main.btnPresets.SubItems.Count - 1).Text)
@@ -56,7 +65,9 @@ Public Class PresetsTests
 
     ' The Configurator edits a preset among others: it lists the preset's sites and Remove site (Yes)
     ' takes one out of the file; Save (Yes to its overwrite question) keeps the preset's name and its other
-    ' site with the new alias, description and default flag, and saving it again does the same.
+    ' site with the new alias, description and default flag, and saving it again does the same. No to the
+    ' question keeps the preset as it is, on Save and on Delete (file and menu); a save that cannot write
+    ' the file says so.
     <Fact>
     Public Sub Configurator_SaveTwice_KeepsTheEditedPresetUnderItsName()
         Dim folder = FavsHelpers.NewProfile("Presets.xml", "<presets><preset name=""Morning"" description=""news"" alias=""am"" default=""0"">" &
@@ -77,6 +88,18 @@ Public Class PresetsTests
             For i As Integer = 1 To 2
                 ProfileFolder.Answer("Yes", Sub() conf.btnSaveProvider.PerformClick())
             Next
+            ProfileFolder.Answer("No", Sub() conf.btnSaveProvider.PerformClick())
+            Dim kept As String = File.ReadAllText(Path.Combine(folder, "Presets.xml"))
+            Using held As New FileStream(Path.Combine(folder, "Presets.xml"), FileMode.Open, FileAccess.Read, FileShare.Read)
+                Assert.Equal(1, ProfileFolder.Answer("OK", Sub() ProfileFolder.Answer("Yes", Sub() conf.btnSaveProvider.PerformClick())))
+            End Using
+            File.WriteAllText(Path.Combine(folder, "Presets.xml"), kept)        ' Mono empties a file whose write it refuses
+            Dim night As New DevComponents.DotNetBar.ButtonItem With {.Text = "Night"}
+            Main.btnPresets.SubItems.Add(night)
+            conf.cbPresets.Text = "Night"
+            ProfileFolder.Answer("No", Sub() conf.btnDeletePreset.PerformClick())
+            Assert.Contains(night, Main.btnPresets.SubItems)
+            Main.btnPresets.SubItems.Remove(night)
         End Using
         Dim saved = XDocument.Load(Path.Combine(folder, "Presets.xml"))
         Assert.Equal({"Evening", "Night", "Morning"}, saved.Root.<preset>.Select(Function(p) p.@name).ToArray())

@@ -50,7 +50,8 @@ Public Class ProfileTests
         Next
     End Sub
 
-    ' "Back up my data" zips the profile files; "Restore backup" puts them back and opens Login;
+    ' "Back up my data" zips the profile files; "Restore backup" puts them back and opens Login (without
+    ' the backup it says why);
     ' "Restore original settings" puts Restore.zip's files back and says so (without Restore.zip it only
     ' shows the program's message). The restores run with a system tray present (trayer) and hide the
     ' tray icon; a restore that hangs ends the run.
@@ -77,6 +78,14 @@ Public Class ProfileTests
             Assert.True(File.Exists(Path.Combine(folder, "MyFavorites.xml")))
             Assert.True(Hydra.My.MyProject.Forms.Login.Visible)
             Assert.False(main.notIcon.Visible)
+            File.Delete(Path.Combine(folder, user & "_backup.zip"))
+            Dim told As String = Nothing
+            WithAnswer(Sub()
+                           Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Controls.OfType(Of Button)().Any(Function(b) b.Text = "OK"))
+                           If box IsNot Nothing AndAlso told Is Nothing Then told = box.Text
+                           Click("OK")
+                       End Sub, Sub() ClickItem("btnRestoreBackup"))
+            Assert.Equal("Hydra", told)
 
             Dim zip = Path.Combine(Application.StartupPath, "Restore.zip")
             Dim madeZip = Not File.Exists(zip)
