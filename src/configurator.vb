@@ -9,6 +9,12 @@ Public Class Configurator
     Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
+
+    ' A closed dialog is disposed, with the links to the message boxes it owned: left to the finalizer at
+    ' exit, those boxes lay it out again after its fonts are gone.
+    Private Sub Configurator_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Me.Dispose()
+    End Sub
     Private Sub Configurator_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             Me.ListViewEx1.ResetHeaderHandler()

@@ -9,6 +9,12 @@ Public Class frmNewPreset
         txAlias.Text = ""
         txDescription.Text = ""
     End Sub
+
+    ' A closed dialog is disposed, with the links to the message boxes it owned: left to the finalizer at
+    ' exit, those boxes lay it out again after its fonts are gone.
+    Private Sub frmNewPreset_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Me.Dispose()
+    End Sub
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
         Try
 

@@ -67,7 +67,7 @@ Public Class PresetsTests
     ' takes one out of the file; Save (Yes to its overwrite question) keeps the preset's name and its other
     ' site with the new alias, description and default flag, and saving it again does the same. No to the
     ' question keeps the preset as it is, on Save and on Delete (file and menu); a save that cannot write
-    ' the file says so.
+    ' the file says so. Closed, the dialog is disposed.
     <Fact>
     Public Sub Configurator_SaveTwice_KeepsTheEditedPresetUnderItsName()
         Dim folder = FavsHelpers.NewProfile("Presets.xml", "<presets><preset name=""Morning"" description=""news"" alias=""am"" default=""0"">" &
@@ -101,6 +101,13 @@ Public Class PresetsTests
             Assert.Contains(night, Main.btnPresets.SubItems)
             Main.btnPresets.SubItems.Remove(night)
         End Using
+        ' Shown as the program shows them (modal), both dialogs are disposed once closed.
+        Dim dialogs As Form() = {New Hydra.Configurator(), New Hydra.frmNewPreset()}
+        For Each dialog As Form In dialogs
+            AddHandler dialog.Shown, Sub() dialog.BeginInvoke(New MethodInvoker(AddressOf dialog.Close))
+            dialog.ShowDialog()
+            Assert.True(dialog.IsDisposed)
+        Next
         Dim saved = XDocument.Load(Path.Combine(folder, "Presets.xml"))
         Assert.Equal({"Evening", "Night", "Morning"}, saved.Root.<preset>.Select(Function(p) p.@name).ToArray())
         Dim morning = saved.Root.<preset>.Last()
