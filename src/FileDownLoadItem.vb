@@ -229,9 +229,9 @@ Public Class FileDownloadItem
 
     End Sub
     ''' <summary>
-    ''' Unless the download completed, the temp file (a video's own file) is removed first. Any error is only shown in a
-    ''' message box; the panel, the progress bar and the timer are then released and the row is
-    ''' removed anyway.
+    ''' Unless the download completed, the temp file (a video's own file) is removed first. Any error
+    ''' is only shown in a message box; the panel, the progress bar and the timer are then released and
+    ''' the row is removed anyway.
     ''' </summary>
     Public Sub Delete()
         Try
